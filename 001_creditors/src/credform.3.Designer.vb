@@ -1,0 +1,60 @@
+Partial Class credform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CutOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents StdOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents setupBut As System.Windows.Forms.Button
+    Friend WithEvents agePanel As System.Windows.Forms.Panel
+    Friend WithEvents agelist As System.Windows.Forms.ListView
+    Friend WithEvents ageBut As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents mainbut As System.Windows.Forms.Button
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents namecol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents od30Col As System.Windows.Forms.ColumnHeader
+    Friend WithEvents od29col As System.Windows.Forms.ColumnHeader
+    Friend WithEvents due7col As System.Windows.Forms.ColumnHeader
+    Friend WithEvents w14col As System.Windows.Forms.ColumnHeader
+    Friend WithEvents w30col As System.Windows.Forms.ColumnHeader
+    Friend WithEvents w60col As System.Windows.Forms.ColumnHeader
+    Friend WithEvents totalcol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents emailChk As System.Windows.Forms.CheckBox
+    Friend WithEvents actcol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents ExitAgeBut As System.Windows.Forms.Button
+    Friend WithEvents printBut As System.Windows.Forms.Button
+    Friend WithEvents supAddBut As System.Windows.Forms.Button
+
+End Class

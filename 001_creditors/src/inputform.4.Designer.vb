@@ -1,0 +1,4 @@
+Partial Class inputform
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class Letterhead
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,229 @@
+Imports System.Windows.Forms
+Imports System.Drawing.Imaging
+Imports System.Drawing
+
+Module Printing
+
+  ''' <summary>
+  ''' Holds any object so it can be passed where the helpers read a late-bound Graphics member.
+  ''' </summary>
+  Public Class PrintGraphicsWrapper
+    Private Obj As Object
+    Public Sub New(ByVal Graphics As Object)
+      Obj = Graphics
+    End Sub
+    Public ReadOnly Property Graphics() As Object
+      Get
+        Graphics = Obj
+      End Get
+    End Property
+  End Class
+
+  Public PFontName As String = "Arial"
+  Public PFontSize As Integer = 10
+  Public PFontBold As Boolean = False
+  Public PFontItalic As Boolean = False
+  Public PFontUnderline As Boolean = False
+  Public PForeColor As Color = Color.Black
+  Public PDrawWidth As Single = 0.5
+  Public PFillColor As Color = Color.Black
+  ''' <summary>
+  ''' Page offset added to every x and y drawn below, so a whole layout can be shifted at once.
+  ''' </summary>
+  Public alinex, aliney As Integer
+
+  Public Declare Function SetDefaultPrinter Lib "winspool.drv" Alias "SetDefaultPrinterA" _
+(ByVal pszPrinter As String) As Boolean
+
+
+  Public Sub PrintText(ByRef PrintArgs As Object, ByRef rub As String, ByVal x As Integer, ByVal y As Integer, Optional ByVal leftalign As Boolean = True)
+
+    Dim drawFont As Font
+    Dim drawBrush As Brush
+    Dim fStyle As FontStyle
+    'Create font and brush.
+    If PFontBold Then fStyle = FontStyle.Bold
+    If PFontItalic Then fStyle = fStyle Or FontStyle.Italic
+    If PFontUnderline Then fStyle = fStyle Or FontStyle.Underline
+    drawFont = New Font(PFontName, PFontSize, fStyle)
+    drawBrush = New SolidBrush(PForeColor)
+
+    If leftalign Then
+      PrintArgs.Graphics.DrawString(rub, drawFont, drawBrush, x + alinex, y + aliney)
+    Else
+      ' Right alignment treats x as the right edge: x=500, width 120 and alinex 10 draw from 390.
+      If TypeOf PrintArgs Is Drawing.Printing.PrintPageEventArgs Then
+        PrintArgs.Graphics.DrawString(rub, drawFont, drawBrush, x + alinex - PrintArgs.Graphics.MeasureString(rub, drawFont).Width, y + aliney)
+      Else
+        ' Outside a print page, the text is measured on a screen surface from a new Control, so
+        ' the width can differ from the target device.
+        Dim frm As New Control
+        PrintArgs.Graphics.DrawString(rub, drawFont, drawBrush, x + alinex - frm.CreateGraphics.MeasureString(rub, drawFont).Width, y + aliney)
+      End If
+    End If
+  End Sub
+
+  Public Sub PrintRectangle(ByRef PrintArgs As Object, ByVal x As Integer, ByVal y As Integer, ByVal width As Integer, ByVal height As Integer, Optional ByVal FillStyle As Integer = 0, Optional ByVal ShadowOffset As Integer = 0)
+
+    Dim aBrush As Brush
+    Dim Pen As Pen
+
+    'cast a shadow
+    If ShadowOffset > 0 Then
+      aBrush = New SolidBrush(Color.DarkGray)
+      PrintArgs.Graphics.FillRectangle(aBrush, x + ShadowOffset + alinex, y + ShadowOffset + aliney, width, height)
+    End If
+
+    Select Case FillStyle
+      Case 1 ' Solid
+        aBrush = New SolidBrush(PForeColor)
+      Case 2 ' Horizontal
+        aBrush = New Drawing2D.HatchBrush(Drawing2D.HatchStyle.Horizontal, PForeColor, Color.White)
+      Case 3 ' Vertical
+        aBrush = New Drawing2D.HatchBrush(Drawing2D.HatchStyle.Vertical, PForeColor, Color.White)
+      Case 4 ' ul - lr diagonal
+        aBrush = New Drawing2D.HatchBrush(Drawing2D.HatchStyle.DashedUpwardDiagonal, PForeColor, Color.White)
+      Case 5 ' ll - ur
+        aBrush = New Drawing2D.HatchBrush(Drawing2D.HatchStyle.DashedDownwardDiagonal, PForeColor, Color.White)
+      Case 6 ' cross
+        aBrush = New Drawing2D.HatchBrush(Drawing2D.HatchStyle.Cross, PForeColor, Color.White)
+      Case 7 ' diag cross
+        aBrush = New Drawing2D.HatchBrush(Drawing2D.HatchStyle.DiagonalCross, PForeColor, Color.White)
+      ' FillStyle 0 and any unlisted value fill white, which still hides the shadow under the box.
+      Case Else ' white
+        aBrush = New SolidBrush(Color.White)
+    End Select
+
+    PrintArgs.Graphics.FillRectangle(aBrush, x + alinex, y + aliney, width, height)
+
+    ' The border is always drawn in PForeColor, whatever the fill.
+    Pen = New Pen(PForeColor, PDrawWidth)
+    PrintArgs.Graphics.DrawRectangle(Pen, x + alinex, y + aliney, width, height)
+
+  End Sub
+
+  Public Sub PrintLine(ByRef PrintArgs As Object, ByVal x As Integer, ByVal y As Integer, ByVal x2 As Integer, ByVal y2 As Integer)
+
+    Dim Pen As Pen
+    Pen = New Pen(PForeColor, PDrawWidth)
+    PrintArgs.Graphics.DrawLine(Pen, x + alinex, y + aliney, x2 + alinex, y2 + aliney)
+  End Sub
+
+  Public Function TextWidth(ByRef PrintArgs As Object, ByRef rub As String) As Single
+
+    ' Only PFontName and PFontSize are used; the bold, italic and underline flags are not applied
+    ' here.
+    Dim drawFont As Font = New Font(PFontName, PFontSize)
+
+    If TypeOf PrintArgs Is Drawing.Printing.PrintPageEventArgs Then
+      Return PrintArgs.Graphics.MeasureString(rub, drawFont).Width
+    Else
+      Dim frm As New Control
+      Return frm.CreateGraphics.MeasureString(rub, drawFont).Width
+    End If
+
+  End Function
+
+  Public Function TextHeight(ByRef PrintArgs As Object, ByRef rub As String) As Single
+
+    Dim drawFont As Font = New Font(PFontName, PFontSize)
+    If TypeOf PrintArgs Is Drawing.Printing.PrintPageEventArgs Then
+      Return PrintArgs.Graphics.MeasureString(rub, drawFont).Height
+    Else
+      Dim frm As New Control
+      Return frm.CreateGraphics.MeasureString(rub, drawFont).Height
+    End If
+
+  End Function
+
+  Public Sub PrintPicture(ByRef PrintArgs As Object, ByRef picSource As PictureBox, ByVal pLeft As Integer, ByVal pTop As Integer,
+                  ByVal pWidth As Integer, ByVal pHeight As Integer)
+
+    ' Without an image nothing is drawn.
+    If Not (picSource.Image Is Nothing) Then
+      PrintArgs.Graphics.DrawImage(picSource.Image, pLeft + alinex, pTop + aliney, pWidth, pHeight)
+    Else
+    End If
+
+  End Sub
+
+  Public Sub PrintImage(ByRef PrintArgs As Object, ByRef Image As System.Drawing.Image, ByVal LeftPos As Integer, ByVal TopPos As Integer,
+                  ByVal Width As Integer, ByVal Height As Integer)
+    ' Any error while drawing is ignored and the call simply returns.
+    On Error Resume Next
+
+    PrintArgs.Graphics.DrawImage(Image, LeftPos + alinex, TopPos + aliney, Width, Height)
+
+  End Sub
+
+  Public Sub LoadPrinter()
+    If Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0 Then
+      MsgBox("There are no Printers installed. The Program may not work properly without a Printer installed.", MsgBoxStyle.SystemModal, "No Printer installed")
+    Else
+      ' A new PrinterSettings reads the Windows default printer; this only warns and changes
+      ' nothing.
+      Dim a As New Drawing.Printing.PrinterSettings
+      If Not (a.DefaultPageSettings.PaperSize.Kind = Drawing.Printing.PaperKind.A4) Then
+        MsgBox("Printer Paper Size is set to " & CType(a.DefaultPageSettings.PaperSize.Kind, Drawing.Printing.PaperKind).ToString & " and should be set to A4 size for Bizz Wizz." & Chr(13) & " It is recommended that you fix this setting in the Windows Printer Settings before you continue.", MsgBoxStyle.SystemModal, "Paper Size set incorrectly")
+      End If
+    End If
+  End Sub
+
+  ''' <summary>
+  ''' Returns the copy count; 0 means the dialog was cancelled.
+  ''' </summary>
+  Public Function PrinterSetup(ByVal Doc As System.Drawing.Printing.PrintDocument, Optional ByVal ShowDialog As Boolean = False, Optional ByVal Landscape As Boolean = False, Optional ByVal PaperKind As Drawing.Printing.PaperKind = Drawing.Printing.PaperKind.A4, Optional ByVal pCopies As Integer = 1) As Integer
+
+    PrinterSetup = pCopies
+    On Error GoTo AttemptOnPaperSizeFailure
+
+    Doc.DefaultPageSettings.Landscape = Landscape
+
+    If ShowDialog = True Then
+      ' The dialog works on a separate document, so Doc is not given to it.
+      Dim fDoc As New System.Drawing.Printing.PrintDocument
+      With Letterhead.PrintDialog1
+        fDoc.DefaultPageSettings.Landscape = Landscape
+        .Document = fDoc
+        .PrinterSettings.Copies = PrinterSetup
+        If .ShowDialog = Windows.Forms.DialogResult.OK Then
+          PrinterSetup = .PrinterSettings.Copies
+          Dim DefaultPrinterSet As String = .PrinterSettings.PrinterName
+          ' The chosen printer becomes the Windows default.
+          SetDefaultPrinter(DefaultPrinterSet)
+          .PrinterSettings.PrinterName = DefaultPrinterSet
+        Else
+          PrinterSetup = 0
+        End If
+        ' Detaches the scratch document so the dialog keeps no reference to it.
+        .Document = Nothing
+      End With
+    End If
+
+    If Not Doc.DefaultPageSettings.PaperSize.Kind = PaperKind Then
+      If MsgBox("Default Printer Paper Size is set to " & CType(Doc.DefaultPageSettings.PaperSize.Kind, Drawing.Printing.PaperKind).ToString & Chr(13) & "Do you wish to Temporarily Set it to A4?", MsgBoxStyle.YesNo, "Paper Size set incorrectly") = vbYes Then
+        Dim I, pcount, PaperIndex As Integer
+        ' If no size matches, PaperIndex stays -1 and the lookup below raises, which lands in the
+        ' handler.
+        PaperIndex = -1
+        pcount = Doc.PrinterSettings.PaperSizes.Count
+        For I = 0 To pcount - 1
+          If PaperKind = Doc.PrinterSettings.PaperSizes(I).Kind Then
+            PaperIndex = I
+            Exit For
+          End If
+        Next
+        Doc.DefaultPageSettings.PaperSize = Doc.PrinterSettings.PaperSizes(PaperIndex)
+      End If
+    End If
+
+    ' Keeps normal flow out of the error handler.
+    Exit Function
+
+AttemptOnPaperSizeFailure:
+    ' On error the function returns whatever copy count was set before the failure.
+    MsgBox("Printer Paper Size can not be set!  Please Check if printer is set to A4 ", MsgBoxStyle.SystemModal, "Printer")
+
+  End Function
+
+End Module

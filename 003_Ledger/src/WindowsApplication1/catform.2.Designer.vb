@@ -1,0 +1,1152 @@
+Namespace WindowsApplication1
+Partial Class catform
+    Inherits System.Windows.Forms.Form
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(catform))
+        Me.listpanel = New System.Windows.Forms.Panel
+        Me.Panel2 = New System.Windows.Forms.Panel
+        Me.Panel1 = New System.Windows.Forms.Panel
+        Me.Button3 = New System.Windows.Forms.Button
+        Me.Button1 = New System.Windows.Forms.Button
+        Me.Button2 = New System.Windows.Forms.Button
+        Me.dateLabel = New System.Windows.Forms.Label
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.pntcodebut = New System.Windows.Forms.Button
+        Me.selectbut = New System.Windows.Forms.Button
+        Me.changebut = New System.Windows.Forms.Button
+        Me.allincbut = New System.Windows.Forms.Button
+        Me.allexpbut = New System.Windows.Forms.Button
+        Me.allbut = New System.Windows.Forms.Button
+        Me.catlist = New System.Windows.Forms.ListView
+        Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.ColumnHeader2 = CType(New System.Windows.Forms.ColumnHeader, System.Windows.Forms.ColumnHeader)
+        Me.exitBut = New System.Windows.Forms.Button
+        Me.listincbut = New System.Windows.Forms.Button
+        Me.listexpbut = New System.Windows.Forms.Button
+        Me.notePanel = New System.Windows.Forms.Panel
+        Me.notetoplabel = New System.Windows.Forms.Label
+        Me.notelabel = New System.Windows.Forms.Label
+        Me.catsortCk = New System.Windows.Forms.CheckBox
+        Me.changePanel = New System.Windows.Forms.Panel
+        Me.codePanel = New System.Windows.Forms.Panel
+        Me.Label9 = New System.Windows.Forms.Label
+        Me.dot1 = New System.Windows.Forms.RadioButton
+        Me.dot5 = New System.Windows.Forms.RadioButton
+        Me.dot2 = New System.Windows.Forms.RadioButton
+        Me.dot4 = New System.Windows.Forms.RadioButton
+        Me.dot3 = New System.Windows.Forms.RadioButton
+        Me.chokprvbut = New System.Windows.Forms.Button
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.Label7 = New System.Windows.Forms.Label
+        Me.perbox = New System.Windows.Forms.TextBox
+        Me.catnamebox = New System.Windows.Forms.TextBox
+        Me.wizPanel = New System.Windows.Forms.Panel
+        Me.basck7 = New System.Windows.Forms.CheckBox
+        Me.Label6 = New System.Windows.Forms.Label
+        Me.basck1 = New System.Windows.Forms.CheckBox
+        Me.basck2 = New System.Windows.Forms.CheckBox
+        Me.Buildbut = New System.Windows.Forms.Button
+        Me.basck3 = New System.Windows.Forms.CheckBox
+        Me.basck5 = New System.Windows.Forms.CheckBox
+        Me.basck4 = New System.Windows.Forms.CheckBox
+        Me.basck6 = New System.Windows.Forms.CheckBox
+        Me.Label8 = New System.Windows.Forms.Label
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.wizzck = New System.Windows.Forms.CheckBox
+        Me.gstbox4 = New System.Windows.Forms.TextBox
+        Me.chnextbut = New System.Windows.Forms.Button
+        Me.gstbox1 = New System.Windows.Forms.TextBox
+        Me.chokbut = New System.Windows.Forms.Button
+        Me.exitchbut = New System.Windows.Forms.Button
+        Me.gstbox2 = New System.Windows.Forms.TextBox
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.gstbox3 = New System.Windows.Forms.TextBox
+        Me.Panel3 = New System.Windows.Forms.Panel
+        Me.topbutpanel = New System.Windows.Forms.Panel
+        Me.helpBut = New System.Windows.Forms.Button
+        Me.tExitbut = New System.Windows.Forms.Button
+        Me.Tminbut = New System.Windows.Forms.Button
+        Me.catLabel = New System.Windows.Forms.Label
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.botpanel = New System.Windows.Forms.Panel
+        Me.Label16 = New System.Windows.Forms.Label
+        Me.helpbox = New System.Windows.Forms.Label
+        Me.listpanel.SuspendLayout()
+        Me.Panel2.SuspendLayout()
+        Me.Panel1.SuspendLayout()
+        Me.notePanel.SuspendLayout()
+        Me.changePanel.SuspendLayout()
+        Me.codePanel.SuspendLayout()
+        Me.wizPanel.SuspendLayout()
+        Me.Panel3.SuspendLayout()
+        Me.topbutpanel.SuspendLayout()
+        Me.botpanel.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'listpanel
+        '
+        Me.listpanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(241, Byte), Integer), CType(CType(221, Byte), Integer), CType(CType(158, Byte), Integer))
+        Me.listpanel.BackgroundImage = CType(resources.GetObject("listpanel.BackgroundImage"), System.Drawing.Image)
+        Me.listpanel.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.listpanel.Controls.Add(Me.Panel2)
+        Me.listpanel.Controls.Add(Me.pntcodebut)
+        Me.listpanel.Controls.Add(Me.selectbut)
+        Me.listpanel.Controls.Add(Me.changebut)
+        Me.listpanel.Controls.Add(Me.allincbut)
+        Me.listpanel.Controls.Add(Me.allexpbut)
+        Me.listpanel.Controls.Add(Me.allbut)
+        Me.listpanel.Controls.Add(Me.catlist)
+        Me.listpanel.Controls.Add(Me.exitBut)
+        Me.listpanel.Controls.Add(Me.listincbut)
+        Me.listpanel.Controls.Add(Me.listexpbut)
+        Me.listpanel.Controls.Add(Me.notePanel)
+        Me.listpanel.Controls.Add(Me.catsortCk)
+        Me.listpanel.Dock = System.Windows.Forms.DockStyle.Left
+        Me.listpanel.Location = New System.Drawing.Point(0, 0)
+        Me.listpanel.Name = "listpanel"
+        Me.listpanel.Size = New System.Drawing.Size(412, 513)
+        Me.listpanel.TabIndex = 4
+        '
+        'Panel2
+        '
+        Me.Panel2.BackColor = System.Drawing.Color.Gray
+        Me.Panel2.BackgroundImage = CType(resources.GetObject("Panel2.BackgroundImage"), System.Drawing.Image)
+        Me.Panel2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.Panel2.Controls.Add(Me.Panel1)
+        Me.Panel2.Controls.Add(Me.dateLabel)
+        Me.Panel2.Controls.Add(Me.Label1)
+        Me.Panel2.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Panel2.Location = New System.Drawing.Point(0, 0)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(412, 42)
+        Me.Panel2.TabIndex = 23
+        '
+        'Panel1
+        '
+        Me.Panel1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Panel1.BackColor = System.Drawing.Color.LightGray
+        Me.Panel1.Controls.Add(Me.Button3)
+        Me.Panel1.Controls.Add(Me.Button1)
+        Me.Panel1.Controls.Add(Me.Button2)
+        Me.Panel1.Location = New System.Drawing.Point(316, 7)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(85, 28)
+        Me.Panel1.TabIndex = 22
+        '
+        'Button3
+        '
+        Me.Button3.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button3.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Button3.BackgroundImage = CType(resources.GetObject("Button3.BackgroundImage"), System.Drawing.Image)
+        Me.Button3.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.Button3.FlatAppearance.BorderColor = System.Drawing.Color.White
+        Me.Button3.FlatAppearance.BorderSize = 0
+        Me.Button3.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Green
+        Me.Button3.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.Button3.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button3.ForeColor = System.Drawing.Color.White
+        Me.Button3.Location = New System.Drawing.Point(1, 0)
+        Me.Button3.Margin = New System.Windows.Forms.Padding(0)
+        Me.Button3.Name = "Button3"
+        Me.Button3.Size = New System.Drawing.Size(28, 28)
+        Me.Button3.TabIndex = 23
+        Me.Button3.TabStop = False
+        Me.Button3.Tag = "Click to show help files on this from."
+        Me.Button3.UseVisualStyleBackColor = False
+        '
+        'Button1
+        '
+        Me.Button1.BackColor = System.Drawing.Color.Red
+        Me.Button1.BackgroundImage = CType(resources.GetObject("Button1.BackgroundImage"), System.Drawing.Image)
+        Me.Button1.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.Button1.Dock = System.Windows.Forms.DockStyle.Right
+        Me.Button1.FlatAppearance.BorderSize = 0
+        Me.Button1.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Maroon
+        Me.Button1.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.Button1.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button1.ForeColor = System.Drawing.Color.White
+        Me.Button1.Location = New System.Drawing.Point(57, 0)
+        Me.Button1.Margin = New System.Windows.Forms.Padding(0)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(28, 28)
+        Me.Button1.TabIndex = 19
+        Me.Button1.Tag = "Exit and return to last form."
+        Me.Button1.Text = "              X"
+        Me.Button1.UseVisualStyleBackColor = False
+        '
+        'Button2
+        '
+        Me.Button2.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Button2.BackColor = System.Drawing.Color.Blue
+        Me.Button2.BackgroundImage = CType(resources.GetObject("Button2.BackgroundImage"), System.Drawing.Image)
+        Me.Button2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.Button2.FlatAppearance.BorderSize = 0
+        Me.Button2.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Navy
+        Me.Button2.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.Button2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Button2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button2.ForeColor = System.Drawing.Color.White
+        Me.Button2.Location = New System.Drawing.Point(29, 0)
+        Me.Button2.Margin = New System.Windows.Forms.Padding(0)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(28, 28)
+        Me.Button2.TabIndex = 20
+        Me.Button2.Tag = "Minimize form to the tool bar."
+        Me.Button2.UseVisualStyleBackColor = False
+        '
+        'dateLabel
+        '
+        Me.dateLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.dateLabel.BackColor = System.Drawing.Color.White
+        Me.dateLabel.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.dateLabel.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dateLabel.ForeColor = System.Drawing.Color.Black
+        Me.dateLabel.Location = New System.Drawing.Point(13, 8)
+        Me.dateLabel.Name = "dateLabel"
+        Me.dateLabel.Padding = New System.Windows.Forms.Padding(0, 2, 0, 0)
+        Me.dateLabel.Size = New System.Drawing.Size(100, 25)
+        Me.dateLabel.TabIndex = 6
+        Me.dateLabel.Text = "00-0000"
+        Me.dateLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label1
+        '
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
+        Me.Label1.Font = New System.Drawing.Font("Times New Roman", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.Black
+        Me.Label1.Location = New System.Drawing.Point(1, 8)
+        Me.Label1.MaximumSize = New System.Drawing.Size(419, 558)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(401, 27)
+        Me.Label1.TabIndex = 23
+        Me.Label1.Text = "                     Select Category"
+        '
+        'pntcodebut
+        '
+        Me.pntcodebut.BackColor = System.Drawing.Color.Transparent
+        Me.pntcodebut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.pntcodebut.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(202, Byte), Integer), CType(CType(163, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.pntcodebut.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DarkGoldenrod
+        Me.pntcodebut.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(237, Byte), Integer), CType(CType(202, Byte), Integer))
+        Me.pntcodebut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.pntcodebut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.pntcodebut.Image = CType(resources.GetObject("pntcodebut.Image"), System.Drawing.Image)
+        Me.pntcodebut.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.pntcodebut.Location = New System.Drawing.Point(301, 213)
+        Me.pntcodebut.Name = "pntcodebut"
+        Me.pntcodebut.Padding = New System.Windows.Forms.Padding(0, 2, 0, 0)
+        Me.pntcodebut.Size = New System.Drawing.Size(100, 60)
+        Me.pntcodebut.TabIndex = 5
+        Me.pntcodebut.Tag = "Press to print a list of all categories with codes."
+        Me.pntcodebut.Text = "&Print Codes"
+        Me.pntcodebut.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.pntcodebut.UseVisualStyleBackColor = False
+        Me.pntcodebut.Visible = False
+        '
+        'selectbut
+        '
+        Me.selectbut.BackColor = System.Drawing.Color.Transparent
+        Me.selectbut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.selectbut.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(202, Byte), Integer), CType(CType(163, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.selectbut.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DarkGoldenrod
+        Me.selectbut.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(237, Byte), Integer), CType(CType(202, Byte), Integer))
+        Me.selectbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.selectbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.selectbut.Image = CType(resources.GetObject("selectbut.Image"), System.Drawing.Image)
+        Me.selectbut.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.selectbut.Location = New System.Drawing.Point(301, 391)
+        Me.selectbut.Name = "selectbut"
+        Me.selectbut.Padding = New System.Windows.Forms.Padding(0, 2, 0, 0)
+        Me.selectbut.Size = New System.Drawing.Size(100, 60)
+        Me.selectbut.TabIndex = 1
+        Me.selectbut.Tag = "Highlight category , then click to accept."
+        Me.selectbut.Text = "Select &Ok"
+        Me.selectbut.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.selectbut.UseVisualStyleBackColor = False
+        '
+        'changebut
+        '
+        Me.changebut.BackColor = System.Drawing.Color.Transparent
+        Me.changebut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.changebut.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(202, Byte), Integer), CType(CType(163, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.changebut.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DarkGoldenrod
+        Me.changebut.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(237, Byte), Integer), CType(CType(202, Byte), Integer))
+        Me.changebut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.changebut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.changebut.Image = CType(resources.GetObject("changebut.Image"), System.Drawing.Image)
+        Me.changebut.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.changebut.Location = New System.Drawing.Point(301, 323)
+        Me.changebut.Name = "changebut"
+        Me.changebut.Padding = New System.Windows.Forms.Padding(0, 2, 0, 0)
+        Me.changebut.Size = New System.Drawing.Size(100, 60)
+        Me.changebut.TabIndex = 2
+        Me.changebut.Tag = "Highlight category, Then click to change name."
+        Me.changebut.Text = "Edit &Category"
+        Me.changebut.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.changebut.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.changebut.UseVisualStyleBackColor = False
+        '
+        'allincbut
+        '
+        Me.allincbut.BackColor = System.Drawing.Color.Transparent
+        Me.allincbut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.allincbut.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(202, Byte), Integer), CType(CType(163, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.allincbut.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DarkGoldenrod
+        Me.allincbut.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(237, Byte), Integer), CType(CType(202, Byte), Integer))
+        Me.allincbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.allincbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.allincbut.Image = CType(resources.GetObject("allincbut.Image"), System.Drawing.Image)
+        Me.allincbut.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.allincbut.Location = New System.Drawing.Point(301, 255)
+        Me.allincbut.Name = "allincbut"
+        Me.allincbut.Padding = New System.Windows.Forms.Padding(0, 2, 0, 0)
+        Me.allincbut.Size = New System.Drawing.Size(100, 60)
+        Me.allincbut.TabIndex = 3
+        Me.allincbut.Tag = "Select all Income Categories to Search in."
+        Me.allincbut.Text = "ALL I&ncome"
+        Me.allincbut.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.allincbut.UseVisualStyleBackColor = False
+        Me.allincbut.Visible = False
+        '
+        'allexpbut
+        '
+        Me.allexpbut.BackColor = System.Drawing.Color.Transparent
+        Me.allexpbut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.allexpbut.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(202, Byte), Integer), CType(CType(163, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.allexpbut.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DarkGoldenrod
+        Me.allexpbut.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(237, Byte), Integer), CType(CType(202, Byte), Integer))
+        Me.allexpbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.allexpbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.allexpbut.Image = CType(resources.GetObject("allexpbut.Image"), System.Drawing.Image)
+        Me.allexpbut.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.allexpbut.Location = New System.Drawing.Point(301, 187)
+        Me.allexpbut.Name = "allexpbut"
+        Me.allexpbut.Padding = New System.Windows.Forms.Padding(0, 2, 0, 0)
+        Me.allexpbut.Size = New System.Drawing.Size(100, 60)
+        Me.allexpbut.TabIndex = 4
+        Me.allexpbut.Tag = "Select all Expense Categories to Search in."
+        Me.allexpbut.Text = "ALL Expense&s"
+        Me.allexpbut.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.allexpbut.UseVisualStyleBackColor = False
+        Me.allexpbut.Visible = False
+        '
+        'allbut
+        '
+        Me.allbut.BackColor = System.Drawing.Color.Transparent
+        Me.allbut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.allbut.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(202, Byte), Integer), CType(CType(163, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.allbut.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DarkGoldenrod
+        Me.allbut.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(237, Byte), Integer), CType(CType(202, Byte), Integer))
+        Me.allbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.allbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.allbut.Image = CType(resources.GetObject("allbut.Image"), System.Drawing.Image)
+        Me.allbut.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.allbut.Location = New System.Drawing.Point(301, 119)
+        Me.allbut.Name = "allbut"
+        Me.allbut.Padding = New System.Windows.Forms.Padding(0, 2, 0, 0)
+        Me.allbut.Size = New System.Drawing.Size(100, 60)
+        Me.allbut.TabIndex = 6
+        Me.allbut.Tag = "List data from all categories"
+        Me.allbut.Text = "&ALL  Categorys"
+        Me.allbut.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.allbut.UseVisualStyleBackColor = False
+        Me.allbut.Visible = False
+        '
+        'catlist
+        '
+        Me.catlist.BackColor = System.Drawing.SystemColors.Control
+        Me.catlist.BackgroundImageTiled = True
+        Me.catlist.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2})
+        Me.catlist.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.catlist.ForeColor = System.Drawing.Color.Black
+        Me.catlist.FullRowSelect = True
+        Me.catlist.HideSelection = False
+        Me.catlist.Location = New System.Drawing.Point(12, 74)
+        Me.catlist.Name = "catlist"
+        Me.catlist.ShowGroups = False
+        Me.catlist.Size = New System.Drawing.Size(280, 380)
+        Me.catlist.TabIndex = 0
+        Me.catlist.UseCompatibleStateImageBehavior = False
+        Me.catlist.View = System.Windows.Forms.View.Details
+        Me.catlist.VirtualListSize = 150
+        Me.catlist.VirtualMode = True
+        '
+        'ColumnHeader1
+        '
+        Me.ColumnHeader1.Text = " No."
+        Me.ColumnHeader1.Width = 40
+        '
+        'ColumnHeader2
+        '
+        Me.ColumnHeader2.Text = " No."
+        Me.ColumnHeader2.Width = 240
+        '
+        'exitBut
+        '
+        Me.exitBut.BackColor = System.Drawing.Color.Transparent
+        Me.exitBut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.exitBut.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(202, Byte), Integer), CType(CType(163, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.exitBut.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DarkGoldenrod
+        Me.exitBut.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(237, Byte), Integer), CType(CType(202, Byte), Integer))
+        Me.exitBut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.exitBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.exitBut.Image = CType(resources.GetObject("exitBut.Image"), System.Drawing.Image)
+        Me.exitBut.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.exitBut.Location = New System.Drawing.Point(301, 51)
+        Me.exitBut.Name = "exitBut"
+        Me.exitBut.Padding = New System.Windows.Forms.Padding(0, 2, 0, 0)
+        Me.exitBut.Size = New System.Drawing.Size(100, 60)
+        Me.exitBut.TabIndex = 7
+        Me.exitBut.Tag = "Exit back to where you came from"
+        Me.exitBut.Text = "E&xit"
+        Me.exitBut.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.exitBut.UseVisualStyleBackColor = False
+        Me.exitBut.Visible = False
+        '
+        'listincbut
+        '
+        Me.listincbut.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.listincbut.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.listincbut.ForeColor = System.Drawing.Color.MediumBlue
+        Me.listincbut.Location = New System.Drawing.Point(126, 46)
+        Me.listincbut.Name = "listincbut"
+        Me.listincbut.Size = New System.Drawing.Size(115, 34)
+        Me.listincbut.TabIndex = 8
+        Me.listincbut.Tag = "Click to list Income Categories."
+        Me.listincbut.Text = "&Income"
+        Me.listincbut.UseVisualStyleBackColor = False
+        '
+        'listexpbut
+        '
+        Me.listexpbut.BackColor = System.Drawing.Color.FromArgb(CType(CType(215, Byte), Integer), CType(CType(238, Byte), Integer), CType(CType(187, Byte), Integer))
+        Me.listexpbut.FlatAppearance.BorderColor = System.Drawing.Color.LightSteelBlue
+        Me.listexpbut.Font = New System.Drawing.Font("Times New Roman", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.listexpbut.ForeColor = System.Drawing.Color.Green
+        Me.listexpbut.Location = New System.Drawing.Point(12, 46)
+        Me.listexpbut.Name = "listexpbut"
+        Me.listexpbut.Size = New System.Drawing.Size(115, 34)
+        Me.listexpbut.TabIndex = 9
+        Me.listexpbut.Tag = "Click to list Expense Categories."
+        Me.listexpbut.Text = "&Expenses"
+        Me.listexpbut.UseVisualStyleBackColor = False
+        '
+        'notePanel
+        '
+        Me.notePanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(237, Byte), Integer), CType(CType(202, Byte), Integer))
+        Me.notePanel.Controls.Add(Me.notetoplabel)
+        Me.notePanel.Controls.Add(Me.notelabel)
+        Me.notePanel.Location = New System.Drawing.Point(11, 461)
+        Me.notePanel.Name = "notePanel"
+        Me.notePanel.Size = New System.Drawing.Size(390, 46)
+        Me.notePanel.TabIndex = 24
+        '
+        'notetoplabel
+        '
+        Me.notetoplabel.AutoSize = True
+        Me.notetoplabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.notetoplabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.notetoplabel.Location = New System.Drawing.Point(12, 2)
+        Me.notetoplabel.Name = "notetoplabel"
+        Me.notetoplabel.Size = New System.Drawing.Size(79, 13)
+        Me.notetoplabel.TabIndex = 1
+        Me.notetoplabel.Text = "Last Entered"
+        '
+        'notelabel
+        '
+        Me.notelabel.BackColor = System.Drawing.Color.Transparent
+        Me.notelabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.notelabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.notelabel.Location = New System.Drawing.Point(12, 19)
+        Me.notelabel.Name = "notelabel"
+        Me.notelabel.Size = New System.Drawing.Size(366, 25)
+        Me.notelabel.TabIndex = 0
+        '
+        'catsortCk
+        '
+        Me.catsortCk.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.catsortCk.Location = New System.Drawing.Point(249, 46)
+        Me.catsortCk.Name = "catsortCk"
+        Me.catsortCk.Size = New System.Drawing.Size(152, 35)
+        Me.catsortCk.TabIndex = 25
+        Me.catsortCk.Text = "Name  Sorted  by  Default"
+        Me.catsortCk.UseVisualStyleBackColor = True
+        '
+        'changePanel
+        '
+        Me.changePanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(241, Byte), Integer), CType(CType(221, Byte), Integer), CType(CType(158, Byte), Integer))
+        Me.changePanel.BackgroundImage = CType(resources.GetObject("changePanel.BackgroundImage"), System.Drawing.Image)
+        Me.changePanel.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.changePanel.Controls.Add(Me.codePanel)
+        Me.changePanel.Controls.Add(Me.chokprvbut)
+        Me.changePanel.Controls.Add(Me.Label5)
+        Me.changePanel.Controls.Add(Me.Label7)
+        Me.changePanel.Controls.Add(Me.perbox)
+        Me.changePanel.Controls.Add(Me.catnamebox)
+        Me.changePanel.Controls.Add(Me.wizPanel)
+        Me.changePanel.Controls.Add(Me.Label4)
+        Me.changePanel.Controls.Add(Me.wizzck)
+        Me.changePanel.Controls.Add(Me.gstbox4)
+        Me.changePanel.Controls.Add(Me.chnextbut)
+        Me.changePanel.Controls.Add(Me.gstbox1)
+        Me.changePanel.Controls.Add(Me.chokbut)
+        Me.changePanel.Controls.Add(Me.exitchbut)
+        Me.changePanel.Controls.Add(Me.gstbox2)
+        Me.changePanel.Controls.Add(Me.Label2)
+        Me.changePanel.Controls.Add(Me.gstbox3)
+        Me.changePanel.Controls.Add(Me.Panel3)
+        Me.changePanel.Enabled = False
+        Me.changePanel.ForeColor = System.Drawing.Color.RoyalBlue
+        Me.changePanel.Location = New System.Drawing.Point(418, 0)
+        Me.changePanel.MaximumSize = New System.Drawing.Size(419, 570)
+        Me.changePanel.Name = "changePanel"
+        Me.changePanel.Size = New System.Drawing.Size(419, 537)
+        Me.changePanel.TabIndex = 5
+        Me.changePanel.Tag = "Edit Category Panel."
+        Me.changePanel.Visible = False
+        '
+        'codePanel
+        '
+        Me.codePanel.BackColor = System.Drawing.Color.Transparent
+        Me.codePanel.Controls.Add(Me.Label9)
+        Me.codePanel.Controls.Add(Me.dot1)
+        Me.codePanel.Controls.Add(Me.dot5)
+        Me.codePanel.Controls.Add(Me.dot2)
+        Me.codePanel.Controls.Add(Me.dot4)
+        Me.codePanel.Controls.Add(Me.dot3)
+        Me.codePanel.Location = New System.Drawing.Point(20, 116)
+        Me.codePanel.Name = "codePanel"
+        Me.codePanel.Size = New System.Drawing.Size(370, 125)
+        Me.codePanel.TabIndex = 24
+        Me.codePanel.Tag = "Select Group Code for category according to category definition"
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label9.ForeColor = System.Drawing.Color.Blue
+        Me.Label9.Location = New System.Drawing.Point(17, 4)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(323, 13)
+        Me.Label9.TabIndex = 5
+        Me.Label9.Text = "Select the Category Group  applicable to this category. "
+        '
+        'dot1
+        '
+        Me.dot1.AutoSize = True
+        Me.dot1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dot1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.dot1.Location = New System.Drawing.Point(13, 22)
+        Me.dot1.Name = "dot1"
+        Me.dot1.Size = New System.Drawing.Size(62, 17)
+        Me.dot1.TabIndex = 0
+        Me.dot1.Text = "&General"
+        '
+        'dot5
+        '
+        Me.dot5.AutoSize = True
+        Me.dot5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dot5.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.dot5.Location = New System.Drawing.Point(13, 102)
+        Me.dot5.Name = "dot5"
+        Me.dot5.Size = New System.Drawing.Size(54, 17)
+        Me.dot5.TabIndex = 4
+        Me.dot5.Text = "&Taxes"
+        '
+        'dot2
+        '
+        Me.dot2.AutoSize = True
+        Me.dot2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dot2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.dot2.Location = New System.Drawing.Point(13, 42)
+        Me.dot2.Name = "dot2"
+        Me.dot2.Size = New System.Drawing.Size(51, 17)
+        Me.dot2.TabIndex = 1
+        Me.dot2.Text = "&Sales"
+        '
+        'dot4
+        '
+        Me.dot4.AutoSize = True
+        Me.dot4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dot4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.dot4.Location = New System.Drawing.Point(13, 82)
+        Me.dot4.Name = "dot4"
+        Me.dot4.Size = New System.Drawing.Size(53, 17)
+        Me.dot4.TabIndex = 3
+        Me.dot4.Text = "&Misc. "
+        '
+        'dot3
+        '
+        Me.dot3.AutoSize = True
+        Me.dot3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dot3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.dot3.Location = New System.Drawing.Point(13, 62)
+        Me.dot3.Name = "dot3"
+        Me.dot3.Size = New System.Drawing.Size(57, 17)
+        Me.dot3.TabIndex = 2
+        Me.dot3.Text = "&Capital"
+        '
+        'chokprvbut
+        '
+        Me.chokprvbut.BackColor = System.Drawing.Color.Transparent
+        Me.chokprvbut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.chokprvbut.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(202, Byte), Integer), CType(CType(163, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.chokprvbut.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DarkGoldenrod
+        Me.chokprvbut.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(237, Byte), Integer), CType(CType(202, Byte), Integer))
+        Me.chokprvbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.chokprvbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.chokprvbut.Image = CType(resources.GetObject("chokprvbut.Image"), System.Drawing.Image)
+        Me.chokprvbut.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.chokprvbut.Location = New System.Drawing.Point(116, 445)
+        Me.chokprvbut.Name = "chokprvbut"
+        Me.chokprvbut.Padding = New System.Windows.Forms.Padding(0, 3, 0, 0)
+        Me.chokprvbut.Size = New System.Drawing.Size(84, 60)
+        Me.chokprvbut.TabIndex = 8
+        Me.chokprvbut.Tag = "Press to save changes and edit the Previous Category."
+        Me.chokprvbut.Text = "Ok  &Previous"
+        Me.chokprvbut.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.chokprvbut.UseVisualStyleBackColor = False
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.BackColor = System.Drawing.Color.Transparent
+        Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label5.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Label5.Location = New System.Drawing.Point(375, 88)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(24, 20)
+        Me.Label5.TabIndex = 17
+        Me.Label5.Text = "%"
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.BackColor = System.Drawing.Color.Transparent
+        Me.Label7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label7.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Label7.Location = New System.Drawing.Point(22, 408)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(102, 26)
+        Me.Label7.TabIndex = 24
+        Me.Label7.Text = "Enter the categories" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "BAS Tax Codes"
+        Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'perbox
+        '
+        Me.perbox.BackColor = System.Drawing.Color.White
+        Me.perbox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.perbox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.perbox.Location = New System.Drawing.Point(332, 87)
+        Me.perbox.MaxLength = 6
+        Me.perbox.Name = "perbox"
+        Me.perbox.Size = New System.Drawing.Size(43, 22)
+        Me.perbox.TabIndex = 1
+        Me.perbox.Tag = "Type in the percentage of personal use."
+        Me.perbox.Text = "100"
+        Me.perbox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'catnamebox
+        '
+        Me.catnamebox.BackColor = System.Drawing.Color.White
+        Me.catnamebox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.catnamebox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.catnamebox.Location = New System.Drawing.Point(118, 58)
+        Me.catnamebox.MaxLength = 25
+        Me.catnamebox.Name = "catnamebox"
+        Me.catnamebox.Size = New System.Drawing.Size(273, 22)
+        Me.catnamebox.TabIndex = 0
+        Me.catnamebox.Tag = "Type in name of Category"
+        '
+        'wizPanel
+        '
+        Me.wizPanel.BackColor = System.Drawing.Color.Transparent
+        Me.wizPanel.Controls.Add(Me.basck7)
+        Me.wizPanel.Controls.Add(Me.Label6)
+        Me.wizPanel.Controls.Add(Me.basck1)
+        Me.wizPanel.Controls.Add(Me.basck2)
+        Me.wizPanel.Controls.Add(Me.Buildbut)
+        Me.wizPanel.Controls.Add(Me.basck3)
+        Me.wizPanel.Controls.Add(Me.basck5)
+        Me.wizPanel.Controls.Add(Me.basck4)
+        Me.wizPanel.Controls.Add(Me.basck6)
+        Me.wizPanel.Controls.Add(Me.Label8)
+        Me.wizPanel.Location = New System.Drawing.Point(20, 246)
+        Me.wizPanel.Name = "wizPanel"
+        Me.wizPanel.Size = New System.Drawing.Size(370, 159)
+        Me.wizPanel.TabIndex = 23
+        Me.wizPanel.Tag = "Tick the option boxes if the statement is true on all five boxes, then click bui" & _
+            "ld. "
+        Me.wizPanel.Visible = False
+        '
+        'basck7
+        '
+        Me.basck7.AutoSize = True
+        Me.basck7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.basck7.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.basck7.Location = New System.Drawing.Point(205, 133)
+        Me.basck7.Name = "basck7"
+        Me.basck7.Size = New System.Drawing.Size(160, 17)
+        Me.basck7.TabIndex = 27
+        Me.basck7.Text = "&7 This Category is Pure GST"
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label6.ForeColor = System.Drawing.Color.Blue
+        Me.Label6.Location = New System.Drawing.Point(12, 4)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(330, 13)
+        Me.Label6.TabIndex = 25
+        Me.Label6.Text = "BAS Tax Codes Wizard. ( Tick options if true then Build )"
+        '
+        'basck1
+        '
+        Me.basck1.AutoSize = True
+        Me.basck1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.basck1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.basck1.Location = New System.Drawing.Point(13, 24)
+        Me.basck1.Name = "basck1"
+        Me.basck1.Size = New System.Drawing.Size(242, 17)
+        Me.basck1.TabIndex = 0
+        Me.basck1.Text = "&1 This Category does not go on the BAS form."
+        '
+        'basck2
+        '
+        Me.basck2.AutoSize = True
+        Me.basck2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.basck2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.basck2.Location = New System.Drawing.Point(13, 46)
+        Me.basck2.Name = "basck2"
+        Me.basck2.Size = New System.Drawing.Size(234, 17)
+        Me.basck2.TabIndex = 1
+        Me.basck2.Text = "&2 This Category is for Employee Net Wages."
+        '
+        'Buildbut
+        '
+        Me.Buildbut.BackColor = System.Drawing.Color.Transparent
+        Me.Buildbut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.Buildbut.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(202, Byte), Integer), CType(CType(163, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.Buildbut.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DarkGoldenrod
+        Me.Buildbut.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(237, Byte), Integer), CType(CType(202, Byte), Integer))
+        Me.Buildbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Buildbut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Buildbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Buildbut.Image = CType(resources.GetObject("Buildbut.Image"), System.Drawing.Image)
+        Me.Buildbut.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Buildbut.Location = New System.Drawing.Point(274, 79)
+        Me.Buildbut.Name = "Buildbut"
+        Me.Buildbut.Size = New System.Drawing.Size(88, 48)
+        Me.Buildbut.TabIndex = 5
+        Me.Buildbut.Tag = "Press this button to enter codes as per selected options."
+        Me.Buildbut.Text = "&Build Codes"
+        Me.Buildbut.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.Buildbut.UseVisualStyleBackColor = False
+        '
+        'basck3
+        '
+        Me.basck3.AutoSize = True
+        Me.basck3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.basck3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.basck3.Location = New System.Drawing.Point(13, 68)
+        Me.basck3.Name = "basck3"
+        Me.basck3.Size = New System.Drawing.Size(229, 17)
+        Me.basck3.TabIndex = 2
+        Me.basck3.Text = "&3 This Category is for employee PAYG Tax."
+        '
+        'basck5
+        '
+        Me.basck5.AutoSize = True
+        Me.basck5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.basck5.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.basck5.Location = New System.Drawing.Point(13, 111)
+        Me.basck5.Name = "basck5"
+        Me.basck5.Size = New System.Drawing.Size(262, 17)
+        Me.basck5.TabIndex = 4
+        Me.basck5.Text = "&5 This Category can have some Personal content."
+        '
+        'basck4
+        '
+        Me.basck4.AutoSize = True
+        Me.basck4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.basck4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.basck4.Location = New System.Drawing.Point(13, 89)
+        Me.basck4.Name = "basck4"
+        Me.basck4.Size = New System.Drawing.Size(257, 17)
+        Me.basck4.TabIndex = 3
+        Me.basck4.Text = "&4 This Category never has GST on Transactions."
+        '
+        'basck6
+        '
+        Me.basck6.AutoSize = True
+        Me.basck6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.basck6.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.basck6.Location = New System.Drawing.Point(13, 133)
+        Me.basck6.Name = "basck6"
+        Me.basck6.Size = New System.Drawing.Size(186, 17)
+        Me.basck6.TabIndex = 26
+        Me.basck6.Text = "&6 This Category is for fuel Rebate."
+        '
+        'Label8
+        '
+        Me.Label8.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label8.ForeColor = System.Drawing.Color.Red
+        Me.Label8.Location = New System.Drawing.Point(248, 19)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(119, 61)
+        Me.Label8.TabIndex = 6
+        Me.Label8.Text = "This Wizard is only a guide so please check codes."
+        Me.Label8.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label8.UseCompatibleTextRendering = True
+        '
+        'Label4
+        '
+        Me.Label4.BackColor = System.Drawing.Color.Transparent
+        Me.Label4.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Label4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Label4.Location = New System.Drawing.Point(20, 87)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(313, 23)
+        Me.Label4.TabIndex = 14
+        Me.Label4.Text = "Input Percent of Personal Use in this category OR 0 if none."
+        Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'wizzck
+        '
+        Me.wizzck.AutoSize = True
+        Me.wizzck.BackColor = System.Drawing.Color.Transparent
+        Me.wizzck.Checked = True
+        Me.wizzck.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.wizzck.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.wizzck.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.wizzck.Location = New System.Drawing.Point(25, 358)
+        Me.wizzck.Name = "wizzck"
+        Me.wizzck.Size = New System.Drawing.Size(213, 20)
+        Me.wizzck.TabIndex = 25
+        Me.wizzck.Tag = "Tick this option to use the wizard to help input the BAS codes"
+        Me.wizzck.Text = "Use Wizard to input BAS codes"
+        Me.wizzck.UseVisualStyleBackColor = False
+        '
+        'gstbox4
+        '
+        Me.gstbox4.BackColor = System.Drawing.Color.White
+        Me.gstbox4.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gstbox4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.gstbox4.Location = New System.Drawing.Point(324, 412)
+        Me.gstbox4.MaxLength = 4
+        Me.gstbox4.Name = "gstbox4"
+        Me.gstbox4.Size = New System.Drawing.Size(43, 22)
+        Me.gstbox4.TabIndex = 9
+        Me.gstbox4.Tag = "Enter the G-codes G1, G11 etc or use the Wizard above "
+        '
+        'chnextbut
+        '
+        Me.chnextbut.BackColor = System.Drawing.Color.Transparent
+        Me.chnextbut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.chnextbut.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(202, Byte), Integer), CType(CType(163, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.chnextbut.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DarkGoldenrod
+        Me.chnextbut.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(237, Byte), Integer), CType(CType(202, Byte), Integer))
+        Me.chnextbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.chnextbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.chnextbut.Image = CType(resources.GetObject("chnextbut.Image"), System.Drawing.Image)
+        Me.chnextbut.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.chnextbut.Location = New System.Drawing.Point(211, 445)
+        Me.chnextbut.Name = "chnextbut"
+        Me.chnextbut.Padding = New System.Windows.Forms.Padding(0, 3, 0, 0)
+        Me.chnextbut.Size = New System.Drawing.Size(84, 60)
+        Me.chnextbut.TabIndex = 7
+        Me.chnextbut.Tag = "Press to save changes and edit the next Category."
+        Me.chnextbut.Text = "Ok  &Next"
+        Me.chnextbut.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.chnextbut.UseVisualStyleBackColor = False
+        '
+        'gstbox1
+        '
+        Me.gstbox1.BackColor = System.Drawing.Color.White
+        Me.gstbox1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gstbox1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.gstbox1.Location = New System.Drawing.Point(135, 412)
+        Me.gstbox1.MaxLength = 4
+        Me.gstbox1.Name = "gstbox1"
+        Me.gstbox1.Size = New System.Drawing.Size(43, 22)
+        Me.gstbox1.TabIndex = 6
+        Me.gstbox1.Tag = "Enter the G-codes G1, G11 etc or use the Wizard above "
+        '
+        'chokbut
+        '
+        Me.chokbut.BackColor = System.Drawing.Color.Transparent
+        Me.chokbut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.chokbut.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(202, Byte), Integer), CType(CType(163, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.chokbut.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DarkGoldenrod
+        Me.chokbut.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(237, Byte), Integer), CType(CType(202, Byte), Integer))
+        Me.chokbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.chokbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.chokbut.Image = CType(resources.GetObject("chokbut.Image"), System.Drawing.Image)
+        Me.chokbut.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.chokbut.Location = New System.Drawing.Point(306, 445)
+        Me.chokbut.Name = "chokbut"
+        Me.chokbut.Padding = New System.Windows.Forms.Padding(0, 3, 0, 0)
+        Me.chokbut.Size = New System.Drawing.Size(84, 60)
+        Me.chokbut.TabIndex = 6
+        Me.chokbut.Tag = "Press to save changes and return."
+        Me.chokbut.Text = "&Ok  "
+        Me.chokbut.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.chokbut.UseVisualStyleBackColor = False
+        '
+        'exitchbut
+        '
+        Me.exitchbut.BackColor = System.Drawing.Color.Transparent
+        Me.exitchbut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.exitchbut.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(202, Byte), Integer), CType(CType(163, Byte), Integer), CType(CType(92, Byte), Integer))
+        Me.exitchbut.FlatAppearance.MouseDownBackColor = System.Drawing.Color.DarkGoldenrod
+        Me.exitchbut.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(237, Byte), Integer), CType(CType(202, Byte), Integer))
+        Me.exitchbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.exitchbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.exitchbut.Image = CType(resources.GetObject("exitchbut.Image"), System.Drawing.Image)
+        Me.exitchbut.ImageAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.exitchbut.Location = New System.Drawing.Point(21, 445)
+        Me.exitchbut.Name = "exitchbut"
+        Me.exitchbut.Padding = New System.Windows.Forms.Padding(0, 3, 0, 0)
+        Me.exitchbut.Size = New System.Drawing.Size(84, 60)
+        Me.exitchbut.TabIndex = 9
+        Me.exitchbut.Tag = "Press to exit without saveing changes to the Category."
+        Me.exitchbut.Text = "E&xit"
+        Me.exitchbut.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageAboveText
+        Me.exitchbut.UseVisualStyleBackColor = False
+        '
+        'gstbox2
+        '
+        Me.gstbox2.BackColor = System.Drawing.Color.White
+        Me.gstbox2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gstbox2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.gstbox2.Location = New System.Drawing.Point(198, 412)
+        Me.gstbox2.MaxLength = 4
+        Me.gstbox2.Name = "gstbox2"
+        Me.gstbox2.Size = New System.Drawing.Size(43, 22)
+        Me.gstbox2.TabIndex = 7
+        Me.gstbox2.Tag = "Enter the G-codes G1, G11 etc or use the Wizard above "
+        '
+        'Label2
+        '
+        Me.Label2.BackColor = System.Drawing.Color.Transparent
+        Me.Label2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Label2.Location = New System.Drawing.Point(20, 58)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(92, 23)
+        Me.Label2.TabIndex = 1
+        Me.Label2.Text = "Category Name"
+        Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'gstbox3
+        '
+        Me.gstbox3.BackColor = System.Drawing.Color.White
+        Me.gstbox3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.gstbox3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.gstbox3.Location = New System.Drawing.Point(261, 412)
+        Me.gstbox3.MaxLength = 4
+        Me.gstbox3.Name = "gstbox3"
+        Me.gstbox3.Size = New System.Drawing.Size(43, 22)
+        Me.gstbox3.TabIndex = 8
+        Me.gstbox3.Tag = "Enter the G-codes G1, G11 etc or use the Wizard above "
+        '
+        'Panel3
+        '
+        Me.Panel3.BackColor = System.Drawing.Color.Gray
+        Me.Panel3.BackgroundImage = CType(resources.GetObject("Panel3.BackgroundImage"), System.Drawing.Image)
+        Me.Panel3.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.Panel3.Controls.Add(Me.topbutpanel)
+        Me.Panel3.Controls.Add(Me.catLabel)
+        Me.Panel3.Controls.Add(Me.Label3)
+        Me.Panel3.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Panel3.Location = New System.Drawing.Point(0, 0)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(419, 42)
+        Me.Panel3.TabIndex = 22
+        '
+        'topbutpanel
+        '
+        Me.topbutpanel.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.topbutpanel.BackColor = System.Drawing.Color.LightGray
+        Me.topbutpanel.Controls.Add(Me.helpBut)
+        Me.topbutpanel.Controls.Add(Me.tExitbut)
+        Me.topbutpanel.Controls.Add(Me.Tminbut)
+        Me.topbutpanel.Location = New System.Drawing.Point(324, 7)
+        Me.topbutpanel.Name = "topbutpanel"
+        Me.topbutpanel.Size = New System.Drawing.Size(85, 28)
+        Me.topbutpanel.TabIndex = 21
+        '
+        'helpBut
+        '
+        Me.helpBut.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.helpBut.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.helpBut.BackgroundImage = CType(resources.GetObject("helpBut.BackgroundImage"), System.Drawing.Image)
+        Me.helpBut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.helpBut.FlatAppearance.BorderColor = System.Drawing.Color.White
+        Me.helpBut.FlatAppearance.BorderSize = 0
+        Me.helpBut.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Green
+        Me.helpBut.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.helpBut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.helpBut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.helpBut.ForeColor = System.Drawing.Color.White
+        Me.helpBut.Location = New System.Drawing.Point(1, 0)
+        Me.helpBut.Margin = New System.Windows.Forms.Padding(0)
+        Me.helpBut.Name = "helpBut"
+        Me.helpBut.Size = New System.Drawing.Size(28, 28)
+        Me.helpBut.TabIndex = 23
+        Me.helpBut.TabStop = False
+        Me.helpBut.Tag = "Click to show help files on this from."
+        Me.helpBut.UseVisualStyleBackColor = False
+        '
+        'tExitbut
+        '
+        Me.tExitbut.BackColor = System.Drawing.Color.Red
+        Me.tExitbut.BackgroundImage = CType(resources.GetObject("tExitbut.BackgroundImage"), System.Drawing.Image)
+        Me.tExitbut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.tExitbut.Dock = System.Windows.Forms.DockStyle.Right
+        Me.tExitbut.FlatAppearance.BorderSize = 0
+        Me.tExitbut.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Maroon
+        Me.tExitbut.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.tExitbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.tExitbut.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.tExitbut.ForeColor = System.Drawing.Color.White
+        Me.tExitbut.Location = New System.Drawing.Point(57, 0)
+        Me.tExitbut.Margin = New System.Windows.Forms.Padding(0)
+        Me.tExitbut.Name = "tExitbut"
+        Me.tExitbut.Size = New System.Drawing.Size(28, 28)
+        Me.tExitbut.TabIndex = 19
+        Me.tExitbut.Tag = "Exit and return to last form."
+        Me.tExitbut.Text = "          X"
+        Me.tExitbut.UseVisualStyleBackColor = False
+        '
+        'Tminbut
+        '
+        Me.Tminbut.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Tminbut.BackColor = System.Drawing.Color.Blue
+        Me.Tminbut.BackgroundImage = CType(resources.GetObject("Tminbut.BackgroundImage"), System.Drawing.Image)
+        Me.Tminbut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.Tminbut.FlatAppearance.BorderSize = 0
+        Me.Tminbut.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Navy
+        Me.Tminbut.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.Tminbut.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.Tminbut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Tminbut.ForeColor = System.Drawing.Color.White
+        Me.Tminbut.Location = New System.Drawing.Point(29, 0)
+        Me.Tminbut.Margin = New System.Windows.Forms.Padding(0)
+        Me.Tminbut.Name = "Tminbut"
+        Me.Tminbut.Size = New System.Drawing.Size(28, 28)
+        Me.Tminbut.TabIndex = 20
+        Me.Tminbut.Tag = "Minimize form to the tool bar."
+        Me.Tminbut.UseVisualStyleBackColor = False
+        '
+        'catLabel
+        '
+        Me.catLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.catLabel.BackColor = System.Drawing.Color.Lavender
+        Me.catLabel.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.catLabel.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.catLabel.ForeColor = System.Drawing.Color.Black
+        Me.catLabel.Location = New System.Drawing.Point(19, 8)
+        Me.catLabel.Name = "catLabel"
+        Me.catLabel.Padding = New System.Windows.Forms.Padding(0, 2, 0, 0)
+        Me.catLabel.Size = New System.Drawing.Size(58, 25)
+        Me.catLabel.TabIndex = 18
+        Me.catLabel.Text = "0"
+        Me.catLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label3
+        '
+        Me.Label3.BackColor = System.Drawing.Color.Transparent
+        Me.Label3.Font = New System.Drawing.Font("Times New Roman", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.ForeColor = System.Drawing.Color.Black
+        Me.Label3.Location = New System.Drawing.Point(0, 4)
+        Me.Label3.MaximumSize = New System.Drawing.Size(419, 558)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(413, 33)
+        Me.Label3.TabIndex = 22
+        Me.Label3.Text = "                   Change Category"
+        Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'botpanel
+        '
+        Me.botpanel.BackColor = System.Drawing.Color.Silver
+        Me.botpanel.BackgroundImage = CType(resources.GetObject("botpanel.BackgroundImage"), System.Drawing.Image)
+        Me.botpanel.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.botpanel.Controls.Add(Me.Label16)
+        Me.botpanel.Controls.Add(Me.helpbox)
+        Me.botpanel.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.botpanel.Location = New System.Drawing.Point(0, 513)
+        Me.botpanel.Name = "botpanel"
+        Me.botpanel.Size = New System.Drawing.Size(411, 38)
+        Me.botpanel.TabIndex = 10
+        '
+        'Label16
+        '
+        Me.Label16.BackColor = System.Drawing.Color.White
+        Me.Label16.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Label16.Location = New System.Drawing.Point(0, 0)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(411, 1)
+        Me.Label16.TabIndex = 2
+        Me.Label16.Text = "Label16"
+        '
+        'helpbox
+        '
+        Me.helpbox.BackColor = System.Drawing.Color.Gainsboro
+        Me.helpbox.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.helpbox.ForeColor = System.Drawing.Color.Black
+        Me.helpbox.Location = New System.Drawing.Point(13, 11)
+        Me.helpbox.Name = "helpbox"
+        Me.helpbox.Size = New System.Drawing.Size(384, 16)
+        Me.helpbox.TabIndex = 0
+        Me.helpbox.Text = "Sample Software  08 55501234 "
+        Me.helpbox.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'catform
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.AutoValidate = System.Windows.Forms.AutoValidate.EnablePreventFocusChange
+        Me.BackColor = System.Drawing.Color.Lavender
+        Me.ClientSize = New System.Drawing.Size(411, 551)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.changePanel)
+        Me.Controls.Add(Me.listpanel)
+        Me.Controls.Add(Me.botpanel)
+        Me.ForeColor = System.Drawing.Color.Olive
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.SizableToolWindow
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MaximumSize = New System.Drawing.Size(1425, 585)
+        Me.MinimizeBox = False
+        Me.MinimumSize = New System.Drawing.Size(425, 585)
+        Me.Name = "catform"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = " "
+        Me.TopMost = True
+        Me.listpanel.ResumeLayout(False)
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel1.ResumeLayout(False)
+        Me.notePanel.ResumeLayout(False)
+        Me.notePanel.PerformLayout()
+        Me.changePanel.ResumeLayout(False)
+        Me.changePanel.PerformLayout()
+        Me.codePanel.ResumeLayout(False)
+        Me.codePanel.PerformLayout()
+        Me.wizPanel.ResumeLayout(False)
+        Me.wizPanel.PerformLayout()
+        Me.Panel3.ResumeLayout(False)
+        Me.topbutpanel.ResumeLayout(False)
+        Me.botpanel.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+End Class
+End Namespace

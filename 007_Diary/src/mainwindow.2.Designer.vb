@@ -1,0 +1,50 @@
+Partial Class mainWindow
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mainPanel As System.Windows.Forms.Panel
+    Friend WithEvents Calendar As System.Windows.Forms.MonthCalendar
+    Friend WithEvents diarylist As System.Windows.Forms.ListView
+    Friend WithEvents listPanel As System.Windows.Forms.Panel
+    Friend WithEvents findbut As System.Windows.Forms.Button
+    Friend WithEvents deletebut As System.Windows.Forms.Button
+    Friend WithEvents Addbut As System.Windows.Forms.Button
+    Friend WithEvents changebut As System.Windows.Forms.Button
+    Friend WithEvents exitbut As System.Windows.Forms.Button
+    Friend WithEvents printbut As System.Windows.Forms.Button
+    Friend WithEvents botpanel As System.Windows.Forms.Panel
+    Friend WithEvents HelpLabel As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents salesCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents TimeCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents dayCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents DurationCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents NameCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents DescriptionCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents todobut As System.Windows.Forms.Button
+    Friend WithEvents todaybut As System.Windows.Forms.Button
+    Friend WithEvents copybut As System.Windows.Forms.Button
+    Friend WithEvents setupbut As System.Windows.Forms.Button
+    Friend WithEvents listContactsbut As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents UserChangeBut As System.Windows.Forms.Button
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents topbutpanel As System.Windows.Forms.Panel
+    Friend WithEvents helpBut As System.Windows.Forms.Button
+    Friend WithEvents tmaxbut As System.Windows.Forms.Button
+    Friend WithEvents texitbut As System.Windows.Forms.Button
+    Friend WithEvents Tminbut As System.Windows.Forms.Button
+    Friend WithEvents headLabel As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents DayOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents WeekOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents MonthOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents YearOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents selectOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents VScrollmonth As System.Windows.Forms.VScrollBar
+    Friend WithEvents VScrollYear As System.Windows.Forms.VScrollBar
+    Friend WithEvents VScrollday As System.Windows.Forms.VScrollBar
+    Friend WithEvents contactLabel As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents PhLabel As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,6 @@
+Namespace Point
+    Partial Class custInputForm
+        Inherits System.Windows.Forms.Form
+
+    End Class
+End Namespace

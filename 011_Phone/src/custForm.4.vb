@@ -1,0 +1,7 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class custForm
+    Inherits System.Windows.Forms.Form
+
+    'Required by the Windows Form Designer
+
+End Class

@@ -1,0 +1,56 @@
+Partial Class custForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents letterPrnBut As System.Windows.Forms.Button
+    Friend WithEvents saveBut As System.Windows.Forms.Button
+    Friend WithEvents lettExitBut As System.Windows.Forms.Button
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents LettTopPosBox As System.Windows.Forms.TextBox
+    Friend WithEvents greetnameBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents greetwordBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents lettLeftPosBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents greetCk As System.Windows.Forms.CheckBox
+    Friend WithEvents landscapeCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents greetingPanel As System.Windows.Forms.Panel
+    Friend WithEvents fontTextBox As System.Windows.Forms.Label
+    Friend WithEvents fontbut As System.Windows.Forms.Button
+    Friend WithEvents pointPanel As System.Windows.Forms.Panel
+    Friend WithEvents PerdollarBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents PointsOverBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents showpointsCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents PointMessBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents FontDialog1 As System.Windows.Forms.FontDialog
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents addIconpic As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ImExportBut As System.Windows.Forms.Button
+    Friend WithEvents PartfindBut As System.Windows.Forms.Button
+    Friend WithEvents exportPanel As System.Windows.Forms.Panel
+    Friend WithEvents headck As System.Windows.Forms.CheckBox
+    Friend WithEvents TabOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents commaOpt As System.Windows.Forms.RadioButton
+    Friend WithEvents browseBut As System.Windows.Forms.Button
+    Friend WithEvents filebox As System.Windows.Forms.TextBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents doExportBut As System.Windows.Forms.Button
+    Friend WithEvents importExitBut As System.Windows.Forms.Button
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents SaveFileDialog As System.Windows.Forms.SaveFileDialog
+End Class

@@ -1,0 +1,21 @@
+Imports RareFind.DigitalDocumentCreation
+
+Partial Public Class custInputForm
+    Inherits System.Windows.Forms.Form
+
+    Private Sub findBut_Click(sender As Object, e As EventArgs)
+        ' Empty fields still add a "+", giving only extra spaces in the search.
+        Rub = Trim(namebox.Text) + "+" + Trim(Addressbox1.Text) + "+" + Trim(citybox1.Text) + "+" + Trim(Pcodebox1.Text)
+        Rub = Replace(Rub, " ", "+")
+        ' An "&" would start a new URL parameter and cut the query short, so it becomes "+", which
+        ' the URL query reads as a space.
+        Rub = Replace(Rub, "&", "+")
+        loadprogramNoDir("https://www.google.com/search?q=" + Rub)
+    End Sub
+    Private Sub LabelDeact_Click(sender As Object, e As EventArgs)
+        MsgBox("To Activate and Deactivate an account can only be done from " + vbCr + _
+               "Invoicing if a Customer" + vbCr + "  OR " + vbCr + _
+               "Orders / Creditors if a Supplier", MsgBoxStyle.Information Or MsgBoxStyle.MsgBoxSetForeground, "Please Note")
+    End Sub
+
+End Class

@@ -1,0 +1,49 @@
+Partial Class wageform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents newexitbut As System.Windows.Forms.Button
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents newOkBut As System.Windows.Forms.Button
+    Friend WithEvents newlabel As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents delfilebut As System.Windows.Forms.Button
+    Friend WithEvents renameBut As System.Windows.Forms.Button
+    Friend WithEvents setupOkBut As System.Windows.Forms.Button
+    Friend WithEvents listLastYearBut As System.Windows.Forms.Button
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents copyExitBut As System.Windows.Forms.Button
+    Friend WithEvents but1004 As System.Windows.Forms.Button
+    Friend WithEvents But2173 As System.Windows.Forms.Button
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents SaveFileDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents C1Spell1 As C1.Win.C1Spell.C1Spell
+    Friend WithEvents VerLabel As System.Windows.Forms.Label
+    Friend WithEvents dayCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents alineleftbox As System.Windows.Forms.TextBox
+    Friend WithEvents alinetopbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents row1_1 As System.Windows.Forms.Label
+    Friend WithEvents EditBox As System.Windows.Forms.TextBox
+    Friend WithEvents row1_0 As System.Windows.Forms.Label
+    Friend WithEvents row1_5 As System.Windows.Forms.Label
+    Friend WithEvents row1_4 As System.Windows.Forms.Label
+    Friend WithEvents row1_3 As System.Windows.Forms.Label
+    Friend WithEvents row1_2 As System.Windows.Forms.Label
+    Friend WithEvents row3_6 As System.Windows.Forms.Label
+    Friend WithEvents row3_11 As System.Windows.Forms.Label
+    Friend WithEvents row3_10 As System.Windows.Forms.Label
+    Friend WithEvents row3_9 As System.Windows.Forms.Label
+    Friend WithEvents row3_8 As System.Windows.Forms.Label
+    Friend WithEvents row3_7 As System.Windows.Forms.Label
+    Friend WithEvents row3_0 As System.Windows.Forms.Label
+    Friend WithEvents row3_5 As System.Windows.Forms.Label
+    Friend WithEvents row3_4 As System.Windows.Forms.Label
+    Friend WithEvents row3_3 As System.Windows.Forms.Label
+    Friend WithEvents row3_2 As System.Windows.Forms.Label
+    Friend WithEvents row3_1 As System.Windows.Forms.Label
+    Friend WithEvents row2_6 As System.Windows.Forms.Label
+    Friend WithEvents row2_11 As System.Windows.Forms.Label
+    Friend WithEvents row2_10 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,5 @@
+Partial Class custInputForm
+    Inherits System.Windows.Forms.Form
+
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class custInputForm
+    Inherits System.Windows.Forms.Form
+
+End Class

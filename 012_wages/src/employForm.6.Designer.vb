@@ -1,0 +1,51 @@
+Partial Class employForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cityCk As System.Windows.Forms.CheckBox
+    Friend WithEvents AddCk As System.Windows.Forms.CheckBox
+    Friend WithEvents NameCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents FirstCk As System.Windows.Forms.CheckBox
+    Friend WithEvents findsavebut As System.Windows.Forms.Button
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents EmailCk As System.Windows.Forms.CheckBox
+    Friend WithEvents SubFindBut As System.Windows.Forms.Button
+    Friend WithEvents sexCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents notePanel As System.Windows.Forms.Panel
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents typecol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents titleCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents araynumCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents payPanel As System.Windows.Forms.Panel
+    Friend WithEvents TagToPayBut As System.Windows.Forms.Button
+    Friend WithEvents daysBox As System.Windows.Forms.TextBox
+    Friend WithEvents sickDueBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents holiDueBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents RunHoursOvT2Box As System.Windows.Forms.TextBox
+    Friend WithEvents RunHoursOvT1Box As System.Windows.Forms.TextBox
+    Friend WithEvents RunHoursStd1Box As System.Windows.Forms.TextBox
+    Friend WithEvents payTotBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents holiBox As System.Windows.Forms.TextBox
+    Friend WithEvents Surnamebox As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Sickbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents OvT1Label As System.Windows.Forms.Label
+    Friend WithEvents OvT2Label As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents PayDatebox As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents TermCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents payTypeCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents paydateCk As System.Windows.Forms.CheckBox
+    Friend WithEvents PaytermCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents paytypeCk As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,61 @@
+Partial Class employForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents paylistBut As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents salaryCk As System.Windows.Forms.CheckBox
+    Friend WithEvents ViewPrintBut As System.Windows.Forms.Button
+    Friend WithEvents PaidToDateBox As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents lastPaidToBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents workdaysBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents dateLabel As System.Windows.Forms.Label
+    Friend WithEvents LSLdueBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents LSLbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents delTagBut As System.Windows.Forms.Button
+    Friend WithEvents tagcol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PayBut As System.Windows.Forms.Button
+    Friend WithEvents undeletebut As System.Windows.Forms.Button
+    Friend WithEvents tabPanel As System.Windows.Forms.Panel
+    Friend WithEvents DoPayPanel As System.Windows.Forms.Panel
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents exitPayListBut As System.Windows.Forms.Button
+    Friend WithEvents payExitBut As System.Windows.Forms.Button
+    Friend WithEvents LabelSuper As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents LabelLoad As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents LabelBase As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Labelx2 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Labelhours As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Labelx1_5 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents LabelAllow As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents LabelTax As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents LabelGross As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents DoPaysBut As System.Windows.Forms.Button
+    Friend WithEvents PrintPaysBut As System.Windows.Forms.Button
+    Friend WithEvents listoneBut As System.Windows.Forms.Button
+    Friend WithEvents ListAllBut As System.Windows.Forms.Button
+    Friend WithEvents calcBut As System.Windows.Forms.Button
+    Friend WithEvents RdoDueBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents rdoBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,69 @@
+Partial Class employForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents exitprintlayBut As System.Windows.Forms.Button
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents copysBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents alineleftbox As System.Windows.Forms.TextBox
+    Friend WithEvents alinetopbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Protected Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents alineCkBox As System.Windows.Forms.CheckBox
+    Friend WithEvents openSBarBut As System.Windows.Forms.Button
+    Friend WithEvents scrollPanel As System.Windows.Forms.Panel
+    Friend WithEvents openBut As System.Windows.Forms.Button
+    Friend WithEvents LeftBut As System.Windows.Forms.Button
+    Friend WithEvents PDnBut As System.Windows.Forms.Button
+    Friend WithEvents DnBut As System.Windows.Forms.Button
+    Friend WithEvents RighBut As System.Windows.Forms.Button
+    Friend WithEvents PUpBut As System.Windows.Forms.Button
+    Friend WithEvents upBut As System.Windows.Forms.Button
+    Friend WithEvents PBotBut As System.Windows.Forms.Button
+    Friend WithEvents PTopBut As System.Windows.Forms.Button
+    Friend WithEvents sumeryPanel As System.Windows.Forms.Panel
+    Friend WithEvents LabelTotTax As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents LabelWageTotTop As System.Windows.Forms.Label
+    Friend WithEvents LabelSupperCon As System.Windows.Forms.Label
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents LabelDeductions As System.Windows.Forms.Label
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents LabelOtherTax As System.Windows.Forms.Label
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents LabelMedicare As System.Windows.Forms.Label
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents LabelWIncTax As System.Windows.Forms.Label
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents LabelTaxInc As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents LabelAllowances As System.Windows.Forms.Label
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents LabelBaseW As System.Windows.Forms.Label
+    Friend WithEvents baseWLabel As System.Windows.Forms.Label
+    Friend WithEvents LabelHolLoading As System.Windows.Forms.Label
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents TagSaveBut As System.Windows.Forms.Button
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents LabelLumpTax As System.Windows.Forms.Label
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents LabelLumpSum As System.Windows.Forms.Label
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents LabelInHand As System.Windows.Forms.Label
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents LabelGrossLessSup As System.Windows.Forms.Label
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents AfterSuper As System.Windows.Forms.Label
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxsuper As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxTax As System.Windows.Forms.TextBox
+    Friend WithEvents LabelgrossCost As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,51 @@
+Partial Class employInputForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents addsuperOTck As System.Windows.Forms.CheckBox
+    Friend WithEvents overTimeRate2box As System.Windows.Forms.TextBox
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents rate1CalcCk As System.Windows.Forms.CheckBox
+    Friend WithEvents rate2CalcCk As System.Windows.Forms.CheckBox
+    Friend WithEvents OvTName1Box As System.Windows.Forms.TextBox
+    Friend WithEvents OvTName2Box As System.Windows.Forms.TextBox
+    Friend WithEvents StdName2Box As System.Windows.Forms.TextBox
+    Friend WithEvents StdName3Box As System.Windows.Forms.TextBox
+    Friend WithEvents HourRatebox3 As System.Windows.Forms.TextBox
+    Friend WithEvents HourRatebox2 As System.Windows.Forms.TextBox
+    Friend WithEvents HoursStd2Box As System.Windows.Forms.TextBox
+    Friend WithEvents HoursStd3Box As System.Windows.Forms.TextBox
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents Calc3HolsCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Calc2HolsCk As System.Windows.Forms.CheckBox
+    Friend WithEvents std3SuperCk As System.Windows.Forms.CheckBox
+    Friend WithEvents std2SuperCk As System.Windows.Forms.CheckBox
+    Friend WithEvents sick10Chk As System.Windows.Forms.CheckBox
+    Friend WithEvents abnPanel As System.Windows.Forms.Panel
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents contatorABNBox As System.Windows.Forms.TextBox
+    Friend WithEvents abnBut As System.Windows.Forms.Button
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents FBTextCK As System.Windows.Forms.CheckBox
+    Friend WithEvents studentck As System.Windows.Forms.CheckBox
+    Friend WithEvents TaxCodeCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Tierbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents TaxoffsetBx As System.Windows.Forms.TextBox
+    Friend WithEvents Label97 As System.Windows.Forms.Label
+    Friend WithEvents adjeditpanel As System.Windows.Forms.Panel
+    Friend WithEvents WorkingHolBut As System.Windows.Forms.Button
+    Friend WithEvents nat4466but As System.Windows.Forms.Button
+    Friend WithEvents alltablebut As System.Windows.Forms.Button
+    Friend WithEvents ButNat1005 As System.Windows.Forms.Button
+    Friend WithEvents ButNat1013 As System.Windows.Forms.Button
+End Class

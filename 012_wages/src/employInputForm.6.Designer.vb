@@ -1,0 +1,56 @@
+Partial Class employInputForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents allowPanel As System.Windows.Forms.Panel
+    Friend WithEvents recCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents activeCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TypeCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents DesCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CostCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents addAdjustBut As System.Windows.Forms.Button
+    Friend WithEvents AdjExitBut As System.Windows.Forms.Button
+    Friend WithEvents listButPanel As System.Windows.Forms.Panel
+    Friend WithEvents NameLabel As System.Windows.Forms.Label
+    Friend WithEvents Supplabel As System.Windows.Forms.Label
+    Friend WithEvents catajdLabel As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Docbut As System.Windows.Forms.Button
+    Friend WithEvents docCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents StartDatebox As System.Windows.Forms.DateTimePicker
+    Friend WithEvents LastPayDatebox As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents DOBBox As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents bsbReferBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents SpousenamBox As System.Windows.Forms.TextBox
+    Friend WithEvents jobTitleBox As System.Windows.Forms.TextBox
+    Friend WithEvents DepRemitLabel As System.Windows.Forms.Label
+    Friend WithEvents MemoCk As System.Windows.Forms.CheckBox
+    Friend WithEvents namebox As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Printbut As System.Windows.Forms.Button
+    Friend WithEvents Firstbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Addressbox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents citybox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Pcodebox1 As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class employInputForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents credDebPanel As System.Windows.Forms.Panel
+    Friend WithEvents allcatPanel As System.Windows.Forms.Panel
+    Friend WithEvents rdoTypeCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents RdoDueBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents RdoPerweekBox As System.Windows.Forms.TextBox
+    Friend WithEvents mediPanel As System.Windows.Forms.Panel
+    Friend WithEvents mediSaveBut As System.Windows.Forms.Button
+    Friend WithEvents clamMedCk As System.Windows.Forms.CheckBox
+    Friend WithEvents SpouseBoxCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Medibut As System.Windows.Forms.Button
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents yeartotbox As System.Windows.Forms.Label
+    Friend WithEvents SpecialAllowCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents TaxAmtBox As System.Windows.Forms.TextBox
+    Friend WithEvents taxamtLabel As System.Windows.Forms.Label
+    Friend WithEvents Label67 As System.Windows.Forms.Label
+    Friend WithEvents Statebox As System.Windows.Forms.TextBox
+    Friend WithEvents Label68 As System.Windows.Forms.Label
+    Friend WithEvents AnnualFBTbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label69 As System.Windows.Forms.Label
+    Friend WithEvents AdjTabBut As System.Windows.Forms.Button
+    Friend WithEvents empTabBut As System.Windows.Forms.Button
+    Friend WithEvents Label66 As System.Windows.Forms.Label
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents Label70 As System.Windows.Forms.Label
+    Friend WithEvents overTimeRate1box As System.Windows.Forms.TextBox
+    Friend WithEvents paymentPanel As System.Windows.Forms.Panel
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents Label71 As System.Windows.Forms.Label
+    Friend WithEvents paymentbut As System.Windows.Forms.Button
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents okPaymentbut As System.Windows.Forms.Button
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents rateBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents Labelnote As System.Windows.Forms.Label
+    Friend WithEvents noIncTaxCk As System.Windows.Forms.CheckBox
+    Friend WithEvents calcinsuperck As System.Windows.Forms.CheckBox
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,60 @@
+Partial Class listForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents totalPanel As System.Windows.Forms.Panel
+
+    Friend WithEvents taxbox As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents loadingBox As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents netBox As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents alowanceCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents loadingCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents holiBox As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents sickBox As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents payrunCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents yearCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents notePanel As System.Windows.Forms.Panel
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents dayscol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents workdayscol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents superBut As System.Windows.Forms.Button
+    Friend WithEvents openSBarBut As System.Windows.Forms.Button
+    Friend WithEvents scrollPanel As System.Windows.Forms.Panel
+    Friend WithEvents openBut As System.Windows.Forms.Button
+    Friend WithEvents LeftBut As System.Windows.Forms.Button
+    Friend WithEvents PDnBut As System.Windows.Forms.Button
+    Friend WithEvents DnBut As System.Windows.Forms.Button
+    Friend WithEvents RighBut As System.Windows.Forms.Button
+    Friend WithEvents PUpBut As System.Windows.Forms.Button
+    Friend WithEvents upBut As System.Windows.Forms.Button
+    Friend WithEvents PBotBut As System.Windows.Forms.Button
+    Friend WithEvents PTopBut As System.Windows.Forms.Button
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents paymemoLabel As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Bulkbox As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents bulkCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents baseCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents SupConCol As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColSuperExtra As System.Windows.Forms.ColumnHeader
+    Friend WithEvents BaseWBox As System.Windows.Forms.Label
+    Friend WithEvents BaseWageLabel As System.Windows.Forms.Label
+    Friend WithEvents SupExtBox As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents SupConBox As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents ColNumber As System.Windows.Forms.ColumnHeader
+    Friend WithEvents STPbut As System.Windows.Forms.Button
+    Friend WithEvents STPruncombo As System.Windows.Forms.ComboBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents BizSetupPanel As System.Windows.Forms.Panel
+    Friend WithEvents amendCk As System.Windows.Forms.CheckBox
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class wageform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents row2_9 As System.Windows.Forms.Label
+    Friend WithEvents row2_8 As System.Windows.Forms.Label
+    Friend WithEvents row2_7 As System.Windows.Forms.Label
+    Friend WithEvents row2_0 As System.Windows.Forms.Label
+    Friend WithEvents row2_5 As System.Windows.Forms.Label
+    Friend WithEvents row2_4 As System.Windows.Forms.Label
+    Friend WithEvents row2_3 As System.Windows.Forms.Label
+    Friend WithEvents row2_2 As System.Windows.Forms.Label
+    Friend WithEvents row2_1 As System.Windows.Forms.Label
+    Friend WithEvents row1_6 As System.Windows.Forms.Label
+    Friend WithEvents row1_11 As System.Windows.Forms.Label
+    Friend WithEvents row1_10 As System.Windows.Forms.Label
+    Friend WithEvents row1_9 As System.Windows.Forms.Label
+    Friend WithEvents row1_8 As System.Windows.Forms.Label
+    Friend WithEvents row1_7 As System.Windows.Forms.Label
+    Friend WithEvents scalePanel As System.Windows.Forms.Panel
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents scale4Panel As System.Windows.Forms.Panel
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents savescaleBut As System.Windows.Forms.Button
+    Friend WithEvents scaleLabel As System.Windows.Forms.Label
+    Friend WithEvents LabelA As System.Windows.Forms.Label
+    Friend WithEvents LabelMAIN As System.Windows.Forms.Label
+    Friend WithEvents Tax4Box1 As System.Windows.Forms.TextBox
+    Friend WithEvents Scale4Label As System.Windows.Forms.Label
+    Friend WithEvents LabelB As System.Windows.Forms.Label
+    Friend WithEvents tax4Box2 As System.Windows.Forms.TextBox
+    Friend WithEvents savescale4But As System.Windows.Forms.Button
+    Friend WithEvents mediBut As System.Windows.Forms.Button
+    Friend WithEvents Panelmed As System.Windows.Forms.Panel
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents savemedicareBut As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,54 @@
+Partial Class wageform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SuperConBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents listCatBut As System.Windows.Forms.Button
+    Friend WithEvents taxBankCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents TaxCredBut As System.Windows.Forms.Button
+    Friend WithEvents TaxCatBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents taxReferBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents printBoxsCk As System.Windows.Forms.CheckBox
+    Friend WithEvents printheadCk As System.Windows.Forms.CheckBox
+    Friend WithEvents holidayBut As System.Windows.Forms.Button
+    Friend WithEvents companybox As System.Windows.Forms.TextBox
+    Friend WithEvents banklabel As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents ABNBox As System.Windows.Forms.TextBox
+    Friend WithEvents BranchBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents AddBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents CityBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents pcodeBox As System.Windows.Forms.TextBox
+    Friend WithEvents stateBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents contactBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents phBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents FBTfreeBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents FBTGrossUpBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents LLTresholdbox As System.Windows.Forms.TextBox
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents memoBut As System.Windows.Forms.Button
+    Friend WithEvents menuBut As System.Windows.Forms.Button
+    Friend WithEvents terminationBut As System.Windows.Forms.Button
+    Friend WithEvents ButNat1013 As System.Windows.Forms.Button
+    Friend WithEvents iconPanel As System.Windows.Forms.Panel
+    Friend WithEvents lslyearsBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents payTaxCk As System.Windows.Forms.CheckBox
+    Friend WithEvents PaySuperCk As System.Windows.Forms.CheckBox
+End Class

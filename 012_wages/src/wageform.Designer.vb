@@ -1,0 +1,56 @@
+Partial Class wageform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents asetupPanel As System.Windows.Forms.Panel
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents mainbut As System.Windows.Forms.Button
+    Friend WithEvents setupBut As System.Windows.Forms.Button
+    Friend WithEvents ageBut As System.Windows.Forms.Button
+    Friend WithEvents topbarPanel As System.Windows.Forms.Panel
+    Friend WithEvents topbutpanel As System.Windows.Forms.Panel
+    Friend WithEvents helpBut As System.Windows.Forms.Button
+    Friend WithEvents tmaxbut As System.Windows.Forms.Button
+    Friend WithEvents texitbut As System.Windows.Forms.Button
+    Friend WithEvents Tminbut As System.Windows.Forms.Button
+    Friend WithEvents botpanel As System.Windows.Forms.Panel
+    Friend WithEvents botdatepan As System.Windows.Forms.Label
+    Friend WithEvents helpbox As System.Windows.Forms.Label
+    Friend WithEvents amainpanel As System.Windows.Forms.Panel
+    Friend WithEvents biznamelabel As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents mainExitbut As System.Windows.Forms.Button
+    Friend WithEvents listPaysBut As System.Windows.Forms.Button
+    Friend WithEvents abkbut As System.Windows.Forms.Button
+    Friend WithEvents calcubut As System.Windows.Forms.Button
+    Friend WithEvents lettbut As System.Windows.Forms.Button
+    Friend WithEvents stockbut As System.Windows.Forms.Button
+    Friend WithEvents pointbut As System.Windows.Forms.Button
+    Friend WithEvents ordbut As System.Windows.Forms.Button
+    Friend WithEvents Credbut As System.Windows.Forms.Button
+    Friend WithEvents invbut As System.Windows.Forms.Button
+    Friend WithEvents phonebut As System.Windows.Forms.Button
+    Friend WithEvents diraybut As System.Windows.Forms.Button
+    Friend WithEvents Selectbut As System.Windows.Forms.Button
+    Friend WithEvents PayRunbut As System.Windows.Forms.Button
+    Friend WithEvents buttonPanel As System.Windows.Forms.Panel
+    Friend WithEvents acopypanel As System.Windows.Forms.Panel
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents newfilepanel As System.Windows.Forms.Panel
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents NewfileBox As System.Windows.Forms.TextBox
+End Class

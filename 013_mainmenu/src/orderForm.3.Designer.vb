@@ -1,0 +1,4 @@
+Partial Class orderForm
+    Inherits System.Windows.Forms.Form
+
+End Class
