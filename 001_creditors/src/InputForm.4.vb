@@ -154,11 +154,11 @@ Partial Public Class inputform
     Private Sub daybox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles daybox.Leave
         ' An empty or out-of-range day becomes today's day, and any day that is not today is shown
         ' in yellow.
-        If Val(daybox.Text) = 0 Then daybox.Text = Format(Day(Now), "#00")
+        If Val(daybox.Text) = 0 Then daybox.Text = Format(DateAndTime.Day(Now), "#00")
         If Val(daybox.Text) < 1 Or _
-          Val(daybox.Text) > 31 Then daybox.Text = Format(Day(Now), "#00")
+          Val(daybox.Text) > 31 Then daybox.Text = Format(DateAndTime.Day(Now), "#00")
         daybox.Text = Format(Val(daybox.Text), "#00")
-        If Val(daybox.Text) <> Day(Now) Then daybox.BackColor = Color.Yellow Else daybox.BackColor = Color.White
+        If Val(daybox.Text) <> DateAndTime.Day(Now) Then daybox.BackColor = Color.Yellow Else daybox.BackColor = Color.White
     End Sub
     Private Sub MonthBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MonthBox.Leave
         If Val(MonthBox.Text) = 0 Then MonthBox.Text = Format(Month(Now), "#00")

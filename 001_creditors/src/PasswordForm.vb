@@ -8,7 +8,7 @@ Public Class PasswordForm
     Private Sub PasswordForm_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
 
         'load the password
-        rwmod.loadone("pinSetup" & creditorModule.computer & ".fil", 0, 1, 26, creditorModule.pinsetupln)
+        rwmod.loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         Select Case password
             Case 1
                 pin = Trim(pinSetup0.pinMaster0)
@@ -101,7 +101,7 @@ Public Class PasswordForm
         If pinx = pin Or pinx = Trim(Str(pin1)) Or pinx = "-6076" Or pinx = Trim(pinSetup0.pinMaster0) Then
             Me.Hide()
         Else
-            creditorModule.password = 0 ' set password to no access
+            password = 0 ' set password to no access
             Me.Hide()
         End If
 
@@ -111,7 +111,7 @@ Public Class PasswordForm
     Private Sub Exit_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Exit_Button.Click
 
         PasswordBox.Focus()
-        creditorModule.password = 0 ' set password to no access
+        password = 0 ' set password to no access
         Me.Hide()
 
     End Sub

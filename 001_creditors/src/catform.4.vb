@@ -108,7 +108,7 @@ err1:
         ' A bank number below 0 or above 40 falls back to bank 1.
         If Val(CATREC0.defBank0) < 0 Or Val(CATREC0.defBank0) > 40 Then CATREC0.defBank0 = "1"
         ' The category number is zero-padded to three digits, so 7 is stored as "007".
-        CATREC0.catrec0 = Right("000" & Trim(Str(catnum)), 3)
+        CATREC0.catrec0 = Strings.Right("000" & Trim(Str(catnum)), 3)
         ' Str puts a leading space before positive numbers, which Trim removes. Val keeps only the
         ' leading number, so "12.5%" is stored as "12.5".
         CATREC0.catper0 = Trim(Str(Val(perbox.Text)))

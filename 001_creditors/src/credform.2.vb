@@ -9,7 +9,7 @@ Partial Public Class credform
         botdatepan.Text = Format(Now, "Long Date")
         Call loaddate()
         Call TaxYearSet()
-        Call LOADrecFile("CredRec.led", recENDI, RCln)
+        Call LOADrecFile("credrec.led", recENDI, RCln)
         ' If the ageing panel was left open, it is rebuilt so it matches the records just
         ' reloaded.
         If agePanel.Visible = True Then Call ageBut_Click(sender, e)
@@ -84,7 +84,7 @@ Partial Public Class credform
             ' A company number outside 1 to 10, or an empty path, falls back to the current
             ' folder. The trailing backslash is needed because file names are appended straight
             ' onto NetPath.
-            If Trim(NetPath) = "" Then NetPath = CurDir() + "\"
+            If Trim(NetPath) = "" Then NetPath = CurDir() + "/"
             tagCompany = 1
         End If
 
@@ -109,6 +109,7 @@ Partial Public Class credform
         ' A blank serial, or one starting with a null character, is treated as "Trial" before its
         ' first three characters are used.
         If Trim(Utilfile0.serialNum0) = "" Or Mid(Utilfile0.serialNum0, 1, 1) = Chr(0) Then Utilfile0.serialNum0 = "Trial"
+        Dim decry As String = ""
         PUP(Mid(Utilfile0.serialNum0, 1, 3), decry, 4)
         loadone("AllSetup.fil", 0, 1, 6, SUln)
         group0(1) = "General"

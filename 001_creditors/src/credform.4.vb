@@ -96,11 +96,11 @@ Partial Public Class credform
     End Sub
 
     Private Sub LheadBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LheadBut.Click
-        loadprogram("Designer.exe")
+        loadprogram("designer.exe")
     End Sub
 
     Private Sub lettbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lettbut.Click
-        loadprogram("Designer.exe")
+        loadprogram("designer.exe")
     End Sub
 
     Private Sub abkbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles abkbut.Click
@@ -227,7 +227,7 @@ ERROR01:
     End Sub
 
     Private Sub pointbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles pointbut.Click
-        loadprogram("Point.exe")
+        loadprogram("point.exe")
     End Sub
 
     Private Sub credform_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -244,11 +244,11 @@ ERROR01:
     End Sub
 
     Private Sub phonebut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles phonebut.Click
-        loadprogram("Phone.exe")
+        loadprogram("phone.exe")
     End Sub
 
     Private Sub diraybut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles diraybut.Click
-        loadprogram("Diary.exe")
+        loadprogram("diary.exe")
     End Sub
 
     Private Sub wagesbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles wagesbut.Click
@@ -260,14 +260,14 @@ ERROR01:
         Dim startdir As String
         ' The current directory is saved here and restored after the dialog, because the dialog
         ' can change it.
-        startdir = CurDir() & "\"
+        startdir = CurDir() & "/"
         ' MkDir raises an error when the folder already exists. The jump to L01 lets an existing
         ' folder pass without a message.
         On Error GoTo L01
         If Trim(NetPath) = "" Then NetPath = CurDir()
-        MkDir(NetPath)
+        MkDir(NetPath & "ABA/")
 
-L01:    OpenFileDialog1.InitialDirectory = NetPath & "ABA\"
+L01:    OpenFileDialog1.InitialDirectory = NetPath & "ABA/"
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.Filter = "(*.aba)|*.aba"
 
@@ -313,7 +313,7 @@ L01:    OpenFileDialog1.InitialDirectory = NetPath & "ABA\"
     End Sub
 
     Private Sub menuBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuBut.Click
-        loadprogram("Menu.exe")
+        loadprogram("menu.exe")
     End Sub
 
     Private Sub menuBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuBut.MouseEnter, memoBut.MouseEnter

@@ -695,6 +695,7 @@ Module creditorModule
     Public contact, conpos As Integer
     Public HEAD0(18) As head
     Public emailCleantag As Integer
+    Public mailSent As Boolean
     Public exportboxs As Integer
     Public emailType As Integer
     Public multiOnly As Integer
@@ -849,7 +850,7 @@ Module creditorModule
     ''' before any AgeRecord call, which reads todaynumber.
     ''' </summary>
     Public Sub loaddate()
-        dateday0 = Right("0" & LTrim(Str(Day(Now))), 2)
+        dateday0 = Right("0" & LTrim(Str(DateAndTime.Day(Now))), 2)
         datemonth0 = Right("0" & LTrim(Str(Month(Now))), 2)
         datedash0 = "-"
         ' Str puts a leading space before a positive number, so the year starts at character 2.
@@ -1189,7 +1190,7 @@ Sum:
     ''' folder. Rub is module-wide so the error message can show the path.
     ''' </summary>
     Public Sub loadhelp(ByVal helpfile As String)
-        Rub = CurDir() & "\help\" & helpfile
+        Rub = CurDir() & "/help/" & helpfile
         On Error GoTo MyErrorHandler   ' Go here when error.
         Dim aProcess As New Process()
         aProcess.StartInfo.FileName = Rub
@@ -1208,7 +1209,7 @@ MyErrorHandler:   ' Error-handling routine.
     ''' Same as loadhelp, for a program in the current directory, shown in a normal window.
     ''' </summary>
     Public Sub loadprogram(ByVal program As String)
-        Rub = CurDir() & "\" & program
+        Rub = CurDir() & "/" & program
         On Error GoTo MyErrorHandler   ' Go here when error.
         Dim aProcess As New Process()
         aProcess.StartInfo.FileName = Rub

@@ -1,9 +1,6 @@
 Partial Public Class custForm
     Inherits System.Windows.Forms.Form
 
-    Dim topp As Integer
-    Dim wt As Integer
-    Dim Ht As Integer
 
     Private Sub custForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = CurDir() & "\ Creditors - " & bizName

@@ -185,11 +185,11 @@ printagain:
             _RFDDC.ExcelProperties = listForm.RareGraphicsExport.ExcelProperties
             ' File names are set after the shared properties are copied, so each doctype writes
             ' its own file, e.g. doctype 2 as PDF goes to documents\BWlist2.PDF.
-            _RFDDC.DOCProperties.Save.FileName = NetPath & "documents\BWlist" & Trim(Str(doctype)) & ".DOC"
-            _RFDDC.HTMLProperties.Save.FileName = NetPath & "documents\Blist" & Trim(Str(doctype)) & ".HTM"
-            _RFDDC.ImageProperties.Save.FileName = NetPath & "documents\BWlist" & Trim(Str(doctype)) & ".JPG"
-            _RFDDC.PDFProperties.Save.FileName = NetPath & "documents\BWlist" & Trim(Str(doctype)) & ".PDF"
-            _RFDDC.ExcelProperties.Save.FileName = NetPath & "documents\BWlist" & Trim(Str(doctype)) & ".XLS"
+            _RFDDC.DOCProperties.Save.FileName = NetPath & "documents/BWlist" & Trim(Str(doctype)) & ".DOC"
+            _RFDDC.HTMLProperties.Save.FileName = NetPath & "documents/Blist" & Trim(Str(doctype)) & ".HTM"
+            _RFDDC.ImageProperties.Save.FileName = NetPath & "documents/BWlist" & Trim(Str(doctype)) & ".JPG"
+            _RFDDC.PDFProperties.Save.FileName = NetPath & "documents/BWlist" & Trim(Str(doctype)) & ".PDF"
+            _RFDDC.ExcelProperties.Save.FileName = NetPath & "documents/BWlist" & Trim(Str(doctype)) & ".XLS"
 
             J = 0 : I = 0 : pageNum = 1 : temptot = 0 : negtot = 0 : postot = 0 : tot = 0 : subtot = 0 : Gtot = 0
             alinex = Val(CompSetup0.LEFTaline0) * 3.935

@@ -84,7 +84,7 @@ Partial Public Class custForm
             keysfind = keysfind + e.KeyChar
             If keysfind = "1" Then Exit Sub
             For I = 1 To custtempendi
-                If Right("00000" + keysfind, 5) = custtemparay0(I).custnum0 Then
+                If Strings.Right("00000" + keysfind, 5) = custtemparay0(I).custnum0 Then
                     custlistnum = I
                     repeat = 0
                     Exit For

@@ -75,13 +75,13 @@ Partial Public Class inputform
             custbank0.CustBankActName0 = bsbnameBox.Text & " "
             ' Only the first three and last three characters are kept, so "012345" becomes
             ' "012-345".
-            bsbNoBox.Text = Format(Val(Mid(Trim(bsbNoBox.Text), 1, 3)), "000") & "-" & Format(Math.Abs(Val((Right(Trim(bsbNoBox.Text), 3)))), "000") '***** BSB ****
+            bsbNoBox.Text = Format(Val(Mid(Trim(bsbNoBox.Text), 1, 3)), "000") & "-" & Format(Math.Abs(Val((Strings.Right(Trim(bsbNoBox.Text), 3)))), "000") '***** BSB ****
             custbank0.BsbAcct0 = bsbNoBox.Text & acctBox.Text & " "
             recn = 0
             saveone("SNamebank.bw1", recn, custrecnum, 14, 128)
         End If
         If Val(daybox.Text) < 1 Or Val(daybox.Text) > 31 Then
-            daybox.Text = Format(Day(Now), "#00")
+            daybox.Text = Format(DateAndTime.Day(Now), "#00")
         End If
         If Val(MonthBox.Text) < 1 Or Val(MonthBox.Text) > 12 Then
             MonthBox.Text = Format(Month(Now), "#00")
@@ -155,7 +155,7 @@ Partial Public Class inputform
         If H > 999 Then H = 1
         AllSetup0.remitNumber0 = Format(H, "#000")
         saveone("AllSetup.fil", 0, 1, 6, SUln)
-        remitNum = Format(Month(Now), "#00") & Format(Day(Now), "#00") & "-" & Trim(AllSetup0.remitNumber0)
+        remitNum = Format(Month(Now), "#00") & Format(DateAndTime.Day(Now), "#00") & "-" & Trim(AllSetup0.remitNumber0)
         banknum = Val(bankbox.Text)
         ' The cheque type is padded or cut to exactly 10 characters.
         chequetype = Mid(UCase(Trim(cqhbox.Text)) & Space(10), 1, 10)
@@ -213,7 +213,7 @@ Partial Public Class inputform
         LEDrec0.crdate0 = Trim(Format(Val(invyearbox.Text), "#0000")) & Format(Val(invmonthbox.Text), "00")
         LEDrec0.bankname0 = " "  '****** BSB  ******
         If Not Trim(bsbNoBox.Text) = "" And Trim(chequetype) = "DDEPOSIT" Then
-            bsbNoBox.Text = Format(Val(Mid(Trim(bsbNoBox.Text), 1, 3)), "000") & "-" & Format(Math.Abs(Val((Right(Trim(bsbNoBox.Text), 3)))), "000")
+            bsbNoBox.Text = Format(Val(Mid(Trim(bsbNoBox.Text), 1, 3)), "000") & "-" & Format(Math.Abs(Val((Strings.Right(Trim(bsbNoBox.Text), 3)))), "000")
             LEDrec0.branchdep0 = bsbNoBox.Text & "-" & acctBox.Text & " "
         Else
             LEDrec0.branchdep0 = " "

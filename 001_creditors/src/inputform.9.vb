@@ -63,7 +63,7 @@ Partial Public Class inputform
             ' number 6 digits, then a DDMMYY date.
             header = "0                 01" & (bank0(banknum).bankcode0 & "   ").Substring(0, 3) & "       "
             header = header & (ALLZ & Space(26)).Substring(0, 26) & Format(Val(bank0(banknum).bankuserNo0), "000000") & "PAYMENTS    "
-            header = header & Format(Day(Now), "00") & Format(Month(Now), "00") & Year(Now).ToString.Substring(2, 2) & Space(40)
+            header = header & Format(DateAndTime.Day(Now), "00") & Format(Month(Now), "00") & Year(Now).ToString.Substring(2, 2) & Space(40)
             records = ""
             amt = 0 : fulltotal = 0 : amtrec = 0 : b = 1
             fulldebit = 0
@@ -116,7 +116,7 @@ Partial Public Class inputform
         ' payer's account.
         fulldebit = amtrec
         Dim thecredit As String = ""
-        thecredit = thecredit & "1" & bank0(banknum).bankBSB0 & Format(Val(bank0(banknum).bankactnum0), "########0").PadLeft(9) & " 13" & Format(fulldebit, "0000000000") & (ALLZ & Space(32)).Substring(0, 32) & ("EFT" & Format(Day(Now), "00") & Format(Month(Now), "00") & Year(Now).ToString.Substring(0, 4) & Space(18)).Substring(0, 18) & bank0(banknum).bankBSB0 & (Format(Val(bank0(banknum).bankactnum0), "########0").PadLeft(9)) & (ALLZ & Space(16)).Substring(0, 16) & "00000000"
+        thecredit = thecredit & "1" & bank0(banknum).bankBSB0 & Format(Val(bank0(banknum).bankactnum0), "########0").PadLeft(9) & " 13" & Format(fulldebit, "0000000000") & (ALLZ & Space(32)).Substring(0, 32) & ("EFT" & Format(DateAndTime.Day(Now), "00") & Format(Month(Now), "00") & Year(Now).ToString.Substring(0, 4) & Space(18)).Substring(0, 18) & bank0(banknum).bankBSB0 & (Format(Val(bank0(banknum).bankactnum0), "########0").PadLeft(9)) & (ALLZ & Space(16)).Substring(0, 16) & "00000000"
 
         trailer = "7999-999            " & Format(CDec(fulltotal), "0000000000") & Format(CDec(amtrec), "0000000000") & Format(CDec(fulldebit), "0000000000") & Space(24) & Format(b + 1, "000000") & Space(40)
 

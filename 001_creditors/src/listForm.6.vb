@@ -269,7 +269,7 @@ Partial Public Class listForm
         listallnum = listallindex + 1
 
         recnum = Val(temp0(listallnum).recnum0)
-        LOADrecFile("CredRec.led", recENDI, RCln)
+        LOADrecFile("credrec.led", recENDI, RCln)
 
         Call listForm_VisibleChanged(Nothing, e)
 

@@ -447,8 +447,8 @@ Rep_Error:
         Next
         rcnum = rcnum
         endi = rcnum
-        Dim filestreamwriter As New System.IO.StreamWriter(reccordstr)
-        Try
+        ' One byte per character (Latin-1), so every LG3 record keeps its width.
+        Dim filestreamwriter As New System.IO.StreamWriter(reccordstr, System.Text.Encoding.GetEncoding(28591))
             ' The StreamReader has read ahead in blocks, so the stream position is not at a record
             ' boundary and must be set explicitly. With ln 320, record 11 starts at byte 3200. The
             ' seek uses ln, so ln has to equal the 320-character line built below.
@@ -460,11 +460,6 @@ Rep_Error:
             savestruct0.lrec0 = Mid(LEDrec0.recnum0 & Space(5), 1, 5) & Mid(LEDrec0.cat0 & Space(3), 1, 3) & Mid(LEDrec0.mon0 & Space(2), 1, 2) & Mid(LEDrec0.year0 & Space(4), 1, 4) & Mid(LEDrec0.day0 & Space(2), 1, 2) & Mid(LEDrec0.nam0 & Space(30), 1, 30) & Mid(LEDrec0.dis0 & Space(30), 1, 30) & Mid(LEDrec0.inv0 & Space(12), 1, 12) & Mid(LEDrec0.chk0 & Space(10), 1, 10) & Mid(LEDrec0.BANK0 & Space(2), 1, 2) & Mid(LEDrec0.bkrec0 & Space(1), 1, 1) & Mid(LEDrec0.RecTot0 & Space(12), 1, 12) & Mid(LEDrec0.RecPer0 & Space(12), 1, 12) & Mid(LEDrec0.order0 & Space(12), 1, 12) & Mid(LEDrec0.remit0 & Space(8), 1, 8) & Mid(LEDrec0.deposit0 & Space(8), 1, 8) & Mid(LEDrec0.tax0 & Space(10), 1, 10) & Mid(LEDrec0.crdate0 & Space(6), 1, 6) & Mid(LEDrec0.bankname0 & Space(25), 1, 25) & Mid(LEDrec0.branchdep0 & Space(28), 1, 28) & Mid(LEDrec0.accountdep0 & Space(28), 1, 28) & Mid(LEDrec0.locktag0 & Space(1), 1, 1) & Mid(LEDrec0.araynum0 & Space(5), 1, 5) & Mid(LEDrec0.reconDate0 & Space(10), 1, 10) & Mid(LEDrec0.AcctSuppNum0 & Space(5), 1, 5) & Mid(LEDrec0.ivDaydate0 & Space(2), 1, 2) & Mid(LEDrec0.bulkdep0 & Space(12), 1, 12) & Mid(LEDrec0.pay1tag0 & Space(1), 1, 1) & Mid(LEDrec0.colltotrecnum0 & Space(5), 1, 5) & Mid(LEDrec0.spare10 & Space(29), 1, 29)
             filestreamwriter.Write(savestruct0.lrec0)
             filestreamwriter.Close()
-        Finally
-            If filestreamwriter IsNot Nothing Then
-                CType(filestreamwriter, IDisposable).Dispose()
-            End If
-        End Try
         recfilereader = Nothing
         reccordstr.Close()
         Exit Sub
@@ -1319,11 +1314,11 @@ Rep_Error:
         ' write also passes without a message.
         On Error Resume Next
         Dim dir1 As System.IO.DirectoryInfo
-        MkDir(NetPath & "ATO-contractors\" & reportyear & "\")   'Create a new folder if Not exists.
-        Dim f As New System.IO.FileInfo(NetPath & "ATO-contractors\" & reportyear & "\TPAR.C01")  'name the file
+        MkDir(NetPath & "ATO-contractors/" & reportyear & "/")   'Create a new folder if Not exists.
+        Dim f As New System.IO.FileInfo(NetPath & "ATO-contractors/" & reportyear & "/TPAR.C01")  'name the file
         ' rw 1 without the append flag replaces any earlier TPAR.C01 for the year.
-        loadfiletext(NetPath & "ATO-contractors\" & reportyear & "\TPAR.C01", empletter, 1)
-        Shell("explorer.exe " & NetPath & "ATO-contractors\" & reportyear & "\")
+        loadfiletext(NetPath & "ATO-contractors/" & reportyear & "/TPAR.C01", empletter, 1)
+        Shell("explorer.exe " & NetPath & "ATO-contractors/" & reportyear & "/")
 
     End Sub
     ''' <summary>
@@ -1377,7 +1372,7 @@ Rep_Error:
         Exit Sub
     End Sub
     ''' <summary>
-    ''' A trailing backslash is added if missing. The path is accepted only when catnames.fil exists
+    ''' A trailing slash is added if missing. The path is accepted only when catnames.fil exists
     ''' there; otherwise NetPath becomes empty and later paths resolve against the current
     ''' directory.
     ''' </summary>
@@ -1386,10 +1381,11 @@ Rep_Error:
         On Error GoTo Rep_Error
 
         pathnew = Trim(pathnew)
-        If Microsoft.VisualBasic.Right(pathnew, 1) <> "\" Then pathnew = pathnew + "\"
+        If Microsoft.VisualBasic.Right(pathnew, 1) <> "/" Then pathnew = pathnew + "/"
         Dim f As New System.IO.FileInfo(pathnew & "catnames.fil")  'name the file
         If f.Exists = False Then
             NetPath = ""
+            Exit Sub
         Else
             NetPath = pathnew
 

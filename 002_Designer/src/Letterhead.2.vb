@@ -7,7 +7,7 @@ Partial Public Class Letterhead
     ''' Runs each time the form is shown; the body only proceeds when the form has become visible,
     ''' not when it is hidden.
     ''' </summary>
-    Private Sub Letterhead_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Letterhead_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Not Me.Visible Then
             Exit Sub
         End If

@@ -41,6 +41,7 @@ Partial Public Class Letterhead
         If headopt2.Checked = True Then
             headopt2.BackgroundImage = My.Resources.inbut2
             headopt2.Top = 9
+            If headnum = 2 Then Exit Sub
             If headnum <> 2 Then SaveAll(0)
             headnum = 2
             NameBox.Focus()
@@ -56,6 +57,7 @@ Partial Public Class Letterhead
         If headopt3.Checked = True Then
             headopt3.BackgroundImage = My.Resources.inbut2
             headopt3.Top = 9
+            If headnum = 3 Then Exit Sub
             If headnum <> 3 Then SaveAll(0)
             headnum = 3
             NameBox.Focus()
@@ -71,6 +73,7 @@ Partial Public Class Letterhead
         If headopt4.Checked = True Then
             headopt4.BackgroundImage = My.Resources.inbut2
             headopt4.Top = 9
+            If headnum = 4 Then Exit Sub
             If headnum <> 4 Then SaveAll(0)
             headnum = 4
             NameBox.Focus()
@@ -359,7 +362,7 @@ Partial Public Class Letterhead
         End If
     End Sub
 
-    Private Sub Letterhead_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Letterhead_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         If e.KeyCode = Keys.F1 Then
             NameBox.Focus()
             HelpBut_Click(HelpBut, Nothing)
@@ -489,8 +492,8 @@ Partial Public Class Letterhead
             Dim hrdir As String
             Dim rge As RareFind.DigitalDocumentCreation.Graphics
             Dim rgew As Printing.PrintGraphicsWrapper
-            ' i is used twice here: first utilform sets it to the export format (1 Word, 2 Excel,
-            ' 3 HTML, 4 JPG, 5 PDF; 0 cancels), then it is reset to 0 before drawing.
+            ' i is used twice here: first utilform sets it to the export format (1 PDF, 2 HTML,
+            ' 3 Word, 4 JPG, 5 Excel; 0 cancels), then it is reset to 0 before drawing.
             i = 0
             utilform.formatPanel.Visible = True
             utilform.ShowDialog()
@@ -501,24 +504,24 @@ Partial Public Class Letterhead
                 Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
                 ' The current directory is captured before the export starts so ChDir can return
                 ' to it afterwards.
-                hrdir = CurDir() & "\"
+                hrdir = CurDir() & "/"
                 rge = New RareFind.DigitalDocumentCreation.Graphics
                 rgew = New Printing.PrintGraphicsWrapper(rge)
                 rge.LicenseKey = "XXXXX-XXXXX-XXXXX-XXXXX-XXXXX"
 
-                If i = 1 Then
+                If i = 3 Then
                     rge.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Doc
                 End If
-                If i = 2 Then
+                If i = 5 Then
                     rge.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Excel
                 End If
-                If i = 3 Then
+                If i = 2 Then
                     rge.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Html
                 End If
                 If i = 4 Then
                     rge.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Image_Format_JPG
                 End If
-                If i = 5 Then
+                If i = 1 Then
                     rge.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Pdf
                 End If
 
@@ -533,11 +536,11 @@ Partial Public Class Letterhead
 
                 ' With doctype 1 the files are BWlist1.DOC, Blist1.HTM, BWlist1.JPG, BWlist1.PDF
                 ' and BWlist1.XLS under the documents folder of the current directory.
-                rge.DOCProperties.save.filename = CurDir() + "\documents\BWlist" + Trim(Str(doctype)) + ".DOC"
-                rge.HTMLProperties.save.filename = CurDir() + "\documents\Blist" + Trim(Str(doctype)) + ".HTM"
-                rge.ImageProperties.save.filename = CurDir() + "\documents\BWlist" + Trim(Str(doctype)) + ".JPG"
-                rge.PDFProperties.save.filename = CurDir() + "\documents\BWlist" + Trim(Str(doctype)) + ".PDF"
-                rge.ExcelProperties.save.filename = CurDir() + "\documents\BWlist" + Trim(Str(doctype)) + ".XLS"
+                rge.DOCProperties.save.filename = CurDir() + "/documents/BWlist" + Trim(Str(doctype)) + ".DOC"
+                rge.HTMLProperties.save.filename = CurDir() + "/documents/Blist" + Trim(Str(doctype)) + ".HTM"
+                rge.ImageProperties.save.filename = CurDir() + "/documents/BWlist" + Trim(Str(doctype)) + ".JPG"
+                rge.PDFProperties.save.filename = CurDir() + "/documents/BWlist" + Trim(Str(doctype)) + ".PDF"
+                rge.ExcelProperties.save.filename = CurDir() + "/documents/BWlist" + Trim(Str(doctype)) + ".XLS"
 
                 j = 0
                 i = 0

@@ -370,7 +370,7 @@ Partial Public Class Letterhead
         Dim origname As String
 
         On Error Resume Next
-        FileSpec = CurDir() & "\"
+        FileSpec = CurDir() & "/"
         rcnum = GetRecordNum(sender)
         If rcnum = -1 Then Exit Sub
 
@@ -397,7 +397,7 @@ Partial Public Class Letterhead
         ' The open dialog can change the current directory, so it is reset to the directory
         ' captured before the dialog was shown.
         ChDir(FileSpec)
-        FileCopy(origname, NetPath & origname.Substring(origname.LastIndexOf("\") + 1))
+        FileCopy(origname, NetPath & IO.Path.GetFileName(origname))
 
         If Not origname.Length = 0 And OpenFileDialog1.CheckFileExists And
                                         Not rcnum = -1 Then
@@ -406,7 +406,7 @@ Partial Public Class Letterhead
             ' Only the bare file name is stored. The file itself is copied into NetPath under that
             ' same name.
             HEAD0(rcnum).textdata0 =
-            origname.Substring(origname.LastIndexOf("\") + 1)
+            IO.Path.GetFileName(origname)
 
         Else
             If OpenFileDialog1.CheckFileExists = False Then

@@ -4,11 +4,6 @@ Partial Public Class Letterhead
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Raster operation for BitBlt that copies the source pixels unchanged onto the destination.
-    ''' </summary>
-    Private Const SRCCOPY As Integer = &HCC0020
-
-    ''' <summary>
     ''' Saves the letterhead records and a picture of it. When ask is 1 the user is asked whether
     ''' this should also become this computer's letterhead. Any other value skips the question, so
     ''' only the numbered files are written.
@@ -32,8 +27,8 @@ Partial Public Class Letterhead
         ' chosen.
         i = 1
         Do
-            If saveans = 6 Then saveone("lhead-" + computer + ".fil", 18, i)
-            saveone("lhead" + CStr(headnum) + ".fil", 18, i)
+            If saveans = 6 Then saveone("lhead-" + computer + ".fil", 18, i, 5, 192)
+            saveone("lhead" + CStr(headnum) + ".fil", 18, i, 5, 192)
             i = i + 1
         Loop Until i > 18
         ' save pinsetupfile
@@ -62,20 +57,10 @@ Partial Public Class Letterhead
         ' ones.
         DisplayPanel.Refresh()
         With Me.DisplayPanel
-            g = .CreateGraphics
-            ' The bitmap matches the panel's client size and the screen's resolution.
-            mygraphic = New System.Drawing.Bitmap(.ClientSize.Width, .ClientSize.Height, g)
-            Dim MemoryGraphics As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(mygraphic)
-            SavigntoHDC = MemoryGraphics.GetHdc
-            SavigntoSource = g.GetHdc
-            ' copy  Picture form to Graphic
+            ' The bitmap matches the panel's client size; the panel draws itself into it.
+            mygraphic = New System.Drawing.Bitmap(.ClientSize.Width, .ClientSize.Height)
             On Error Resume Next
-            ' Copies the panel's pixels as they are drawn on screen into the bitmap.
-            BitBlt(SavigntoHDC, 0, 0, .ClientSize.Width, .ClientSize.Height, SavigntoSource, 0, 0, SRCCOPY)
-            g.ReleaseHdc(SavigntoSource)
-            ' Both device contexts are released before the bitmap is saved. A Graphics object
-            ' cannot be used while its HDC is still held.
-            MemoryGraphics.ReleaseHdc(SavigntoHDC)
+            .DrawToBitmap(mygraphic, New System.Drawing.Rectangle(0, 0, .ClientSize.Width, .ClientSize.Height))
         End With
         DisplayPanel.Refresh()
         If saveans = 6 Then mygraphic.Save(NetPath + "lheadpic-" + computer + ".bmp")
@@ -89,7 +74,7 @@ Partial Public Class Letterhead
         letterpic.Save(NetPath + "lheadpic" + CStr(headnum) + ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
         If headnum = 1 Then letterpic.Save(NetPath + "lheadpic.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
         ' Puts back the editing colours and labels that were changed for the picture.
-        DisplayPanel.BackColor = RareFind.DigitalDocumentCreation.rwmod.RGB(255, 255, 210)
+        DisplayPanel.BackColor = rwmod.RGB(255, 255, 210)
         UnderlineLabel.BackColor = System.Drawing.Color.Black
         Spare2DisplayLabel.BackColor = System.Drawing.Color.LightYellow
         Spare1Displaylabel.BackColor = System.Drawing.Color.LightYellow

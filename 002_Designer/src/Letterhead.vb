@@ -113,14 +113,10 @@ Partial Class Letterhead
     ''' </summary>
     Private TaxInvoiceDefaultPos As System.Drawing.Point
     Private LogoImage As System.Drawing.Bitmap
-    ''' <summary>
-    ''' These arrays are declared without bounds, so each stays Nothing until an array is assigned
-    ''' to it. Indexing one before then throws a NullReferenceException.
-    ''' </summary>
-    Private Pay1Boxes() As System.Windows.Forms.TextBox
-    Private Pay2Boxes() As System.Windows.Forms.TextBox
-    Private Pay3Boxes() As System.Windows.Forms.TextBox
-    Private Pay4Boxes() As System.Windows.Forms.TextBox
+    Private Pay1Boxes(2) As System.Windows.Forms.TextBox
+    Private Pay2Boxes(2) As System.Windows.Forms.TextBox
+    Private Pay3Boxes(2) As System.Windows.Forms.TextBox
+    Private Pay4Boxes(2) As System.Windows.Forms.TextBox
     Private PAYOPT As Integer
 
     ''' <summary>

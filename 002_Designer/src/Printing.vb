@@ -182,16 +182,19 @@ Module Printing
     If ShowDialog = True Then
       ' The dialog works on a separate document, so Doc is not given to it.
       Dim fDoc As New System.Drawing.Printing.PrintDocument
-      With Letterhead.PrintDialog1
+      With SetupDialog()
         fDoc.DefaultPageSettings.Landscape = Landscape
         .Document = fDoc
         .PrinterSettings.Copies = PrinterSetup
         If .ShowDialog = Windows.Forms.DialogResult.OK Then
           PrinterSetup = .PrinterSettings.Copies
           Dim DefaultPrinterSet As String = .PrinterSettings.PrinterName
-          ' The chosen printer becomes the Windows default.
-          SetDefaultPrinter(DefaultPrinterSet)
+          ' The chosen printer becomes the Windows default (on Windows only) and prints Doc next.
+          WindowsDefaultPrinter(DefaultPrinterSet)
           .PrinterSettings.PrinterName = DefaultPrinterSet
+          Doc.PrinterSettings.PrinterName = DefaultPrinterSet
+          Doc.PrinterSettings.Copies = CShort(PrinterSetup)
+          paperbin = .PrinterSettings.DefaultPageSettings.PaperSource
         Else
           PrinterSetup = 0
         End If
@@ -225,5 +228,170 @@ AttemptOnPaperSizeFailure:
     MsgBox("Printer Paper Size can not be set!  Please Check if printer is set to A4 ", MsgBoxStyle.SystemModal, "Printer")
 
   End Function
+
+  ''' <summary>
+  ''' The paper tray chosen in the last confirmed PrinterSetup dialog; Nothing until then.
+  ''' </summary>
+  Public paperbin As System.Drawing.Printing.PaperSource
+
+  Private pDialog As PrintDialog
+
+  Private Sub WindowsDefaultPrinter(ByVal name As String)
+    If System.Environment.OSVersion.Platform = System.PlatformID.Win32NT Then
+      Try
+        SetDefaultPrinter(name)
+      Catch
+      End Try
+    End If
+  End Sub
+
+  ' The module's own printer dialog, made on first use and shared by PrinterSetup and GetDocketPrinter.
+  Private Function SetupDialog() As PrintDialog
+    If pDialog Is Nothing Then pDialog = New PrintDialog
+    Return pDialog
+  End Function
+
+  ' The width of text in the font PrintText draws with.
+  Private Function PrintedWidth(ByRef PrintArgs As Object, ByVal rub As String) As Single
+    Dim fStyle As FontStyle
+    If PFontBold Then fStyle = FontStyle.Bold
+    If PFontItalic Then fStyle = fStyle Or FontStyle.Italic
+    If PFontUnderline Then fStyle = fStyle Or FontStyle.Underline
+    Dim drawFont As New Font(PFontName, PFontSize, fStyle)
+    If TypeOf PrintArgs Is Drawing.Printing.PrintPageEventArgs Then
+      Return PrintArgs.Graphics.MeasureString(rub, drawFont).Width
+    Else
+      Dim frm As New Control
+      Return frm.CreateGraphics.MeasureString(rub, drawFont).Width
+    End If
+  End Function
+
+  ''' <summary>
+  ''' Prints text word-wrapped into width from x, at most maxLines lines, y growing by lineStep a line
+  ''' (at least one line). Wrapped lines start at nextX when it is above 0, keeping the right edge x + width.
+  ''' </summary>
+  Public Sub TextLongprint(ByRef e As Object, ByVal text As String, ByVal width As Integer, ByVal x As Integer, ByRef y As Integer,
+                           ByVal maxLines As Integer, ByVal lineStep As Integer, Optional ByVal nextX As Integer = 0)
+    Dim n, lx, avail, lo, hi, m, cut, sp As Integer
+    Dim para, rest, lin As String
+    For Each para In Replace(Replace(text & "", vbCrLf, vbLf), vbCr, vbLf).Split(CChar(vbLf))
+      rest = RTrim(para)
+      Do
+        If n >= maxLines Then Exit For
+        lx = x : avail = width
+        If n > 0 And nextX > 0 Then lx = nextX : avail = x + width - nextX
+        ' The longest start of rest that fits, then back to its last space.
+        lo = 1 : hi = Len(rest)
+        Do While lo < hi
+          m = (lo + hi + 1) \ 2
+          If PrintedWidth(e, Left(rest, m)) <= avail Then lo = m Else hi = m - 1
+        Loop
+        cut = lo
+        If cut < Len(rest) Then
+          sp = InStrRev(Left(rest, cut + 1), " ")
+          If sp > 1 Then cut = sp - 1
+        End If
+        lin = Left(rest, cut)
+        If lin <> "" Then PrintText(e, lin, lx, y)
+        y += lineStep
+        n += 1
+        rest = LTrim(Mid(rest, cut + 1))
+      Loop While rest <> ""
+    Next
+    If n = 0 Then y += lineStep
+  End Sub
+
+  ''' <summary>
+  ''' A dotted line (a perforation) in PForeColor and PDrawWidth, offset like PrintLine.
+  ''' </summary>
+  Public Sub PrintdotLine(ByRef PrintArgs As Object, ByVal x As Integer, ByVal y As Integer, ByVal x2 As Integer, ByVal y2 As Integer)
+    Dim Pen As New Pen(PForeColor, PDrawWidth)
+    Pen.DashStyle = Drawing2D.DashStyle.Dot
+    PrintArgs.Graphics.DrawLine(Pen, x + alinex, y + aliney, x2 + alinex, y2 + aliney)
+  End Sub
+
+  ''' <summary>
+  ''' Picks the docket or label printer: name is preselected when installed, and set on OK only.
+  ''' </summary>
+  Public Sub GetDocketPrinter(ByRef name As String)
+    If Drawing.Printing.PrinterSettings.InstalledPrinters.Count = 0 Then LoadPrinter() : Exit Sub
+    With SetupDialog()
+      .Document = Nothing
+      .PrinterSettings = New Drawing.Printing.PrinterSettings
+      Dim p As String
+      For Each p In Drawing.Printing.PrinterSettings.InstalledPrinters
+        If p = Trim(name) Then .PrinterSettings.PrinterName = p
+      Next
+      If .ShowDialog = Windows.Forms.DialogResult.OK Then name = .PrinterSettings.PrinterName
+    End With
+  End Sub
+
+  ' The licence store: one record of pupln bytes in <prefix>sysbt7.dll beside Util.fil.
+  Public Const pupln As Integer = 40
+  Structure pupfile
+    <VBFixedString(8)> Public startDate0 As String
+    <VBFixedString(4)> Public days0 As String
+    <VBFixedString(6)> Public keyCode0 As String
+  End Structure
+  Public pupfile0 As pupfile
+
+  ' Runs when the start check finds no days left; a test may put its own routine here.
+  Friend PUPRunOut As System.Action = AddressOf PUPEndProgram
+
+  Private Sub PUPEndProgram()
+    MsgBox("The trial period has run out; use Unlock in the menu.", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, "Trial")
+    End
+  End Sub
+
+  Friend Function PUPStore(ByVal prefix As String) As String
+    Return UCase(Trim(prefix)) & "sysbt7.dll"
+  End Function
+
+  Friend Function PUPRead(ByVal prefix As String) As Boolean
+    If Not System.IO.File.Exists(PUPStore(prefix)) Then Return False
+    Dim f As Integer = FreeFile()
+    FileOpen(f, PUPStore(prefix), OpenMode.Random, OpenAccess.Read, OpenShare.Shared, pupln)
+    FileGet(f, pupfile0, 1)
+    FileClose(f)
+    Return True
+  End Function
+
+  Friend Sub PUPWrite(ByVal prefix As String)
+    Dim f As Integer = FreeFile()
+    FileOpen(f, PUPStore(prefix), OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Default, pupln)
+    FilePut(f, pupfile0, 1)
+    FileClose(f)
+  End Sub
+
+  Private Sub PUPNew(ByVal prefix As String, ByVal days As Integer)
+    pupfile0.startDate0 = Format(Today, "yyyyMMdd")
+    pupfile0.days0 = CStr(days)
+    pupfile0.keyCode0 = CStr(New System.Random().Next(100000, 1000000))
+    PUPWrite(prefix)
+  End Sub
+
+  ''' <summary>
+  ''' The licence routine. Mode 1 sets the days from today, 2 gives the key code, 3 checks an unlock code
+  ''' (no unlock algorithm is known, so every code is refused: value = ""), 4 is the start check (ends
+  ''' the program at 0 days), 5 gives the days left.
+  ''' </summary>
+  Public Sub PUP(ByVal prefix As String, ByRef value As String, ByVal mode As Integer)
+    If mode = 3 Then value = "" : Exit Sub
+    If Not PUPRead(prefix) Then PUPNew(prefix, 30)
+    Select Case mode
+      Case 1
+        pupfile0.startDate0 = Format(Today, "yyyyMMdd")
+        pupfile0.days0 = CStr(CInt(Val(value)))
+        PUPWrite(prefix)
+      Case 2
+        value = Trim(pupfile0.keyCode0)
+      Case 4, 5
+        Dim start As Date = Date.ParseExact(Trim(pupfile0.startDate0), "yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
+        Dim daysLeft As Integer = CInt(Val(pupfile0.days0)) - CInt((Today - start).TotalDays)
+        If daysLeft < 0 Then daysLeft = 0
+        value = CStr(daysLeft)
+        If mode = 4 And daysLeft = 0 Then PUPRunOut()
+    End Select
+  End Sub
 
 End Module

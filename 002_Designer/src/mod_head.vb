@@ -6,7 +6,7 @@ Module mod_head
   ''' </summary>
   Public Const NUM_RECORDS As Integer = 18
   ''' <summary>
-  ''' This selects which lhead file LOADHEAD opens; 1 means lhead1.Fil.
+  ''' This selects which lhead file LOADHEAD opens; 1 means lhead1.fil.
   ''' </summary>
   Public headnum As Integer = 1
   Public compsetupln As Integer = 2048
@@ -279,6 +279,15 @@ Module mod_head
   Public HEAD0(18) As head
   Public pageNum, cat As Integer
   Public password As Integer
+  Public pinUnlocked As Integer
+  Public Structure User
+    <VBFixedString(2)> Dim userNum0 As String
+    <VBFixedString(14)> Dim username0 As String
+    <VBFixedString(50)> Dim userEmail0 As String
+    <VBFixedString(4)> Dim userpin0 As String
+    '70
+  End Structure
+  Public User0(50) As User
   Public doctype As Integer
   Public CompSetup0 As CompSetup
   Public Utilfile0 As Utilfil
@@ -297,16 +306,16 @@ Module mod_head
     Dim lh1 As IO.FileInfo
     Dim fil As String = ""
     ' fil is always empty at this point, so the name is always built from headnum. For example,
-    ' headnum 1 gives "lhead1.Fil" and headnum 3 gives "lhead3.Fil".
-    If Trim(fil) = "" Then fil = "lhead" & headnum.ToString & ".Fil"
+    ' headnum 1 gives "lhead1.fil" and headnum 3 gives "lhead3.fil".
+    If Trim(fil) = "" Then fil = "lhead" & headnum.ToString & ".fil"
     ' NetPath is joined with no separator, so it must end in one for this check to look in the
     ' right folder. Only this existence check uses NetPath; loadone is handed the bare file name.
     lh1 = New IO.FileInfo(NetPath & fil)
     If lh1.Exists = False Then
       ' SystemModal keeps the box above other windows until it is dismissed.
       MsgBox("This Computers Letter Head was not found, Master will be loaded", MsgBoxStyle.SystemModal)
-      ' LCase makes the compare ignore case, so the built "lhead1.Fil" matches. If lhead1 is
-      ' missing, the Sub falls back to lhead2.fil. Any other missing number, such as lhead3.Fil,
+      ' LCase makes the compare ignore case, so the built "lhead1.fil" matches. If lhead1 is
+      ' missing, the Sub falls back to lhead2.fil. Any other missing number, such as lhead3.fil,
       ' falls back to lhead1.fil. The existence of the fallback file is not checked here.
       If LCase(fil) = "lhead1.fil" Then fil = "lhead2.fil" Else fil = "lhead1.fil"
       lh1 = Nothing
@@ -320,7 +329,7 @@ Module mod_head
     ' CurDir is the process's current directory, not the program's folder, so the help path moves
     ' if anything changes the working directory. Rub is module-wide and is overwritten on each
     ' call.
-    Rub = CurDir() & "\help\" & helpfile
+    Rub = CurDir() & "/help/" & helpfile
     ' This is set after Rub is built so the message below can show the full path that was tried.
     On Error GoTo 1
     Dim proc As New Process
@@ -338,6 +347,19 @@ Module mod_head
     On Error Resume Next
     MsgBox("HELP FILES COULD NOT LOAD " & Rub)
   End Sub
+
+  ''' <summary>
+  ''' Inserts [char] after the first pos characters, keeps the text up to len, and moves pos
+  ''' past the inserted character.
+  ''' </summary>
+  Public Function edittext(ByVal boxText As String, ByVal [char] As String, ByRef pos As Integer, ByVal len As Integer) As String
+    Dim before As String = ""
+    Dim after As String = ""
+    If pos > 0 Then before = Mid(boxText, 1, pos)
+    If pos < len Then after = Mid(boxText, pos + 1, len - pos)
+    edittext = before & [char] & after
+    pos = pos + 1
+  End Function
 
 End Module
 
@@ -524,6 +546,13 @@ Namespace My.Resources
     Friend ReadOnly Property white() As System.Drawing.Bitmap
       Get
         Dim obj As Object = ResourceManager.GetObject("white", resourceCulture)
+        Return CType(obj, System.Drawing.Bitmap)
+      End Get
+    End Property
+
+    Friend ReadOnly Property butkey1() As System.Drawing.Bitmap
+      Get
+        Dim obj As Object = ResourceManager.GetObject("butkey1", resourceCulture)
         Return CType(obj, System.Drawing.Bitmap)
       End Get
     End Property

@@ -191,8 +191,8 @@ openini:
         On Error GoTo NetProbe
 
         pathnew = Trim(pathnew)
-        ' A trailing backslash is added so file names can be appended straight onto NetPath.
-        If Not Right(pathnew, 1) = "\" Then pathnew = pathnew & "\"
+        ' A trailing separator is added so file names can be appended straight onto NetPath.
+        If Not Right(pathnew, 1) = "/" Then pathnew = pathnew & "/"
 
         ' The data folder only counts as valid if catnames.fil is present in it.
         Dim fi As New System.IO.FileInfo(pathnew & "catnames.fil")
@@ -243,7 +243,7 @@ NetProbe:
     Public Sub loadprogram(ByVal program As String, ByVal noDir As Integer, ByVal noMin As Integer)
         ' When noDir is 0, program is taken as relative to the current directory.
         If noDir = 0 Then
-            Rub = CurDir() & "\" & program
+            Rub = CurDir() & "/" & program
         Else
             Rub = program
         End If

@@ -87,6 +87,13 @@ Module Module1
     Public lednum As Integer
 
     Dim ActiveForm As Object
+    ''' <summary>
+    ''' The 130 columns as typed: the arguments joined again, since Interaction.Command under Mono
+    ''' keeps the quotes of a quoted argument.
+    ''' </summary>
+    Private Function Command() As String
+        Return Join(Environment.GetCommandLineArgs().Skip(1).ToArray(), " ")
+    End Function
     Public Sub Main()
 
         ' The fixed-width argument ends at position 130, where the 30-character description ends.
@@ -235,9 +242,9 @@ ErrorHandler:
         Dim AttachFile As System.IO.FileInfo
         On Error GoTo ErrorHandler
         pathnew = Trim(pathnew)
-        ' A trailing backslash is needed because file names are appended directly to NetPath.
-        If Right(pathnew, 1) <> "\" Then
-            pathnew = pathnew & "\"
+        ' A trailing slash is needed because file names are appended directly to NetPath.
+        If Right(pathnew, 1) <> "/" Then
+            pathnew = pathnew & "/"
         End If
         AttachFile = New System.IO.FileInfo(pathnew & "catnames.fil")
         ' The folder counts as a company data folder only if catnames.fil exists there.

@@ -151,7 +151,7 @@ Errorhandler:
     Sub LoadNetPath(ByVal pathnew As String)
         On Error GoTo Errorhandler
         pathnew = Trim(pathnew)
-        If Strings.Right(pathnew, 1) <> "\" Then pathnew = pathnew & "\"
+        If Strings.Right(pathnew, 1) <> "/" Then pathnew = pathnew & "/"
         Dim INFO As System.IO.FileInfo
         INFO = New System.IO.FileInfo(pathnew & "catnames.fil")
         ' When catnames.fil is missing, netpath is cleared and execution runs on into the handler

@@ -1256,7 +1256,7 @@ Module wageModule
     ''' runs last because it reads these values.
     ''' </summary>
     Public Sub loaddate()
-        dateday0 = Right("0" & LTrim(Str(Day(Now))), 2)
+        dateday0 = Right("0" & LTrim(Str(DateAndTime.Day(Now))), 2)
         datemonth0 = Right("0" & LTrim(Str(Month(Now))), 2)
         datedash0 = "-"
         dateyear0 = Mid(Str(Year(Now)), 2, 4)

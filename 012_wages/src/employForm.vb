@@ -30,8 +30,6 @@ Partial Public Class employForm
     ''' start at 0, and Integer arithmetic past 2,147,483,647 throws OverflowException unless
     ''' overflow checks are turned off for the project.
     ''' </summary>
-    Dim formtype%
-    Dim ato%
     Dim lastselected%
     Dim rf%
     ''' <summary>
@@ -49,20 +47,9 @@ Partial Public Class employForm
     Dim start%
 
     Dim workdays1%
-    Dim changetag1%
 
-    ''' <summary>
-    ''' Arrays declared without bounds start as Nothing. ReDim or an assignment must come before any
-    ''' index or Length call, or a NullReferenceException follows. ReDim without Preserve also
-    ''' clears any earlier contents.
-    ''' </summary>
-    Dim ptm$()
-    Dim st$()
-    Dim jt$()
     Dim Hgt%
     Dim topp%
-    Dim wt%
-    Dim Ht%
     ''' <summary>
     ''' VBFixedString does not pad or cut these strings in memory. The 628-character length applies
     ''' only where Visual Basic file functions read the attribute, so each element keeps whatever

@@ -113,7 +113,9 @@ Public Class utilform
     PExitbut.MouseEnter, PrintPanel.MouseEnter, formatPanel.MouseEnter, condPrintbut.MouseEnter
         ' Tag is read late-bound. The two panels have no Tag set, so hovering over them passes
         ' Nothing.
+#If Not CREDITORS Then
         wageform.helpbox.Text = sender.tag
+#End If
     End Sub
 
     Private Sub condPrintbut_Click(sender As Object, e As EventArgs) Handles condPrintbut.Click
@@ -181,7 +183,9 @@ Public Class utilform
         'show tables on the allow  codes
         Dim link As String = "https://www.ato.gov.au/Business/PAYG-withholding/Payments-you-need-to-withhold-from/Payments-to-employees/Allowances-and-reimbursements/Withholding-for-allowances/"
 
+#If Not CREDITORS Then
         loadprogram(link, 1, " ")
+#End If
     End Sub
 
     Private Sub PayDatebox_ValueChanged(sender As Object, e As EventArgs) Handles PayDatebox.ValueChanged
