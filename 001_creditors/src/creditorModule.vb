@@ -826,7 +826,7 @@ Module creditorModule
             FileCopy(NetPath & "lheadpic.bmp", NetPath + "lheadpic-" & computer & ".bmp")
             FileCopy(NetPath & "lheadpic.jpg", NetPath + "lheadpic-" & computer & ".jpg")
             localfileinfo = Nothing
-            rwmod.saveone("pinSetup" & computer & ".fil", 1, 0, 26, pinsetupln)
+            rwmod.saveone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         End If
         For I = 1 To 18
             rwmod.loadone("lhead-" & computer & ".fil", 18, I, 5, 192)

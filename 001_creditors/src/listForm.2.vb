@@ -14,7 +14,7 @@ Partial Public Class listForm
     Friend WithEvents perLabel As System.Windows.Forms.Label
     Friend WithEvents totLabel As System.Windows.Forms.Label
 
-    Private Sub nottagbut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub nottagbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles nottagbut.Click
         perLabel.BackColor() = Color.Honeydew
         taxLabel.BackColor() = Color.Honeydew
         totLabel.BackColor() = Color.Honeydew
@@ -23,7 +23,7 @@ Partial Public Class listForm
         totLabel.Text = Format(listtot, "currency")
         Listall.Focus()
     End Sub
-    Private Sub taggedbut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub taggedbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles taggedbut.Click
 
         ' Yellow labels mean the totals cover only the selected rows; Honeydew means the whole
         ' list.
@@ -47,11 +47,11 @@ Partial Public Class listForm
     ''' <summary>
     ''' A plain click puts the totals back to the whole list.
     ''' </summary>
-    Private Sub Listall_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Listall_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Listall.Click
         nottagbut_Click(0, e)
     End Sub
 
-    Private Sub Listall_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Listall_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Listall.DoubleClick
         nottagbut_Click(0, e)
         ' A double-click pays only for a single selection; multi-row payment needs the Pay button
         ' or Enter.
@@ -60,7 +60,7 @@ Partial Public Class listForm
         End If
     End Sub
 
-    Private Sub Listall_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Listall_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Listall.KeyDown
         nottagbut_Click(0, e)
         If e.KeyData = Keys.Enter Then
             PayBut_Click(0, e)
@@ -73,7 +73,7 @@ Partial Public Class listForm
         custForm.Show()
         Me.Hide()
     End Sub
-    Private Sub changebut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub changebut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles changebut.Click
         multiOnly = 0
         Listall.Select()
         If Listall.Items.Count = 0 Then
@@ -116,7 +116,7 @@ Partial Public Class listForm
         RefreshBut_Click(e, Nothing)
     End Sub
 
-    Private Sub PayBut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PayBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PayBut.Click
         If Listall.Items.Count = 0 Then
             MsgBox("No Items In List ")
             Exit Sub
@@ -237,7 +237,7 @@ Partial Public Class listForm
         RefreshBut_Click(e, Nothing)
     End Sub
 
-    Private Sub deletebut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub deletebut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles deletebut.Click
         H = 0
         Listall.Focus()
         If Listall.Items.Count = 0 Then
@@ -298,7 +298,7 @@ Partial Public Class listForm
         listForm_VisibleChanged(0, e)
     End Sub
 
-    Private Sub undeletebut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub undeletebut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles undeletebut.Click
         Listall.Focus()
         If delnum = 0 Then
             Beep()
@@ -310,7 +310,7 @@ Partial Public Class listForm
         ' cannot be overwritten.
         If Trim(temprec0.nam0) <> "" Then
             MsgBox("CAN NOT UNDELETE AS RECORD PLACE HAS BEEN RE-FILLED", MsgBoxStyle.Critical)
-            custdelnum = 0
+            delnum = 0
             Exit Sub
         End If
         rec0(recnum) = UNDELETE0
@@ -330,7 +330,7 @@ Partial Public Class listForm
         listForm_VisibleChanged(0, e)
     End Sub
 
-    Private Sub findBut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub findBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles findBut.Click
         CredNew = 2
         listreturn = 1
         catform.ShowDialog()
@@ -349,7 +349,7 @@ Partial Public Class listForm
         totalPanel.Enabled = False
     End Sub
 
-    Private Sub printBut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub printBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles printBut.Click
         Listall.Select()
         If Listall.Items.Count = 0 Then
             MsgBox("No Items In List ")
@@ -371,7 +371,7 @@ Partial Public Class listForm
     End Sub
 
 
-    Sub spreadbut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Sub spreadbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles spreadbut.Click
         Listall.Select()
         ' Removes the first character, the "*" marker, from the current sort header; for example,
         ' "*Date" becomes "Date". This assumes the marker is there.
@@ -393,7 +393,7 @@ Partial Public Class listForm
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub Tminbut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Tminbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tminbut.Click
         Me.WindowState = FormWindowState.Minimized
     End Sub
 

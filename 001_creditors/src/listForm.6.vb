@@ -185,16 +185,16 @@ Partial Public Class listForm
         Return htmlDoc.HTML
     End Function
 
-    Private Sub Listall_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Listall_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Listall.MouseDoubleClick
     End Sub
 
-    Private Sub Listall_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Listall_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Listall.MouseClick
         ' A right click acts like the change button.
         If e.Button = MouseButtons.Right Then
             changebut_Click(" ", e)
         End If
     End Sub
-    Private Sub helpBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub helpBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles helpBut.Click
         loadhelp("credbills.htm")
     End Sub
     ''' <summary>
@@ -215,23 +215,23 @@ Partial Public Class listForm
             Case Else
         End Select
     End Sub
-    Private Sub Listall_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Listall_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Listall.MouseLeave
 
         ' rf is 1 after the pointer leaves the list and 0 once it enters the total panel or top
         ' label.
         rf = 1
     End Sub
-    Private Sub totalPanel_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub totalPanel_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles totalPanel.MouseEnter
         rf = 0
     End Sub
 
-    Private Sub toplabel_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub toplabel_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toplabel.MouseEnter
 
         rf = 0
     End Sub
 
 
-    Private Sub allbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub allbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles allbut.Click
 
         Listall.Focus()
         ' listtype 2 with listreturn and CT cleared, then the list is redrawn.
@@ -241,7 +241,7 @@ Partial Public Class listForm
         Call listForm_VisibleChanged(0, e)
 
     End Sub
-    Private Sub SelAllBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SelAllBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelAllBut.Click
 
         ' Selects items 0 to tempENDI-1, so tempENDI must not exceed the number of items in
         ' Listall.
@@ -251,13 +251,13 @@ Partial Public Class listForm
         Listall.Focus()
 
     End Sub
-    Private Sub exitbut_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub exitbut_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles exitbut.Enter
 
         ' helpbox shows the Tag text of the control that raised the event.
         helpbox.Text = sender.tag
 
     End Sub
-    Private Sub perLabel_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub perLabel_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles perLabel.MouseEnter
 
         helpbox.Text = sender.tag
 

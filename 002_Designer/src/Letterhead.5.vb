@@ -57,10 +57,10 @@ Partial Public Class Letterhead
         ' ones.
         DisplayPanel.Refresh()
         With Me.DisplayPanel
-            ' The bitmap matches the panel's client size; the panel draws itself into it.
+            ' The bitmap matches the panel's client size; the panel's pixels are copied from the screen.
             mygraphic = New System.Drawing.Bitmap(.ClientSize.Width, .ClientSize.Height)
             On Error Resume Next
-            .DrawToBitmap(mygraphic, New System.Drawing.Rectangle(0, 0, .ClientSize.Width, .ClientSize.Height))
+            System.Drawing.Graphics.FromImage(mygraphic).CopyFromScreen(.PointToScreen(New System.Drawing.Point(0, 0)), New System.Drawing.Point(0, 0), .ClientSize)
         End With
         DisplayPanel.Refresh()
         If saveans = 6 Then mygraphic.Save(NetPath + "lheadpic-" + computer + ".bmp")

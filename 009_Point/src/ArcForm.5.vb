@@ -217,7 +217,7 @@ L1:
             CN2 = postopendi
             J = 1
             While J <= CN2
-                ivtaged(I) = "1        "
+                ivtaged(J) = "1        "
                 J = J + 1
             End While
             J = 0

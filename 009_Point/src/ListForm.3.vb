@@ -54,6 +54,7 @@ Partial Public Class listForm
         If Me.Visible = False Then keypad.Visible = False : Exit Sub
 
         ' Adds staff entries 1 to 50, so User0 must hold at least 50 entries.
+        salesCombo.Items.Clear()
         I = 1
         Do
             salesCombo.Items.Add(User0(I).userNum0 & " - " & User0(I).username0)

@@ -58,7 +58,7 @@ Public Class PasswordForm
         ' rest below still runs.
         If pinUnlocked = 1 And password = 14 Then Me.Hide()
 
-        rwmod.loadone("InvSetup" & computer & ".fil", 0, 1, 7, compsetupln)
+        rwmod.loadone("invSetup" & computer & ".fil", 0, 1, 7, compsetupln)
 
         unlockck.Visible = False
         PasswordBox.Select()

@@ -1855,7 +1855,7 @@ Namespace Point
             ' Str puts a leading space before a positive number, which LTrim or Mid(..., 2, 4)
             ' removes. Right("0" & ..., 2) then pads to two digits, so month 3 becomes "03".
             todayDate = Right("0" & LTrim(Str(Month(Now))), 2) & "-" & Mid(Str(Year(Now)), 2, 4)
-            dateday0 = Right("0" & LTrim(Str(Day(Now))), 2)
+            dateday0 = Right("0" & LTrim(Str(DateAndTime.Day(Now))), 2)
             datemonth0 = Right("0" & LTrim(Str(Month(Now))), 2)
             datedash0 = "-"
             dateyear0 = Mid(Str(Year(Now)), 2, 4)
@@ -2131,13 +2131,13 @@ Namespace Point
 ' Any error from opening or writing to the port lands here, where the port is closed without
 ' showing a message.
 L0:
-            dialPort.Close()
+            If dialPort IsNot Nothing Then dialPort.Close()
         End Sub
 
         Public Sub loadhelp(ByVal helpfile As String)
             ' The path is built from the current directory at the time of the call, not from the
             ' program's folder. It is left in the shared Rub so the error message can show it.
-            Rub = CurDir() & "\help\" & helpfile
+            Rub = CurDir() & "/help/" & helpfile
             On Error GoTo L0
             Dim helpProcess As New Process
             helpProcess.StartInfo.FileName = Rub
@@ -2154,7 +2154,7 @@ L0:
 
         Public Sub loadprogram(ByVal program As String)
             ' Resolved against the current directory at call time, the same as loadhelp.
-            Rub = CurDir() & "\" & program
+            Rub = CurDir() & "/" & program
             On Error GoTo L0
             Dim programProcess As New Process
             programProcess.StartInfo.FileName = Rub

@@ -207,7 +207,7 @@ openerror:
         For Each fileitem In My.Computer.FileSystem.GetFiles(frompath1, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, patern)
             ' LastIndexOf is 0-based and Mid is 1-based, so +2 starts just past the backslash: in
             ' "C:\d\a.txt" the backslash is at index 4, and Mid from 6 gives "a.txt".
-            i = fileitem.ToString.LastIndexOf("\") + 2
+            i = fileitem.ToString.LastIndexOf("/") + 2
             listtofill.Items.Add(Mid(fileitem, i))
         Next
         listtofill.Refresh()

@@ -105,7 +105,7 @@ Partial Public Class setupform
     End Sub
 
 
-    Private Sub invform_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub invform_KeyDown(sender As Object, e As KeyEventArgs)
         ' SuppressKeyPress stops Escape and F1 from also reaching the focused control.
         If e.KeyData = Keys.Escape Then mainbut_Click(0, e) : e.SuppressKeyPress = True
         If e.KeyData = Keys.F1 Then helpBut_Click(0, e) : e.SuppressKeyPress = True : Exit Sub

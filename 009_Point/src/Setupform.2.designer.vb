@@ -28,7 +28,7 @@ Partial Class setupform
         Me.Label145 = New System.Windows.Forms.Label
         Me.Label144 = New System.Windows.Forms.Label
         Me.Label142 = New System.Windows.Forms.Label
-        Me.SerialPort1 = New System.IO.Ports.SerialPort(Me.components)
+        Me.SerialPort1 = New SerialPort(Me.components)
         Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument
         Me.C1Spell1 = New C1.Win.C1Spell.C1Spell
         Me.notePanel = New System.Windows.Forms.Panel

@@ -59,13 +59,13 @@ Partial Public Class custInputForm
 
     End Sub
 
-    Private Sub allactCk_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub allactCk_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles allactCk.CheckedChanged
         ' When checkstop is 1, one change is skipped and checkstop is cleared, so no warning or
         ' save happens.
         If checkstop = 1 Then checkstop = 0 : Exit Sub
         MsgBox("Changing this option will change the setting on all accounts, not just this one and its linked master but all accounts!", MsgBoxStyle.Exclamation, "Danger global setting")
         If allactCk.Checked Then ivCompSetup0.allacttotals0 = "1" Else ivCompSetup0.allacttotals0 = "0"
-        Dim namef As String = "InvSetup" & computer & ".fil"
+        Dim namef As String = "invSetup" & computer & ".fil"
         Dim stin As Integer = 0
         Dim stt As Integer = 1
         saveone(namef, stin, stt, 7, compsetupln)
@@ -73,11 +73,11 @@ Partial Public Class custInputForm
         custinputform_Load(0, e)
     End Sub
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         loadkeys(Me, 0)
     End Sub
 
-    Private Sub CreditBox_Enter(sender As System.Object, e As System.EventArgs)
+    Private Sub CreditBox_Enter(sender As System.Object, e As System.EventArgs) Handles CreditBox.Enter
         If Val(Trim(pinSetup0.pinMaster0)) <> 0 Then
             PasswordForm.Label2.Text = "Input Master Pin"
             password = 1
@@ -99,7 +99,7 @@ Partial Public Class custInputForm
 
     End Sub
 
-    Private Sub DeactivateCK_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub DeactivateCK_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles DeactivateCK.CheckedChanged
         If DeactivateCK.Checked Then DeactivateCK.BackColor = Color.Magenta Else DeactivateCK.BackColor = Color.Transparent
         ' The sum of both balances is checked, so due 5 with overdue -5 still allows deactivation.
         If Due(0) + overDue(0) <> 0 And DeactivateCK.Checked Then DeactivateCK.Checked = False : DeactivateCK.BackColor = Color.Transparent : MsgBox("Customers with amounts out standing can not be Deactivated", MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxSetForeground, "Warning") : Exit Sub

@@ -28,7 +28,7 @@ Partial Public Class listForm
         ' An empty NetPath makes the existence check above relative to the current directory. The
         ' link is then built from CurDir with a backslash, so the mail gets a full path.
         If NetPath = "" Then
-            head.TableHeaderCaptions(New String() {head.HTMLImageLink(CurDir() & "\" & Trim(HEAD0(0).textdata0)), ""})
+            head.TableHeaderCaptions(New String() {head.HTMLImageLink(CurDir() & "/" & Trim(HEAD0(0).textdata0)), ""})
         Else
             head.TableHeaderCaptions(New String() {head.HTMLImageLink(NetPath & Trim(HEAD0(0).textdata0)), ""})
         End If

@@ -247,9 +247,9 @@ Partial Public Class listForm
         bookBox.Text = invprefix
 
         ' The setup record is read first so that only ivprelist0 changes when it is saved.
-        loadone("InvSetup" & computer & ".fil", 0, 1, 7, compsetupln)
+        loadone("invSetup" & computer & ".fil", 0, 1, 7, compsetupln)
         ivCompSetup0.ivprelist0 = invprefix & " "
-        saveone("InvSetup" & computer & ".fil", 0, 1, 7, compsetupln)
+        saveone("invSetup" & computer & ".fil", 0, 1, 7, compsetupln)
 
     End Sub
 

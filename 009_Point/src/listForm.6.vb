@@ -377,7 +377,7 @@ Partial Public Class listForm
                 Printing.PFontSize = 8
                 Printing.PFontBold = False
                 V = V + 24
-                loadfiletext("condition.fil", Rub)
+                loadfiletext("condition.fil", Rub, 0)
                 Printing.PFontName = Trim(posCompSetup0.Printfont0)
                 Printing.TextLongprint(e, Rub, 735, 30, V - 5, 12, 12)
                 Printing.PFontName = Trim(posCompSetup0.Printfont0)

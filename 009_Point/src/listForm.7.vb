@@ -203,7 +203,7 @@ Partial Public Class listForm
                     ' The path is built from the first four characters of crdate0 and the invoice
                     ' number padded to four digits, for example 42 becomes "0042". A missing file
                     ' turns the signature image off.
-                    sign = NetPath & Mid(IvTopRec0.crdate0, 1, 4) & "\" & Pre & Format(InvNumber, "0000") & ".gif"
+                    sign = NetPath & Mid(IvTopRec0.crdate0, 1, 4) & "/" & Pre & Format(InvNumber, "0000") & ".gif"
                     If File.Exists(sign) Then
                         payImage2 = New Bitmap(sign)
                     Else

@@ -212,7 +212,7 @@ Partial Public Class listForm
         If emailType = 2 Or emailType = 4 Then
             ' This path must match the file name built in exportToEmail, or the attachment will
             ' not be found.
-            EmailForm.Attachlst.Items.Add(NetPath & "documents\computer" & computer & "\" & invtype & "-" & IvTopRec0.IPre0 & Val(IvTopRec0.recordnum0).ToString & ".PDF")
+            EmailForm.Attachlst.Items.Add(NetPath & "documents/computer" & computer & "/" & invtype & "-" & IvTopRec0.IPre0 & Val(IvTopRec0.recordnum0).ToString & ".PDF")
             ' The array is sized to the list count so that CopyTo fills it exactly.
             ReDim Preserve EmailForm.Attachments(EmailForm.Attachlst.Items.Count - 1)
             EmailForm.Attachlst.Items.CopyTo(EmailForm.Attachments, 0)
@@ -280,7 +280,7 @@ Label5:
 
     Sub exportToEmail()
         Dim cDir, invtype As String
-        cDir = CurDir() + "\"
+        cDir = CurDir() + "/"
         invtype = ""
         Call InvoiceStatus(invtype)
         Cursor = Cursors.WaitCursor
@@ -293,14 +293,14 @@ Label5:
             objGraph.SilentMode = False
             objGraph.ShowPropertiesDialog = False
         If doctype <> 6 Then
-            Dim fi As New IO.FileInfo(NetPath & "documents\computer" & computer & "\" & invtype & "-" & IvTopRec0.IPre0 & Val(IvTopRec0.recordnum0).ToString & ".PDF")
+            Dim fi As New IO.FileInfo(NetPath & "documents/computer" & computer & "/" & invtype & "-" & IvTopRec0.IPre0 & Val(IvTopRec0.recordnum0).ToString & ".PDF")
 
             If fi.Exists = True Then
                 fi = Nothing
                 Try
                     ' If the old PDF cannot be deleted, only a warning is shown and export carries
                     ' on. The older file may then be the one attached.
-                    Kill(NetPath & "documents\computer" & computer & "\" & invtype & "-" & IvTopRec0.IPre0 & Val(IvTopRec0.recordnum0).ToString & ".PDF")
+                    Kill(NetPath & "documents/computer" & computer & "/" & invtype & "-" & IvTopRec0.IPre0 & Val(IvTopRec0.recordnum0).ToString & ".PDF")
                 Catch ex As Exception
                     MsgBox("The PDF file for this Invoice already exists" & vbCr & "If Invoice has not changed, ignore the next error box and email anyway" & vbCr & "If you have changed the Invoice content do not send in email." & vbCr & "Close the Invoice program then reopen to refresh the file", vbCritical + MsgBoxStyle.MsgBoxSetForeground, " WARNING ")
                 End Try
@@ -309,7 +309,7 @@ Label5:
         End If
 
 
-        If doctype = 6 Then objGraph.PDFProperties.Save.FileName = NetPath & "documents\computer" & computer & "\Conditions.PDF" Else objGraph.PDFProperties.Save.FileName = NetPath & "documents\computer" & computer & "\" & invtype & "-" & IvTopRec0.IPre0 & Val(IvTopRec0.recordnum0).ToString & ".PDF"
+        If doctype = 6 Then objGraph.PDFProperties.Save.FileName = NetPath & "documents/computer" & computer & "/Conditions.PDF" Else objGraph.PDFProperties.Save.FileName = NetPath & "documents/computer" & computer & "/" & invtype & "-" & IvTopRec0.IPre0 & Val(IvTopRec0.recordnum0).ToString & ".PDF"
             objGraph.PDFProperties.Save.ViewCreatedFile = utilform.ShowCk.Checked
             objGraph.PDFProperties.Save.OpenFolder = utilform.folderCk.Checked
         ' The open-folder choice is cleared after being read, so it applies to one export only.

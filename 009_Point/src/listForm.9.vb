@@ -29,7 +29,7 @@ Partial Public Class listForm
             HEAD0(0).height0 = "10"
         End If
         If NetPath = "" Then
-            HTML.TableHeaderCaptions({HTML.HTMLImageLink(CurDir() & "\" & Trim(HEAD0(0).textdata0)), ""})
+            HTML.TableHeaderCaptions({HTML.HTMLImageLink(CurDir() & "/" & Trim(HEAD0(0).textdata0)), ""})
         Else
             HTML.TableHeaderCaptions({HTML.HTMLImageLink(NetPath & Trim(HEAD0(0).textdata0)), ""})
         End If

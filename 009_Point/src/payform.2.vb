@@ -205,7 +205,7 @@ Partial Public Class Payform
         ' A value of 0 means archives are wanted. The archive is keyed by month and two-digit
         ' year, then by day.
         If Val(posCompSetup0.keepArchives0) = 0 Then ' are archives requested
-            saveArchive(CStr(takdate.Month) + "-" + Mid(takdate.Year.ToString, 3, 2), takdate.Day.ToString)
+            saveArchive(Format(takdate, "MM") + "-" + Mid(takdate.Year.ToString, 3, 2), Format(takdate, "dd"))
         End If
 
         If Val(posCompSetup0.keepDaysTakings0) = 0 Then  ' is day archive requested

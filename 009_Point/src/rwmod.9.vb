@@ -20,7 +20,7 @@ Partial Module rwmod
             FileCopy(NetPath & "lheadpic.jpg", NetPath & "lheadpic-" & computer & ".jpg")
             inquire = Nothing
 
-            saveone("pinSetup" & computer & ".fil", 1, 0, 26, pinsetupln)
+            saveone("pinSetup" & computer & ".fil", 1, 1, 26, pinsetupln)
         End If
 
         For I = 1 To 18 Step 1
@@ -145,8 +145,8 @@ niceConfig:
         'Sets "NetworkPath" to path provided and sets CurrentDirectory
         On Error GoTo PathNoEXISTS
         pathnew = Trim(pathnew)
-        If Right(pathnew, 1) <> "\" Then
-            pathnew = pathnew & "\"
+        If Right(pathnew, 1) <> "\" And Right(pathnew, 1) <> "/" Then
+            pathnew = pathnew & "/"
         End If
 
         Dim inquire As System.IO.FileInfo
@@ -155,7 +155,7 @@ niceConfig:
         If inquire.Exists = False Then NetPath = "" : GoTo PathNoEXISTS
         NetPath = pathnew
 
-        If Trim(NetPath) = "" Then NetPath = CurDir() & "\"
+        If Trim(NetPath) = "" Then NetPath = CurDir() & "/"
 
         Exit Sub
 PathNoEXISTS:
@@ -163,7 +163,7 @@ PathNoEXISTS:
         ' Answering No ends the program. Yes falls back to the current directory.
         If MsgBox(NetPath & vbCr & "Files were not found or Network not found. " & vbCr & "Press YES to fix or change" & vbCr & "Press NO to exit", MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, "Invalid Path or Network Path") <> MsgBoxResult.Yes Then End
         MsgBox("Network path has been set but not saved to the Bizz Wizz Folder " & vbCr & CurDir() & vbCr & "PLEASE Check Company Setups.", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal + MsgBoxStyle.Question)
-        NetPath = CurDir() & "\"
+        NetPath = CurDir() & "/"
     End Sub
 
     Public Sub timedelay(ByVal sec1 As Integer)

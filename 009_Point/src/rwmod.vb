@@ -269,8 +269,9 @@ Failoutfalse:
         FileClose(1)
         ' Error 5 on the POS setup file shows the reset notice, then starts over by opening and
         ' reading again.
-        If Err.Number = 5 And typ = 17 Then
+        If Err.Number = 5 And typ = 17 And cnt <> -1 Then
             MsgBox("POS SETUPS NEEDED TO BE RESET PLEASE REDO SETUP OPTION BEFORE USING POS", MsgBoxStyle.Exclamation, "You should only get this message when Updating ")
+            cnt = -1
             GoTo Openfailed
         End If
         MsgBox(openname & " Record could not be loaded " & Str(Err.Number) & " - " & Err.Description)

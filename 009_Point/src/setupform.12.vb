@@ -424,9 +424,9 @@ Partial Public Class setupform
         ' Per-computer takings files end in ".til" plus the computer suffix. Shared ones end in
         ' ".til0".
         If Val(AllSetup0.AllDaytake0) = 0 Then
-            rwmod.fileFillList(Me.DayFileList1, NetPath, "Daytake*.til" & computer, 0)
+            rwmod.fileFillList(Me.DayFileList1, NetPath, "DayTake*.til" & computer, 0)
         Else
-            rwmod.fileFillList(Me.DayFileList1, NetPath, "Daytake*.til0", 0)
+            rwmod.fileFillList(Me.DayFileList1, NetPath, "DayTake*.til0", 0)
         End If
 
         DayFileList1.Refresh()

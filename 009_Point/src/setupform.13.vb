@@ -313,9 +313,9 @@ Partial Public Class setupform
             ' gives every till the shared ".til0" file.
             If Val(AllSetup0.AllDaytake0) = 0 Then dayFileNameDate = dayFileNameDate & ".til" & computer Else dayFileNameDate &= ".til0"
             If Val(AllSetup0.AllDaytake0) = 0 Then
-                fileFillList(DayFileList1, NetPath, "Daytake*.til" & computer, 0)
+                fileFillList(DayFileList1, NetPath, "DayTake*.til" & computer, 0)
             Else
-                fileFillList(DayFileList1, NetPath, "Daytake*.til0", 0)
+                fileFillList(DayFileList1, NetPath, "DayTake*.til0", 0)
             End If
         Else
             If DayFileList1.SelectedIndex = -1 Then
@@ -340,9 +340,9 @@ Partial Public Class setupform
         TextBox13.Text = Format(Val(TillDrawCnt0.Float0), "0.00")
         saveone(dayFileNameDate, DayTaketop, 1, 18, DayTakeLn)
         If Val(AllSetup0.AllDaytake0) = 0 Then
-            fileFillList(DayFileList1, NetPath, "Daytake*.til" & computer, 0)
+            fileFillList(DayFileList1, NetPath, "DayTake*.til" & computer, 0)
         Else
-            fileFillList(DayFileList1, NetPath, "Daytake*.til0", 0)
+            fileFillList(DayFileList1, NetPath, "DayTake*.til0", 0)
         End If
         DayFileList1.Refresh()
         ' When only one file is listed, it is selected and reloaded. That reruns lastlog and
@@ -443,7 +443,7 @@ Partial Public Class setupform
         DaysTake0.recordnum0 = " "
         DaysTake0.ivtime0 = Now.ToString("H:mm")
         ' Pads single-digit hours to five characters, for example "9:05" becomes "09:05".
-        DaysTake0.ivtime0 = Right("0" & DaysTake0.ivtime0, 5)
+        DaysTake0.ivtime0 = Strings.Right("0" & DaysTake0.ivtime0, 5)
         DaysTake0.Tillnum0 = computer & " "
         DaysTake0.spare80 = "        " '8
         ' Written as a separate row flagged "Adjusted", so the original rows stay unchanged.

@@ -7,7 +7,7 @@ Partial Public Class setupform
         ' Any failing statement is skipped and the rest still run, so a missing file or a bad
         ' field leaves the affected controls as they were.
         On Error Resume Next
-        Dim filename As String = "InvSetup" & computer & ".fil"
+        Dim filename As String = "invSetup" & computer & ".fil"
         Dim fromR As Integer = 0
         Dim toR As Integer = 1
         loadone(filename, fromR, toR, 7, compsetupln)
@@ -16,7 +16,7 @@ Partial Public Class setupform
         If Trim(ivCompSetup0.ivprelist0) = "" Or Asc(ivCompSetup0.ivprelist0) = 0 Then ivCompSetup0.ivprelist0 = posCompSetup0.ivprefix0
         ' This catches the case where the pos prefix was blank too.
         If Trim(ivCompSetup0.ivprelist0) = "" Or Asc(ivCompSetup0.ivprelist0) = 0 Then ivCompSetup0.ivprelist0 = "A"
-        filename = "InvSetup" & computer & ".fil"
+        filename = "invSetup" & computer & ".fil"
         toR = 0
         fromR = 1
         ' Passes the same 0 and 1 in the same order as the load call; only the variable names are
@@ -167,6 +167,8 @@ Partial Public Class setupform
         If Val(posCompSetup0.logByInv0) = 2 Then BothLogCk.Checked = True
 
         If Val(posCompSetup0.KeepDaysTakings0) = 1 Then DaysTakeCk.Checked = True Else DaysTakeCk.Checked = False
+        chkbutOptCk.Checked = (posCompSetup0.chkbutOpt0 = "1") : laybyCk.Checked = (posCompSetup0.hidelayby0 = "1")
+        qcashCk.Checked = (posCompSetup0.QCashCk0 = "1") : cashoutCk.Checked = (posCompSetup0.CashOutCk0 = "1")
         If LogInvCK.Checked = True Then LogDaybut.Enabled = False Else LogDaybut.Enabled = True
 
         If InStr(Trim(posCompSetup0.EmailDefault0), " ") > 0 Then posCompSetup0.EmailDefault0 = Trim(pinSetup0.EmailAdd0)

@@ -468,7 +468,7 @@ ErrorHandler:
 
     Sub exportToEmail()
 
-        Dim path As String = CurDir() & "\", exportpath As String = ""
+        Dim path As String = CurDir() & "/", exportpath As String = ""
         Cursor = Cursors.WaitCursor
 
         Dim docCreator As New RareFind.DigitalDocumentCreation.Graphics
@@ -483,11 +483,11 @@ ErrorHandler:
             ' errors are passed over too. An existing PDF of the same name is removed first,
             ' except for doctype 6.
             On Error Resume Next
-            Dim thisFile As New System.IO.FileInfo(NetPath & "documents\computer" & computer & "\" & emailname & ".PDF")
-            If thisFile.Exists Then Kill(NetPath & "documents\computer" & computer & "\" & emailname & ".PDF")
+            Dim thisFile As New System.IO.FileInfo(NetPath & "documents/computer" & computer & "/" & emailname & ".PDF")
+            If thisFile.Exists Then Kill(NetPath & "documents/computer" & computer & "/" & emailname & ".PDF")
         End If
 
-        docCreator.PDFProperties.Save.FileName = NetPath & "documents\computer" & computer & "\" & emailname & ".PDF"
+        docCreator.PDFProperties.Save.FileName = NetPath & "documents/computer" & computer & "/" & emailname & ".PDF"
         docCreator.PDFProperties.Save.ViewCreatedFile = False
         ' The folder is not created here, so documents\computer<n> under NetPath must already
         ' exist.

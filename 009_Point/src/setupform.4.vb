@@ -26,7 +26,7 @@ Partial Public Class setupform
         ' Clearing the old array first means attachments from an earlier send never carry over
         ' into this one.
         EmailForm.Attachments = Nothing
-        EmailForm.Attachlst.Items.Add(NetPath & "documents\computer" & computer & "\" & emailname & ".PDF")
+        EmailForm.Attachlst.Items.Add(NetPath & "documents/computer" & computer & "/" & emailname & ".PDF")
         ' With one list item this sizes the array to a single element (upper bound 0), ready for
         ' CopyTo.
         ReDim Preserve EmailForm.Attachments(EmailForm.Attachlst.Items.Count - 1)
@@ -82,8 +82,8 @@ Partial Public Class setupform
         ' than raising an error.
         On Error Resume Next
         HTML0.StartTable(HTMLTableBorderStyle.None)
-        HTML0.ColumnHeaderWidths = {100, 0}
-        HTML0.ColumnHeaderAlignments = {HTMLColumnAlignment.Center, HTMLColumnAlignment.Center}
+        HTML0.ColumnHeaderWidths({100, 0})
+        HTML0.ColumnHeaderAlignments({HTMLColumnAlignment.Center, HTMLColumnAlignment.Center})
         HEAD0(0).textdata0 = "lheadpic-" & computer & ".jpg"
         HEAD0(0).width0 = "650"
         HEAD0(0).height0 = "165"
@@ -97,16 +97,16 @@ Partial Public Class setupform
         End If
         ' An empty NetPath makes the image path relative to the current directory.
         If NetPath = "" Then
-            HTML0.TableHeaderCaptions = {HTML0.HTMLImageLink(CurDir() & "\" & Trim(HEAD0(0).textdata0)), ""}
+            HTML0.TableHeaderCaptions({HTML0.HTMLImageLink(CurDir() & "/" & Trim(HEAD0(0).textdata0)), ""})
         Else
-            HTML0.TableHeaderCaptions = {HTML0.HTMLImageLink(NetPath & Trim(HEAD0(0).textdata0)), ""}
+            HTML0.TableHeaderCaptions({HTML0.HTMLImageLink(NetPath & Trim(HEAD0(0).textdata0)), ""})
         End If
         HTML0.EndTable()
 
         HTML0.StartTable(HTMLTableBorderStyle.Solid)
-        HTML0.ColumnHeaderWidths = {1, 98, 1}
-        HTML0.ColumnHeaderAlignments = {HTMLProducer.HTMLColumnAlignment.Center, HTMLProducer.HTMLColumnAlignment.Center, HTMLProducer.HTMLColumnAlignment.Center}
-        HTML0.TableHeaderCaptions = {"", HTML0.HTMLSpecialFontString("<font color=#ff0000 > NOTE: Your Report is Attached as a PDF File", "Arial", 3, HTMLFontStyle.Strong), ""}
+        HTML0.ColumnHeaderWidths({1, 98, 1})
+        HTML0.ColumnHeaderAlignments({HTMLProducer.HTMLColumnAlignment.Center, HTMLProducer.HTMLColumnAlignment.Center, HTMLProducer.HTMLColumnAlignment.Center})
+        HTML0.TableHeaderCaptions({"", HTML0.HTMLSpecialFontString("<font color=#ff0000 > NOTE: Your Report is Attached as a PDF File", "Arial", 3, HTMLFontStyle.Strong), ""})
         HTML0.EndTable()
         HTML0.WriteSpace()
         HTML0.FontSize = 1

@@ -1,4 +1,3 @@
-Imports System.Windows.Forms.FormWindowState
 Imports System.Windows.Forms.Control
 Imports System.Drawing.Printing
 Imports Microsoft.VisualBasic

@@ -144,7 +144,7 @@ Partial Class setupform
     Friend WithEvents Label39 As System.Windows.Forms.Label
     Friend WithEvents pbaudrLabel As System.Windows.Forms.Label
     Friend WithEvents Label42 As System.Windows.Forms.Label
-    Friend WithEvents SerialPort1 As System.IO.Ports.SerialPort
+    Friend WithEvents SerialPort1 As SerialPort
     Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents DrawStopCk As System.Windows.Forms.CheckBox

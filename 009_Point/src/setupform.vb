@@ -15,10 +15,10 @@ Partial Public Class setupform
         ' also list only this till's files.
         If Val(AllSetup0.AllDaytake0) = 0 Then
             ' The computer name goes on the end of the extension, so computer "3" matches
-            ' "Daytake*.til3".
-            fileFillList(DayFileList1, NetPath, "Daytake*.til" & computer, 0)
+            ' "DayTake*.til3".
+            fileFillList(DayFileList1, NetPath, "DayTake*.til" & computer, 0)
         Else
-            fileFillList(DayFileList1, NetPath, "Daytake*.til0", 0)
+            fileFillList(DayFileList1, NetPath, "DayTake*.til0", 0)
         End If
 
         DayFileList1.Refresh()

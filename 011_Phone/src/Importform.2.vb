@@ -161,7 +161,7 @@ Partial Public Class Importform
                 .cLine0(0).cemail0 = Trim(custrec0.email0) & " "
                 .cLine0(0).ctag0 = "1"
                 .cLine0(0).ctype0 = "0"
-                .cLine0(0).cSpare0 = "   "
+                .cLine0(0).cemaillink0 = "   "
 
                 For i = 1 To 4
                     With .cLine0(i)
@@ -173,7 +173,7 @@ Partial Public Class Importform
                         .cemail0 = " "
                         .ctag0 = "0"
                         .ctype0 = "0"
-                        .cSpare0 = "   "
+                        .cemaillink0 = "   "
                     End With
 
                 Next
@@ -270,24 +270,24 @@ Partial Public Class Importform
         End If
         If AddSupplierOpt.Checked Then
             Rub = "Snamedata.bw3"
-            File.Copy(NetPath + "snamedata.bw3", NetPath + "sNameUNDO.bw3", False)
-            File.Copy(NetPath + "sNameMemo.bw1", NetPath + "sNameMemoUNDO.bw1", False)
-            File.Copy(NetPath + "sNameNote.bw1", NetPath + "sNameNoteUNDO.bw1", False)
-            File.Copy(NetPath + "sNamecont.bw1", NetPath + "sNamecontUNDO.bw1", False)
+            File.Copy(NetPath + "Snamedata.bw3", NetPath + "sNameUNDO.bw3", False)
+            File.Copy(NetPath + "SNameMemo.bw1", NetPath + "sNameMemoUNDO.bw1", False)
+            File.Copy(NetPath + "SNameNote.bw1", NetPath + "sNameNoteUNDO.bw1", False)
+            File.Copy(NetPath + "SNamecont.bw1", NetPath + "sNamecontUNDO.bw1", False)
         End If
 
         ' 9 and 44 are the character codes for tab and comma.
         If TabOpt.Checked Then delimit = 9 Else delimit = 44
         Loadimportdata(Trim(FromFileBox.Text), Rub, CNT, Val(FieldsBox.Text), delimit)
         countbox.Text = CNT.ToString
-        MsgBox(CStr(CNT) + " Total " + (CNT - importnum).ToString + " Records have been Imported! ", MsgBoxStyle.OkOnly)
+        MsgBox(CStr(CNT) + " Total " + (CNT - importnum - 1).ToString + " Records have been Imported! ", MsgBoxStyle.OkOnly)
         Enabled = True
         Cursor = Cursors.Default
         recordPanel.Visible = False
 
     End Sub
 
-    Private Sub dfNoteBox_Enter(sender As Object, e As EventArgs)
+    Private Sub dfNoteBox_Enter(sender As Object, e As EventArgs) Handles memoDfBox.Enter
         custInputForm.C1Spell1.CheckTyping(memoDfBox)
 
     End Sub
@@ -308,7 +308,7 @@ Partial Public Class Importform
     End Sub
 
     ''' <summary>
-    ''' Restores the data, memo and note files from the undo copies. Only the main undo file is
+    ''' Restores the data, memo, note and contact files from the undo copies. Only the main undo file is
     ''' checked for. If the customer option is not selected, the supplier files are restored.
     ''' </summary>
     Private Sub undoButton_Click(sender As System.Object, e As System.EventArgs) Handles UndoButton.Click
@@ -318,6 +318,7 @@ Partial Public Class Importform
                 File.Copy(NetPath + "ANameUNDO.bw3", NetPath + "Anamedata.bw3", True)
                 File.Copy(NetPath + "ANameMemoUNDO.bw1", NetPath + "ANameMemo.bw1", True)
                 File.Copy(NetPath + "ANameNoteUNDO.bw1", NetPath + "ANameNote.bw1", True)
+                File.Copy(NetPath + "ANamecontUNDO.bw1", NetPath + "ANamecont.bw1", True)
 
                 MsgBox("Your CUSTOMER Names Files Undo Import has been done.", MsgBoxStyle.Information, " ")
             Else
@@ -325,9 +326,10 @@ Partial Public Class Importform
             End If
         Else
             If File.Exists(NetPath + "sNameUNDO.bw3") Then
-                File.Copy(NetPath + "sNameUNDO.bw3", NetPath + "snamedata.bw3", True)
-                File.Copy(NetPath + "sNameMemoUNDO.bw1", NetPath + "sNameMemo.bw1", True)
-                File.Copy(NetPath + "sNameNoteUNDO.bw1", NetPath + "sNameNote.bw1", True)
+                File.Copy(NetPath + "sNameUNDO.bw3", NetPath + "Snamedata.bw3", True)
+                File.Copy(NetPath + "sNameMemoUNDO.bw1", NetPath + "SNameMemo.bw1", True)
+                File.Copy(NetPath + "sNameNoteUNDO.bw1", NetPath + "SNameNote.bw1", True)
+                File.Copy(NetPath + "sNamecontUNDO.bw1", NetPath + "SNamecont.bw1", True)
 
                 MsgBox("Your SUPPLIERS Names Files Undo Import has been done.", MsgBoxStyle.Information, " ")
             Else

@@ -8,7 +8,7 @@ Partial Public Class Importform
     Friend WithEvents DiscountDfBox As System.Windows.Forms.TextBox
 #End Region
 
-    Private Sub Importform_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub Importform_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
         ' KeyData includes modifier keys, so only a bare Escape or F1 matches. Suppressing the key
         ' press keeps it from reaching the focused control.

@@ -33,7 +33,7 @@ Partial Public Class Importform
     Dim newfile As String
     Dim delimit, listindex As Integer
 
-    Private Sub Importform_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Importform_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.Text = CurDir() & "\ Phone Book - " & bizName
         mainPanel.Dock = DockStyle.Fill
@@ -109,9 +109,9 @@ Partial Public Class Importform
     Private Sub BrowseBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrowseBut.Click
         On Error Resume Next
 
-        currentdirectory = CurDir() + "\"
+        currentdirectory = CurDir() + "/"
         If Trim(NetPath) = "" Then
-            myDocumentsPath = CurDir() + "\"
+            myDocumentsPath = CurDir() + "/"
         Else
             myDocumentsPath = NetPath
         End If
@@ -132,7 +132,7 @@ Partial Public Class Importform
         ChDir(currentdirectory)
         ' A cancelled dialog leaves FileName as "", so LastIndexOf gives -1, the substring starts
         ' at 0 and is empty, and nothing is changed.
-        If newfile.Substring(newfile.LastIndexOf("\") + 1) = "" Then
+        If newfile.Substring(newfile.LastIndexOf("/") + 1) = "" Then
 
             Exit Sub
         End If
@@ -219,7 +219,7 @@ Partial Public Class Importform
         fieldsList.EnsureVisible(listindex)
         fieldsList.EndUpdate()
     End Sub
-    Private Sub fieldsList_RetrieveVirtualItem(ByVal sender As Object, ByVal e As System.Windows.Forms.RetrieveVirtualItemEventArgs)
+    Private Sub fieldsList_RetrieveVirtualItem(ByVal sender As Object, ByVal e As System.Windows.Forms.RetrieveVirtualItemEventArgs) Handles fieldsList.RetrieveVirtualItem
 
         ' Virtual rows are zero-based but fieldlist is read from 1, so row 0 shows "1 - " and
         ' fieldlist(1).

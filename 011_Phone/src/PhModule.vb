@@ -111,7 +111,7 @@ Module PhModule
         <VBFixedString(48)> Dim cemail0 As String
         <VBFixedString(1)> Dim ctag0 As String
         <VBFixedString(1)> Dim ctype0 As String
-        <VBFixedString(3)> Dim cSpare0 As String
+        <VBFixedString(3)> Dim cemaillink0 As String
     End Structure
     Public Structure caray
         <VBFixedString(750)> Dim cLine0() As contactline
@@ -885,6 +885,8 @@ Module PhModule
     Public compsetupln As Integer = 2048
     Public ivcompsetupln As Integer = 2048
     Public importLN As Integer = 1024
+    Public memoLn As Integer = 1120
+    Public conpos As Integer
     Public IvTopLn As Integer = 640
     Public IvbotLn As Integer = 2560
     Public Ivbot2Ln As Integer = 7680

@@ -7,9 +7,10 @@ Imports System.IO
 Partial Public Class custForm
     Inherits System.Windows.Forms.Form
 
-    Sub custForm_Load(sender As Object, e As EventArgs)
+    Sub custForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.BringToFront()
+        Ht = Height : wt = Width
         ' This is only a warning; loading continues on a smaller screen.
         If Screen.PrimaryScreen.WorkingArea.Size.Width < 1000 Then
             MsgBox("Screen Size is set too Small For Bizz Wizz!  Minimum size is 1024 x 768 Pixels", MsgBoxStyle.Information + MsgBoxStyle.SystemModal)
@@ -120,7 +121,7 @@ Partial Public Class custForm
 
         ' Each computer keeps its own settings file. When it is missing, it is created from the
         ' shared PhSetup.fil template.
-        Dim ff As New FileInfo(NetPath & "phSetup" & computer & ".fil")
+        Dim ff As New FileInfo(NetPath & "PhSetup" & computer & ".fil")
 
         If Not ff.Exists() Then
             MsgBox("Starting new settings file", MsgBoxStyle.SystemModal)
@@ -280,7 +281,7 @@ Partial Public Class custForm
     End Sub
 
 
-    Public Sub custForm_VisibleChanged(sender As Object, e As EventArgs)
+    Public Sub custForm_VisibleChanged(sender As Object, e As EventArgs) Handles MyBase.VisibleChanged
 
         If Not Me.Visible Then Exit Sub
 
@@ -311,7 +312,7 @@ Partial Public Class custForm
 
         loadone("Anamedata.bw3", size, 0, 0, custln)
         count = size
-        loadone("snamedata.bw3", size, 0, 0, custln)
+        loadone("Snamedata.bw3", size, 0, 0, custln)
         count = count + size
 
         ' Reloads only when the files hold more than two records beyond what was loaded and
@@ -322,7 +323,7 @@ Partial Public Class custForm
             ReDim custtemparay0(count + 500)
             custendi = 0
             Loadcust("Anamedata.bw3", custendi, custln)
-            Loadcust("snamedata.bw3", custendi, custln)
+            Loadcust("Snamedata.bw3", custendi, custln)
 
         End If
 
@@ -381,7 +382,7 @@ Partial Public Class custForm
         If recentsList.Items.Count < 2 Then
             recentsList.Items.Clear()
             For I = 1 To 20
-                loadone("recentsupp" & computer & ".bw1", 20, I, 33, 35)
+                loadone("recentSupp" & computer & ".bw1", 20, I, 33, 35)
                 recentsList.Items.Add(rsb0.recentsupp0 & " ")
             Next
         End If
@@ -447,7 +448,7 @@ Partial Public Class custForm
 
     End Sub
 
-    Private Sub custlist_RetrieveVirtualItem(sender As Object, e As RetrieveVirtualItemEventArgs)
+    Private Sub custlist_RetrieveVirtualItem(sender As Object, e As RetrieveVirtualItemEventArgs) Handles custlist.RetrieveVirtualItem
 
         ' The list view counts rows from 0 but custtemparay0 holds entries from 1, so row n reads
         ' element n + 1 and element 0 is never shown.

@@ -417,7 +417,6 @@ Partial Public Class custForm
         '
         Me.tmaxbut.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.tmaxbut.BackColor = System.Drawing.Color.Blue
-        Me.tmaxbut.BackgroundImage = My.Resources.Resources.butmax1
         Me.tmaxbut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.tmaxbut.FlatAppearance.BorderSize = 0
         Me.tmaxbut.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Navy
@@ -436,7 +435,6 @@ Partial Public Class custForm
         'texitbut
         '
         Me.texitbut.BackColor = System.Drawing.Color.Red
-        Me.texitbut.BackgroundImage = My.Resources.Resources.butexit
         Me.texitbut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.texitbut.Dock = System.Windows.Forms.DockStyle.Right
         Me.texitbut.FlatAppearance.BorderSize = 0
@@ -458,7 +456,6 @@ Partial Public Class custForm
         '
         Me.Tminbut.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Tminbut.BackColor = System.Drawing.Color.Blue
-        Me.Tminbut.BackgroundImage = My.Resources.Resources.butmin1
         Me.Tminbut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.Tminbut.FlatAppearance.BorderSize = 0
         Me.Tminbut.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Navy
@@ -491,7 +488,6 @@ Partial Public Class custForm
         '
         Me.helpBut.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.helpBut.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.helpBut.BackgroundImage = My.Resources.Resources.buthelp
         Me.helpBut.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.helpBut.FlatAppearance.BorderColor = System.Drawing.Color.White
         Me.helpBut.FlatAppearance.BorderSize = 0
@@ -727,7 +723,6 @@ Partial Public Class custForm
         Me.toppanel.Controls.Add(Me.DeactivateCK)
         Me.toppanel.Controls.Add(Me.findLabel)
         Me.toppanel.Controls.Add(Me.CountLabel)
-        Me.toppanel.Controls.Add(Me.toplabel)
         Me.toppanel.Controls.Add(Me.recentcBut)
         Me.toppanel.Controls.Add(Me.recentcList)
         Me.toppanel.Controls.Add(Me.recentsBut)
@@ -735,8 +730,8 @@ Partial Public Class custForm
         Me.toppanel.Controls.Add(Me.LHeadLabel)
         Me.toppanel.Controls.Add(Me.addIconpic)
         Me.toppanel.Controls.Add(Me.PictureBox1)
+        Me.toppanel.Controls.Add(Me.toplabel)
         Me.toppanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.toppanel.BackgroundImage = My.Resources.Resources.butbarB3
         Me.toppanel.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.toppanel.Dock = System.Windows.Forms.DockStyle.Top
         Me.toppanel.Location = New System.Drawing.Point(0, 0)
@@ -750,7 +745,6 @@ Partial Public Class custForm
         Me.botpanel.Controls.Add(Me.MemoLabel)
         Me.botpanel.Controls.Add(Me.helpbox)
         Me.botpanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
-        Me.botpanel.BackgroundImage = My.Resources.Resources.butbarB3
         Me.botpanel.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
         Me.botpanel.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.botpanel.Location = New System.Drawing.Point(0, 669)
@@ -1462,7 +1456,7 @@ Partial Public Class custForm
         '
         Me.Label30.Location = New System.Drawing.Point(10, 100)
         Me.Label30.Size = New System.Drawing.Size(350, 20)
-        Me.Label30.Text = "Each letter is one invoice book, e.g. "AB"."
+        Me.Label30.Text = "Book prefixes as in the invoice setup."
         Me.Label30.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label30.Name = "Label30"
         '

@@ -188,7 +188,7 @@ Partial Public Class custForm
     ''' </summary>
     Public Sub stickerprint(ByVal e As Object)
         Dim X, Y, r As Integer
-        Dim c, Col As Integer
+        Dim c, Col, lnTop As Integer
         Col = 0
         ' Rows are counted from zero here, so startrow 1 begins at the top row.
         If J = 0 Then J = 1 : r = startrow - 1
@@ -243,30 +243,30 @@ Partial Public Class custForm
                 Else
                     Rub = Trim(Sticker0(J).first0) & " " & Sticker0(J).name0
                 End If
-                ' Me.Top carries the running line position through each TextLongprint call of the
+                ' lnTop carries the running line position through each TextLongprint call of the
                 ' block.
-                Me.Top = Y + BusNameTop + c
-                TextLongprint(e, Rub, stkWidth - LeftMargin, X + LeftMargin, Me.Top, 1, 0, 0)
+                lnTop = Y + BusNameTop + c
+                TextLongprint(e, Rub, stkWidth - LeftMargin, X + LeftMargin, lnTop, 1, 0, 0)
             End If
             If Stickerform.AddressCk.Checked = False Then
                 c = Val(Stickerform.AddressCombo.Text)
                 PFontSize = c
-                Me.Top = Y + AddressTop
+                lnTop = Y + AddressTop
                 ' Line step is one and a half times the font size; CInt rounds half to even, so 10
                 ' gives 15, 9 gives 14 and 7 gives 10.
-                TextLongprint(e, Sticker0(J).contact0, stkWidth - LeftMargin, X + LeftMargin, Me.Top, 1, CInt(c + c / 2), 0)
-                TextLongprint(e, Sticker0(J).add0, stkWidth - LeftMargin, X + LeftMargin, Me.Top, 1, CInt(c + c / 2), 0)
+                TextLongprint(e, Sticker0(J).contact0, stkWidth - LeftMargin, X + LeftMargin, lnTop, 1, CInt(c + c / 2), 0)
+                TextLongprint(e, Sticker0(J).add0, stkWidth - LeftMargin, X + LeftMargin, lnTop, 1, CInt(c + c / 2), 0)
                 Rub = Trim(Sticker0(J).city0)
                 If Stickerform.PcodeCk.Checked Then Rub = Rub & "  " & Trim(Sticker0(J).post0)
-                TextLongprint(e, Rub, stkWidth - LeftMargin, X + LeftMargin, Me.Top, 1, CInt(c + c / 2), 0)
+                TextLongprint(e, Rub, stkWidth - LeftMargin, X + LeftMargin, lnTop, 1, CInt(c + c / 2), 0)
             End If
 
             If Stickerform.NoteCk.Checked = False Then
                 c = Val(Stickerform.NoteCombo.Text)
                 PFontSize = c
                 Rub = Sticker0(J).Note0
-                Me.Top = Y + NoteTop
-                TextLongprint(e, Rub, stkWidth - LeftMargin, X + LeftMargin, Me.Top, 3, CInt(c + c / 2), 0)
+                lnTop = Y + NoteTop
+                TextLongprint(e, Rub, stkWidth - LeftMargin, X + LeftMargin, lnTop, 3, CInt(c + c / 2), 0)
             End If
 
             If Stickerform.showboxCk.Checked Then

@@ -204,7 +204,7 @@ Pnext3:
     ''' Enter runs the find, Down moves to the letter box and Up to the previous control.
     ''' SuppressKeyPress keeps the key from reaching the text box.
     ''' </summary>
-    Private Sub findTextBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub findTextBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles findTextBox.KeyDown
         If e.KeyData = Keys.Enter Then
             findOkBut_Click(Nothing, Nothing)
             e.SuppressKeyPress = True
@@ -219,7 +219,7 @@ Pnext3:
         End If
     End Sub
 
-    Private Sub findLetBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub findLetBox_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles findLetBox.KeyDown
         If e.KeyData = Keys.Enter Then
             findOkBut_Click(Nothing, Nothing)
             e.SuppressKeyPress = True
@@ -236,7 +236,7 @@ Pnext3:
     ''' <summary>
     ''' Escape closes the find panel when it is open, otherwise it leaves the form.
     ''' </summary>
-    Private Sub custForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub custForm_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyData = Keys.Escape Then
             If findPanel.Visible Then
                 FindExitBut_Click(0, e)
@@ -254,7 +254,7 @@ Pnext3:
     End Sub
 
     Private Sub DocBut_Click(ByVal sender As System.Object,
-                             ByVal e As System.EventArgs)
+                             ByVal e As System.EventArgs) Handles DocBut.Click
         If custlist.Items.Count < 1 Then
             Beep()
             Exit Sub
@@ -283,7 +283,7 @@ Pnext3:
         If custtemparay0(custlistnum).ActType0 = "0" Then
             LoadOne(("Anamedata.bw3"), 0, custrecnum, 10, custln)
         Else
-            LoadOne(("snamedata.bw3"), 0, custrecnum, 10, custln)
+            LoadOne(("Snamedata.bw3"), 0, custrecnum, 10, custln)
 
         End If
 
@@ -332,15 +332,15 @@ Pnext3:
                 ReDim contactaray0.cLine0(4)
                 LoadOne(("ANamecont.bw1"), 0, custrecnum, 13, 750)
             Else
-                LoadOne(("snamedata.bw3"), 0, custrecnum, 10, custln)
+                LoadOne(("Snamedata.bw3"), 0, custrecnum, 10, custln)
                 ReDim contactaray0.cLine0(4)
-                LoadOne(("sNamecont.bw1"), 0, custrecnum, 13, 750)
+                LoadOne(("SNamecont.bw1"), 0, custrecnum, 13, 750)
             End If
         End If
     End Sub
 
     Private Sub Emailbut_Click(ByVal sender As System.Object,
-                               ByVal e As System.EventArgs)
+                               ByVal e As System.EventArgs) Handles Emailbut.Click
         custlist.Select()
         If custlist.Items.Count < 1 Then
             Beep()
@@ -357,6 +357,7 @@ Pnext3:
                       "NOTE: Same email will be sent to all selected", vbOKCancel + vbSystemModal + vbExclamation, "Send Email") = vbCancel Then
                 Exit Sub
             End If
+            custlistnum = custlistindex + 1
             DocManType = Val(custtemparay0(custlistnum).ActType0)
             EmailSelectedCust()
             Exit Sub
@@ -369,7 +370,7 @@ Pnext3:
         If custtemparay0(custlistnum).ActType0 = "0" Then
             LoadOne(("Anamedata.bw3"), 0, custrecnum, 10, custln)
         Else
-            LoadOne(("snamedata.bw3"), 0, custrecnum, 10, custln)
+            LoadOne(("Snamedata.bw3"), 0, custrecnum, 10, custln)
         End If
 
 
@@ -446,6 +447,7 @@ Pnext3:
                 If CNT = 25 Or CNTend = custlist.SelectedIndices.Count Then
 Redo:
                     redone = 0
+                    mailSent = False
                     EmailForm.Refresh()
                     ' SendSMTPEmail returning True means the send failed, as the copy send below
                     ' also treats it. The whole batch is then added to emailsinerr.

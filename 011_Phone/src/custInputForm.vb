@@ -3,7 +3,7 @@ Imports RareFind.DigitalDocumentCreation
 Partial Public Class custInputForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub findBut_Click(sender As Object, e As EventArgs)
+    Private Sub findBut_Click(sender As Object, e As EventArgs) Handles findBut.Click
         ' Empty fields still add a "+", giving only extra spaces in the search.
         Rub = Trim(namebox.Text) + "+" + Trim(Addressbox1.Text) + "+" + Trim(citybox1.Text) + "+" + Trim(Pcodebox1.Text)
         Rub = Replace(Rub, " ", "+")

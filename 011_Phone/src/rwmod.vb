@@ -38,7 +38,7 @@ Module rwmod
         For Each onDir In My.Computer.FileSystem.GetFiles(frompath1, FileIO.SearchOption.SearchTopLevelOnly, patern) 'patern
             ' LastIndexOf is 0-based and Mid is 1-based, so +2 lands on the first character after
             ' the last backslash. For example, "C:\a\b.fil" gives 4 + 2 = 6, which keeps "b.fil".
-            startn = (onDir.ToString.LastIndexOf("\")) + 2
+            startn = (onDir.ToString.LastIndexOf("/")) + 2
             listtofill.Items.Add(Mid(onDir, startn))
         Next
         listtofill.Refresh()
@@ -958,9 +958,9 @@ ERRORfileload:
         ' this only loads user on loadsetup
         On Error GoTo RESETPATH
 
-        ' A trailing backslash is added so file names can be added directly to the path.
+        ' A trailing separator is added so file names can be added directly to the path.
         pathnew = Trim(pathnew)
-        If Right(pathnew, 1) <> "\" Then pathnew = pathnew & "\" ' may be for access denail
+        If Right(pathnew, 1) <> "\" And Right(pathnew, 1) <> "/" Then pathnew = pathnew & "/" ' may be for access denail
 
         Dim tFile As System.IO.FileInfo
         tFile = New System.IO.FileInfo(pathnew & "catnames.fil")
@@ -972,7 +972,7 @@ ERRORfileload:
             NetPath = pathnew
 
             If Trim(NetPath) = "" Then
-                NetPath = CurDir() & "\"
+                NetPath = CurDir() & "/"
             End If
 
             Exit Sub
@@ -988,7 +988,7 @@ RESETPATH:
 
         Else
             MsgBox("Network path has been set but not saved to the GarroNex Folder " & vbCr & CurDir() & vbCr & "PLEASE Check Company Setups.", CType(16 + 32 + 4096, MsgBoxStyle), Nothing)
-            NetPath = CurDir() & "\"
+            NetPath = CurDir() & "/"
             Exit Sub
 
         End If
@@ -1115,6 +1115,7 @@ ERRORfileload:
         FileOpen(3, NetPath & openname2, OpenMode.Random, , OpenShare.LockReadWrite, custln)
         linecount1 = 1
         linecount1 = Format(CDbl((LOF(3) / custln)), "0")
+        If linecount1 < 1 Then linecount1 = 1
         importnum = linecount1
         linecount1 = linecount1 + 1
         If txtstream.Length < 100 Then
@@ -1162,9 +1163,9 @@ ERRORfileload:
                             saveone("ANamecont.bw1", 0, linecount1, 13, 750) 'blank contacts 
 
                         Else
-                            saveone("sNameMemo.bw1", 0, linecount1, 11, 256) 'blank memo 
-                            saveone("sNameNote.bw1", 0, linecount1, 12, 2000) 'blank Notes
-                            saveone("sNamecont.bw1", 0, linecount1, 13, 750) 'blank contacts 
+                            saveone("SNameMemo.bw1", 0, linecount1, 11, 256) 'blank memo 
+                            saveone("SNameNote.bw1", 0, linecount1, 12, 2000) 'blank Notes
+                            saveone("SNamecont.bw1", 0, linecount1, 13, 750) 'blank contacts 
                         End If
                         ReDim fielddata(fields + 2)
 

@@ -1511,6 +1511,13 @@ Module wageModule
         Next
     End Function
 
+    ''' <summary>
+    ''' The last n characters of the trimmed text; all of it when shorter (branch " 01", 4 gives "01").
+    ''' </summary>
+    Public Function goBack(ByVal rubtext As String, ByVal n As Integer) As String
+        goBack = Right(Trim(rubtext), n)
+    End Function
+
     Public Sub panborder(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs, ByVal redn As Integer, ByVal Greenn As Integer, ByVal Bluen As Integer)
         Dim pen As New Pen(RGB(redn, Greenn, Bluen))
         Dim myRect As Rectangle = sender.DisplayRectangle

@@ -143,7 +143,7 @@ Partial Public Class employForm
         End If
 
         ' A memo that starts with * is shown before paying.
-        If memo0.TextMemo0.Substring(0, 1) = "*" Then
+        If Len(memo0.TextMemo0) > 0 AndAlso memo0.TextMemo0.Substring(0, 1) = "*" Then
             MsgBox(Trim(memo0.TextMemo0), MsgBoxStyle.Information, "EMPLOYEE MEMO")
         End If
 

@@ -50,6 +50,8 @@ Partial Public Class employForm
 
     Dim Hgt%
     Dim topp%
+    Dim flag$
+    Dim indexi%
     ''' <summary>
     ''' VBFixedString does not pad or cut these strings in memory. The 628-character length applies
     ''' only where Visual Basic file functions read the attribute, so each element keeps whatever

@@ -307,7 +307,7 @@ Partial Class BackForm
         '
         'drivelistBox
         '
-        Me.drivelistBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.drivelistBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDown
         Me.drivelistBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.drivelistBox.FormattingEnabled = True
         Me.drivelistBox.ItemHeight = 18

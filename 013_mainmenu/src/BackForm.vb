@@ -135,12 +135,14 @@ Public Class BackForm
         ' still be selected.
         For Each info In GetGetInfo()
             ' add drive type to info
-            drivelistBox.Items.Add(UCase(Mid(info.Name, 1, 2)) & "  (" & info.VolumeLabel & " {" & info.DriveType.ToString & "})")
-            If UCase(Mid(info.Name, 1, 2)) = UCase(CompSetup0.BackDrive0) Then
+            drivelistBox.Items.Add(drivePart(info.Name) & "  (" & info.VolumeLabel & " {" & info.DriveType.ToString & "})")
+            If drivePart(info.Name) = drivePart(Trim(CompSetup0.BackDrive0)) Then
                 driveindex = drivelistBox.Items.Count - 1
             End If
         Next
-        ' If the saved drive is absent, the first drive in the list is selected.
+        ' A saved folder that is not a listed drive (Linux) is listed and selected.
+        If Trim(CompSetup0.BackDrive0) <> "" And drivePart(drivelistBox.Items(driveindex).ToString) <> drivePart(Trim(CompSetup0.BackDrive0)) Then driveindex = drivelistBox.Items.Add(Trim(CompSetup0.BackDrive0))
+        ' Otherwise, if the saved drive is absent, the first drive in the list is selected.
         drivelistBox.SelectedIndex = driveindex
         ' Saves at once so defaults filled in above, such as a copy count of "2", are written
         ' back.
@@ -149,9 +151,27 @@ Public Class BackForm
         Exit Sub
 
 L0:
-        drivelistBox.Items.Add(UCase(Mid(info.Name, 1, 2)) & "  (" & info.DriveType.ToString & ")")
+        drivelistBox.Items.Add(drivePart(info.Name) & "  (" & info.DriveType.ToString & ")")
         Resume Next
     End Sub
+
+    ''' <summary>
+    ''' The drive of a drive list entry: "E:" for a drive letter, else the mount point or typed
+    ''' folder before the "  (" description.
+    ''' </summary>
+    Private Shared Function drivePart(ByVal s As String) As String
+        If Mid(s, 2, 1) = ":" Then Return UCase(Mid(s, 1, 2))
+        If InStr(s, "  (") > 0 Then Return Mid(s, 1, InStr(s, "  (") - 1)
+        Return Trim(s)
+    End Function
+
+    ''' <summary>
+    ''' A drive letter must be ready; any other backup drive is a folder that must exist.
+    ''' </summary>
+    Private Shared Function driveReady(ByVal drive As String) As Boolean
+        If drive Like "[A-Za-z]:" Then Return New IO.DriveInfo(drive).IsReady
+        Return IO.Directory.Exists(drive)
+    End Function
 
     Private Shared Function GetGetInfo() As System.IO.DriveInfo()
         ' Call GetDrives.
@@ -207,12 +227,12 @@ L0:
         ' Reloads pin settings each time the form shows, so pin and cloud path changes made
         ' elsewhere take effect.
         If Me.Visible = True Then
-            loadone("PinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+            loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         End If
     End Sub
     ''' <summary>
-    ''' Writes the form state to this computer's setup file and to AllSetup.fil. drivelistBox must
-    ''' have a selection. BackDrive0 is the entry's first two characters, e.g. "E:".
+    ''' Writes the form state to this computer's setup file and to AllSetup.fil. BackDrive0 is the
+    ''' entry's drive, e.g. "E:", or a folder on Linux.
     ''' </summary>
     Private Sub savesetup()
         If autobkCk.Checked = True Then CompSetup0.BackAuto0 = "1" Else CompSetup0.BackAuto0 = "0"
@@ -233,7 +253,7 @@ L0:
 
         CompSetup0.backcopys0 = copysBox.Text
         CompSetup0.BackTime0 = Trim(DateTimePicker1.Text)
-        CompSetup0.BackDrive0 = Mid(drivelistBox.SelectedItem.ToString, 1, 2)
+        CompSetup0.BackDrive0 = drivePart(drivelistBox.Text)
 
         saveone("MuSetup" & computer & ".fil", 0, 1, 7, compsetupln)
 
@@ -344,19 +364,21 @@ L0:
         Dim i As Integer
         Dim b As String
         'gets the folder name used for all back ups.
-        If Strings.Right(frompath, 1) = "\" Then fold = Mid(frompath, 1, Len(frompath) - 1)
+        ' A relative company path (the first-start data's "company1/") is taken from the working folder.
+        frompath = IO.Path.GetFullPath(frompath)
+        If Strings.Right(frompath, 1) = IO.Path.DirectorySeparatorChar Then fold = Mid(frompath, 1, Len(frompath) - 1)
 
         ' Example: frompath "C:\BW\Co1\" gives fold "C:\BW\Co1". The last "\" is at index 5, so b
         ' is "C:\BW" and i is 3, giving "BW\Co1". The parent folder name is kept, so companies
         ' under different parents get different backup folders.
-        i = fold.LastIndexOf("\")
+        i = fold.LastIndexOf(IO.Path.DirectorySeparatorChar)
         b = Microsoft.VisualBasic.Left(fold, i)
-        i = b.LastIndexOf("\") + 1
+        i = b.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1
 
         ' i is 0 only when the data folder sits directly under a drive root, as in "C:\Co1\". The
         ' name then becomes a fixed prefix followed by "\Co1".
         If i = 0 Then
-            i = fold.LastIndexOf("\")
+            i = fold.LastIndexOf(IO.Path.DirectorySeparatorChar)
             fold = "VelravanCynefenAOE" & fold.Substring(i, Len(fold) - i)
 
         Else
@@ -379,14 +401,14 @@ L0:
         Enabled = False
 
         ' A drive that is not ready stops the run here, before any folder is rotated.
-        Dim dinfo As New IO.DriveInfo(CompSetup0.BackDrive0)
-        If dinfo.IsReady = False Then
-            MsgBox("Drive " & Trim(drivelistBox.SelectedItem.ToString) & "is not Ready!" & Chr(13) & "Please check Drive", MsgBoxStyle.Critical, "Back Up Stopped")
+        Dim dinfo As Boolean = driveReady(Trim(CompSetup0.BackDrive0))
+        If dinfo = False Then
+            MsgBox("Drive " & Trim(drivelistBox.Text) & "is not Ready!" & Chr(13) & "Please check Drive", MsgBoxStyle.Critical, "Back Up Stopped")
             Exit Sub
         End If
 
         ' foldername is added only after rotation. topath ends as the folder the files land in.
-        topath = CompSetup0.BackDrive0 & "\" & backPath & "\"
+        topath = Trim(CompSetup0.BackDrive0) & "/" & backPath & "/"
 
         getbwfolder(foldername, frompath)
 
@@ -404,10 +426,10 @@ L0:
         ' order were reversed, Move would meet an existing target. Only the exact text "4" turns
         ' on this step, while the later steps compare with Val.
         If CompSetup0.backcopys0 = "4" Then
-            If IO.Directory.Exists(topath & foldername & "-3\") Then _
-               IO.Directory.Delete(topath & foldername & "-3\", True)
-            If IO.Directory.Exists(topath & foldername & "-2\") Then _
-                IO.Directory.Move(topath & foldername & "-2\", topath & foldername & "-3\")
+            If IO.Directory.Exists(topath & foldername & "-3/") Then _
+               IO.Directory.Delete(topath & foldername & "-3/", True)
+            If IO.Directory.Exists(topath & foldername & "-2/") Then _
+                IO.Directory.Move(topath & foldername & "-2/", topath & foldername & "-3/")
         End If
 
         ProgressBar1.Value = 20
@@ -415,28 +437,28 @@ L0:
         ' With a count of 3, -2 is deleted, -1 becomes -2, the current folder becomes -1 and a
         ' fresh current folder is made. That leaves current, -1 and -2.
         If Val(CompSetup0.backcopys0) > 2 Then
-            If IO.Directory.Exists(topath & foldername & "-2\") Then _
-                IO.Directory.Delete(topath & foldername & "-2\", True)
-            If IO.Directory.Exists(topath & foldername & "-1\") Then _
-                IO.Directory.Move(topath & foldername & "-1\", topath & foldername & "-2\")
+            If IO.Directory.Exists(topath & foldername & "-2/") Then _
+                IO.Directory.Delete(topath & foldername & "-2/", True)
+            If IO.Directory.Exists(topath & foldername & "-1/") Then _
+                IO.Directory.Move(topath & foldername & "-1/", topath & foldername & "-2/")
         End If
 
         ProgressBar1.Value = 30
         Refresh() : Application.DoEvents()
         If Val(CompSetup0.backcopys0) > 1 Then
-            If IO.Directory.Exists(topath & foldername & "-1\") Then _
-                IO.Directory.Delete(topath & foldername & "-1\", True)
-            If IO.Directory.Exists(topath & foldername & "\") Then _
-                IO.Directory.Move(topath & foldername & "\", topath & foldername & "-1\")
+            If IO.Directory.Exists(topath & foldername & "-1/") Then _
+                IO.Directory.Delete(topath & foldername & "-1/", True)
+            If IO.Directory.Exists(topath & foldername & "/") Then _
+                IO.Directory.Move(topath & foldername & "/", topath & foldername & "-1/")
         End If
         ' This runs for any count of at least 1. With a count of 1 no older copy is kept and the
         ' new backup replaces the old one outright.
         If Val(CompSetup0.backcopys0) > 0 Then
-            If IO.Directory.Exists(topath & foldername & "\") Then _
+            If IO.Directory.Exists(topath & foldername & "/") Then _
                 IO.Directory.Delete(topath & foldername, True)
         End If
 
-        topath = topath & foldername & "\"
+        topath = topath & foldername & "/"
 
         System.IO.Directory.CreateDirectory(topath)
 
@@ -523,13 +545,13 @@ L0:
 
         On Error Resume Next
         If CompSetup0.BackDocman0 = "1" Then
-            My.Computer.FileSystem.CopyDirectory(frompath & "docman\", topath & "docman\", True)
+            My.Computer.FileSystem.CopyDirectory(frompath & "docman/", topath & "docman/", True)
         End If
         ProgressBar1.Value = 98 : Refresh()
         Application.DoEvents()
         On Error Resume Next
         If CompSetup0.BackPictures0 = "1" Then
-            My.Computer.FileSystem.CopyDirectory(frompath & "Pictures\", topath & "Pictures\", True)
+            My.Computer.FileSystem.CopyDirectory(frompath & "Pictures/", topath & "Pictures/", True)
         End If
         ProgressBar1.Value = 100 : Refresh()
         Application.DoEvents()
@@ -538,12 +560,12 @@ L0:
         ' Same single earlier copy on the cloud target as in backupsub; a blank path skips this
         ' step.
         If CompSetup0.doCloudBackup0 = "1" And Trim(pinSetup0.cloudDrive0) <> "" Then
-            If IO.Directory.Exists(Trim(pinSetup0.cloudDrive0) & foldername & "old\") Then _
-                IO.Directory.Delete(Trim(pinSetup0.cloudDrive0) & foldername & "old\", True)
-            If IO.Directory.Exists(Trim(pinSetup0.cloudDrive0) & foldername & "\") Then _
-                IO.Directory.Move(Trim(pinSetup0.cloudDrive0) & foldername & "\", Trim(pinSetup0.cloudDrive0) & foldername & "old\")
+            If IO.Directory.Exists(Trim(pinSetup0.cloudDrive0) & foldername & "old/") Then _
+                IO.Directory.Delete(Trim(pinSetup0.cloudDrive0) & foldername & "old/", True)
+            If IO.Directory.Exists(Trim(pinSetup0.cloudDrive0) & foldername & "/") Then _
+                IO.Directory.Move(Trim(pinSetup0.cloudDrive0) & foldername & "/", Trim(pinSetup0.cloudDrive0) & foldername & "old/")
 
-            My.Computer.FileSystem.CopyDirectory(topath, Trim(pinSetup0.cloudDrive0) & foldername & "\", True)
+            My.Computer.FileSystem.CopyDirectory(topath, Trim(pinSetup0.cloudDrive0) & foldername & "/", True)
         End If
 L0:
         Enabled = True
@@ -580,13 +602,13 @@ L1:
         Refresh() : Application.DoEvents()
         Enabled = False
 
-        Dim dinfo As New IO.DriveInfo(CompSetup0.BackDrive0)
-        If dinfo.IsReady = False Then
-            MsgBox("Drive " & Trim(drivelistBox.SelectedItem.ToString) & "is not Ready!" & Chr(13) & "Please check Drive", MsgBoxStyle.Critical, "Back Up Stopped")
+        Dim dinfo As Boolean = driveReady(Trim(CompSetup0.BackDrive0))
+        If dinfo = False Then
+            MsgBox("Drive " & Trim(drivelistBox.Text) & "is not Ready!" & Chr(13) & "Please check Drive", MsgBoxStyle.Critical, "Back Up Stopped")
             Exit Sub
         End If
 
-        topath = CompSetup0.BackDrive0 & "\" & backPath & "\"
+        topath = Trim(CompSetup0.BackDrive0) & "/" & backPath & "/"
 
         getbwfolder(foldername, frompath)
 
@@ -601,35 +623,35 @@ L1:
         ' Same rotation as the scheduled run: oldest first, so every Move target has just been
         ' freed.
         If CompSetup0.backcopys0 = "4" Then
-            If IO.Directory.Exists(topath & foldername & "-3\") Then _
-                IO.Directory.Delete(topath & foldername & "-3\", True)
-            If IO.Directory.Exists(topath & foldername & "-2\") Then _
-                IO.Directory.Move(topath & foldername & "-2\", topath & foldername & "-3\")
+            If IO.Directory.Exists(topath & foldername & "-3/") Then _
+                IO.Directory.Delete(topath & foldername & "-3/", True)
+            If IO.Directory.Exists(topath & foldername & "-2/") Then _
+                IO.Directory.Move(topath & foldername & "-2/", topath & foldername & "-3/")
         End If
 
         ProgressBar1.Value = 20
         Refresh() : Application.DoEvents()
         If Val(CompSetup0.backcopys0) > 2 Then
-            If IO.Directory.Exists(topath & foldername & "-2\") Then _
-                IO.Directory.Delete(topath & foldername & "-2\", True)
-            If IO.Directory.Exists(topath & foldername & "-1\") Then _
-                IO.Directory.Move(topath & foldername & "-1\", topath & foldername & "-2\")
+            If IO.Directory.Exists(topath & foldername & "-2/") Then _
+                IO.Directory.Delete(topath & foldername & "-2/", True)
+            If IO.Directory.Exists(topath & foldername & "-1/") Then _
+                IO.Directory.Move(topath & foldername & "-1/", topath & foldername & "-2/")
         End If
 
         ProgressBar1.Value = 30
         Refresh() : Application.DoEvents()
         If Val(CompSetup0.backcopys0) > 1 Then
-            If IO.Directory.Exists(topath & foldername & "-1\") Then _
-                IO.Directory.Delete(topath & foldername & "-1\", True)
-            If IO.Directory.Exists(topath & foldername & "\") Then _
-                IO.Directory.Move(topath & foldername & "\", topath & foldername & "-1\")
+            If IO.Directory.Exists(topath & foldername & "-1/") Then _
+                IO.Directory.Delete(topath & foldername & "-1/", True)
+            If IO.Directory.Exists(topath & foldername & "/") Then _
+                IO.Directory.Move(topath & foldername & "/", topath & foldername & "-1/")
         End If
         If Val(CompSetup0.backcopys0) > 0 Then
-            If IO.Directory.Exists(topath & foldername & "\") Then _
+            If IO.Directory.Exists(topath & foldername & "/") Then _
                 IO.Directory.Delete(topath & foldername, True)
         End If
 
-        topath = topath & foldername & "\"
+        topath = topath & foldername & "/"
 
         System.IO.Directory.CreateDirectory(topath)
 
@@ -782,22 +804,22 @@ L1:
         Application.DoEvents()
         On Error Resume Next
         If CompSetup0.BackDocman0 = "1" Then
-            My.Computer.FileSystem.CopyDirectory(frompath & "docman\", topath & "docman\", True)
+            My.Computer.FileSystem.CopyDirectory(frompath & "docman/", topath & "docman/", True)
         End If
         ProgressBar1.Value = 88 : Refresh()
         Application.DoEvents()
         On Error Resume Next
         If CompSetup0.BackPictures0 = "1" Then
-            My.Computer.FileSystem.CopyDirectory(frompath & "Pictures\", topath & "Pictures\", True)
+            My.Computer.FileSystem.CopyDirectory(frompath & "Pictures/", topath & "Pictures/", True)
         End If
         ProgressBar1.Value = 95 : Refresh()
         On Error Resume Next
         ' Signature folders are named by year, and only this year's and last year's are copied.
         If CompSetup0.backsign40 = "1" Then
-            My.Computer.FileSystem.CopyDirectory(frompath & dateyear0 & "\", topath & dateyear0 & "\", True)
+            My.Computer.FileSystem.CopyDirectory(frompath & dateyear0 & "/", topath & dateyear0 & "/", True)
             ' & binds more loosely than -, so the year is computed first: "2024" copies folders
             ' 2024 and 2023.
-            My.Computer.FileSystem.CopyDirectory(frompath & Val(dateyear0) - 1 & "\", topath & Val(dateyear0) - 1 & "\", True)
+            My.Computer.FileSystem.CopyDirectory(frompath & Val(dateyear0) - 1 & "/", topath & Val(dateyear0) - 1 & "/", True)
         End If
         ' From here errors go to L1. OK there resumes with the next step, and Cancel jumps to L0.
         On Error GoTo L1
@@ -805,12 +827,12 @@ L1:
         ' cloud copy is renamed to it, and then the new local copy is sent. cloudDrive0 must end
         ' in "\", which BrowseBut ensures.
         If CompSetup0.doCloudBackup0 = "1" And Trim(pinSetup0.cloudDrive0) <> "" Then
-            If IO.Directory.Exists(Trim(pinSetup0.cloudDrive0) & foldername & "old\") Then _
-                IO.Directory.Delete(Trim(pinSetup0.cloudDrive0) & foldername & "old\", True)
-            If IO.Directory.Exists(Trim(pinSetup0.cloudDrive0) & foldername & "\") Then _
-                IO.Directory.Move(Trim(pinSetup0.cloudDrive0) & foldername & "\", Trim(pinSetup0.cloudDrive0) & foldername & "old\")
+            If IO.Directory.Exists(Trim(pinSetup0.cloudDrive0) & foldername & "old/") Then _
+                IO.Directory.Delete(Trim(pinSetup0.cloudDrive0) & foldername & "old/", True)
+            If IO.Directory.Exists(Trim(pinSetup0.cloudDrive0) & foldername & "/") Then _
+                IO.Directory.Move(Trim(pinSetup0.cloudDrive0) & foldername & "/", Trim(pinSetup0.cloudDrive0) & foldername & "old/")
 
-            My.Computer.FileSystem.CopyDirectory(topath, Trim(pinSetup0.cloudDrive0) & foldername & "\", True)
+            My.Computer.FileSystem.CopyDirectory(topath, Trim(pinSetup0.cloudDrive0) & foldername & "/", True)
         End If
         ProgressBar1.Value = 100 : Refresh()
         Application.DoEvents()
@@ -834,12 +856,12 @@ L1:
 
         On Error GoTo L0
 
-        For Each foundFile As String In My.Computer.FileSystem.GetFiles(frompath1, FileIO.SearchOption.SearchTopLevelOnly, patern)
+        For Each foundFile As String In IO.Directory.GetFiles(frompath1)
+            ' The pattern matches without regard to case, as on Windows.
+            If Not LCase(IO.Path.GetFileName(foundFile)) Like LCase(patern) Then Continue For
 
-            ' Mid is 1-based and LastIndexOf is 0-based, so adding 2 starts just after the last
-            ' "\". In "C:\A\x.dat" the slash is at 4, and Mid(...,6) is "x.dat". Rub keeps the
-            ' source name for the error message.
-            Rub = foundFile : picex = topath1 & Trim(Mid(foundFile, foundFile.LastIndexOf("\") + 2))
+            ' Rub keeps the source name for the error message.
+            Rub = foundFile : picex = topath1 & IO.Path.GetFileName(foundFile)
             My.Computer.FileSystem.CopyFile(Trim(foundFile), picex, True)
             ' Resets attributes so a read-only or hidden source does not leave a copy that blocks
             ' the next overwrite.
@@ -883,20 +905,20 @@ L0:
         Enabled = False
 
 
-        Dim dinfo As New IO.DriveInfo(CompSetup0.BackDrive0)
-        If dinfo.IsReady = False Then
-            MsgBox("Drive " & Trim(drivelistBox.SelectedItem.ToString) & "is not Ready!" & Chr(13) & "Please check Drive", MsgBoxStyle.Critical, "Back Up Stopped")
+        Dim dinfo As Boolean = driveReady(Trim(CompSetup0.BackDrive0))
+        If dinfo = False Then
+            MsgBox("Drive " & Trim(drivelistBox.Text) & "is not Ready!" & Chr(13) & "Please check Drive", MsgBoxStyle.Critical, "Back Up Stopped")
             Exit Sub
         End If
 
-        topath = CompSetup0.BackDrive0 & "\" & backPath & "\"
+        topath = Trim(CompSetup0.BackDrive0) & "/" & backPath & "/"
 
         frompath = NetPath
         getbwfolder(foldername, frompath)
 
         On Error Resume Next
         ' backup here
-        topath = topath & foldername & "\"
+        topath = topath & foldername & "/"
 
         ProgressBar1.Value = 40
         Refresh() : Application.DoEvents()
@@ -905,19 +927,19 @@ L0:
         ' snapshot in "C:\BW\Co1old\".
         Dim ss As String
         ss = Mid(frompath, 1, Len(frompath) - 1)
-        If IO.Directory.Exists(ss & "old\") Then
+        If IO.Directory.Exists(ss & "old/") Then
             ' No keeps the existing snapshot, so a second restore on the same day does not replace
             ' the data saved before the first one.
             If MsgBox("If You have already done One or More Restores today press NO " & Chr(13) & "If you need to keep a copy of the current Data press Yes ", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Keep a Copy of current data") = MsgBoxResult.Yes Then
-                IO.Directory.Delete(ss & "old\", True)
+                IO.Directory.Delete(ss & "old/", True)
                 If IO.Directory.Exists(frompath) Then _
-                    My.Computer.FileSystem.CopyDirectory(frompath, ss & "old\", True)
+                    My.Computer.FileSystem.CopyDirectory(frompath, ss & "old/", True)
             End If
         Else
             ' With no snapshot yet, the live data is always copied aside before anything is
             ' overwritten.
             If IO.Directory.Exists(frompath) Then _
-                My.Computer.FileSystem.CopyDirectory(frompath, ss & "old\", True)
+                My.Computer.FileSystem.CopyDirectory(frompath, ss & "old/", True)
         End If
         rubb = "*.dat"
         ' Arguments are reversed here: files go from the backup folder into the live data folder.
@@ -1022,15 +1044,15 @@ L0:
             rubb = "*.bdf"
             saveto(topath, frompath, rubb)
         End If
-        If PictureCk.Checked = True Then
+        If PictCk.Checked = True Then
             rubb = "*.bmp"
             saveto(topath, frompath, rubb)
         End If
-        If PictureCk.Checked = True Then
+        If PictCk.Checked = True Then
             rubb = "*.gif"
             saveto(topath, frompath, rubb)
         End If
-        If PictureCk.Checked = True Then
+        If PictCk.Checked = True Then
             rubb = "*.jpg"
             saveto(topath, frompath, rubb)
         End If
@@ -1060,21 +1082,21 @@ L0:
 
         On Error Resume Next
         If CompSetup0.BackDocman0 = "1" Then
-            My.Computer.FileSystem.CopyDirectory(topath & "docman\", frompath & "docman\", True)
+            My.Computer.FileSystem.CopyDirectory(topath & "docman/", frompath & "docman/", True)
         End If
         ProgressBar1.Value = 90
         Refresh() : Application.DoEvents()
 
         On Error Resume Next
         If CompSetup0.BackPictures0 = "1" Then
-            My.Computer.FileSystem.CopyDirectory(topath & "Pictures\", frompath & "Pictures\", True)
+            My.Computer.FileSystem.CopyDirectory(topath & "Pictures/", frompath & "Pictures/", True)
         End If
         ProgressBar1.Value = 98 : Refresh()
 
         On Error Resume Next
         If CompSetup0.backsign40 = "1" Then
-            My.Computer.FileSystem.CopyDirectory(topath & dateyear0 & "\", frompath & dateyear0 & "\", True)
-            My.Computer.FileSystem.CopyDirectory(topath & Val(dateyear0) - 1 & "\", frompath & Val(dateyear0) - 1 & "\", True)
+            My.Computer.FileSystem.CopyDirectory(topath & dateyear0 & "/", frompath & dateyear0 & "/", True)
+            My.Computer.FileSystem.CopyDirectory(topath & Val(dateyear0) - 1 & "/", frompath & Val(dateyear0) - 1 & "/", True)
         End If
 
         ProgressBar1.Value = 100 : Refresh()
@@ -1129,30 +1151,30 @@ L0:
         Refresh() : Application.DoEvents()
         Enabled = False
 
-        Dim dinfo As New IO.DriveInfo(CompSetup0.BackDrive0)
-        If dinfo.IsReady = False Then
-            MsgBox("Drive " & Trim(drivelistBox.SelectedItem.ToString) & "is not Ready!" & Chr(13) & "Please check Drive", MsgBoxStyle.Critical, "Back Up Stopped")
+        Dim dinfo As Boolean = driveReady(Trim(CompSetup0.BackDrive0))
+        If dinfo = False Then
+            MsgBox("Drive " & Trim(drivelistBox.Text) & "is not Ready!" & Chr(13) & "Please check Drive", MsgBoxStyle.Critical, "Back Up Stopped")
             Exit Sub
         End If
 
-        topath = CompSetup0.BackDrive0 & "\Velravan_Cynefen\"
+        topath = Trim(CompSetup0.BackDrive0) & "/Velravan_Cynefen/"
         getbwfolder(foldername, frompath)
 
         On Error Resume Next
         ' Directory.Delete without recursion removes only empty folders, so the files are killed
         ' first. Any other subfolder keeps the folder, and its files are overwritten instead.
-        Kill(topath & foldername & "\help\*.*")
-        System.IO.Directory.Delete(topath & foldername & "\help\")
+        Kill(topath & foldername & "/help/*.*")
+        System.IO.Directory.Delete(topath & foldername & "/help/")
         ProgressBar1.Value = 15
-        Kill(topath & foldername & "\*.*")
-        System.IO.Directory.Delete(topath & foldername & "\")
+        Kill(topath & foldername & "/*.*")
+        System.IO.Directory.Delete(topath & foldername & "/")
 
         System.IO.Directory.CreateDirectory(topath)
         ' The how-to file is read from the working folder by bare name and placed once at the top,
         ' shared by all companies.
         My.Computer.FileSystem.CopyFile("0-Accountant-How-To.txt", topath & "0-Accountant-How-To.txt", True)
 
-        topath = topath & foldername & "\"
+        topath = topath & foldername & "/"
 
         System.IO.Directory.CreateDirectory(topath)
 
@@ -1224,7 +1246,7 @@ L0:
         On Error Resume Next
         saveNoPath(topath & Format(DateTime.Now, "0-d-M-yy.ddd"), 0, 1, 3, 24)
         ' Program files come from the working folder, which must be the program's own folder.
-        Dim pictfrom As String = CurDir() & "\"
+        Dim pictfrom As String = CurDir() & "/"
         rubb = "0*.exe"
         saveto(pictfrom, topath, rubb)
         rubb = "*.dll"
@@ -1239,16 +1261,16 @@ L0:
         ProgressBar1.Value = 90 : ProgressBar1.Refresh()
         Application.DoEvents()
         On Error Resume Next
-        System.IO.Directory.CreateDirectory(topath & "help\")
-        pictfrom = pictfrom & "help\"
+        System.IO.Directory.CreateDirectory(topath & "help/")
+        pictfrom = pictfrom & "help/"
         rubb = "led*.*"
-        saveto(pictfrom, topath & "help\", rubb)
+        saveto(pictfrom, topath & "help/", rubb)
         rubb = "wag*.*"
-        saveto(pictfrom, topath & "help\", rubb)
+        saveto(pictfrom, topath & "help/", rubb)
         rubb = "orsupadd.htm"
-        saveto(pictfrom, topath & "help\", rubb)
+        saveto(pictfrom, topath & "help/", rubb)
         rubb = "view*.*"
-        saveto(pictfrom, topath & "help\", rubb)
+        saveto(pictfrom, topath & "help/", rubb)
 
         ProgressBar1.Value = 100 : Refresh()
         Application.DoEvents()
@@ -1293,7 +1315,7 @@ L0:
 
     End Sub
 
-    Private Sub CoCk1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CoCk1.Click, CoCk2.Click, CoCk3.Click, CoCk4.Click, CoCk5.Click, cloudCK.Click
+    Private Sub CoCk1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CoCk1.Click, CoCk2.Click, CoCk3.Click, CoCk4.Click, CoCk5.Click, CoCk6.Click, CoCk7.Click, CoCk8.Click, CoCk9.Click, CoCk10.Click, cloudCK.Click
         If Val(pinSetup0.pinBackup0) <> 0 Then
             PasswordForm.Label2.Text = "Velravan Cynefen Backup Pin"
             password = 2 : PasswordForm.ShowDialog() : BringToFront()
@@ -1347,7 +1369,7 @@ L0:
             If password = 0 Then Exit Sub
         End If
         Dim fname As String = ""
-        Dim curdir1 As String = CurDir() & "\"
+        Dim curdir1 As String = CurDir() & "/"
         Dim di As New IO.DirectoryInfo(Trim(pinSetup0.cloudDrive0))
         If di.Exists = False Then
             FolderBrowserDialog1.RootFolder = System.Environment.SpecialFolder.Desktop
@@ -1364,8 +1386,8 @@ L0:
         End If
         If Trim(fname) <> "" Then
             ' Cloud paths are joined by plain concatenation, so a trailing "\" is added here.
-            If Strings.Right(Trim(fname), 1) <> "\" Then
-                fname = FolderBrowserDialog1.SelectedPath & "\"
+            If Strings.Right(Trim(fname), 1) <> "/" Then
+                fname = FolderBrowserDialog1.SelectedPath & "/"
             End If
         Else
             ' Cancel keeps the current path.
@@ -1402,7 +1424,7 @@ L0:
     Private Sub drivelistBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles drivelistBox.Leave
         ' Keeps the first two characters of the entry, e.g. "E:", which the backup routines open
         ' as the drive.
-        CompSetup0.BackDrive0 = Mid(drivelistBox.SelectedItem.ToString, 1, 2)
+        CompSetup0.BackDrive0 = drivePart(drivelistBox.Text)
         savesetup()
     End Sub
 

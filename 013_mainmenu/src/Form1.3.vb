@@ -86,18 +86,18 @@ Partial Public Class Form1
         LoadOldVersionDataBut.Focus()
 
     End Sub
-    Private Sub Tminbut_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Tminbut_Click(sender As System.Object, e As System.EventArgs) Handles Tminbut.Click
         Form2.Show()
         Form2.Activate()
         Me.Hide()
     End Sub
 
-    Private Sub texitbut_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub texitbut_Click(sender As System.Object, e As System.EventArgs) Handles texitbut.Click
         Application.Exit()
         End
     End Sub
 
-    Private Sub ToolbarCheck_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ToolbarCheck_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ToolbarCheck.CheckedChanged, ToolbarChange.CheckedChanged
         ' CheckExit = 1 skips one save and then clears itself, so code can set the box without
         ' writing the setup file.
         If CheckExit = 1 Then
@@ -176,7 +176,7 @@ Partial Public Class Form1
 
     End Sub
     Private Sub LedgerBut_Click(sender As Object, e As EventArgs) Handles LedgerBut.Click
-        Call loadprogram("ledger.exe", 0, 0, 0)
+        Call loadprogram("Ledger.exe", 0, 0, 0)
 
     End Sub
     Private Sub DesignerBut_Click(sender As Object, e As EventArgs) Handles DesignerBut.Click
@@ -202,14 +202,14 @@ Partial Public Class Form1
 
     End Sub
     Private Sub StockBut_Click(sender As Object, e As EventArgs) Handles StockBut.Click
-        Call loadprogram("stock.exe", 0, 0, 0)
+        Call loadprogram("Stock.exe", 0, 0, 0)
 
     End Sub
     Private Sub OrdersBut_Click(sender As Object, e As EventArgs) Handles OrdersBut.Click
         Call loadprogram("order.exe", 0, 0, 0)
 
     End Sub
-    Private Sub wagesBut_Click(sender As Object, e As EventArgs)
+    Private Sub wagesBut_Click(sender As Object, e As EventArgs) Handles wagesBut.Click
         Call loadprogram("Wages.exe", 0, 0, 0)
 
 
@@ -229,7 +229,7 @@ Partial Public Class Form1
         docmanform.Show()
 
     End Sub
-    Private Sub HelpBut_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub HelpBut_Click(sender As System.Object, e As System.EventArgs) Handles HelpBut.Click
         Call loadhelp("menu.htm")
 
     End Sub
@@ -299,7 +299,7 @@ Partial Public Class Form1
 
         Activate()
         BringToFront()
-        Dim fnam As String = "PinSetup" & computer & ".fil"
+        Dim fnam As String = "pinSetup" & computer & ".fil"
         Dim intt1 As Integer = 0
         Dim intno As Integer = 1
         Call loadone(fnam, intt1, intno, 26, pinsetupln)
@@ -320,7 +320,7 @@ Partial Public Class Form1
     ''' Stops the timer for the whole tick and restarts it only at the end. DoEvents and the
     ''' 3-second Sleep below pump messages, so a tick left running could start again inside itself.
     ''' </summary>
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles mainTimer.Tick
 
         mainTimer.Enabled = False
         helptag.Visible = False
@@ -415,7 +415,7 @@ Partial Public Class Form1
 
             Dim B As Integer
             For I = 1 To alarmEndi
-                B = Shell("Alarm.exe " & diaryArray0(I).Recnum0, AppWinStyle.NormalFocus)
+                B = Shell(CurDir() & "/Alarm.exe " & diaryArray0(I).Recnum0, AppWinStyle.NormalFocus)
                 Beep()
                 Application.DoEvents()
                 ' The alarm sound plays only when soundAlarm0 is 0.
@@ -447,7 +447,7 @@ Partial Public Class Form1
         ' used.
         If chekCnt = 5 Then
 
-            Dim fnam As String = "PinSetup" & computer & ".fil"
+            Dim fnam As String = "pinSetup" & computer & ".fil"
             Dim intt1 As Integer = 0
             Dim intno As Integer = 1
             Call loadone(fnam, intt1, intno, 26, pinsetupln)

@@ -1,7 +1,7 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Public Sub BuzCombo_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Public Sub BuzCombo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles BuzCombo.SelectedIndexChanged
         ' SelectedIndex is 0-based and the company number is 1-based. For example, index 0 gives
         ' "1" and index 9 gives "10". With no selection (-1) this gives "0", none of the ten
         ' branches below match, and NetPath and bizName keep their previous values.
@@ -58,7 +58,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Public Sub addCompanyBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub addCompanyBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addCompanyBut.Click
         PasswordForm.unlockck.Visible = False
         PasswordForm.unlockck.Checked = False
         ' The pin prompt only appears when pinUNins0 is nonzero. password is set to 3 before the
@@ -76,7 +76,7 @@ Partial Public Class Form1
         Application.Exit()
     End Sub
 
-    Private Sub Panel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Panel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Panel1.Click
         LOADHEAD()
     End Sub
 
@@ -89,7 +89,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub swapBut_Click(sender As Object, e As EventArgs)
+    Private Sub swapBut_Click(sender As Object, e As EventArgs) Handles swapBut.Click
         On Error Resume Next
         MainPanel.Visible = False
         WebPanel.Visible = False
@@ -130,7 +130,7 @@ Partial Public Class Form1
         HelpBox.Text = sender.tag
     End Sub
 
-    Private Sub ooffBut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ooffBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ooffBut.Click
 
         loadprogram("soffice.exe", 1, 0, 1)
     End Sub
@@ -166,7 +166,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub emailbut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub emailbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles emailbut.Click
         ' The timer is held off while the e-mail runs, and pinSetup0 is reloaded from disk before
         ' it restarts.
         mainTimer.Stop()
@@ -174,7 +174,7 @@ Partial Public Class Form1
         EmailCust()
         Activate()
         Me.BringToFront()
-        loadone("PinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+        loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         mainTimer.Start()
 
     End Sub
@@ -183,7 +183,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' H is the 0-based list index and User0 is 1-based.
     ''' </summary>
-    Private Sub UserChangeBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UserChangeBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserChangeBut.Click
         H = salesCombo.SelectedIndex
 
         If H = -1 Then Beep() : MsgBox("Select a place in the list to change First.") : Exit Sub
@@ -205,7 +205,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Type-ahead search over the salesperson list, building keysfind one key at a time.
     ''' </summary>
-    Private Sub salesCombo_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub salesCombo_KeyDown(sender As Object, e As KeyEventArgs) Handles salesCombo.KeyDown
         Dim keyout As String
         If e.KeyData = Keys.Enter Then
             Me.SelectNextControl(sender, True, True, True, True)
@@ -250,15 +250,16 @@ tryagain:
             keysfind = keyout : keywork = 1 : GoTo tryagain
         End If
     End Sub
-    Private Sub salesCombo_Leave(sender As Object, e As EventArgs)
+    Private Sub salesCombo_Leave(sender As Object, e As EventArgs) Handles salesCombo.Leave
         H = salesCombo.SelectedIndex
+        If H = -1 Then Exit Sub
         loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         ' Saves the selected salesperson as this computer's user, in the same two-digit form.
         pinSetup0.user0 = Format(Val(User0(H + 1).userNum0), "00")
         saveone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
     End Sub
 
-    Private Sub mailMemoBut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mailMemoBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mailMemoBut.Click
         loadprogram("MemoMail.exe", 0, 0, 0)
     End Sub
     Private Sub LoginBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoginBut.Click, Panel2.DoubleClick
@@ -291,11 +292,11 @@ tryagain:
         End If
     End Sub
     ''' <summary>
-    ''' Only maxheightCk raises this handler, but maxallCk is read too. Turning maxall on forces
+    ''' maxheightCk and maxallCk raise this handler. Turning maxall on forces
     ''' Maxheight0 to "0". Clearing a checked maxheightCk here raises this handler again, which
     ''' reloads and saves once more.
     ''' </summary>
-    Private Sub maxCk_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles maxheightCk.CheckedChanged
+    Private Sub maxCk_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles maxheightCk.CheckedChanged, maxallCk.CheckedChanged
         loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         If maxallCk.Checked Then pinSetup0.MaxList0 = "1" : pinSetup0.Maxheight0 = "0" : maxheightCk.Checked = False : maxheightCk.Enabled = False Else pinSetup0.MaxList0 = "0" : maxheightCk.Enabled = True
 

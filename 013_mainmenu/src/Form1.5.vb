@@ -81,7 +81,7 @@ Partial Public Class Form1
         Dim deflt As Integer
         Dim dummy As Integer
 
-        fn = "PinSetup" + computer + ".fil"
+        fn = "pinSetup" + computer + ".fil"
         deflt = 0
         dummy = 1
         loadone(fn, deflt, dummy, 26, pinsetupln)

@@ -1,4 +1,5 @@
 Imports System.IO
+<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("menu.Tests")>
 
 ''' <summary>
 ''' The menu's record layouts, globals and routines. The layouts match the files the other programs
@@ -264,3 +265,225 @@ Module menuModule
         <VBFixedString(2)> Dim user0 As String           'uu
         <VBFixedString(251)> Dim description0 As String           ' dddddddddddddddd
     End Structure
+
+    Public utln As Integer = 1275
+    Public SUln As Integer = 1536
+    Public compsetupln As Integer = 2048
+    Public pinsetupln As Integer = 500
+    Public Userln As Integer = 70
+    Public memoLn As Integer = 1120
+    Public alarmLn As Integer = 460
+    Public Utilfile0 As Utilfil
+    Public AllSetup0 As AllSetup
+    Public CompSetup0 As CompSetup
+    Public pinSetup0 As pinSetup
+    Public User0(50) As User
+    Public memorec0 As MemoRec
+    Public HEAD0(18) As head
+    Public HEADtag0(4) As head
+    Public diaryArray0() As alarmRec
+    Public LogoImage As Image
+    Public NetPath, computer, bizName, memoPath, Rub, message1, Timenow, d, code, backFrom As String
+    Public ver As String = "27"
+    Public dateday0, datemonth0, dateyear0 As String
+    Public usernum, H, I, J, password, Emailanytag, emailordertag, alarmEndi, chekCnt As Integer
+    Public backstart, doneback, backupOffTag, CheckExit, skiptag, loadheadfile, loadpro, showdaysleft As Integer
+    Public pinUnlocked As Integer
+    Public mailSent As Boolean
+    ' The purchase order (orderForm fills these, Form1 mails and prints them).
+    Public des(20), price(20) As String
+    Public qtys(20) As TextBox
+    Public qtyAray(20) As Integer
+    Public ptot As Double
+    Public Num1, Num2, Num3, Num4 As Long
+    Public namestr, addstr, citystr, contactstr, PhStr, emailStr, monthStr, YearStr, receipt As String
+
+    ''' <summary>
+    ''' Starts program from the working folder (noDir 0) or as given (noDir 1: URLs, calc, soffice).
+    ''' x and y are accepted and not used.
+    ''' </summary>
+    Public Sub loadprogram(ByVal program As String, ByVal noDir As Integer, ByVal x As Integer, ByVal y As Integer)
+        If noDir = 0 Then Rub = CurDir() & "/" & program Else Rub = program
+        On Error GoTo MyErrorHandler
+        Dim aProcess As New Process()
+        aProcess.StartInfo.FileName = Rub
+        aProcess.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+        aProcess.Start()
+        aProcess.Dispose()
+        Exit Sub
+MyErrorHandler:
+        On Error Resume Next
+        MsgBox("PROGRAM FILE COULD NOT LOAD " & Rub, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Program")
+    End Sub
+
+    Public Sub loadhelp(ByVal helpfile As String)
+        Rub = CurDir() & "/help/" & helpfile
+        On Error GoTo MyErrorHandler
+        Dim aProcess As New Process()
+        aProcess.StartInfo.FileName = Rub
+        aProcess.StartInfo.WindowStyle = ProcessWindowStyle.Maximized
+        aProcess.Start()
+        aProcess.Dispose()
+        Exit Sub
+MyErrorHandler:
+        On Error Resume Next
+        MsgBox("HELP FILES COULD NOT LOAD " & Rub, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Help")
+    End Sub
+
+    Public Function BCaseF(ByVal textdata As String) As String
+        Dim index As Integer
+        If Trim(textdata).Length < 2 Then Return UCase(textdata & " ")
+        Mid(textdata, 1, 1) = UCase(Mid(textdata, 1, 1))
+        For index = 2 To Len(textdata)
+            If Mid(textdata, index - 1, 1) = " " Or Mid(textdata, index - 1, 1) = "." Or Mid(textdata, index - 1, 1) = "," Then
+                Mid(textdata, index, 1) = UCase(Mid(textdata, index, 1))
+            End If
+        Next
+        Return textdata & " "
+    End Function
+
+    Public Sub loaddate()
+        dateday0 = Format(Now, "dd")
+        datemonth0 = Format(Now, "MM")
+        dateyear0 = Format(Now, "yyyy")
+    End Sub
+
+    Public Function edittext(ByVal boxText As String, ByVal [char] As String, ByRef pos As Integer, ByVal len As Integer) As String
+        Dim before As String = ""
+        Dim after As String = ""
+        If pos > 0 Then before = Mid(boxText, 1, pos)
+        If pos < len Then after = Mid(boxText, pos + 1, len - pos)
+        edittext = before & [char] & after
+        pos = pos + 1
+    End Function
+
+    ''' <summary>
+    ''' Loads this computer's letterhead (lhead-&lt;computer&gt;.fil, made from lhead1.fil on first use)
+    ''' into HEAD0 and onto Form1's letterhead labels and picture.
+    ''' </summary>
+    Public Sub LOADHEAD()
+        On Error Resume Next
+        If Not File.Exists(NetPath & "lhead-" & computer & ".fil") Then
+            loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+            pinSetup0.letterheadnum0 = "1"
+            FileCopy(NetPath & "lhead1.fil", NetPath & "lhead-" & computer & ".fil")
+            FileCopy(NetPath & "lheadpic.bmp", NetPath & "lheadpic-" & computer & ".bmp")
+            FileCopy(NetPath & "lheadpic.jpg", NetPath & "lheadpic-" & computer & ".jpg")
+            saveone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
+        End If
+        For I = 1 To 18
+            loadone("lhead-" & computer & ".fil", 18, I, 5, 192)
+        Next
+        Form1.NameLabel.Text = Trim(HEAD0(1).textdata0)
+        Form1.AddressLabel.Text = Trim(HEAD0(2).textdata0)
+        Form1.CityPostLabel.Text = Trim(HEAD0(3).textdata0)
+        Form1.PhoneLabel.Text = Trim(HEAD0(4).textdata0)
+        Form1.ABNLabel.Text = Trim(HEAD0(5).textdata0)
+        Form1.EmailLabel.Text = Trim(HEAD0(6).textdata0)
+        Form1.Spare1Label.Text = Trim(HEAD0(7).textdata0)
+        Form1.Spare2Label.Text = Trim(HEAD0(8).textdata0)
+        Form1.BizPic.Image = My.Resources.white
+        Form1.BizPic.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(NetPath & "lheadpic-" & computer & ".jpg")))
+        LogoImage = My.Resources.white
+        If Trim(HEAD0(17).textdata0) <> "" Then LogoImage = Image.FromStream(New MemoryStream(File.ReadAllBytes(NetPath & Trim(HEAD0(17).textdata0))))
+    End Sub
+
+    Public Sub PrintLetterhead(ByVal e As Object)
+        Dim M As Integer
+        On Error GoTo L0
+        If Val(HEAD0(17).width0) < 1 Then HEAD0(17).width0 = "5"
+        If Val(HEAD0(17).height0) < 1 Then HEAD0(17).height0 = "5"
+        PrintImage(e, LogoImage, Val(Trim(HEAD0(17).leftpos0)), Val(Trim(HEAD0(17).toppos0)), Val(Trim(HEAD0(17).width0)), Val(Trim(HEAD0(17).height0)))
+        For M = 1 To 8
+            PFontName = Trim(HEAD0(M).fontname0)
+            PFontSize = Val(Trim(HEAD0(M).sizenum0))
+            If PFontSize = 0 Then PFontSize = 8
+            PFontBold = Val(Trim(HEAD0(M).boldtype0)) = 1
+            PFontItalic = Val(Trim(HEAD0(M).ittype0)) = 1
+            PFontUnderline = Val(Trim(HEAD0(M).underline0)) = 1
+            PForeColor = Color.FromName(Trim(HEAD0(M).colorname0))
+            PrintText(e, Trim(HEAD0(M).textdata0), Val(HEAD0(M).leftpos0), Val(HEAD0(M).toppos0), True)
+        Next
+        PForeColor = Color.Black
+        Exit Sub
+L0:
+        MsgBox(" Error in Letter Head " & Str(Err().Number) & Err().Description)
+        PForeColor = Color.Black
+    End Sub
+
+    ''' <summary>
+    ''' Mails message1 through EmailForm: to the software supplier (Emailanytag 0) or to whoever the
+    ''' user types (1). A failed send reopens the dialog; a copy goes to the sender when ticked.
+    ''' </summary>
+    Public Sub EmailCust()
+        EmailForm.lheadCk.Visible = True
+        EmailForm.lheadCk.Checked = True
+        EmailForm.defaultbut.Visible = True
+        EmailForm.Host = Trim(pinSetup0.EmailSMTP0) + " "
+        EmailForm.From = Trim(pinSetup0.EmailAdd0) + " "
+        If Trim(pinSetup0.EmailAdd0) = "" Then EmailForm.From = Trim(HEAD0(6).textdata0)
+        If Emailanytag = 0 Then EmailForm.To = "info@ledgerapps.example" Else EmailForm.To = ""
+        EmailForm.Subject = "Mail From " + Trim(HEAD0(1).textdata0)
+        EmailForm.Message = message1
+        Dim toperson As String = ""
+        Dim tominus As String = ""
+        Do
+            EmailForm.HTMLMessage = " "
+            If Val(pinSetup0.useOutlook0) <> 0 Then GoTo OutLook
+            EmailForm.ShowDialog()
+            If EmailForm.DialogResult = DialogResult.Cancel Or EmailForm.DialogResult = DialogResult.Ignore Then
+                EmailForm.Attachments = Nothing
+                Exit Sub
+            End If
+            toperson = ""
+            tominus = ""
+            I = EmailForm.ToTxt.Text.IndexOf(",")
+            If I > 0 Then
+                tominus = EmailForm.ToTxt.Text.Substring(0, I)
+                toperson = Replace(Trim(EmailForm.ToTxt.Text.Substring(I + 1)), ",", ", ")
+            Else
+                tominus = EmailForm.ToTxt.Text
+            End If
+            If EmailForm.SendSMTPEmail(Trim(pinSetup0.EmailSMTP0), EmailForm.Message, EmailForm.HTMLMessage, EmailForm.FromTxt.Text, tominus, toperson, EmailForm.SubjectTxt.Text, EmailForm.Attachments) = EmailForm.EmailModError.None Then Exit Do
+            MsgBox("ERROR in sending mail please check the email settings", MsgBoxStyle.Critical, "EMAIL ERROR")
+            EmailForm.Message = EmailForm.MessageTxt.Text
+        Loop
+        If EmailForm.copyCk.Checked Then
+            If EmailForm.SendSMTPEmail(Trim(pinSetup0.EmailSMTP0), EmailForm.Message, EmailForm.HTMLMessage, EmailForm.FromTxt.Text, EmailForm.FromTxt.Text, " ", "(COPY) Sent: " + tominus + " / " + EmailForm.SubjectTxt.Text, EmailForm.Attachments) <> EmailForm.EmailModError.None Then
+                MsgBox("ERROR in sending email 'COPY' please check the email settings", MsgBoxStyle.Critical, "EMAIL ERROR")
+            End If
+        End If
+        GoTo Finish
+OutLook:
+        EmailForm.Message = EmailForm.letterheadhtml()
+        EmailForm.attachLHeadFile = True
+        EmailForm.SendOutlookEmail(Trim(EmailForm.Message) + "<BR>" + message1, EmailForm.HTMLMessage, EmailForm.To, EmailForm.Subject, EmailForm.Attachments)
+Finish:
+        EmailForm.Attachments = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' Fills diaryArray0(1..endi) with the alarms of openname that are due: date and alarmtime0 not
+    ''' later than now, and diarynum0 above 0 (0 = stopped, or open in Alarm.exe). Recnum0 is set to
+    ''' the record number.
+    ''' </summary>
+    Public Sub LOADDiaryFile(ByVal openname As String, ByRef endi As Integer, ByVal ln As Integer)
+        Dim rec As alarmRec
+        Dim due As DateTime
+        Dim f As Integer = FreeFile()
+        endi = 0
+        If Not File.Exists(openname) Then Exit Sub
+        FileOpen(f, openname, OpenMode.Random, OpenAccess.Read, OpenShare.Shared, ln)
+        Dim n As Integer = CInt(LOF(f) \ ln)
+        ReDim diaryArray0(n)
+        For r As Integer = 1 To n
+            FileGet(f, rec, r)
+            If Val(rec.diarynum0) > 0 AndAlso DateTime.TryParseExact(Trim(rec.year0) & Format(Val(rec.month0), "00") & Format(Val(rec.day0), "00") & Trim(rec.alarmtime0), "yyyyMMddHH:mm", Nothing, Globalization.DateTimeStyles.None, due) AndAlso due <= Now Then
+                endi += 1
+                rec.Recnum0 = r.ToString
+                diaryArray0(endi) = rec
+            End If
+        Next
+        FileClose(f)
+    End Sub
+End Module

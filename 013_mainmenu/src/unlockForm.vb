@@ -98,6 +98,7 @@ Public Class unlockForm
             prefix = Trim(Mid(prefix & "  ", prefix.LastIndexOf("-") + 2, 2))
         End If
         If UCase(Trim(Utilfile0.serialNum0)) = "TRIAL" Then prefix = ""
+        PUP(Mid(Utilfile0.serialNum0, 1, 3), d, 5)
         ' Val of a non-numeric d is 0. "45" shows as "D45" and anything from 101 up shows as
         ' "D99+".
         If Val(d) < 101 Then
@@ -115,7 +116,6 @@ Public Class unlockForm
         codeLabel.Text = "V" & ver & "/" & Mid(Utilfile0.serialNum0, 3, 2) & ExpMods & " - " & prefix & " - " & code & " - " & ok
         snBox.Text = Utilfile0.serialNum0
         snLabel.Text = Utilfile0.serialNum0
-        PUP(Mid(Utilfile0.serialNum0, 1, 3), d, 5)
         ' Above 32 the box shows unlocked. Otherwise it is cleared for entry.
         If Val(d) > 32 Then
             unlockBox.Text = " UNLOCKED"
@@ -147,7 +147,7 @@ Public Class unlockForm
         End If
         saveNoPath("Util.fil", 0, 1, 2, utln)
         d = "0"
-        PUP(Mid(Utilfile0.serialNum0, 1, 3), UCase(Trim(unlockBox.Text)), 3)
+        d = UCase(Trim(unlockBox.Text)) : PUP(Mid(Utilfile0.serialNum0, 1, 3), d, 3)
         ' An empty d stops before EmgNum0 or either file is updated.
         If d = "" Then Exit Sub
         PUP(Mid(Utilfile0.serialNum0, 1, 3), d, 5)

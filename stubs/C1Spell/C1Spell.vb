@@ -2,7 +2,9 @@
 ' Only the members the suite calls. Spelling is done for real by WeCantSpell.Hunspell with Debian's
 ' en_AU Hunspell dictionary (package hunspell-en-au) plus the words of CustomDictFiles (one a line).
 ' Each unknown word is shown in a small dialog (change / ignore / cancel).
-' CheckTyping checks a box's text when the user leaves it and writes the result back.
+' CheckTyping checks a box's text when the user leaves it and writes the result back. MainDictFile,
+' when it names a .dic file with its .aff beside it, replaces the en_AU dictionary. The underline
+' colour and the help and option buttons are held only.
 Imports System.ComponentModel
 Imports System.Text.RegularExpressions
 Imports WeCantSpell.Hunspell
@@ -25,7 +27,7 @@ Namespace C1.Win.C1Spell
     Public Class C1Spell
         Inherits Component
 
-        Public Const DefaultDict As String = "/usr/share/hunspell/en_AU.dic"
+        Private Const DefaultDict As String = "/usr/share/hunspell/en_AU.dic"
         Private Shared Lists As New Dictionary(Of String, WordList)
         Private ReadOnly Ignored As New HashSet(Of String)
         Private ReadOnly Watched As New HashSet(Of Control)

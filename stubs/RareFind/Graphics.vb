@@ -57,7 +57,6 @@ Namespace RareFind.DigitalDocumentCreation
         Public Sub BeginPage()
             If Page IsNot Nothing Then EndPage()
             Page = New Bitmap(PageW * Dpi \ 100, PageH * Dpi \ 100)
-            Page.SetResolution(100, 100) ' so a unit is 1/100 inch, as on a printer page
             G = System.Drawing.Graphics.FromImage(Page)
             G.Clear(Color.White)
             G.ScaleTransform(Dpi / 100, Dpi / 100)
@@ -94,11 +93,15 @@ Namespace RareFind.DigitalDocumentCreation
 
         ' Drawing, as on System.Drawing.Graphics.
         Public Sub DrawString(s As String, font As Font, brush As Brush, x As Single, y As Single)
-            G.DrawString(s, font, brush, x, y)
-            If Not String.IsNullOrEmpty(s) Then Texts(Texts.Count - 1).Add(New TextRun With {.X = x, .Y = y, .H = font.GetHeight(G), .S = s})
+            Using f = Units(font)
+                G.DrawString(s, f, brush, x, y)
+                If Not String.IsNullOrEmpty(s) Then Texts(Texts.Count - 1).Add(New TextRun With {.X = x, .Y = y, .H = f.GetHeight(G), .S = s})
+            End Using
         End Sub
         Public Function MeasureString(s As String, font As Font) As SizeF
-            Return G.MeasureString(s, font)
+            Using f = Units(font)
+                Return G.MeasureString(s, f)
+            End Using
         End Function
         Public Sub DrawLine(pen As Pen, x1 As Single, y1 As Single, x2 As Single, y2 As Single)
             G.DrawLine(pen, x1, y1, x2, y2)
@@ -112,6 +115,11 @@ Namespace RareFind.DigitalDocumentCreation
         Public Sub DrawImage(img As Image, x As Single, y As Single, w As Single, h As Single)
             If img IsNot Nothing Then G.DrawImage(img, x, y, w, h)
         End Sub
+
+        ''' <summary>The font sized in page units (hundredths of an inch), whatever the bitmap's dpi.</summary>
+        Private Shared Function Units(font As Font) As Font
+            Return New Font(font.FontFamily, font.SizeInPoints * 100 / 72, font.Style, GraphicsUnit.Pixel)
+        End Function
 
         Private Function Settings() As Main
             Select Case SelectedFormat

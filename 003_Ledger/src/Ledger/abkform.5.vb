@@ -158,7 +158,7 @@ Partial Public Class abkform
         Me.Cursor = Cursors.WaitCursor
         ' Str puts a leading space on positive numbers, hence LTrim. "0" & "5" gives "05", and "0"
         ' & "10" gives "10" after Right 2. Month 13 rolls over to "01" of the next year.
-        datemonth0 = Right("0" & LTrim(Str(Val(datemonth0) + 1)), 2)
+        datemonth0 = Microsoft.VisualBasic.Right("0" & LTrim(Str(Val(datemonth0) + 1)), 2)
         If Val(datemonth0) > 12 Then
             dateyear0 = LTrim(Str(Val(dateyear0) + 1))
             datemonth0 = "01"
@@ -173,7 +173,7 @@ Partial Public Class abkform
     Private Sub dateMdnbut_Click(sender As Object, e As EventArgs) Handles dateMdnbut.Click
         Me.Cursor = Cursors.WaitCursor
         ' Month "01" minus 1 gives "00". That is below 1, so it becomes "12" of the previous year.
-        datemonth0 = Right("0" & LTrim(Str(Val(datemonth0) - 1)), 2)
+        datemonth0 = Microsoft.VisualBasic.Right("0" & LTrim(Str(Val(datemonth0) - 1)), 2)
         If Val(datemonth0) < 1 Then
             dateyear0 = LTrim(Str(Val(dateyear0) - 1))
             datemonth0 = "12"
@@ -228,9 +228,9 @@ Partial Public Class abkform
         If Val(bank0(banknum).reconlock0) <> 0 Then
             ' Right("0" & Str(n), 2) gives "12" for 12 but " 5" for 5, because Str keeps its
             ' leading space. The type-ahead search trims that space before matching.
-            banklist.Items.Item(banklistindex).Text = Right("0" & Str(banknum), 2) & " - " & Trim(bank0(banknum).bankname0) & " (locked) "
+            banklist.Items.Item(banklistindex).Text = Microsoft.VisualBasic.Right("0" & Str(banknum), 2) & " - " & Trim(bank0(banknum).bankname0) & " (locked) "
         Else
-            banklist.Items.Item(banklistindex).Text = Right("0" & Str(banknum), 2) & " - " & Trim(bank0(banknum).bankname0)
+            banklist.Items.Item(banklistindex).Text = Microsoft.VisualBasic.Right("0" & Str(banknum), 2) & " - " & Trim(bank0(banknum).bankname0)
         End If
         ' Writes back only this bank's record of the 40 in bank.fil.
         saveone("bank.fil", 40, banknum, 8, bkln)
@@ -254,11 +254,11 @@ Partial Public Class abkform
         LOADFile("bank.fil", 40, 8, bkln)
         For I = 1 To 40
             If Val(bank0(I).reconlock0) <> 0 Then
-                Dim objData As ListViewItem = banklist.Items.Add(Right("0" & Str(I), 2) & " - " & Trim(bank0(I).bankname0) & " (locked) ")
+                Dim objData As ListViewItem = banklist.Items.Add(Microsoft.VisualBasic.Right("0" & Str(I), 2) & " - " & Trim(bank0(I).bankname0) & " (locked) ")
                 objData.BackColor = Color.LightSalmon
                 objData = Nothing
             Else
-                Dim objData As ListViewItem = banklist.Items.Add(Right("0" & Str(I), 2) & " - " & Trim(bank0(I).bankname0))
+                Dim objData As ListViewItem = banklist.Items.Add(Microsoft.VisualBasic.Right("0" & Str(I), 2) & " - " & Trim(bank0(I).bankname0))
                 objData.BackColor = Color.LemonChiffon
                 objData = Nothing
             End If
@@ -288,10 +288,10 @@ Partial Public Class abkform
             bank0(banknum).reconlock0 = "1"
         End If
         If Val(bank0(banknum).reconlock0) <> 0 Then
-            banklist.Items.Item(banklistindex).Text = Right("0" & Str(banknum), 2) & " - " & Trim(bank0(banknum).bankname0) & " (locked) "
+            banklist.Items.Item(banklistindex).Text = Microsoft.VisualBasic.Right("0" & Str(banknum), 2) & " - " & Trim(bank0(banknum).bankname0) & " (locked) "
             banklist.Items.Item(banklistindex).BackColor = Color.LightSalmon
         Else
-            banklist.Items.Item(banklistindex).Text = Right("0" & Str(banknum), 2) & " - " & Trim(bank0(banknum).bankname0)
+            banklist.Items.Item(banklistindex).Text = Microsoft.VisualBasic.Right("0" & Str(banknum), 2) & " - " & Trim(bank0(banknum).bankname0)
             banklist.Items.Item(banklistindex).BackColor = Color.LemonChiffon
         End If
         saveone("bank.fil", 40, banknum, 8, bkln)
@@ -353,7 +353,7 @@ RedoandBack:
         banklist.BeginUpdate()
         H = -1
         For I = H + 1 To banklist.Items.Count - 1
-            If Left(Trim(banklist.Items(I).Text) & Space(30), Len(keysfind)) = keysfind Then H = I : result = I : Exit For
+            If Microsoft.VisualBasic.Left(Trim(banklist.Items(I).Text) & Space(30), Len(keysfind)) = keysfind Then H = I : result = I : Exit For
         Next
         banklist.Items(result).Focused = True : banklist.Items(result).Selected = True
         banklist.EndUpdate() : banklist.Focus() : banklist.EnsureVisible(result)

@@ -2,7 +2,7 @@ Namespace Ledger
 Partial Public Class catform
     Inherits System.Windows.Forms.Form
 
-    Dim sort%, listindex%, catlisttype%
+    Dim sort%
 
     Private Sub catsave()
         If Trim(catnamebox.Text) = "" Then
@@ -20,7 +20,7 @@ Partial Public Class catform
         End If
         ' The record number is zero-padded to three digits, e.g. 7 becomes "007". Right keeps only
         ' the last three, so 1234 would give "234".
-        CATREC0.catrec0 = Right("000" + Trim(Str(catnum)), 3)
+        CATREC0.catrec0 = Microsoft.VisualBasic.Right("000" + Trim(Str(catnum)), 3)
         ' Val reads only the leading number, so "12abc" stores "12" and plain text stores "0".
         CATREC0.catper0 = Trim(Str(Val(perbox.Text)))
         CATREC0.asktax0 = asktaxBox.SelectedIndex.ToString

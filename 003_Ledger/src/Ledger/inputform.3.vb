@@ -45,7 +45,7 @@ Partial Public Class inputform
 
         temprec0.cat0 = Format(Val(catnumlabel.Text), "000")
 
-        temprec0.mon0 = Left(filedate0, 2)
+        temprec0.mon0 = Microsoft.VisualBasic.Left(filedate0, 2)
 
         ' Invoice and order are upper-cased and padded or cut to exactly 12 characters.
         temprec0.inv0 = Mid(UCase(invbox.Text) & Space(12), 1, 12)
@@ -88,11 +88,11 @@ Partial Public Class inputform
         ' falls back to the year and month taken from filedate0.
         temprec0.crdate0 = Mid(Trim(creatbox.Text), 1, 4) & Mid(Trim(creatbox.Text), 6, 2)
         If Trim(temprec0.crdate0) = "" Or Val(Mid(temprec0.crdate0, 1, 4)) < 2000 Then
-            temprec0.crdate0 = Right(filedate0, 4) & Left(filedate0, 2)
+            temprec0.crdate0 = Microsoft.VisualBasic.Right(filedate0, 4) & Microsoft.VisualBasic.Left(filedate0, 2)
             MsgBox(" Creation Date was changed to " & filedate0)
         End If
 
-        temprec0.year0 = Right(filedate0, 4)
+        temprec0.year0 = Microsoft.VisualBasic.Right(filedate0, 4)
         temprec0.bankname0 = BCaseF(Trim(bknamebox.Text))
         temprec0.branchdep0 = BCaseF(Trim(bkbranchbox.Text))
         temprec0.accountdep0 = BCaseF(Trim(bkacctbox.Text))
@@ -277,7 +277,7 @@ Partial Public Class inputform
 
         temprec0.cat0 = Trim(Format(Val(catnumlabel.Text), "#000"))
 
-        temprec0.mon0 = Left(filedate0, 2)
+        temprec0.mon0 = Microsoft.VisualBasic.Left(filedate0, 2)
         temprec0.inv0 = Mid(UCase(invbox.Text) & Space(12), 1, 12)
         temprec0.dis0 = UCase(Mid(desbox.Text, 1, 1)) & LCase(Mid(desbox.Text & Space(30), 2, 29))
         temprec0.nam0 = BCaseF(Trim(namebox.Text)) & " "
@@ -330,7 +330,7 @@ Partial Public Class inputform
             MsgBox(" Creation Date was changed to " & filedate0)
 
         End If
-        temprec0.year0 = Right(filedate0, 4)
+        temprec0.year0 = Microsoft.VisualBasic.Right(filedate0, 4)
 
         ' Bank-deposit fields are blanked at their fixed widths of 25, 28 and 28.
         temprec0.bankname0 = Space(25)

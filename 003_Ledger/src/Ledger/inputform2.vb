@@ -121,7 +121,7 @@ Partial Public Class inputform
                 ' today's day is used.
                 If Val(bankinrec0(bkrecnum).mon0) = Val(datemonth0) Then
                     daybox.Text = Format(Val(bankinrec0(bkrecnum).day0), "#00")
-                Else : daybox.Text = Format(Day(Now), "#00")
+                Else : daybox.Text = Format(DateAndTime.Day(Now), "#00")
                 End If
                 newrec = 1
             Else
@@ -129,7 +129,7 @@ Partial Public Class inputform
                 desbox.Text = ""
                 amtbox.Text = ""
                 If Trim(daybox.Text) = "" Then
-                    daybox.Text = Format(Day(Now), "#00")
+                    daybox.Text = Format(DateAndTime.Day(Now), "#00")
                 End If
             End If
             invbox.Text = ""

@@ -156,5 +156,19 @@ Namespace My.Resources
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
+
+        Friend ReadOnly Property butqg() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("butqg", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property butkey1() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("butkey1", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
     End Module
 End Namespace

@@ -1,0 +1,73 @@
+''' <summary>
+''' The five contacts of the open record (shared: 009 links this file), edited in place in
+''' contactaray0.cLine0(0..4). cindex is the slot shown (in and out); conpos names the field that
+''' gets the focus: 1 list, 2 name, 3 phone, 4 fax, 5 mobile, 6 email. The caller saves the file.
+''' </summary>
+Public Class contactform
+
+    Public cindex As Integer
+    Private shown As Integer = -1
+
+    Private Sub contactform_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Not Me.Visible Then Exit Sub
+        If contactaray0.cLine0 Is Nothing Then ReDim contactaray0.cLine0(4)
+        If cindex < 0 Or cindex > 4 Then cindex = 0
+        shown = -1
+        FillList()
+        slotList.SelectedIndex = cindex
+        ShowSlot(cindex)
+        Dim f() As Control = {slotList, slotList, nameBox, phBox, faxBox, mobBox, emailBox}
+        If conpos >= 1 And conpos <= 6 Then Me.ActiveControl = f(conpos)
+    End Sub
+
+    Private Sub FillList()
+        slotList.Items.Clear()
+        For n As Integer = 0 To 4
+            slotList.Items.Add((n + 1) & "  " & Trim(contactaray0.cLine0(n).contactname0))
+        Next
+    End Sub
+
+    Private Sub ShowSlot(ByVal n As Integer)
+        Dim c As contactline = contactaray0.cLine0(n)
+        nameBox.Text = Trim(c.contactname0)
+        positionBox.Text = Trim(c.cposition0)
+        phBox.Text = Trim(c.cph0)
+        faxBox.Text = Trim(c.cfax0)
+        mobBox.Text = Trim(c.cMOB0)
+        emailBox.Text = Trim(c.cemail0)
+        invoiceCk.Checked = (c.ctype0 = "1")
+        linkBox.Text = Trim(c.cemaillink0)
+        shown = n
+    End Sub
+
+    ''' <summary>Writes the boxes back into the slot shown.</summary>
+    Public Sub KeepSlot()
+        If shown < 0 Then Exit Sub
+        contactaray0.cLine0(shown).contactname0 = nameBox.Text
+        contactaray0.cLine0(shown).cposition0 = positionBox.Text
+        contactaray0.cLine0(shown).cph0 = phBox.Text
+        contactaray0.cLine0(shown).cfax0 = faxBox.Text
+        contactaray0.cLine0(shown).cMOB0 = mobBox.Text
+        contactaray0.cLine0(shown).cemail0 = emailBox.Text
+        contactaray0.cLine0(shown).ctype0 = IIf(invoiceCk.Checked, "1", "0")
+        contactaray0.cLine0(shown).cemaillink0 = linkBox.Text
+        If Trim(contactaray0.cLine0(shown).ctag0) = "" Then contactaray0.cLine0(shown).ctag0 = " "
+    End Sub
+
+    Private Sub slotList_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles slotList.SelectedIndexChanged
+        If slotList.SelectedIndex < 0 Or slotList.SelectedIndex = shown Then Exit Sub
+        KeepSlot()
+        Dim n As Integer = slotList.SelectedIndex
+        slotList.Items(shown) = (shown + 1) & "  " & Trim(contactaray0.cLine0(shown).contactname0)
+        cindex = n
+        ShowSlot(n)
+    End Sub
+
+    Private Sub exitbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles exitbut.Click, okbut.Click
+        KeepSlot()
+        cindex = shown
+        Me.DialogResult = DialogResult.OK
+        Me.Hide()
+    End Sub
+
+End Class

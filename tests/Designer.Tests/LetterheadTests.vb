@@ -1,0 +1,208 @@
+Imports System.Drawing
+Imports System.Drawing.Printing
+Imports System.Reflection
+
+''' <summary>
+''' The Designer's jobs, driven through its own Letterhead form (the default instance the start
+''' creates), its handlers and mod_head/rwmod, in a working folder of the tests' own.
+''' </summary>
+Public Class LetterheadTests
+    Private ReadOnly dir As String = RunningProgram.NewWorkFolder()
+
+    Private Shared ReadOnly Property Form As Letterhead
+        Get
+            Return Global.Designer.My.MyProject.Forms.Letterhead
+        End Get
+    End Property
+
+    Private Shared Function Handler(ByVal name As String, ParamArray args() As Object) As Object
+        Return GetType(Letterhead).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(Form, args)
+    End Function
+
+    ''' <summary>Writes slot n's lhead file through rwmod, with line 1 = name.</summary>
+    Private Shared Sub WriteSlot(ByVal n As Integer, ByVal name As String)
+        NetPath = "company1/"
+        For r As Integer = 1 To 18
+            HEAD0(r) = New head
+        Next
+        HEAD0(1).textdata0 = name
+        For r As Integer = 1 To 18
+            saveone("lhead" & n & ".fil", 18, r, 5, 192)
+        Next
+    End Sub
+
+    ''' <summary>Opens the Letterhead on this folder as the start does (VisibleChanged loads it).</summary>
+    Private Sub Open(Optional ByVal name As String = "Acme Plumbing")
+        ChDir(dir)
+        WriteSlot(1, name)
+        If Form.Visible Then Form.Hide()
+        Form.Show()
+        Application.DoEvents()
+    End Sub
+
+    Private Function Saved(ByVal file As String) As String
+        Return IO.File.ReadAllText(Path.Combine(dir, "company1", file))
+    End Function
+
+    Private Shared Function NotBlank(ByVal bmp As Bitmap) As Boolean
+        For x As Integer = 0 To bmp.Width - 1 Step 3
+            For y As Integer = 0 To bmp.Height - 1 Step 3
+                If bmp.GetPixel(x, y).GetBrightness() < 0.5 Then Return True
+            Next
+        Next
+        Return False
+    End Function
+
+    Private Shared Sub SavePins(ByVal master As String)
+        pinSetup0 = New pinSetup With {.pinMaster0 = master, .letterheadnum0 = "1"}
+        saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
+    End Sub
+
+    <Fact>
+    Public Sub LoadShowsTheSlotAndPutsAnOutOfRangeLetterheadNumberBackToOne()
+        UI.Run(Sub()
+                   ChDir(dir)
+                   NetPath = "company1/"
+                   pinSetup0 = New pinSetup With {.letterheadnum0 = "7"}
+                   saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
+                   headnum = 3
+                   Open("Smith & Sons")
+                   Assert.Equal(1, headnum)
+                   Assert.Equal("Smith & Sons", Form.NameBox.Text)
+                   Assert.Equal("Smith & Sons", Form.NameDisplayLabel.Text.Trim())
+                   pinSetup0 = New pinSetup
+                   loadone("pinSetup1.fil", 0, 1, 26, pinsetupln)
+                   Assert.Equal("1", pinSetup0.letterheadnum0)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TypingALineUpdatesItsRecordAndTheDisplay()
+        UI.Run(Sub()
+                   Open()
+                   Form.AddressBox.Text = "12 High St"
+                   Handler("NameBox_KeyUp", Form.AddressBox, New KeyEventArgs(Keys.T))
+                   Assert.Equal("12 High St", Trim(HEAD0(2).textdata0))
+                   Assert.Equal("12 High St", Form.AddressDisplayLabel.Text.Trim())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F9TogglesPaymentOptionOneAndItsTextIsKept()
+        UI.Run(Sub()
+                   Open()
+                   Dim was As Boolean = Form.Pay1Check.Checked
+                   GetType(Control).GetMethod("OnKeyUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form, {New KeyEventArgs(Keys.F9)})
+                   Assert.NotEqual(was, Form.Pay1Check.Checked)
+                   Assert.Equal(If(was, "0", "1"), HEAD0(13).boldtype0)
+                   Form.Pay1Box1.Text = "Cheques payable to"
+                   Handler("SavePayText")
+                   Assert.StartsWith("Cheques payable to", HEAD0(9).textdata0)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AlignmentAndUnderlineFlagsGoToTheLogoRecord()
+        UI.Run(Sub()
+                   Open()
+                   Form.PrintAlignCheck.Checked = False
+                   Form.PrintAlignCheck.Checked = True
+                   Assert.Equal("1", HEAD0(17).boldtype0)
+                   Assert.Equal(CStr(Form.TaxInvoiceDisplayLabel.Left), Trim(HEAD0(1).width0))
+                   Form.UnderlineCheck.Checked = False
+                   Form.UnderlineCheck.Checked = True
+                   Assert.Equal("1", HEAD0(17).underline0)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingAnotherSlotSavesTheOneLeftAndLoadsTheNew()
+        UI.Run(Sub()
+                   ChDir(dir)
+                   WriteSlot(2, "Slot Two")
+                   Open("Slot One")
+                   Form.NameBox.Text = "Slot One Edited"
+                   Handler("NameBox_KeyUp", Form.NameBox, New KeyEventArgs(Keys.D))
+                   Form.headopt2.Checked = True
+                   Assert.Equal(2, headnum)
+                   Assert.Equal("Slot Two", Form.NameBox.Text)
+                   Assert.StartsWith("Slot One Edited", Saved("lhead1.fil"))
+                   Form.headopt1.Checked = True
+                   Assert.Equal("Slot One Edited", Form.NameBox.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SaveAsThisComputersLetterheadWritesTheFilesAndPictures()
+        UI.Run(Sub()
+                   Open()
+                   Form.NameBox.Text = "Saved Name Pty Ltd"
+                   Handler("NameBox_KeyUp", Form.NameBox, New KeyEventArgs(Keys.D))
+                   UI.Answer("Yes")
+                   Handler("SaveAll", 1)
+                   Assert.StartsWith("Saved Name Pty Ltd", Saved("lhead1.fil"))
+                   Assert.StartsWith("Saved Name Pty Ltd", Saved("lhead-1.fil"))
+                   For Each pic As String In {"lheadpic1.jpg", "lheadpic-1.jpg", "lheadpic.jpg", "lheadpic1.bmp", "lheadpic-1.bmp", "lheadpic.bmp"}
+                       Using b As New Bitmap(Path.Combine(dir, "company1", pic))
+                           Assert.True(NotBlank(b), pic)
+                       End Using
+                   Next
+                   Using b As New Bitmap(Path.Combine(dir, "company1", "lheadpic1.jpg"))
+                       Assert.Equal(New Size(650, 165), b.Size)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintSendsTheLetterheadPageToThePrinter()
+        UI.Run(Sub()
+                   Open("Printed Pty Ltd")
+                   Dim preview As New PreviewPrintController
+                   Form.PrintDocument1.PrintController = preview
+                   UI.Answer("Yes", "Printbut")
+                   Form.PrintBut.PerformClick()
+                   Dim pages = preview.GetPreviewPageInfo()
+                   Assert.Single(pages)
+                   Assert.True(NotBlank(New Bitmap(pages(0).Image)))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExportAsPdfWritesAPdfIntoDocuments()
+        UI.Run(Sub()
+                   Open()
+                   Directory.CreateDirectory(Path.Combine(dir, "documents"))
+                   UI.Answer("No", "Exportbut", "pdfbut")
+                   Form.PrintBut.PerformClick()
+                   Assert.StartsWith("%PDF", File.ReadAllText(Path.Combine(dir, "documents", "BWlist1.PDF")))
+                   Assert.False(File.Exists(Path.Combine(dir, "documents", "BWlist1.DOC")))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PinNumbersNeedTheMasterPinAndSaveWhatIsTyped()
+        UI.Run(Sub()
+                   Open()
+                   SavePins("1234")
+                   UI.Answer("PasswordForm", Sub(f)
+                                                 f.Controls.Find("PasswordBox", True)(0).Text = "9999"
+                                                 UI.Click(f, "OK_Button")
+                                             End Sub)
+                   Form.PinNumbersBut.PerformClick()
+                   Assert.Equal(0, password)
+                   UI.Answer("PasswordForm", Sub(f)
+                                                 f.Controls.Find("PasswordBox", True)(0).Text = "1234"
+                                                 UI.Click(f, "OK_Button")
+                                             End Sub)
+                   UI.Answer("PINDialog", Sub(f)
+                                              f.Controls.Find("BackupBox", True)(0).Text = "2468"
+                                              UI.Click(f, "OK_Button")
+                                          End Sub)
+                   Form.PinNumbersBut.PerformClick()
+                   pinSetup0 = New pinSetup
+                   loadone("pinSetup1.fil", 0, 1, 26, pinsetupln)
+                   Assert.Equal("2468", Trim(pinSetup0.pinBackup0))
+                   Assert.Equal("1234", Trim(pinSetup0.pinMaster0))
+               End Sub)
+    End Sub
+End Class

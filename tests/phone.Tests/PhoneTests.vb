@@ -1,0 +1,209 @@
+Imports System.Drawing.Printing
+
+''' <summary>
+''' The phone book's jobs, run in-process on its own forms and modules over data made in a temporary
+''' working folder (Util.fil naming company1, which holds catnames.fil, the settings and the name files).
+''' </summary>
+<Collection("phone")>
+Public Class PhoneTests
+    Implements IDisposable
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "phone" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly closer As New Timer With {.Interval = 200}
+
+    Public Sub New()
+        Directory.CreateDirectory(Path.Combine(dir, "company1"))
+        ChDir(dir)
+        File.WriteAllText("company1/catnames.fil", "")
+        Utilfile0.serialNum0 = "" : Utilfile0.ComputerNum0 = "1" : Utilfile0.CompanyNum0 = "1" : Utilfile0.memoCompanyNum0 = "1"
+        Utilfile0.Bname10 = "My Business" : Utilfile0.Bpath10 = "company1/"
+        FileOpen(1, "Util.fil", OpenMode.Random, , , utln) : FilePut(1, Utilfile0, 1) : FileClose(1)
+        NetPath = "company1/"
+        For Each f As String In {"PhSetup.fil", "PhSetup1.fil", "invSetup.fil", "invSetup1.fil"}
+            File.WriteAllText("company1/" & f, Space(2048))
+        Next
+        Add("Anamedata.bw3", 1, "", "", "", "", "", "0")
+        Add("Anamedata.bw3", 2, "Smith", "John", "12 High St", "2000", "john@smith.com.au", "0", "250")
+        Add("Anamedata.bw3", 3, "Brown Plumbing", "", "5 Pipe Rd", "2150", "", "0")
+        Add("Anamedata.bw3", 4, "Archer", "Tom", "9 Bow Lane", "3000", "tom@archer.net", "1")
+        Add("Snamedata.bw3", 1, "", "", "", "", "", "0")
+        Add("Snamedata.bw3", 2, "Acme Supplies", "", "1 Factory St", "2300", "sales@acme.com.au", "0")
+        tagCompany = 0 : CUSTfindList = 0 : subfind = 0 : custendi = 0 : csort = 1
+        ' Message boxes are answered (closed) so that no test waits on one.
+        AddHandler closer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms
+                                        If f.GetType().Name.Contains("MessageBox") Or TypeOf f Is PrintPreviewDialog Then f.Close() : Exit For
+                                    Next
+                                End Sub
+        closer.Start()
+    End Sub
+
+    Private Sub Add(file As String, n As Integer, name As String, first As String, add As String, post As String, email As String, deact As String, Optional points As String = "0")
+        ClearcustRecord()
+        custrec0.custnum0 = Format(n, "00000") : custrec0.name0 = name : custrec0.first0 = first : custrec0.add0 = add
+        custrec0.city0 = "Sydney" : custrec0.post0 = post : custrec0.email0 = email : custrec0.deActive0 = deact : custrec0.pointBAL0 = points
+        saveone(file, 0, n, 10, custln)
+    End Sub
+
+    Private Function Shown() As custForm
+        Dim f As custForm = Phone.My.MyProject.Forms.custForm
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Private Function Listed() As String
+        Dim s As String = ""
+        For i As Integer = 1 To custtempendi
+            s &= Trim(custtemparay0(i).name0) & ";"
+        Next
+        Return s
+    End Function
+
+    Private Function Pages(f As custForm, doc As Integer) As Integer
+        Dim pc As New PreviewPrintController
+        f.PrintDocument1.PrintController = pc
+        f.doctype = doc : J = 0 : pageNum = 1
+        f.PrintDocument1.Print()
+        Return pc.GetPreviewPageInfo().Length
+    End Function
+
+    <Fact>
+    Public Sub StartLoadsBothNameFilesAndListsActiveContactsByName()
+        Dim f As custForm = Shown()
+        Assert.Contains("Phone Book - My Business", f.Text)
+        Assert.Equal(4, custendi)
+        ' Archer is deactivated and hidden; the list is sorted by name.
+        Assert.Equal("Acme Supplies;Brown Plumbing;Smith;", Listed())
+    End Sub
+
+    <Fact>
+    Public Sub FindModesFilterByTextLettersTypeAndEmail()
+        Dim f As custForm = Shown()
+        f.findBut.PerformClick()
+        f.finduntickBut.PerformClick() : f.NameCk.Checked = True
+        f.findTextBox.Text = "plumb" : f.findOkBut.PerformClick()
+        Assert.Equal(2, CUSTfindList) : Assert.Equal("Brown Plumbing;", Listed())
+        f.findBut.PerformClick() : f.findTextBox.Text = "" : f.findLetBox.Text = "as" : f.findOkBut.PerformClick()
+        Assert.Equal(3, CUSTfindList) : Assert.Equal("Acme Supplies;Smith;", Listed())
+        ' Within those results only the customers.
+        f.findBut.PerformClick() : f.findLetBox.Text = "" : f.custOpt.Checked = True : f.SubFindBut.PerformClick()
+        Assert.Equal(4, CUSTfindList) : Assert.Equal("Smith;", Listed())
+        f.findBut.PerformClick() : f.allOpt.Checked = True : f.withAddCk.Checked = True : f.findOkBut.PerformClick()
+        Assert.Equal("Brown Plumbing;", Listed())
+        f.findBut.PerformClick() : f.withAddCk.Checked = False : f.emCk.Checked = True : f.findOkBut.PerformClick()
+        Assert.Equal("Acme Supplies;Smith;", Listed())
+        f.findBut.PerformClick() : f.findsavebut.PerformClick() : f.FindExitBut.PerformClick()
+        loadone("PhSetup1.fil", 0, 1, 7, compsetupln)
+        Assert.Equal("1", CompSetup0.findName0) : Assert.Equal("0", CompSetup0.findAddress0)
+    End Sub
+
+    <Fact>
+    Public Sub NewContactTakesTheNextRecordAndChangeSavesIt()
+        Dim f As custForm = Shown()
+        Dim endi As Integer = custendi, rec As Integer
+        Savenewcust("Anamedata.bw3", endi, rec, custln)
+        Assert.Equal(5, rec)
+        loadone("Anamedata.bw3", 0, 5, 10, custln)
+        Assert.Equal("NEW NAME", Trim(custrec0.name0))
+        Dim inp As New custInputForm
+        inp.Show() : Application.DoEvents()
+        inp.namebox.Text = "Zed Electrics" : inp.memoBox.Text = "call after 3" : inp.okbut.PerformClick()
+        loadone("Anamedata.bw3", 0, 5, 10, custln)
+        Assert.Equal("Zed Electrics", Trim(custrec0.name0))
+        Assert.Equal("0", custrec0.locktag0)
+        loadone("ANameMemo.bw1", 0, 5, 11, 256)
+        Assert.Equal("call after 3", Trim(memo0.TextMemo0))
+        f.refreshBut.PerformClick()
+        Assert.Contains("Zed Electrics;", Listed())
+        inp.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub PrintListRunsToASecondPageForALongList()
+        For n As Integer = 3 To 90
+            Add("Snamedata.bw3", n, "Supplier " & n, "", "Road " & n, "2000", "", "0")
+        Next
+        Dim f As custForm = Shown()
+        CNT = 0 : P = 3
+        ' 91 suppliers at two lines each: about 32 to a page.
+        Assert.Equal(3, Pages(f, 2))
+    End Sub
+
+    <Fact>
+    Public Sub StickersFillFromTheSelectionAndBreakPages()
+        Dim f As custForm = Shown()
+        f.selectAllBut.PerformClick()
+        Phone.My.MyProject.Forms.Stickerform.HeightBox.Text = "140" : Phone.My.MyProject.Forms.Stickerform.NumColumnsBox.Text = "1"
+        Phone.My.MyProject.Forms.Stickerform.Show()
+        Phone.My.MyProject.Forms.Stickerform.printBut.PerformClick()
+        Assert.Equal(3, stickercount)
+        Assert.Equal("Brown Plumbing", Sticker0(2).name0)
+        ' 140 mm stickers, one a row: two fit a 297 mm page.
+        Assert.Equal(2, Pages(f, 3))
+    End Sub
+
+    <Fact>
+    Public Sub LettersPrintOnePagePerSelectedContact()
+        Dim f As custForm = Shown()
+        f.selectAllBut.PerformClick()
+        f.letterbut.PerformClick()
+        f.greetCk.Checked = True : f.greetwordBox.Text = "Dear" : f.showpointsCk.Checked = True
+        f.PointsOverBox.Text = "100" : f.PerdollarBox.Text = "10"
+        Assert.Equal(3, Pages(f, 4))
+        f.saveBut.PerformClick()
+        loadone("PhSetup1.fil", 0, 1, 7, compsetupln)
+        Assert.Equal("Dear", Trim(CompSetup0.greetWord0)) : Assert.Equal("1", CompSetup0.showPoints0)
+    End Sub
+
+    <Fact>
+    Public Sub ExportWritesTheListedContacts()
+        Dim f As custForm = Shown()
+        f.exportPanel.Visible = True
+        f.filebox.Text = Path.Combine(dir, "out.csv") : f.commaOpt.Checked = True : f.headck.Checked = True
+        f.doExportBut.PerformClick()
+        Dim lines() As String = File.ReadAllLines(Path.Combine(dir, "out.csv"))
+        Assert.Equal(4, lines.Length)
+        Assert.StartsWith("Number,Name,First", lines(0))
+        Assert.StartsWith("3,Brown Plumbing,,", lines(2))
+    End Sub
+
+    <Fact>
+    Public Sub ImportAppendsMappedRecordsAndUndoRestores()
+        File.WriteAllText("in.txt", "Name,First,Street,Town" & vbCrLf & "jones,amy,3 sea st,bondi" & vbCrLf & "KELLY,ned,1 gaol rd,beechworth" & vbCrLf & Space(40))
+        Dim imp As Importform = Phone.My.MyProject.Forms.Importform
+        imp.Show() : Application.DoEvents()
+        imp.FromFileBox.Text = "in.txt" : imp.commaOpt.Checked = True : imp.FieldsBox.Text = "4"
+        imp.nameRecBox.Text = "1" : imp.firstRecBox.Text = "2" : imp.Add1RecBox.Text = "3" : imp.City1RecBox.Text = "4"
+        imp.AddcustomerOpt.Checked = True
+        FileCopy("company1/Anamedata.bw3", "company1/ANameUNDO.bw3")
+        Loadimportdata("in.txt", "Anamedata.bw3", CNT, 4, 44)
+        loadone("Anamedata.bw3", J, 1, 0, custln)
+        Assert.Equal(7, J)
+        loadone("Anamedata.bw3", 0, 7, 10, custln)
+        Assert.Equal("Kelly", Trim(custrec0.name0)) : Assert.Equal("Beechworth", Trim(custrec0.city0))
+        ' The header line is imported as a record too (it has no marker), so 3 are written.
+        Assert.Equal(3, CNT - importnum - 1)
+        imp.UndoButton.PerformClick()
+        loadone("Anamedata.bw3", J, 1, 0, custln)
+        Assert.Equal(4, J)
+        Phone.My.MyProject.Forms.Importform = Nothing
+    End Sub
+
+    <Fact>
+    Public Sub ImportIntoAnEmptyFileStartsAfterTheHeaderRecord()
+        File.WriteAllText("in.txt", "jones" & vbTab & "amy" & vbCrLf & Space(120))
+        Dim imp As Importform = Phone.My.MyProject.Forms.Importform
+        imp.nameRecBox.Text = "1" : imp.firstRecBox.Text = "2"
+        Loadimportdata("in.txt", "Snamedata2.bw3", CNT, 2, 9)
+        loadone("Snamedata2.bw3", 0, 2, 10, custln)
+        Assert.Equal("Jones", Trim(custrec0.name0))
+        Phone.My.MyProject.Forms.Importform = Nothing
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        closer.Stop()
+        Phone.My.MyProject.Forms.custForm = Nothing
+        ChDir(Path.GetTempPath())
+        Try : Directory.Delete(dir, True) : Catch : End Try
+    End Sub
+End Class
