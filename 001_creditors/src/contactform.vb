@@ -55,12 +55,14 @@ Public Class contactform
     End Sub
 
     Private Sub slotList_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles slotList.SelectedIndexChanged
-        If slotList.SelectedIndex < 0 Or slotList.SelectedIndex = shown Then Exit Sub
-        KeepSlot()
         Dim n As Integer = slotList.SelectedIndex
-        slotList.Items(shown) = (shown + 1) & "  " & Trim(contactaray0.cLine0(shown).contactname0)
-        cindex = n
+        If n < 0 Or n = shown Or shown < 0 Then Exit Sub
+        KeepSlot()
+        Dim old As Integer = shown
         ShowSlot(n)
+        cindex = n
+        slotList.Items(old) = (old + 1) & "  " & Trim(contactaray0.cLine0(old).contactname0)
+        If slotList.SelectedIndex <> n Then slotList.SelectedIndex = n
     End Sub
 
     Private Sub exitbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles exitbut.Click, okbut.Click

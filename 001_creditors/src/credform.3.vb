@@ -205,7 +205,7 @@ Partial Public Class credform
         If Val(rec0(II).Age0) > 7 And Val(rec0(II).Age0) < 15 Then age0(J).a4 += CDec(Val(rec0(II).RecTot0)) : age0(0).a4 += CDec(Val(rec0(II).RecTot0))
         If Val(rec0(II).Age0) > 14 And Val(rec0(II).Age0) < 31 Then age0(J).a5 += CDec(Val(rec0(II).RecTot0)) : age0(0).a5 += CDec(Val(rec0(II).RecTot0))
         If Val(rec0(II).Age0) > 30 Then age0(J).a6 += CDec(Val(rec0(II).RecTot0)) : age0(0).a6 += CDec(Val(rec0(II).RecTot0))
-        age0(J).a7 += CDec(Val(Trim(custaray0(J).CredLimit0)))
+        age0(J).a7 = CDec(Val(Trim(custaray0(J).CredLimit0)))
 
         age0(J).a0 += CDec(Val(rec0(II).RecTot0))
         age0(0).a0 += CDec(Val(rec0(II).RecTot0))
@@ -353,7 +353,7 @@ erro1:
             If MsgBox("It is Recommended to clear all old export and Email files before Ending Creditors" & Chr(13) & Chr(13) & "Press Yes to Clear Files", MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Remove Old Files") = vbYes Then
                 ' This deletes every file in this computer's documents folder, not just the export
                 ' and e-mail files.
-                Kill(NetPath & "documents\computer" & computer & "\*.*")
+                Kill(NetPath & "documents/computer" & computer & "/*.*")
             End If
         End If
 
@@ -455,7 +455,7 @@ erro1:
             If keysfind = "1" Then Exit Sub
             For I = 1 To ageEndi
                 'see if this customers first letters match whats typed in
-                If Strings.Right("00000" & keysfind, 5) = agetemp0(I).actnam0 Then
+                If Strings.Right("00000" & keysfind, 5) = agetemp0(I).actrecnum0 Then
                     agelistnum = I
                     repeat = 0
                     Exit For

@@ -963,6 +963,7 @@ Module creditorModule
             If AutoPayYN = 6 Then
                 ' The queue starts at index 1.
                 payendi = payendi + 1
+                If payendi > UBound(paynum) Then ReDim Preserve paynum(payendi + 100)
                 paynum(payendi) = rcnum
             End If
         End If
@@ -1166,13 +1167,20 @@ Module creditorModule
             MsgBox("No Phone Dialing Setups found" & Chr(13) & "Check Setups in Phone Book", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Phone Dialing")
             Exit Sub
         End If
-        Dim modem As New IO.Ports.SerialPort(Portnum, CInt(Val(BaudRate)), IO.Ports.Parity.None, 8)
-        modem.NewLine = Environment.NewLine
-        modem.DiscardNull = False
-        modem.Handshake = IO.Ports.Handshake.XOnXOff
-        ' The dial string ends with ";", so the modem returns to command mode after dialling. This
-        ' leaves the call on the handset and lets the modem take ATH later.
-        modem.Open()
+        Dim modem As Object
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            ' No modem on Linux: the commands go to a file named by the port setting, in the
+            ' working folder.
+            modem = New IO.StreamWriter(Portnum, True) With {.AutoFlush = True}
+        Else
+            modem = New IO.Ports.SerialPort(Portnum, CInt(Val(BaudRate)), IO.Ports.Parity.None, 8)
+            modem.NewLine = Environment.NewLine
+            modem.DiscardNull = False
+            modem.Handshake = IO.Ports.Handshake.XOnXOff
+            ' The dial string ends with ";", so the modem returns to command mode after dialling.
+            ' This leaves the call on the handset and lets the modem take ATH later.
+            modem.Open()
+        End If
         'telephone number to Dial 
         modem.WriteLine("AT&C1&D2Dt " & number & ";" & vbCrLf)
 

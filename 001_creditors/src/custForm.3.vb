@@ -167,14 +167,14 @@ printagain:
             utilform.ShowDialog() : BringToFront()
             If I = 0 Then Exit Sub
             Cursor = System.Windows.Forms.Cursors.WaitCursor
-            sexcelpath = CurDir() & "\"
+            sexcelpath = CurDir() & "/"
             Dim _RFDDC As New RareFind.DigitalDocumentCreation.Graphics()
             Dim RareGraphicsExport As New Printing.PrintGraphicsWrapper(_RFDDC)
             _RFDDC.LicenseKey = "YOUR-LICENSE-KEY"
-            If I = 1 Then _RFDDC.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.DOC
-            If I = 2 Then _RFDDC.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.JPG
-            If I = 3 Then _RFDDC.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.PDF
-            If I = 4 Then _RFDDC.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.HTM
+            If I = 3 Then _RFDDC.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.DOC
+            If I = 4 Then _RFDDC.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.JPG
+            If I = 1 Then _RFDDC.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.PDF
+            If I = 2 Then _RFDDC.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.HTM
             If I = 5 Then _RFDDC.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.XLS
             _RFDDC.SilentMode = False
             _RFDDC.ShowPropertiesDialog = True

@@ -256,9 +256,9 @@ Partial Public Class inputform
                         rec0(paynum(Q)).day0 = Val(rec0(paynum(Q)).day0) - I
                     End If
                 End If
-                ' Every 30 of repeat moves the month on by one. A repeat of 60 adds 2, and past 12
-                ' the year is raised and 12 taken off.
-                rec0(paynum(Q)).mon0 = Str(Val(rec0(paynum(Q)).mon0) + Val(rec0(paynum(Q)).repeat0) / 30)
+                ' Whole 30-day blocks become months, as autopay rolls them: 60 adds 2, 365 adds a
+                ' year below. Past 12 the year is raised and 12 taken off.
+                rec0(paynum(Q)).mon0 = Val(rec0(paynum(Q)).mon0) + (Int(Val(rec0(paynum(Q)).repeat0) / 30) Mod 12)
                 If CInt(Val(rec0(paynum(Q)).mon0)) > 12 Then
                     rec0(paynum(Q)).year0 = Val(rec0(paynum(Q)).year0) + 1
                     rec0(paynum(Q)).mon0 = Val(rec0(paynum(Q)).mon0) - 12

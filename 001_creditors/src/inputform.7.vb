@@ -243,7 +243,7 @@ Partial Public Class inputform
                         rec0(paynum(Q)).day0 = Val(rec0(paynum(Q)).day0) - I
                     End If
                 End If
-                rec0(paynum(Q)).mon0 = Str(Val(rec0(paynum(Q)).mon0) + Val(Val(rec0(paynum(Q)).repeat0)) / 30)
+                rec0(paynum(Q)).mon0 = Val(rec0(paynum(Q)).mon0) + (Int(Val(rec0(paynum(Q)).repeat0) / 30) Mod 12)
                 ' Example: a 90 day repeat from month 11 gives month 14, which becomes month 2 of
                 ' the next year.
                 If CInt(Val(rec0(paynum(Q)).mon0)) > 12 Then

@@ -58,10 +58,11 @@ Partial Public Class inputform
         LEDrec0.locktag0 = "0" '                 For 5 year lock on june 30th. rec relocked whenever altered. 
         LEDrec0.araynum0 = " "
         LEDrec0.reconDate0 = "          "
-        LEDrec0.AcctSuppNum0 = Format(custrecnum, "00000")
+        LEDrec0.AcctSuppNum0 = Format(Val(rec0(RCNUM).supplier0), "00000")
         LEDrec0.ivDaydate0 = Trim(Format(Val(rec0(RCNUM).day0), "00"))
-        ' The amount comes from the amount box as it stands now, not from the stored record.
-        LEDrec0.bulkdep0 = Trim(Format(Val(amtbox.Text), "#00000000.00")) ' amount
+        ' The amount is the amount box as it stands now; autopay, which has no box, posts the bill's
+        ' own total.
+        LEDrec0.bulkdep0 = Trim(Format(IIf(bsbstr = "Auto Deducted", Val(rec0(RCNUM).RecTot0), Val(amtbox.Text)), "#00000000.00")) ' amount
         LEDrec0.pay1tag0 = "0"
         LEDrec0.colltotrecnum0 = "     "
         FindEmptyLedRec(filedate0 & ".LG3", 0, ledrecnum, 320)
@@ -303,7 +304,7 @@ Partial Public Class inputform
 
     Private Sub abaMakeFile1()
         On Error Resume Next
-        MkDir(NetPath & "ABA\")
+        MkDir(NetPath & "ABA/")
         Dim paymentTotal As Decimal
         Dim invbox1 As String
         Dim trailtot, trailpayc, trailcred As Decimal
@@ -311,7 +312,7 @@ Partial Public Class inputform
         ' The remitter name is reduced to letters, digits and spaces before it goes into
         ' fixed-width fields.
         invbox1 = xmlclean(HEAD0(1).textdata0)
-        Dim fileexist As New IO.FileInfo(NetPath & "ABA\BANK" & banknum.ToString & "r" & Trim(bank0(banknum).bankreelNo0) & ".ABA") ' this loads in aba reel number
+        Dim fileexist As New IO.FileInfo(NetPath & "ABA/BANK" & banknum.ToString & "r" & Trim(bank0(banknum).bankreelNo0) & ".ABA") ' this loads in aba reel number
         If fileexist.Exists = True Then
             If newABA(banknum) = 0 Then
                 If MsgBox("PRESS [YES] TO START A NEW ABA FILE No." & (Val(bank0(banknum).bankreelNo0) + 1).ToString _
@@ -325,7 +326,7 @@ Partial Public Class inputform
                     fileexist = Nothing
                     ' The FileInfo is rebuilt so the existence test below checks the new reel's
                     ' file, not the old one.
-                    fileexist = New IO.FileInfo(NetPath & "ABA\BANK" & banknum.ToString & "r" & Trim(bank0(banknum).bankreelNo0) & ".ABA") ' this loads in aba reel number
+                    fileexist = New IO.FileInfo(NetPath & "ABA/BANK" & banknum.ToString & "r" & Trim(bank0(banknum).bankreelNo0) & ".ABA") ' this loads in aba reel number
 
                 End If
             End If
@@ -355,7 +356,7 @@ Partial Public Class inputform
             trailpayc = 0
             trailcred = 1
         Else
-            rwmod.loadfiletext(NetPath & "ABA\BANK" & banknum.ToString & "r" & Trim(bank0(banknum).bankreelNo0) & ".ABA", fullfile, 0, 0)
+            rwmod.loadfiletext(NetPath & "ABA/BANK" & banknum.ToString & "r" & Trim(bank0(banknum).bankreelNo0) & ".ABA", fullfile, 0, 0)
             header = Microsoft.VisualBasic.Left(fullfile, 120)
             ' The file is a 120-character header, CRLF, the detail lines each with their own CRLF,
             ' then a 120-character trailer and CRLF. Records therefore start at 123 and run for
@@ -411,7 +412,7 @@ Partial Public Class inputform
         ' debit total, 24 spaces, the 6-digit count and 40 spaces, giving 120 characters.
         trailer = "7999-999            " & Format(trailtot, "0000000000") & Format(trailpayc, "0000000000") & "0000000000" & Space(24) & Format(trailcred, "000000") & Space(40)
         fullfile = header & vbCrLf & records & newrec & vbCrLf & trailer & vbCrLf
-        rwmod.loadfiletext(NetPath & "ABA\BANK" & banknum.ToString & "r" & Trim(bank0(banknum).bankreelNo0) & ".ABA", fullfile, 1, 0)
+        rwmod.loadfiletext(NetPath & "ABA/BANK" & banknum.ToString & "r" & Trim(bank0(banknum).bankreelNo0) & ".ABA", fullfile, 1, 0)
     End Sub
 
 End Class

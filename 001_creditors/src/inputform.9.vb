@@ -12,7 +12,7 @@ Partial Public Class inputform
         ' MkDir raises an error when the folder already exists, so errors are ignored and the
         ' routine carries on; this also skips any later statement that fails.
         On Error Resume Next
-        MkDir(NetPath & "ABA\")
+        MkDir(NetPath & "ABA/")
 
         Dim amt, b, amtrec, fulldebit, fulltotal As Decimal
         Dim dings As Double
@@ -21,7 +21,7 @@ Partial Public Class inputform
 
         ALLZ = xmlclean(HEAD0(1).textdata0)
 
-        bsbfile = New FileInfo(NetPath & "ABA\" & "BANK" & banknum.ToString & "r" & Trim(bank0(banknum).bankreelNo0) & ".ABA")
+        bsbfile = New FileInfo(NetPath & "ABA/" & "BANK" & banknum.ToString & "r" & Trim(bank0(banknum).bankreelNo0) & ".ABA")
 
         If bsbfile.Exists Then
             ' The new-file question is asked only on the first payment for this bank; setting the
@@ -41,7 +41,7 @@ Partial Public Class inputform
 
                     saveone("bank.fil", 40, banknum, 8, bkln)
                     bsbfile = Nothing
-                    bsbfile = New FileInfo(NetPath & "ABA\" & "BANK" & banknum.ToString & "r" & Trim(bank0(banknum).bankreelNo0) & ".ABA")
+                    bsbfile = New FileInfo(NetPath & "ABA/" & "BANK" & banknum.ToString & "r" & Trim(bank0(banknum).bankreelNo0) & ".ABA")
                 End If
             End If
             newABA(banknum) = 1
@@ -68,7 +68,7 @@ Partial Public Class inputform
             amt = 0 : fulltotal = 0 : amtrec = 0 : b = 1
             fulldebit = 0
         Else
-            loadfiletext(NetPath & "ABA\BANK" & banknum.ToString & "r" & Trim(bank0(banknum).bankreelNo0) & ".ABA", fullfile, 0, 0)
+            loadfiletext(NetPath & "ABA/BANK" & banknum.ToString & "r" & Trim(bank0(banknum).bankreelNo0) & ".ABA", fullfile, 0, 0)
             ' Each line is 120 characters plus CRLF, so 122. Length - 366 removes the header, the
             ' old balancing line and the trailer, so the balancing line is rebuilt below.
             header = fullfile.Substring(0, 120)
@@ -79,7 +79,7 @@ Partial Public Class inputform
             fulltotal = Val(trailer.Substring(20, 10))
             amtrec = Val(trailer.Substring(30, 10))
             fulldebit = Val(trailer.Substring(40, 10))
-            b = CType(Val(trailer.Substring(74, 6)), Decimal) + 1
+            b = CType(Val(trailer.Substring(74, 6)), Decimal)
         End If
 
         bsbfile = Nothing
@@ -122,7 +122,7 @@ Partial Public Class inputform
 
         fullfile = header & vbCrLf & records & newrec & vbCrLf & thecredit & vbCrLf & trailer & vbCrLf
 
-        loadfiletext(NetPath & "ABA\BANK" & banknum.ToString & "r" & Trim(bank0(banknum).bankreelNo0) & ".ABA", fullfile, 1, 0)
+        loadfiletext(NetPath & "ABA/BANK" & banknum.ToString & "r" & Trim(bank0(banknum).bankreelNo0) & ".ABA", fullfile, 1, 0)
 
     End Sub
 

@@ -274,7 +274,7 @@ AttemptOnPaperSizeFailure:
                            ByVal maxLines As Integer, ByVal lineStep As Integer, Optional ByVal nextX As Integer = 0)
     Dim n, lx, avail, lo, hi, m, cut, sp As Integer
     Dim para, rest, lin As String
-    For Each para In Replace(Replace(text & "", vbCrLf, vbLf), vbCr, vbLf).Split(CChar(vbLf))
+    For Each para In (text & "").Replace(vbCrLf, vbLf).Replace(vbCr, vbLf).Split(CChar(vbLf))
       rest = RTrim(para)
       Do
         If n >= maxLines Then Exit For

@@ -10,12 +10,13 @@ Partial Public Class mainform
         Dim i As Integer
         Dim ws1 As String
         Dim ws2 As String
-        Dim ws3 As String
+        ' ws3 and rn are kept for page 2, which prints only the barcodes.
+        Static ws3 As String
         Dim nextLine As Integer
         Dim n As Integer
         Dim ordnum As Integer
         Dim leftside As Integer
-        Dim rn As Integer
+        Static rn As Integer
         Dim headSold As String
         headSold = ""
         On Error GoTo Err_Handler
@@ -25,6 +26,7 @@ Partial Public Class mainform
         End If
         ws1 = " "
         ws3 = " "
+        rn = 0
         ws2 = " "
 
         Printing.PForeColor = System.Drawing.Color.Black
@@ -105,7 +107,7 @@ Partial Public Class mainform
         For n = 2 To custendi
             ' Matches on the numeric value of the first four characters of the first bill-to
             ' identification. When no customer from row 2 to custendi matches, rn stays 0, and
-            ' that 0 is printed as the first barcode.
+            ' the first barcode is left blank.
             If Val(Mid(custaray0(n).code0 + "   ", 1, 4)) = Val(Mid(headSold & "    ", 1, 4)) Then
                 rn = n
                 Exit For
@@ -254,7 +256,7 @@ Partial Public Class mainform
             GoTo ExitSub
         End If
 PrintCodes:
-        C1BarCode1.Text = Trim(rn.ToString)
+        If rn = 0 Then C1BarCode1.Text = " " Else C1BarCode1.Text = Trim(rn.ToString)
         nextLine = 900
         leftside = 10
         PrintImage(e, C1BarCode1.GetImage(System.Drawing.Imaging.ImageFormat.Bmp), leftside, nextLine, 280, 60)

@@ -29,7 +29,7 @@ Partial Public Class mainform
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         On Error GoTo L0
-        ' The control file passed selects the incoming run; Infile0 must end in a backslash.
+        ' The control file passed selects the incoming run; Infile0 must end in a slash.
         Process.Start(Trim(xmlUtilfil0.Infile0) & "ftpsync.exe", NetPath & "inbw.ctl")
         ' The flag shows the list may be stale after a sync, until it is refreshed.
         refreshLabel1.Visible = True
@@ -57,7 +57,7 @@ L0:
 
         Dim lfile As String, curr As String
         lfile = Trim(xmlUtilfil0.Infile0)
-        curr = CurDir() & "\"
+        curr = CurDir() & "/"
         OpenFileDialog1.InitialDirectory = lfile
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.Filter = "DAT Files (ftpsync.exe)|ftpsync.exe|All files (*.*)|*.*"
@@ -66,9 +66,9 @@ L0:
         lfile = OpenFileDialog1.FileName
 
         If Trim(lfile) <> "" Then
-            ' Keeps only the folder with its trailing backslash, because "ftpsync.exe" is appended
-            ' later; C:\tools\ftpsync.exe is stored as C:\tools\.
-            xmlUtilfil0.Infile0 = lfile.Substring(0, lfile.LastIndexOf("\") + 1)
+            ' Keeps only the folder with its trailing slash, because "ftpsync.exe" is appended
+            ' later; /tools/ftpsync.exe is stored as /tools/.
+            xmlUtilfil0.Infile0 = lfile.Substring(0, lfile.LastIndexOf("/") + 1)
             saveone("xmlUtilfil.fil", 0, 1, 33, utln)
         End If
         ' The file dialog can change the current directory, so the one captured before it is
@@ -82,13 +82,21 @@ L0:
         refreshLabel2.Visible = False
     End Sub
     Private Sub explorerBut1_Click(sender As Object, e As EventArgs) Handles explorerBut1.Click
+        On Error GoTo L0
         refreshLabel1.Visible = True
         ' Shell does not wait for Explorer to exit.
         x1 = Shell("explorer.exe " + NetPath & filefolder, vbNormalFocus, False)
+        Exit Sub
+L0:
+        MsgBox("PROGRAM FILE COULD NOT LOAD explorer.exe")
     End Sub
     Private Sub explorerBut2_Click(sender As Object, e As EventArgs) Handles explorerBut2.Click
+        On Error GoTo L0
         refreshLabel2.Visible = True
         x1 = Shell("explorer.exe " + NetPath & filefolder2, vbNormalFocus, False)
+        Exit Sub
+L0:
+        MsgBox("PROGRAM FILE COULD NOT LOAD explorer.exe")
     End Sub
 
     Private Sub invloadbut_Click(sender As Object, e As EventArgs) Handles invloadbut.Click

@@ -10,11 +10,11 @@ Partial Public Class mainform
     Dim ivtax As Decimal
     Dim x1 As Integer
     ''' <summary>
-    ''' Relative to NetPath and joined straight onto it and a file name, so the trailing backslash
+    ''' Relative to NetPath and joined straight onto it and a file name, so the trailing slash
     ''' is required.
     ''' </summary>
-    Public filefolder As String = "XML-In\"
-    Public filefolder2 As String = "XML\"
+    Public filefolder As String = "XML-In/"
+    Public filefolder2 As String = "XML/"
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
@@ -92,8 +92,6 @@ Partial Public Class mainform
         If Val(Utilfile0.memoCompanyNum0) = 9 Then memoPath = Trim(Utilfile0.Bpath90)
         If Val(Utilfile0.memoCompanyNum0) = 10 Then memoPath = Trim(Utilfile0.Bpath100)
         Me.Text = CurDir() + "\ BwViewer - " + bizName + " - " + NetPath + filefolder
-        loaddate()
-        TaxYearSet()
 
         ' From here on, any failing step is skipped silently and the next line runs, so a missing
         ' setup file does not stop the form from opening.
@@ -112,7 +110,9 @@ Partial Public Class mainform
         'loads defaults
         bout = "AllSetup.fil"
         loadone(bout, 0, 1, 6, SUln)
-        bout = "InvSetup" + computer + ".fil"
+        loaddate()
+        TaxYearSet()
+        bout = "invSetup" + computer + ".fil"
         loadone(bout, 0, 1, 7, compsetupln)
 
         bout = "xmlUtilfil.fil"
@@ -157,7 +157,7 @@ Partial Public Class mainform
         If FILE2.Exists = False Then
             MsgBox("Starting a new Sales file for this year. This may take a minute or two ", MsgBoxStyle.Information)
             Me.Cursor = Cursors.WaitCursor
-            resetsalesFile(Trim(xmlUtilfil0.xmlstockfile0) + ".Pbr", FILENAME + taxyear + ".Pbs", 0, 0, saleLn)
+            resetsalesFile(Trim(xmlUtilfil0.xmlstockfile0) + ".Pbr", Trim(xmlUtilfil0.xmlstockfile0) + taxyear + ".Pbs", 0, 0, saleLn)
         End If
         FILE2 = Nothing
 

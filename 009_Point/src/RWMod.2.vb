@@ -297,7 +297,7 @@ filllisterror:
             End If
         End If
 
-        FilePut(1, salefileRec0.salesmonth0, Val(invLinedata0.recordNum0))
+        FilePut(1, salefileRec0.salesmonth0, CInt(Val(invLinedata0.recordNum0)))
         FileClose(1)
 
         saleRec = Trim(invLinedata0.FileName0) & ".Pbr"
@@ -319,7 +319,7 @@ filllisterror:
             partbin0.Stock0 = (Val(partbin0.Stock0) + qty0).ToString
         End If
 
-        FilePut(1, partbin0, Val(invLinedata0.recordNum0))
+        FilePut(1, partbin0, CInt(Val(invLinedata0.recordNum0)))
         FileClose(1)
 
         Exit Sub

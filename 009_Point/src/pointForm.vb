@@ -60,9 +60,10 @@ Partial Public Class pointForm
             loadedOnce = 1
         End If
         Text = CurDir() & "\ POS - " & bizName
+        titleLabel.Text = Text
 
-        loadone("invSetup" & computer & ".fil", 0, 1, 7, compsetupln)
-        loadone("posSetup" & computer & ".fil", 0, 1, 17, posCompSetupln)
+        ' invSetup, posSetup and AllSetup, and the setup screen's ticks the drawer and pole read.
+        setupform.loadsetups()
         If Val(posCompSetup0.Calc4Dec0) = 1 Then CF = "0.00##" Else CF = "0.00"
         If Asc(posCompSetup0.ivprefix0 & " ") < 48 Or Asc(UCase(posCompSetup0.ivprefix0 & " ")) > 90 Then posCompSetup0.ivprefix0 = "A"
         If Trim(ivCompSetup0.ivprelist0) = "" Or Asc(ivCompSetup0.ivprelist0 & " ") = 0 Then ivCompSetup0.ivprelist0 = posCompSetup0.ivprefix0
@@ -85,6 +86,8 @@ Partial Public Class pointForm
         Else
             resetpos()
         End If
+        ' The customers (the invoice list and the customer screen read them by account number).
+        If File.Exists(NetPath & "Anamedata.bw3") Then Loadcust("Anamedata.bw3", custendi, custln) Else ReDim custaray0(500) : ReDim custtemparay0(500)
         If Val(PosTop0.actnum0) > 1 Then loadone("Anamedata.bw3", 0, Val(PosTop0.actnum0), 10, custln)
 
         salesCombo.Items.Clear()
@@ -94,6 +97,7 @@ Partial Public Class pointForm
         salesCombo.SelectedIndex = Math.Max(0, Math.Min(49, CInt(Val(PosTop0.Staff0)) - 1))
         taxexempCk.Checked = (PosTop0.taxempt0 = "2")
 
+        bookBox.Text = Trim(ivCompSetup0.ivprelist0)
         fillHotKeys()
         Dim holds As String() = Directory.GetFiles(If(NetPath = "", CurDir(), NetPath), "*.H" & Format(Val(computer), "00"))
         If holds.Length > 0 Then onholdbut.BackgroundImage = My.Resources.butinorg Else onholdbut.BackgroundImage = Nothing
@@ -468,6 +472,8 @@ Partial Public Class pointForm
 
     Private Sub custBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles custBut.Click
         custForm.ShowDialog()
+        ' Under Mono a dialog that hides itself leaves this window disabled.
+        Enabled = False : Enabled = True : Activate()
         If custrecnum > 1 Then fillCustomer() Else selectCustomer(1)
     End Sub
 
@@ -567,6 +573,11 @@ Partial Public Class pointForm
             Application.DoEvents()
             System.Threading.Thread.Sleep(20)
         End While
+    End Sub
+
+    Private Sub tenderBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tenderBox.KeyDown
+        If e.KeyCode = Keys.Enter Then e.SuppressKeyPress = True : payOkBut_Click(sender, e)
+        If e.KeyCode = Keys.Escape Then e.SuppressKeyPress = True : payPanel.Visible = False
     End Sub
 
     Private Sub payCancelBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles payCancelBut.Click
@@ -719,10 +730,11 @@ Partial Public Class pointForm
         End If
 
         If posCompSetup0.KeepArchives0 <> "1" Then saveArchive(Format(takdate, "MM") & "-" & Format(takdate, "yy"), Format(takdate, "dd"))
+        ' Stock leaves with each sold line ("S"; the paid status "P" would leave stock as it is).
         If Not loaded Then
             For Row As Integer = 0 To 79
                 If Trim(posBot0.posItem0(Row).partname0) <> "" And Trim(posBot0.posItem0(Row).FileName0) <> "" Then
-                    AdjustStockAndSales(1, posBot0.posItem0(Row), PosTop0.Stat0, CInt(Format(takdate, "MM")), takdate.Year, 0)
+                    AdjustStockAndSales(1, posBot0.posItem0(Row), "S", takdate.Month, takdate.Year, 0)
                 End If
             Next
         End If
@@ -748,6 +760,7 @@ Partial Public Class pointForm
         GtotLabel.Text = Format(total, "c")
         saveCurrent()
         TimerPole.Enabled = True
+        entryBox.Select()
         Return True
     End Function
 

@@ -514,7 +514,7 @@ Partial Public Class custForm
         Me.helpbox.Size = New System.Drawing.Size(408, 19)
         Me.helpbox.TabIndex = 0
         Me.helpbox.Tag = "Sample Software  0400000000          info@samplesoft.example"
-        Me.helpbox.Text = "Sample Software  0400000000 "
+        Me.helpbox.Text = ""
         Me.helpbox.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'toplabel
@@ -1289,7 +1289,7 @@ Partial Public Class custForm
         'LHeadLabel
         '
         Me.LHeadLabel.Location = New System.Drawing.Point(240, 12)
-        Me.LHeadLabel.Size = New System.Drawing.Size(300, 18)
+        Me.LHeadLabel.Size = New System.Drawing.Size(170, 18)
         Me.LHeadLabel.BackColor = System.Drawing.Color.Transparent
         Me.LHeadLabel.Name = "LHeadLabel"
         '
@@ -2148,14 +2148,14 @@ Partial Public Class custForm
         '
         'addIconpic
         '
-        Me.addIconpic.Location = New System.Drawing.Point(545, 5)
+        Me.addIconpic.Location = New System.Drawing.Point(640, 5)
         Me.addIconpic.Size = New System.Drawing.Size(32, 32)
         Me.addIconpic.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.addIconpic.Name = "addIconpic"
         '
         'PictureBox1
         '
-        Me.PictureBox1.Location = New System.Drawing.Point(580, 5)
+        Me.PictureBox1.Location = New System.Drawing.Point(675, 5)
         Me.PictureBox1.Size = New System.Drawing.Size(32, 32)
         Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
         Me.PictureBox1.Name = "PictureBox1"

@@ -492,6 +492,7 @@ Partial Public Class custForm
         PrintDocument1.DefaultPageSettings.Landscape = (doctype = 4 And landscapeCk.Checked)
         Dim pv As New PrintPreviewDialog
         pv.Document = PrintDocument1
+        pv.Size = New Size(900, 950)
         pv.WindowState = FormWindowState.Maximized
         pv.ShowDialog()
         pv.Dispose()

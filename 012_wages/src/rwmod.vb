@@ -1717,7 +1717,7 @@ filelock:
         On Error GoTo invalidpath
         pathnew = Trim(pathnew)
 
-        If Microsoft.VisualBasic.Right(pathnew, 1) <> "\" Then pathnew += "\"
+        If Microsoft.VisualBasic.Right(pathnew, 1) <> "\" And Microsoft.VisualBasic.Right(pathnew, 1) <> "/" Then pathnew += "/"
         Dim ff As New FileInfo(pathnew & "catnames.fil")
         ' This branch has no Exit Sub, so a missing catnames.fil runs on into invalidpath below,
         ' the same way an error does.
@@ -1727,7 +1727,7 @@ filelock:
 
             NetPath = pathnew
 
-            If Trim(NetPath) = "" Then NetPath = CurDir() & "\"
+            If Trim(NetPath) = "" Then NetPath = CurDir() & "/"
             Exit Sub
         End If
 
@@ -1738,6 +1738,6 @@ invalidpath:
         ' Any answer other than Yes ends the program. Yes falls back to the current directory.
         If MsgBox(NetPath & vbCr & "Files were not found or Network not found. " & vbCr & "Press YES to fix or change" & vbCr & "Press NO to exit", MsgBoxStyle.SystemModal Or MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, "Invalid Path or Network Path") <> MsgBoxResult.Yes Then End
         MsgBox("Network path has been set but not saved to the GarroNex Folder " & vbCr & CurDir() & vbCr & "PLEASE Check Company Setups.", MsgBoxStyle.SystemModal Or MsgBoxStyle.Question Or MsgBoxStyle.Critical)
-        NetPath = CurDir() & "\"
+        NetPath = CurDir() & "/"
     End Sub
 End Module

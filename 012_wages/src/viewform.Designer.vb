@@ -102,8 +102,6 @@ Partial Class viewform
         '
         'viewform
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1000, 690)
         Me.KeyPreview = True
         Me.Name = "viewform"

@@ -96,14 +96,14 @@ Partial Public Class wageform
         ' company path is chosen below.
         If Trim(Command()) = "A" Then
             stop_net_path = 1
-            Utilfile0.Bpath10 = CurDir() & "\"
+            Utilfile0.Bpath10 = CurDir() & "/"
             Utilfile0.CompanyNum0 = "1"
             other = "Util.fil"
             C = 0
             L = 1
             saveNoPath(other, C, L, 2, utln)
 
-            NetPath = CurDir() & "\"
+            NetPath = CurDir() & "/"
 
         End If
         computer = Trim(Utilfile0.ComputerNum0)

@@ -428,7 +428,7 @@ Partial Class wageform
         'biznamelabel
         '
         Me.biznamelabel.BackColor = System.Drawing.Color.Transparent
-        Me.biznamelabel.Font = New System.Drawing.Font("Times New Roman", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.biznamelabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 16.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.biznamelabel.ForeColor = System.Drawing.Color.Indigo
         Me.biznamelabel.Location = New System.Drawing.Point(8, 4)
         Me.biznamelabel.Name = "biznamelabel"
@@ -2338,8 +2338,6 @@ Partial Class wageform
         '
         'wageform
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(241, Byte), Integer), CType(CType(221, Byte), Integer), CType(CType(158, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(714, 561)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None

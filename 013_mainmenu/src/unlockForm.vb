@@ -85,7 +85,7 @@ Public Class unlockForm
 
         ' The relative file name resolves against the current directory, the same path shown in
         ' the title.
-        f = New FileInfo(Mid(Utilfile0.serialNum0, 1, 3) & "sysbt7.dll")
+        f = New FileInfo(UCase(Mid(Utilfile0.serialNum0, 1, 3)) & "sysbt7.dll")
         If f.Exists = False Then
             PUP(Mid(Utilfile0.serialNum0, 1, 3), "1", 1)
         End If

@@ -23,9 +23,10 @@ Public Class LetterheadTests
     Private Shared Sub WriteSlot(ByVal n As Integer, ByVal name As String)
         NetPath = "company1/"
         For r As Integer = 1 To 18
-            HEAD0(r) = New head
+            HEAD0(r) = New head With {.textdata0 = Space(100), .fontname0 = Space(40), .colorname0 = Space(20), .sizenum0 = "  ", .boldtype0 = " ",
+                .ittype0 = " ", .underline0 = " ", .toppos0 = Space(6), .leftpos0 = Space(6), .width0 = "   ", .height0 = "   ", .spare0 = Space(9)}
         Next
-        HEAD0(1).textdata0 = name
+        HEAD0(1).textdata0 = name.PadRight(100)
         For r As Integer = 1 To 18
             saveone("lhead" & n & ".fil", 18, r, 5, 192)
         Next

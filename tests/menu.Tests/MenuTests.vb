@@ -20,20 +20,23 @@ Public Class MenuTests
         File.WriteAllText(co1 & "lhead1.fil", Head("My Business Pty Ltd"))
         File.WriteAllText(co1 & "lhead2.fil", Head("Second Letterhead"))
         File.WriteAllText(co1 & "UserName6.fil", "01Alice".PadRight(70) & "02Bob".PadRight(70) & "03Carol".PadRight(70))
+        For Each w As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.wav")
+            File.Copy(w, Path.Combine(dir, Path.GetFileName(w)))
+        Next
         Run(Sub()
                 ChDir(dir)
                 For Each n As String In {"Form1", "Form2", "BackForm", "unlockForm", "orderForm", "memoForm", "EmailForm", "docmanform", "PasswordForm"}
                     CallByName(MP.Forms, n, CallType.Set, New Object() {Nothing})
                 Next
-                Utilfile0 = New Utilfil With {.ComputerNum0 = "1", .CompanyNum0 = "1", .memoCompanyNum0 = "1", .serialNum0 = "",
-                    .Bname10 = "My Business", .Bpath10 = co1, .Bname20 = "Second Co", .Bpath20 = dir & "/company2/"}
+                Utilfile0 = Blank(New Utilfil With {.ComputerNum0 = "1", .CompanyNum0 = "1", .memoCompanyNum0 = "1", .serialNum0 = " ",
+                    .Bname10 = "My Business", .Bpath10 = co1, .Bname20 = "Second Co", .Bpath20 = dir & "/company2/"})
                 saveNoPath("Util.fil", 0, 1, 2, utln)
-                pinSetup0 = New pinSetup
-                CompSetup0 = New CompSetup
-                AllSetup0 = New AllSetup
-                memorec0 = New MemoRec
+                pinSetup0 = Blank(New pinSetup)
+                CompSetup0 = Blank(New CompSetup)
+                AllSetup0 = Blank(New AllSetup)
+                memorec0 = Blank(New MemoRec)
                 HEAD0 = New head(18) {}
-                loadheadfile = 0 : loadpro = 0 : showdaysleft = 0 : backstart = 0 : chekCnt = 0 : password = 0
+                NetPath = "" : loadheadfile = 0 : loadpro = 0 : showdaysleft = 0 : backstart = 0 : chekCnt = 0 : password = 0
                 Messages.Clear()
                 Answers.Clear()
             End Sub)

@@ -44,7 +44,7 @@ Module UI
                      End Try
                      done.Set()
                  End Sub)
-        done.Wait()
+        If Not done.Wait(60000) Then Throw New TimeoutException("the UI thread is still busy")
         If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(If(TypeOf err Is TargetInvocationException, err.InnerException, err)).Throw()
     End Sub
 
@@ -56,6 +56,9 @@ Module UI
                 If Answers.Count = 0 Then f.DialogResult = DialogResult.OK Else Answers.Dequeue()(f)
             ElseIf Answers.Count > 0 Then
                 Answers.Dequeue()(f)
+            ElseIf f.GetType().Name = "ThreadExceptionDialog" Then
+                Messages.Add("unhandled exception")
+                f.DialogResult = DialogResult.Abort
             End If
         Next
     End Sub
@@ -69,6 +72,15 @@ Module UI
     Public Sub Raise(ByVal c As Control, ByVal onEvent As String, Optional ByVal e As EventArgs = Nothing)
         GetType(Control).GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {If(e, EventArgs.Empty)})
     End Sub
+
+    ''' <summary>Gives every unset String field of a record " " (Mono's FilePut writes Nothing and "" as NULs).</summary>
+    Public Function Blank(Of T)(ByVal rec As T) As T
+        Dim box As Object = rec
+        For Each fi As FieldInfo In GetType(T).GetFields()
+            If fi.FieldType Is GetType(String) AndAlso fi.GetValue(box) Is Nothing Then fi.SetValue(box, " ")
+        Next
+        Return DirectCast(box, T)
+    End Function
 
     ''' <summary>Pumps messages for ms milliseconds.</summary>
     Public Sub Pump(Optional ByVal ms As Integer = 300)

@@ -1,4 +1,6 @@
 Imports System.Drawing.Printing
+Imports System.Net
+Imports System.Net.Sockets
 
 ''' <summary>
 ''' The phone book's jobs, run in-process on its own forms and modules over data made in a temporary
@@ -31,7 +33,11 @@ Public Class PhoneTests
         ' Message boxes are answered (closed) so that no test waits on one.
         AddHandler closer.Tick, Sub()
                                     For Each f As Form In Application.OpenForms
-                                        If f.GetType().Name.Contains("MessageBox") Or TypeOf f Is PrintPreviewDialog Then f.Close() : Exit For
+                                        If f.GetType().Name.Contains("MessageBox") Then f.Close() : Exit Sub
+                                        If TypeOf f Is EmailForm AndAlso f.Visible Then CType(f, EmailForm).sendbut.PerformClick() : Exit Sub
+                                    Next
+                                    For Each f As Form In Application.OpenForms
+                                        If TypeOf f Is PrintPreviewDialog Then f.Close() : Exit Sub
                                     Next
                                 End Sub
         closer.Start()
@@ -133,12 +139,12 @@ Public Class PhoneTests
     Public Sub StickersFillFromTheSelectionAndBreakPages()
         Dim f As custForm = Shown()
         f.selectAllBut.PerformClick()
-        Phone.My.MyProject.Forms.Stickerform.HeightBox.Text = "140" : Phone.My.MyProject.Forms.Stickerform.NumColumnsBox.Text = "1"
+        Phone.My.MyProject.Forms.Stickerform.HeightBox.Text = "120" : Phone.My.MyProject.Forms.Stickerform.NumColumnsBox.Text = "1"
         Phone.My.MyProject.Forms.Stickerform.Show()
         Phone.My.MyProject.Forms.Stickerform.printBut.PerformClick()
         Assert.Equal(3, stickercount)
         Assert.Equal("Brown Plumbing", Sticker0(2).name0)
-        ' 140 mm stickers, one a row: two fit a 297 mm page.
+        ' 120 mm stickers, one a row: two fit a 297 mm page.
         Assert.Equal(2, Pages(f, 3))
     End Sub
 
@@ -198,6 +204,92 @@ Public Class PhoneTests
         loadone("Snamedata2.bw3", 0, 2, 10, custln)
         Assert.Equal("Jones", Trim(custrec0.name0))
         Phone.My.MyProject.Forms.Importform = Nothing
+    End Sub
+
+    <Fact>
+    Public Sub ColumnSortKeysOrderTheList()
+        Dim f As custForm = Shown()
+        csort = 3 : f.resetlistall()
+        Assert.Equal("Acme Supplies;Smith;Brown Plumbing;", Listed())
+        csort = 5 : f.resetlistall()
+        Assert.Equal("Brown Plumbing;Smith;Acme Supplies;", Listed())
+    End Sub
+
+    <Fact>
+    Public Sub ItemFindListsTheCustomersWhoBoughtIt()
+        ivCompSetup0.ivprelist0 = "A"
+        For n As Integer = 1 To 3
+            For i As Integer = 1 To 80 : cleanInvline(ivlist0(i)) : Next
+            IvTopRec0.PageLen0 = "1" : IvTopRec0.Page2recnum0 = "0" : IvTopRec0.Stat0 = If(n = 3, "P", "N")
+            IvTopRec0.Actnum0 = If(n = 1, "00003", "00002")
+            ivlist0(1).partname0 = If(n = 2, "Red Hose", "Blue Widget")
+            saveInvoice("A", n)
+        Next
+        Dim f As custForm = Shown()
+        f.PartfindBut.PerformClick()
+        f.partfindbox.Text = "widget" : f.PrefixpartfindBox.Text = "A"
+        f.findpartOkBut.PerformClick()
+        Assert.Equal(5, CUSTfindList)
+        Assert.Equal("Brown Plumbing;Smith;", Listed())
+        Assert.Equal("1", Trim(custtemparay0(2).spare0))
+        ' Paid invoices only: invoice 3 (Smith) is the one marked paid.
+        f.exitbut.PerformClick() : f.PartfindBut.PerformClick() : f.paidck.Checked = True
+        f.findpartOkBut.PerformClick()
+        Assert.Equal("Smith;", Listed())
+    End Sub
+
+    <Fact>
+    Public Sub EmailToOneContactGoesThroughEmailForm()
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim mail As String = ""
+        Dim server As New Threading.Thread(Sub() mail = Smtp(listener))
+        server.Start()
+        pinSetup0.EmailSMTP0 = "127.0.0.1:" & CType(listener.LocalEndpoint, IPEndPoint).Port
+        pinSetup0.EmailAdd0 = "me@localhost"
+        Dim f As custForm = Shown()
+        f.custlist.Items(2).Focused = True : f.custlist.Items(2).Selected = True
+        f.Emailbut.PerformClick()
+        server.Join(10000)
+        listener.Stop()
+        Assert.Contains("RCPT TO:<john@smith.com.au>", mail)
+    End Sub
+
+    ''' <summary>A one-message SMTP listener; returns what it received.</summary>
+    Private Shared Function Smtp(ByVal listener As TcpListener) As String
+        Using c As TcpClient = listener.AcceptTcpClient(), s As NetworkStream = c.GetStream()
+            Dim r As New StreamReader(s), w As New StreamWriter(s) With {.AutoFlush = True, .NewLine = vbCrLf}
+            Dim got As New Text.StringBuilder()
+            w.WriteLine("220 localhost")
+            Dim inData As Boolean = False
+            Do
+                Dim line As String = r.ReadLine()
+                If line Is Nothing Then Exit Do
+                got.AppendLine(line)
+                If inData Then
+                    If line = "." Then inData = False : w.WriteLine("250 OK")
+                ElseIf line.StartsWith("DATA") Then
+                    inData = True : w.WriteLine("354 go")
+                ElseIf line.StartsWith("QUIT") Then
+                    w.WriteLine("221 bye") : Exit Do
+                Else
+                    w.WriteLine("250 OK")
+                End If
+            Loop
+            Return got.ToString()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub AWrongPinEndsTheProgramBeforeItsWindow()
+        pinSetup0.pinPhone0 = "1234" : pinSetup0.pinMaster0 = "0"
+        saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
+        pinSetup0.pinPhone0 = ""
+        Dim run As New RunningProgram(GetType(custForm).Assembly.Location, dir)
+        Assert.NotEqual("", run.WaitWindow("Form3"))
+        run.Key("9 9 Return")
+        Assert.True(run.Ended())
+        Assert.Equal("", RunningProgram.Xdo("search --onlyvisible --name ""Phone Book - My Business""").Trim())
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

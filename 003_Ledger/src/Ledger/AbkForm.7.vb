@@ -126,9 +126,9 @@ Partial Public Class abkform
             FILENAME = viewform.fileListBox.Text
             tax = 0
             ' Drops the last four characters (the dot and extension) and loads the same name with
-            ' .pbr, so "A.dat" becomes "A.pbr". Each item must be at least four characters long.
+            ' .Pbr, so "A.dat" becomes "A.Pbr". Each item must be at least four characters long.
             filenam = Mid(FILENAME, 1, Len(FILENAME) - 4)
-            LoadFileStock(filenam & ".pbr", I, 448)
+            LoadFileStock(filenam & ".Pbr", I, 448)
         Next
         Me.Cursor = Cursors.Default
         stocktotBox.Text = Trim(Format(totstock, "0.00"))
@@ -452,7 +452,7 @@ pl1:
         loadprogram("Stock.exe")
     End Sub
     Private Sub diraybut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles diraybut.Click
-        loadprogram("Diary.exe")
+        loadprogram("diary.exe")
     End Sub
 
     Private Sub phonebut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles phonebut.Click
@@ -575,7 +575,7 @@ pl1:
     End Sub
 
     Private Sub menuBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuBut.Click
-        loadprogram("Menu.exe")
+        loadprogram("menu.exe")
     End Sub
 
     Private Sub banklist_Click(sender As Object, e As EventArgs) Handles banklist.Click

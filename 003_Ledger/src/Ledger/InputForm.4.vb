@@ -47,12 +47,12 @@ Partial Public Class inputform
 
     Private Sub saveDesBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles saveDesBut.Click
         custnum = Val(AccountBox.Text)
-        loadone("ANamebank.bw1", 0, custnum, 24, 128) 'Description & bank
+        If Val(catnumlabel.Text) > 100 Then loadone("ANamebank.bw1", 0, custnum, 24, 128) Else loadone("SNamebank.bw1", 0, custnum, 24, 128) 'Description & bank
         ' Capitalises the first character and lowercases the rest, padded or cut to 30 characters
         ' in all.
         custbank0.description0 = UCase(Mid(desbox.Text, 1, 1)) & LCase(Mid(desbox.Text & Space(30), 2, 29))
         ' Account 1 and below is never saved. A category number above 100 saves to ANamebank and 1
-        ' to 100 to SNamebank, but the record is always loaded from ANamebank.
+        ' to 100 to SNamebank; the record is loaded from the file it is saved to.
         If custnum > 1 Then
             If Val(catnumlabel.Text) > 100 Then
                 saveone("ANamebank.bw1", 0, custnum, 24, 128)

@@ -292,7 +292,7 @@ Partial Public Class listForm
         If listallnum = 0 Or listallnum > tempENDI Then listallnum = 1
         Listall.BeginUpdate()
         ' Sorting is skipped for 0 or 1 rows.
-        If tempENDI > 1 Then ArraySort(temp0, sort, top1, tempENDI)
+        If tempENDI > 1 Then ArraySort(temp0, sort, 1, tempENDI)
         ' After sorting, this finds the row holding the current record (recnum) so it stays
         ' highlighted. The first match wins. If there is no match, the previous position is kept.
         For I = 1 To tempENDI

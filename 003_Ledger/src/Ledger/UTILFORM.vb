@@ -141,7 +141,7 @@ Public Class utilform
             e.SuppressKeyPress = True
             ' The help path is built from the current working directory, not the program folder,
             ' so a directory change moves it.
-            ledgermodule.Rub = CurDir() & "\help\" & "LedPrint.HTM"
+            ledgermodule.Rub = CurDir() & "/help/" & "LedPrint.HTM"
             On Error GoTo L0
             Dim pr_helpdoc As Process = New Process
             pr_helpdoc.StartInfo.FileName = ledgermodule.Rub

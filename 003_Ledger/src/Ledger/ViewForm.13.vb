@@ -6,7 +6,7 @@ Namespace Ledger
 Partial Public Class viewform
     Inherits System.Windows.Forms.Form
 
-    Private Sub stylebut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub stylebut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles stylebut.Click
         ' Val turns non-numeric margin text into 0, so the offset then falls back to 20.
         alinex = CInt(Val(CompSetup0.LEFTaline0) * 3.78) + 20
         aliney = CInt(Val(CompSetup0.TOPaline0) * 3.78) + 20
@@ -46,7 +46,7 @@ Partial Public Class viewform
         End If
     End Sub
 
-    Private Sub helpBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub helpBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles helpBut.Click
         loadhelp("Viewer.htm")
     End Sub
 

@@ -427,7 +427,7 @@ Partial Public Class abkform
         ' endmonth (1..12) selects the basSetup0 record that is shown here and later saved by
         ' okbasbut_Click.
         endmonth = K
-        rwmod.LOADFile(Trim(taxyear) & "BAS.led", 0, 12, basln)
+        rwmod.LOADFile(Trim(taxyear) & "BAS.LED", 0, 12, basln)
         If MonYearselect = 1 Then
             If J = 1 Then Label39.Text = "BAS Setups for Quarter" & Str(H)
             If J = 4 Then Label39.Text = "BAS Setups for Tax Year " & taxyear

@@ -51,8 +51,8 @@ Partial Public Class abkform
     End Sub
 
     Private Sub wageBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles wageBut.Click
-        ' The path comes from the current directory, so wages.exe must be found there.
-        Rub = CurDir() & "\wages.exe "
+        ' The path comes from the current directory, so Wages.exe must be found there.
+        Rub = CurDir() & "/Wages.exe "
         On Error GoTo err2 : Dim pc As New System.Diagnostics.Process
             pc.StartInfo.FileName = Rub
             pc.StartInfo.WindowStyle = ProcessWindowStyle.Normal

@@ -403,12 +403,12 @@ Partial Public Class abkform
         'Label17
         Me.Label17.Name = "Label17"
         Me.Label17.Location = New System.Drawing.Point(320, 4)
-        Me.Label17.Size = New System.Drawing.Size(120, 20)
+        Me.Label17.Size = New System.Drawing.Size(400, 20)
         Me.Label17.Text = "Cash Book"
         'Label18
         Me.Label18.Name = "Label18"
         Me.Label18.Location = New System.Drawing.Point(320, 24)
-        Me.Label18.Size = New System.Drawing.Size(120, 16)
+        Me.Label18.Size = New System.Drawing.Size(400, 16)
         Me.Label18.Text = "Ledger"
         'Tminbut
         Me.Tminbut.Name = "Tminbut"
@@ -1641,7 +1641,7 @@ Partial Public Class abkform
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.datefram, Me.YearFram, Me.banklist, Me.TipPanel, Me.aMainpanel, Me.aBankpanel, Me.aReportPanel, Me.aSetuppanel, Me.topPanel, Me.botpanel})
         'abkform
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(732, 666)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

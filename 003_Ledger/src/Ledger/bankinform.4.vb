@@ -404,9 +404,9 @@ Partial Public Class bankinform
         On Error Resume Next
         ' The file dialog can change the working directory, so it is saved here and restored after
         ' the dialog.
-        currentdirectory = CurDir() & "\"
+        currentdirectory = CurDir() & "/"
         If Trim(NetPath) = "" Then
-            myDocumentsPath = CurDir() & "\"
+            myDocumentsPath = CurDir() & "/"
         Else
             myDocumentsPath = NetPath
         End If
@@ -423,7 +423,7 @@ Partial Public Class bankinform
         newfile = OpenFileDialog1.FileName
         ChDir(currentdirectory)
         ' A cancelled dialog leaves FileName empty because it was cleared before showing.
-        If newfile.Substring(newfile.LastIndexOf("\") + 1) = "" Or Trim(newfile) = "" Then ' no bank In extract file 
+        If newfile.Substring(newfile.LastIndexOf("/") + 1) = "" Or Trim(newfile) = "" Then ' no bank In extract file 
             Beep()
             MsgBox("A file to import has not been Selected", 16)
         Else

@@ -390,7 +390,7 @@ Partial Public Class inputform
 
     End Sub
 
-    Private Sub exitinbut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles okbut.MouseEnter, fundsbut.MouseEnter, catbut.MouseEnter, exitinbut.MouseEnter, okfundsbut.MouseEnter, exitfundsbut.MouseEnter, printBut.MouseEnter, okdoneBut.MouseEnter, okfundretbut.MouseEnter, bulkDepBox.MouseEnter
+    Private Sub exitinbut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles okbut.MouseEnter, fundsbut.MouseEnter, catbut.MouseEnter, exitinbut.MouseEnter, okfundsbut.MouseEnter, exitfundsbut.MouseEnter, printBut.MouseEnter, okdoneBut.MouseEnter, okfundretbut.MouseEnter, bulkDepBox.MouseEnter, AccountBox.MouseEnter, recdateBox.MouseEnter
 
         ' The help text comes from the control's Tag through a late-bound call.
         helpbox.Text = sender.tag
@@ -444,11 +444,11 @@ Partial Public Class inputform
         savenamebut.BackColor = Color.LawnGreen
         desbox.Focus()
     End Sub
-    Private Sub recyesbut_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles depyesbut.Enter, depNObut.Enter, recyesbut.Enter
+    Private Sub recyesbut_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles depyesbut.Enter, depNObut.Enter, recyesbut.Enter, AccountBox.Enter, bulkDepBox.Enter
         sender.backColor = Color.DodgerBlue
         helpbox.Text = sender.tag
     End Sub
-    Private Sub recyesbut_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles depyesbut.Leave, depNObut.Leave, recyesbut.Leave
+    Private Sub recyesbut_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles depyesbut.Leave, depNObut.Leave, recyesbut.Leave, AccountBox.Leave
         sender.backColor = Color.White
 
     End Sub

@@ -1029,7 +1029,7 @@ Module ledgermodule
         ' reloaded and the stock controls are not updated.
         If Val(taxyear) = loadedyear Then Exit Sub 'no reload
 
-        LOADFile(Trim(taxyear) & "start.led", 41, 3, 15) ' file name - number of records - addr or month - lengrh of each record
+        LOADFile(Trim(taxyear) & "START.LED", 41, 3, 15) ' file name - number of records - addr or month - lengrh of each record
         LoadedBeforeYear = 0
         If AllSetup0.NoStock0 = "1" Then
             abkform.noStockCk.Checked = True
@@ -1120,7 +1120,7 @@ Module ledgermodule
 
     Public Sub loadhelp(ByVal helpfile As String)
         ' add current dir to path to expand to full path.
-        Rub = CurDir() & "\help\" & helpfile
+        Rub = CurDir() & "/help/" & helpfile
         On Error GoTo L0
         Dim ps As New Process
         ps.StartInfo.FileName = Rub '<-- If the file is in your bin or debug folder of your project.
@@ -1138,7 +1138,7 @@ L0:     On Error Resume Next
 
     Public Sub loadprogram(ByVal program As String)
         ' add current dir to path to expand to full path.
-        Rub = CurDir() & "\" & program
+        Rub = CurDir() & "/" & program
         On Error GoTo L0
         Dim ps As New Process
         ps.StartInfo.FileName = Rub '<-- If the file is in your bin or debug folder of your project.

@@ -204,16 +204,16 @@ Partial Public Class listForm
 			Dim ddc As RareFind.DigitalDocumentCreation.Graphics = New RareFind.DigitalDocumentCreation.Graphics
 			Dim gg As PrintGraphicsWrapper = New PrintGraphicsWrapper(ddc)
 			ddc.LicenseKey = "XXXXX-XXXXX-XXXXX-XXXXX-XXXXX"
-			If I = 1 Then
+			If I = 3 Then
 				ddc.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.MicrosoftWordDOC
 			End If
 			If I = 2 Then
 				ddc.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.HyperTextML
 			End If
-			If I = 3 Then
+			If I = 4 Then
 				ddc.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Jpeg
 			End If
-			If I = 4 Then
+			If I = 1 Then
 				ddc.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.PortableDocFormat
 			End If
 			If I = 5 Then
@@ -227,30 +227,30 @@ Partial Public Class listForm
 			On Error Resume Next
 			If MsgBox("It is recommended to clear all old export files before doing a new Export" _
 			 & vbCr & vbCr & "Press Yes to Clear Files", MsgBoxStyle.Question + MsgBoxStyle.YesNo + +MsgBoxStyle.Critical, "Export") = MsgBoxResult.Yes Then
-				Kill(NetPath & "documents\computer" & computer & "\*.*")
+				Kill(NetPath & "documents/computer" & computer & "/*.*")
 			End If
-			ddc.DOCProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.DOC"
+			ddc.DOCProperties.Save.FileName = NetPath & "documents/computer" & computer & "/page.DOC"
 			ddc.DOCProperties.Save.ViewCreatedFile = False
 			ddc.DOCProperties.Save.OpenFolder = True
 			ddc.DOCProperties.Save.CreateNewFolder = False
-			ddc.HTMLProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.HTM"
+			ddc.HTMLProperties.Save.FileName = NetPath & "documents/computer" & computer & "/page.HTM"
 			ddc.HTMLProperties.Save.ViewCreatedFile = False
 			ddc.HTMLProperties.Save.OpenFolder = True
 			ddc.HTMLProperties.Save.CreateNewFolder = False
-			ddc.HTMLProperties.ImageFolder = NetPath & "documents\computer" & computer & "\"
+			ddc.HTMLProperties.ImageFolder = NetPath & "documents/computer" & computer & "/"
 			ddc.HTMLProperties.Pages.AllPagesInSingleFile = False
 			ddc.HTMLProperties.Pages.PageEndLines = True
 			ddc.HTMLProperties.StyleSheet.SaveStylesInCSSFile = False
 			ddc.HTMLProperties.Navigator.ShowNavigator = False
-			ddc.ImageProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.JPG"
+			ddc.ImageProperties.Save.FileName = NetPath & "documents/computer" & computer & "/page.JPG"
 			ddc.ImageProperties.Save.ViewCreatedFile = False
 			ddc.ImageProperties.Save.OpenFolder = True
 			ddc.ImageProperties.Save.CreateNewFolder = False
-			ddc.PDFProperties.Save.FileName = NetPath & "documents\computer" & computer & "\Page.PDF"
+			ddc.PDFProperties.Save.FileName = NetPath & "documents/computer" & computer & "/Page.PDF"
 			ddc.PDFProperties.Save.ViewCreatedFile = False
 			ddc.PDFProperties.Save.OpenFolder = True
 			ddc.PDFProperties.Save.CreateNewFolder = False
-			ddc.ExcelProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.XLS"
+			ddc.ExcelProperties.Save.FileName = NetPath & "documents/computer" & computer & "/page.XLS"
 			ddc.ExcelProperties.Save.ViewCreatedFile = False
 			ddc.ExcelProperties.Save.OpenFolder = True
 			ddc.ExcelProperties.Save.CreateNewFolder = False

@@ -73,7 +73,7 @@ L0:
 
     End Sub
     ''' <summary>
-    ''' Reads into cat0(rcnum) for typ 2 or pupfile0 for typ 30. A missing file returns endi 0 and
+    ''' Reads into Utilfile0 for typ 2 or pupfile0 for typ 30. A missing file returns endi 0 and
     ''' leaves the targets unchanged, with no message.
     ''' </summary>
     Public Sub loadNoPath(ByVal openname As String, ByRef endi As Integer, ByRef rcnum As Integer, ByVal typ As Integer, ByVal ln As Integer)
@@ -89,7 +89,7 @@ L0:
         endi = Val(Format((LOF(1) / ln), "0"))
 
         If typ = 2 Then
-            FileGet(1, cat0(rcnum), rcnum)
+            FileGet(1, Utilfile0, rcnum)
         End If
         If typ = 30 Then  'creditors
             FileGet(1, pupfile0, rcnum)
@@ -320,6 +320,8 @@ L0:
 
             FilePut(1, IvBot20.line0, rcnum, False, False)
         End If
+        ' Appends after the last record and hands the new record number back through rcnum.
+        If typ = 23 Then FilePut(1, IvBot20.line0, endi + 1, False, False) : rcnum = endi + 1
         If typ = 24 Then
 
             FilePut(1, custbank0, rcnum)
@@ -374,8 +376,8 @@ L0:
         For Each tekst In My.Computer.FileSystem.GetFiles(frompath1, FileIO.SearchOption.SearchTopLevelOnly, patern)
 
             ' LastIndexOf is zero-based and Mid is one-based, so +2 starts just after the last
-            ' backslash. For "C:\a\b.fil" the index is 4, and Mid from 6 gives "b.fil".
-            lastloc = tekst.ToString.LastIndexOf("\") + 2
+            ' slash. For "/a/b.fil" the index is 2, and Mid from 4 gives "b.fil".
+            lastloc = tekst.ToString.LastIndexOf("/") + 2
             listtofill.Items.Add(Mid(tekst, lastloc))
 
         Next
@@ -1578,8 +1580,8 @@ L0:
         On Error GoTo L0
 
         pathnew = Trim(pathnew)
-        If Microsoft.VisualBasic.Right(pathnew, 1) <> "\" Then
-            pathnew = pathnew + "\"
+        If Microsoft.VisualBasic.Right(pathnew, 1) <> "/" Then
+            pathnew = pathnew + "/"
         End If
         Dim network1file As System.IO.FileInfo
         network1file = New System.IO.FileInfo(pathnew + "catnames.fil")
@@ -1589,7 +1591,7 @@ L0:
 
         Else
             NetPath = pathnew
-            If Trim(NetPath) = "" Then NetPath = CurDir() + "\"
+            If Trim(NetPath) = "" Then NetPath = CurDir() + "/"
             Exit Sub
         End If
         Exit Sub
@@ -1601,7 +1603,7 @@ L0:
             End
         End If
         MsgBox("Network path has been set but not saved to the Bizz Wizz Folder " + vbCr + CurDir() + vbCr + "PLEASE Check Company Setups.", MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal)
-        NetPath = CurDir() + "\"
+        NetPath = CurDir() + "/"
 
     End Sub
     ''' <summary>

@@ -20,11 +20,11 @@ Partial Public Class viewform
         If monyearselect = 1 Then
             ' With all four quarters ticked, the title names only the tax year. Otherwise each
             ' ticked quarter is listed; for example, ticking the first and third gives "Profit and
-            ' Loss for all 1st 3th Quarters in " followed by taxyear.
+            ' Loss for all 1st 3rd Quarters in " followed by taxyear.
             If Not (abkform.firstQck.Checked = True And abkform.secondQck.Checked = True And abkform.thirdQck.Checked = True And abkform.ForthQck.Checked = True) Then
                 If abkform.firstQck.Checked = True Then Rub += "1st "
                 If abkform.secondQck.Checked = True Then Rub += "2nd, "
-                If abkform.thirdQck.Checked = True Then Rub += "3th "
+                If abkform.thirdQck.Checked = True Then Rub += "3rd "
                 If abkform.ForthQck.Checked = True Then Rub += "4th "
                 Rub += "Quarters in " + taxyear
             Else

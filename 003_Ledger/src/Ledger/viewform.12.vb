@@ -345,9 +345,9 @@ Err_kanew1:
                 FILENAME = fileListBox.Text
                 tax = 0
 
-                ' The last four characters of the file name are dropped and ".pbr" is added.
+                ' The last four characters of the file name are dropped and ".Pbr" is added.
                 filenam = Mid(FILENAME, 1, Len(FILENAME) - 4)
-                LoadFileStock(filenam & ".pbr", I, 448)
+                LoadFileStock(filenam & ".Pbr", I, 448)
             Next
             Cursor = Cursors.Default
         End If
@@ -384,7 +384,7 @@ ERR_LOGIN1:
         End If
     End Sub
 
-    Private Sub texitbut_Click(sender As Object, e As EventArgs)
+    Private Sub texitbut_Click(sender As Object, e As EventArgs) Handles texitbut.Click
         ' Views 12 and 20 return to the list form; all others go back to the main form and clear
         ' the preview document.
         If viewtype = 12 Or viewtype = 20 Then
@@ -395,7 +395,7 @@ ERR_LOGIN1:
         abkform.Activate()
     End Sub
 
-    Private Sub tmaxbut_Click(sender As Object, e As EventArgs)
+    Private Sub tmaxbut_Click(sender As Object, e As EventArgs) Handles tmaxbut.Click
 
         If WindowState = FormWindowState.Maximized Then
             WindowState = FormWindowState.Normal
@@ -417,7 +417,7 @@ ERR_LOGIN1:
 
     End Sub
 
-    Private Sub Tminbut_Click(sender As Object, e As EventArgs)
+    Private Sub Tminbut_Click(sender As Object, e As EventArgs) Handles Tminbut.Click
         WindowState = FormWindowState.Minimized
     End Sub
 

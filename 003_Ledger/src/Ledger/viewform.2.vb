@@ -4,7 +4,7 @@ Namespace Ledger
 Partial Public Class viewform
     Inherits System.Windows.Forms.Form
 
-    Private Sub pdfbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub pdfbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pdfbut.Click
         ' print pdf
 
         I = 0
@@ -22,10 +22,10 @@ Partial Public Class viewform
 
         objGraph.LicenseKey = "YOUR-LICENSE-KEY"
 
-        If I = 1 Then objGraph.SelectedFormat = DocumentFormats.Word
+        If I = 3 Then objGraph.SelectedFormat = DocumentFormats.Word
         If I = 2 Then objGraph.SelectedFormat = DocumentFormats.HTML
-        If I = 3 Then objGraph.SelectedFormat = DocumentFormats.Image
-        If I = 4 Then objGraph.SelectedFormat = DocumentFormats.PDF
+        If I = 4 Then objGraph.SelectedFormat = DocumentFormats.Image
+        If I = 1 Then objGraph.SelectedFormat = DocumentFormats.PDF
         If I = 5 Then objGraph.SelectedFormat = DocumentFormats.Excel
 
         objGraph.SilentMode = False
@@ -39,39 +39,39 @@ Partial Public Class viewform
         ' If the folder is already empty, the error it raises is passed over by the On Error
         ' Resume Next above.
         If MsgBox("It is recommended to clear all old export files before doing a new Export" & Chr(13) & Chr(13) & "Press Yes to Clear Files", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "Export") = MsgBoxResult.Yes Then
-            Kill(NetPath & "documents\computer" & computer & "\*.*")
+            Kill(NetPath & "documents/computer" & computer & "/*.*")
         End If
 
         ' Every format's save path points at the same per-computer folder, so whichever format is
         ' chosen lands where the clear above deletes.
-        objGraph.DOCProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.DOC"
+        objGraph.DOCProperties.Save.FileName = NetPath & "documents/computer" & computer & "/page.DOC"
         objGraph.DOCProperties.Save.ViewCreatedFile = False
         objGraph.DOCProperties.Save.OpenFolder = True
         objGraph.DOCProperties.Save.CreateNewFolder = False
 
-        objGraph.HTMLProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.HTM"
+        objGraph.HTMLProperties.Save.FileName = NetPath & "documents/computer" & computer & "/page.HTM"
         objGraph.HTMLProperties.Save.ViewCreatedFile = False
         objGraph.HTMLProperties.Save.OpenFolder = True
         objGraph.HTMLProperties.Save.CreateNewFolder = False
 
         ' HTML images go into the same folder as the pages.
-        objGraph.HTMLProperties.ImageFolder = NetPath & "documents\computer" & computer & "\"
+        objGraph.HTMLProperties.ImageFolder = NetPath & "documents/computer" & computer & "/"
         objGraph.HTMLProperties.Pages.AllPagesInSingleFile = False
         objGraph.HTMLProperties.Pages.PageEndLines = True
         objGraph.HTMLProperties.StyleSheet.SaveStylesInCSSFile = False
         objGraph.HTMLProperties.Navigator.ShowNavigator = False
 
-        objGraph.ImageProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.JPG"
+        objGraph.ImageProperties.Save.FileName = NetPath & "documents/computer" & computer & "/page.JPG"
         objGraph.ImageProperties.Save.ViewCreatedFile = False
         objGraph.ImageProperties.Save.OpenFolder = True
         objGraph.ImageProperties.Save.CreateNewFolder = False
 
-        objGraph.PDFProperties.Save.FileName = NetPath & "documents\computer" & computer & "\Page.PDF"
+        objGraph.PDFProperties.Save.FileName = NetPath & "documents/computer" & computer & "/Page.PDF"
         objGraph.PDFProperties.Save.ViewCreatedFile = False
         objGraph.PDFProperties.Save.OpenFolder = True
         objGraph.PDFProperties.Save.CreateNewFolder = False
 
-        objGraph.ExcelProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.XLS"
+        objGraph.ExcelProperties.Save.FileName = NetPath & "documents/computer" & computer & "/page.XLS"
         objGraph.ExcelProperties.Save.ViewCreatedFile = False
         objGraph.ExcelProperties.Save.OpenFolder = True
         objGraph.ExcelProperties.Save.CreateNewFolder = False

@@ -1,0 +1,55 @@
+Imports System.Windows.Forms
+
+''' <summary>
+''' Job 1, the start: Util.fil names the company folder, the trial is counted (PUP mode 4), the
+''' title names the business; and the checks it rests on: the trial running out, no unlock code,
+''' a wrong PIN.
+''' </summary>
+Public Class StartTests
+    Private ReadOnly dir As String = NewCompany()
+
+    <Fact>
+    Public Sub StartsOnTheCompanyOfUtilFilAndCountsTheTrial()
+        Dim f As New wageform()
+        f.Show()
+        Assert.EndsWith("Wages - My Business", f.Text)
+        Assert.Equal("company1/", NetPath)
+        Assert.True(File.Exists(Path.Combine(dir, "TRIsysbt7.dll")))
+        Assert.True(f.amainpanel.Visible)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TrialRunsOutAfterItsDaysAndNoUnlockCodeIsTaken()
+        Dim ranOut As Boolean = False
+        Printing.PUPRunOut = Sub() ranOut = True
+        Printing.pupfile0.startDate0 = Format(Today.AddDays(-31), "yyyyMMdd")
+        Printing.pupfile0.days0 = "30"
+        Printing.PUPWrite("TRI")
+        Dim v As String = " "
+        Printing.PUP("TRI", v, 4)
+        Assert.True(ranOut)
+        Assert.Equal("0", v)
+        v = "12345-67890"
+        Printing.PUP("TRI", v, 3)
+        Assert.Equal("", v)
+    End Sub
+
+    <Fact>
+    Public Sub AWrongWagesPinIsRefused()
+        pinSetup0 = New pinSetup With {.pinwages0 = "1234", .pinMaster0 = "8888"}
+        saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
+        Dim p As New PasswordForm()
+        password = 19
+        p.Show()
+        p.PasswordBox.Text = "9999"
+        p.OK_Button.PerformClick()
+        Assert.Equal(0, password)
+        password = 19
+        p.Show()
+        p.PasswordBox.Text = "1234"
+        p.OK_Button.PerformClick()
+        Assert.Equal(19, password)
+        p.Close()
+    End Sub
+End Class

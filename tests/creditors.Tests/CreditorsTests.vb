@@ -1,0 +1,559 @@
+Imports System.Reflection
+Imports Prog = creditors.My.MyProject
+
+''' <summary>
+''' The creditors' jobs, each driven through the program's own forms, handlers and modules over
+''' data made in a fresh folder, then the rules and error paths the jobs rest on.
+''' </summary>
+Public Class CreditorsTests
+
+    ''' <summary>Calls a form's own handler, as its control's event does.</summary>
+    Private Shared Sub Fire(ByVal target As Object, ByVal handler As String, Optional ByVal e As EventArgs = Nothing)
+        target.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).Invoke(target, New Object() {Nothing, If(e, EventArgs.Empty)})
+    End Sub
+
+    Private Shared Function Ledger(ByVal d As Date) As String
+        Return Company(d.ToString("MM-yyyy") & ".LG3")
+    End Function
+
+    Private Shared Sub SelectSupplier(ByVal row As Integer)
+        Prog.Forms.custForm.custlist.Items(row).Focused = True
+        Prog.Forms.custForm.custlist.Items(row).Selected = True
+    End Sub
+
+    ' ---- 1 start, licence, PIN gate ----
+
+    <Fact> Sub Start_opens_the_menu_on_the_company_and_counts_the_trial()
+        Run(Sub()
+                Start()
+                Assert.Equal("company1/", NetPath)
+                Assert.True(Prog.Forms.credform.amainpanel.Visible)
+                Assert.True(File.Exists(Path.Combine(Dir, "TRIsysbt7.dll")))
+                Assert.Equal("Supplies", Trim(cat0(1).catnam0))
+            End Sub)
+    End Sub
+
+    <Fact> Sub First_start_on_a_computer_copies_the_shared_settings_file()
+        Run(Sub()
+                File.Delete(Company("CrdSetup1.fil"))
+                Answer("OK")
+                Start()
+                Assert.True(File.Exists(Company("CrdSetup1.fil")))
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_company_folder_without_catnames_is_refused()
+        Run(Sub()
+                Directory.CreateDirectory(Path.Combine(Dir, "empty"))
+                LoadNetPath(Path.Combine(Dir, "empty"))
+                Assert.Equal("", NetPath)
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_wrong_creditors_PIN_ends_the_program()
+        Run(Sub()
+                pinSetup0.pinCredit0 = "1234"
+                saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
+                Dim p As New RunningProgram(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "creditors.exe"), Dir)
+                Assert.NotEqual("", p.WaitWindow("Form3"))
+                p.Key("9 9 9 9 Return")
+                Assert.True(p.Ended(), "the program went on after a wrong PIN")
+            End Sub)
+    End Sub
+
+    ' ---- 2 automatic deductions ----
+
+    <Fact> Sub A_due_automatic_deduction_goes_to_the_ledger_and_rolls_a_month()
+        Run(Sub()
+                Supplier(2, "Power Co")
+                Bill(1, 2, 55, -3, "1", "30")
+                Dim due As Date = Today.AddDays(-3)
+                Answer("Yes")
+                Start()
+                Dim rolled As Date = New Date(due.Year, due.Month, 1).AddMonths(1)
+                Dim lg As String = File.ReadAllText(Ledger(rolled))
+                Assert.Equal(320, lg.Length)
+                Assert.Equal("00002", lg.Substring(266, 5))
+                Assert.Equal(55D, CDec(Val(Mid(lg, 102, 12))))
+                loadone("credrec.led", 0, 1, 1, RCln)
+                Assert.Equal(rolled.Month, CInt(Val(temprec0.mon0)))
+            End Sub)
+    End Sub
+
+    ' ---- 3, 4 ageing panel and its print ----
+
+    <Fact> Sub Ageing_puts_bills_in_their_bands_and_takes_the_limit_once()
+        Run(Sub()
+                Supplier(2, "Alpha", "500")
+                Bill(1, 2, 100, -45)
+                Bill(2, 2, 50, 3)
+                Start()
+                Fire(Prog.Forms.credform, "ageBut_Click")
+                Dim a As agearray = agetemp0(1)
+                Assert.Equal(100D, a.a1)
+                Assert.Equal(50D, a.a3)
+                Assert.Equal(150D, a.a0)
+                Assert.Equal(500D, a.a7)
+                Assert.Equal(1, Prog.Forms.credform.agelist.VirtualListSize)
+            End Sub)
+    End Sub
+
+    <Fact> Sub The_ageing_list_prints()
+        Run(Sub()
+                Supplier(2, "Alpha") : Bill(1, 2, 100, -45)
+                Start()
+                Fire(Prog.Forms.credform, "ageBut_Click")
+                Assert.Equal(1, PrintedPages(Sub() Fire(Prog.Forms.credform, "printBut_Click")))
+                Assert.Equal(6, doctype)
+            End Sub)
+    End Sub
+
+    ' ---- 5, 6, 28 bill lists ----
+
+    <Fact> Sub All_unpaid_bills_are_listed_with_their_total()
+        Run(Sub()
+                Supplier(2, "Alpha") : Supplier(3, "Beta")
+                Bill(1, 2, 100, -5) : Bill(2, 3, 20, 2)
+                Start()
+                Fire(Prog.Forms.credform, "listallbut_Click")
+                Dim l = Prog.Forms.listForm
+                Assert.Equal(2, l.Listall.VirtualListSize)
+                Assert.Equal(Format(120, "currency"), l.totLabel.Text)
+                Assert.Equal("Bill 1", Trim(temp0(1).nam0))
+            End Sub)
+    End Sub
+
+    <Fact> Sub The_spread_sheet_prints_every_bill_sorted_on_name()
+        Run(Sub()
+                Supplier(2, "Alpha") : Supplier(3, "Beta")
+                Bill(1, 3, 10, 1) : Bill(2, 2, 20, 1)
+                Start()
+                Fire(Prog.Forms.credform, "listallbut_Click")
+                Assert.Equal(1, PrintedPages(Sub() Fire(Prog.Forms.listForm, "spreadbut_Click")))
+                Assert.Equal(5, doctype)
+                Assert.Equal("Bill 1", Trim(temp0(1).nam0))
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_supplier_list_holds_its_bills_and_a_text_find_narrows_it()
+        Run(Sub()
+                Supplier(2, "Alpha") : Supplier(3, "Beta")
+                Bill(1, 2, 10, 1) : Bill(2, 2, 20, 1) : Bill(3, 3, 30, 1)
+                Start()
+                custrecnum = 2 : listtype = 1
+                Prog.Forms.listForm.Show()
+                Assert.Equal(2, Prog.Forms.listForm.Listall.VirtualListSize)
+                Prog.Forms.listForm.findTextBox.Text = "inv2"
+                Fire(Prog.Forms.listForm, "SubFindBut_Click")
+                Assert.Equal(5D, listtype)
+                Assert.Equal(1, tempENDI)
+                Assert.Equal("INV2", Trim(temp0(1).inv0))
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_deleted_bill_comes_back_only_by_undelete()
+        Run(Sub()
+                Supplier(2, "Alpha")
+                Bill(1, 2, 10, 1) : Bill(2, 2, 20, 1)
+                Start()
+                custrecnum = 2 : listtype = 1
+                Prog.Forms.listForm.Show()
+                Dim l = Prog.Forms.listForm
+                l.Listall.SelectedIndices.Clear()
+                l.Listall.Items(0).Focused = True : l.Listall.Items(0).Selected = True
+                Answer("OK")
+                Fire(l, "deletebut_Click")
+                Assert.Equal(1, tempENDI)
+                Fire(l, "undeletebut_Click")
+                Assert.Equal(2, tempENDI)
+            End Sub)
+    End Sub
+
+    ' ---- 7 setup ----
+
+    <Fact> Sub Setup_is_saved_on_leaving_the_panel()
+        Run(Sub()
+                Start()
+                Dim c = Prog.Forms.credform
+                Fire(c, "setupBut_Click")
+                c.CutOpt.Checked = True
+                c.boxsChk.Checked = True
+                Fire(c, "mainbut_Click")
+                CompSetup0 = New CompSetup
+                loadone("CrdSetup1.fil", 0, 1, 7, compsetupln)
+                Assert.Equal("1", CompSetup0.RemitType0)
+                Assert.Equal("1", CompSetup0.printboxcred0)
+            End Sub)
+    End Sub
+
+    ' ---- 8 ATO contractors ----
+
+    <Fact> Sub The_contractor_report_writes_704_character_records()
+        Run(Sub()
+                Supplier(2, "Builder")
+                custrec0.employtag0 = "C" : custrec0.taxnum0 = "12 345 678 901" : custrec0.pointBAL0 = "500"
+                custrec0.add0 = "1 Main St" : custrec0.city0 = "Sydney NSW" : custrec0.post0 = "2000"
+                saveone("Snamedata.bw3", 0, 2, 10, custln)
+                Start()
+                Dim c = Prog.Forms.credform
+                Fire(c, "Button1_Click")
+                c.yearCombo.Text = "2026" : reportyear = "2026"
+                c.companybox.Text = "Test Co" : c.ABNBox.Text = "98765432109" : c.AddBox.Text = "2 High St"
+                c.CityBox.Text = "Perth" : c.stateBox.Text = "WA" : c.pcodeBox.Text = "6000" : c.contactBox.Text = "Jo"
+                c.phBox.Text = "0899999999"
+                c.CrCk.Checked = True
+                Answer("OK")
+                Fire(c, "contractorOKBut_Click")
+                Dim lines() As String = File.ReadAllLines(Company("ATO-contractors/2026/TPAR.C01"))
+                Assert.Equal(5 + 1 + 1, lines.Length)
+                Assert.All(lines, Sub(l) Assert.Equal(704, l.Length))
+                Assert.Contains(lines, Function(l) l.Contains("12345678901") AndAlso l.Contains("BUILDER"))
+            End Sub)
+    End Sub
+
+    ' ---- 9, 26 ABA ----
+
+    <Fact> Sub An_ABA_file_prints()
+        Run(Sub()
+                Start()
+                Directory.CreateDirectory(Company("ABA"))
+                abafile = Company("ABA/BANK1r1.ABA")
+                File.WriteAllLines(abafile, {"0".PadRight(120), "1".PadRight(120), "7".PadRight(120)})
+                doctype = 7
+                Assert.Equal(1, PrintedPages(Sub() Prog.Forms.listForm.printtype()))
+            End Sub)
+    End Sub
+
+    ' ---- 10 launching ----
+
+    <Fact> Sub A_program_outside_the_suite_gives_the_programs_own_message()
+        Run(Sub()
+                Start()
+                Answer("OK", "OK")
+                Fire(Prog.Forms.credform, "invbut_Click")
+                loadhelp("credmain.htm")
+                Assert.Equal(Dir & "/help/credmain.htm", Rub)
+            End Sub)
+    End Sub
+
+    ' ---- 11 exit ----
+
+    <Fact> Sub Exit_saves_the_shared_settings_and_ends()
+        Run(Sub()
+                Dim p As New RunningProgram(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "creditors.exe"), Dir)
+                Assert.NotEqual("", p.WaitWindow("Creditors"))
+                p.Key("Escape")
+                p.Key("alt+x")
+                Assert.True(p.Ended(), "the program did not end")
+                Assert.True(File.Exists(Company("CrdSetup.fil")))
+            End Sub)
+    End Sub
+
+    ' ---- 13-17, 20 suppliers ----
+
+    <Fact> Sub Suppliers_are_listed_from_slot_2()
+        Run(Sub()
+                Supplier(2, "Alpha") : Supplier(3, "Beta")
+                Start()
+                Prog.Forms.custForm.Show()
+                Assert.Equal(2, custtempendi)
+                Assert.Equal("Alpha", Trim(custtemparay0(1).name0))
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_new_supplier_is_saved_in_a_free_slot()
+        Run(Sub()
+                Supplier(2, "Alpha")
+                Start()
+                Prog.Forms.custForm.Show()
+                Answer("custInputForm", Sub(f)
+                                            Prog.Forms.custInputForm.namebox.Text = "Gamma"
+                                            Prog.Forms.custInputForm.okbut.PerformClick()
+                                        End Sub)
+                Fire(Prog.Forms.custForm, "addbut_Click")
+                loadone("Snamedata.bw3", 0, 3, 10, custln)
+                Assert.Equal("Gamma", Trim(custrec0.name0))
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_reportable_contractor_needs_a_state_and_an_ABN()
+        Run(Sub()
+                Start()
+                Dim ci = Prog.Forms.custInputForm
+                Dim ok As Integer = 1
+                ci.citybox1.Text = "Sydney"
+                Answer("OK")
+                ci.checkcust(ok)
+                Assert.Equal(0, ok)
+                ok = 1
+                ci.citybox1.Text = "Sydney NSW" : ci.namebox.Text = "Builder" : ci.Contactbox.Text = "Jo" : ci.taxbox.Text = "123"
+                Answer("OK")
+                ci.checkcust(ok)
+                Assert.Equal(0, ok)
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_supplier_with_open_bills_is_not_deleted()
+        Run(Sub()
+                Supplier(2, "Alpha") : Bill(1, 2, 10, 1)
+                Start()
+                Prog.Forms.custForm.Show()
+                SelectSupplier(0)
+                Answer("OK")
+                Fire(Prog.Forms.custForm, "deletebut_Click")
+                loadone("Snamedata.bw3", 0, 2, 10, custln)
+                Assert.Equal("Alpha", Trim(custrec0.name0))
+            End Sub)
+    End Sub
+
+    <Fact> Sub The_supplier_list_prints()
+        Run(Sub()
+                Supplier(2, "Alpha") : Supplier(3, "Beta")
+                Start()
+                Prog.Forms.custForm.Show()
+                Dim pc As New Drawing.Printing.PreviewPrintController
+                Prog.Forms.custForm.PrintDocument1.PrintController = pc
+                Answer("No", "Printbut")
+                Fire(Prog.Forms.custForm, "printlistbut_Click")
+                Assert.Equal(1, pc.GetPreviewPageInfo().Length)
+            End Sub)
+    End Sub
+
+    <Fact> Sub Reset_purchases_sets_every_balance_to_0()
+        Run(Sub()
+                Supplier(2, "Alpha") : custrec0.pointBAL0 = "250" : saveone("Snamedata.bw3", 0, 2, 10, custln)
+                Start()
+                Prog.Forms.custForm.Show()
+                Answer("OK")
+                Fire(Prog.Forms.custForm, "ResetBut_Click")
+                loadone("Snamedata.bw3", 0, 2, 10, custln)
+                Assert.Equal(0, Val(custrec0.pointBAL0))
+            End Sub)
+    End Sub
+
+    ' ---- 18 mail ----
+
+    <Fact> Sub A_supplier_is_mailed_through_the_SMTP_host()
+        Run(Sub()
+                Using smtp As New Smtp()
+                    Supplier(2, "Alpha", , "alpha@example.com")
+                    Start()
+                    pinSetup0.EmailSMTP0 = "127.0.0.1:" & smtp.Port : pinSetup0.EmailAdd0 = "me@example.com"
+                    Prog.Forms.custForm.Show()
+                    SelectSupplier(0)
+                    Answer("EmailForm", Sub(f)
+                                            Prog.Forms.EmailForm.MessageTxt.Text = "Hello Alpha"
+                                            Prog.Forms.EmailForm.sendbut.PerformClick()
+                                        End Sub)
+                    Fire(Prog.Forms.custForm, "Emailbut_Click")
+                    Dim got As String = smtp.Received()
+                    Assert.Contains("X-RcptTo: alpha@example.com", got)
+                    Assert.Contains("Hello Alpha", got)
+                End Using
+            End Sub)
+    End Sub
+
+    ' ---- 19 documents ----
+
+    <Fact> Sub Documents_are_added_listed_and_removed_per_owner()
+        Run(Sub()
+                Start()
+                Dim d = Prog.Forms.docmanform
+                d.listNameLabel.Text = "For Alpha"
+                File.WriteAllText(Path.Combine(Dir, "quote.txt"), "q")
+                Assert.Equal(1, d.AddDocument(Path.Combine(Dir, "quote.txt"), "Quote"))
+                Assert.Equal(2, d.AddDocument(Path.Combine(Dir, "quote.txt"), ""))
+                Assert.True(File.Exists(Company("docman/quote(1).txt")))
+                d.listNameLabel.Text = "For Beta"
+                d.LoadList()
+                Assert.Equal(0, d.docList.Items.Count)
+                d.listNameLabel.Text = "For Alpha"
+                d.RemoveDocument(1)
+                Assert.Equal(1, d.docList.Items.Count)
+                Assert.False(File.Exists(Company("docman/quote.txt")))
+                Assert.Equal(3 - 2, d.AddDocument(Path.Combine(Dir, "quote.txt"), "again"))
+            End Sub)
+    End Sub
+
+    ' ---- 21 dialling ----
+
+    <Fact> Sub Dialling_sends_the_modem_commands_to_the_port_file()
+        Run(Sub()
+                Answer("OK")
+                DialComPort("COM1", "9600", "0299998888")
+                Dim sent As String = File.ReadAllText(Path.Combine(Dir, "COM1"))
+                Assert.Contains("0299998888", sent)
+                Assert.Contains("ATH", sent)
+            End Sub)
+    End Sub
+
+    ' ---- 23-25, 27 bills: enter, change, pay, remittance ----
+
+    <Fact> Sub A_new_bill_is_saved_and_added_to_the_balance()
+        Run(Sub()
+                Supplier(2, "Alpha")
+                Start()
+                Prog.Forms.custForm.Show()
+                SelectSupplier(0)
+                Answer("catform", Sub(f) Prog.Forms.catform.selectbut.PerformClick())
+                Answer("inputform", Sub(f)
+                                        Dim i = Prog.Forms.inputform
+                                        i.invbox.Text = "X1" : i.amtbox.Text = "110" : i.taxbox.Text = "10"
+                                        i.okbut.PerformClick()
+                                    End Sub)
+                Fire(Prog.Forms.custForm, "Selectbut_Click")
+                loadone("credrec.led", 0, 1, 1, RCln)
+                Assert.Equal("X1", Trim(temprec0.inv0))
+                Assert.Equal(110D, CDec(Val(temprec0.RecTot0)))
+                loadone("Snamedata.bw3", 0, 2, 10, custln)
+                Assert.Equal(110D, CDec(Val(custrec0.pointBAL0)))
+            End Sub)
+    End Sub
+
+    <Fact> Sub Paying_a_bill_posts_it_to_the_ledger_and_rolls_a_yearly_repeat_one_year()
+        Run(Sub()
+                Supplier(2, "Alpha")
+                Bill(1, 2, 80, -2, , "365")
+                Start()
+                custrecnum = 2 : listtype = 1
+                Prog.Forms.listForm.Show()
+                Prog.Forms.listForm.Listall.Items(0).Focused = True : Prog.Forms.listForm.Listall.Items(0).Selected = True
+                Answer("inputform", Sub(f) Prog.Forms.inputform.payoneBut.PerformClick())
+                Fire(Prog.Forms.listForm, "PayBut_Click")
+                Dim lg As String = File.ReadAllText(Ledger(Today))
+                Assert.Equal(320, lg.Length)
+                Assert.Equal("00002", lg.Substring(266, 5))
+                loadone("credrec.led", 0, 1, 1, RCln)
+                Dim due As Date = Today.AddDays(-2)
+                Assert.Equal(due.Year + 1, CInt(Val(temprec0.year0)))
+                Assert.Equal(due.Month, CInt(Val(temprec0.mon0)))
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_remittance_prints_on_payment()
+        Run(Sub()
+                Supplier(2, "Alpha")
+                Bill(1, 2, 80, -2)
+                Start()
+                custrecnum = 2 : listtype = 1
+                Prog.Forms.listForm.Show()
+                Prog.Forms.listForm.Listall.Items(0).Focused = True : Prog.Forms.listForm.Listall.Items(0).Selected = True
+                Dim pc As New Drawing.Printing.PreviewPrintController
+                Prog.Forms.listForm.PrintDocument1.PrintController = pc
+                Answer("inputform", Sub(f)
+                                        Prog.Forms.inputform.printCk.Checked = True
+                                        Prog.Forms.inputform.payoneBut.PerformClick()
+                                    End Sub)
+                Answer("Printbut", "PExitbut")
+                Fire(Prog.Forms.listForm, "PayBut_Click")
+                Assert.Equal(0, doctype)
+                Assert.Equal(1, pc.GetPreviewPageInfo().Length)
+            End Sub)
+    End Sub
+
+    ' ---- rules ----
+
+    <Fact> Sub A_ledger_record_keeps_320_bytes_with_accented_names()
+        Run(Sub()
+                Start()
+                LEDrec0 = New LedReccord With {.cat0 = "001", .mon0 = "03", .year0 = "2026", .nam0 = "Café Müller"}
+                FindEmptyLedRec("03-2026.LG3", 0, 0, 320)
+                FindEmptyLedRec("03-2026.LG3", 0, 0, 320)
+                Assert.Equal(640L, New FileInfo(Company("03-2026.LG3")).Length)
+            End Sub)
+    End Sub
+
+    <Fact> Sub Mail_to_nobody_but_Cc_goes_as_Bcc_and_failures_are_reported()
+        Run(Sub()
+                Using smtp As New Smtp()
+                    Dim m = Prog.Forms.EmailForm
+                    pinSetup0.port0 = ""
+                    Assert.Equal(EmailForm.EmailModError.None, m.SendSMTPEmail("127.0.0.1:" & smtp.Port, "body", "", "me@example.com", " ", "a@example.com, ,b@example.com,a@example.com", "Bulk", Nothing))
+                    Dim got As String = smtp.Received()
+                    Assert.Contains("X-RcptTo: a@example.com, b@example.com", got)
+                    Assert.DoesNotContain("a@example.com", got.Substring(got.IndexOf("Subject")))
+                End Using
+                mailSent = False
+                Assert.Equal(EmailForm.EmailModError.AttachmentMissing, Prog.Forms.EmailForm.SendSMTPEmail("127.0.0.1:1", "b", "", "me@example.com", "x@example.com", "", "s", {"nofile.pdf"}))
+                Assert.True(mailSent)
+                Assert.Equal(EmailForm.EmailModError.SendFailed, Prog.Forms.EmailForm.SendSMTPEmail("127.0.0.1:1", "b", "", "me@example.com", "x@example.com", "", "s", Nothing))
+                Assert.Equal(EmailForm.EmailModError.NoRecipient, Prog.Forms.EmailForm.SendSMTPEmail("127.0.0.1:1", "b", "", "me@example.com", "", "", "s", Nothing))
+            End Sub)
+    End Sub
+
+    <Fact> Sub Contacts_are_edited_in_place_slot_by_slot()
+        Run(Sub()
+                ReDim contactaray0.cLine0(4)
+                conpos = 2
+                Dim c = Prog.Forms.contactform
+                c.cindex = 1
+                Answer("contactform", Sub(f)
+                                          c.nameBox.Text = "Jo"
+                                          c.slotList.SelectedIndex = 3
+                                          c.nameBox.Text = "Sam" : c.invoiceCk.Checked = True
+                                          c.exitbut.PerformClick()
+                                      End Sub)
+                c.ShowDialog()
+                Assert.Equal("Jo", Trim(contactaray0.cLine0(1).contactname0))
+                Assert.Equal("Sam", Trim(contactaray0.cLine0(3).contactname0))
+                Assert.Equal("1", contactaray0.cLine0(3).ctype0)
+                Assert.Equal(3, c.cindex)
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_memo_goes_to_the_first_free_record_of_the_users_memo_file()
+        Run(Sub()
+                memoPath = Dir & "/company1/"
+                User0(2).userNum0 = "2" : User0(2).username0 = "Kim" : User0(2).userEmail0 = "kim@example.com"
+                saveNoPath(memoPath & "UserName6.fil", 0, 2, 4, Userln)
+                pinSetup0.user0 = "3"
+                Dim m = Prog.Forms.MemoNewForm
+                Answer("MemoNewForm", Sub(f)
+                                          m.typeCombo.SelectedIndex = 0 : m.urgentCombo.SelectedIndex = 1
+                                          m.memoBox.Text = "Call Alpha" : m.AccountBox.Text = "2"
+                                          m.sendbut.PerformClick()
+                                      End Sub)
+                m.ShowDialog()
+                Dim f2 As String = File.ReadAllText(Company("memo-2.fil"))
+                Assert.Equal(memoLn, f2.Length)
+                Assert.Equal("1", f2.Substring(0, 1))
+                Assert.Contains("Call Alpha", f2)
+                Assert.Contains("kim@example.com", f2)
+                Assert.Equal("03", f2.Substring(20, 2))
+            End Sub)
+    End Sub
+End Class
+
+''' <summary>A local SMTP listener (python3 -m aiosmtpd) that prints what it receives.</summary>
+Friend Class Smtp
+    Implements IDisposable
+    Public ReadOnly Port As Integer = New Random().Next(20000, 40000)
+    Private ReadOnly p As Process
+    Private ReadOnly got As New Text.StringBuilder
+
+    Sub New()
+        Dim info As New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:" & Port) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        p = Process.Start(info)
+        AddHandler p.OutputDataReceived, Sub(s, e)
+                                              SyncLock got
+                                                  got.AppendLine(e.Data)
+                                              End SyncLock
+                                          End Sub
+        p.BeginOutputReadLine()
+        Threading.Thread.Sleep(1500)
+    End Sub
+
+    Function Received() As String
+        For n As Integer = 1 To 30
+            SyncLock got
+                If got.ToString().Contains("END MESSAGE") Then Return got.ToString()
+            End SyncLock
+            Threading.Thread.Sleep(200)
+        Next
+        Return got.ToString()
+    End Function
+
+    Sub Dispose() Implements IDisposable.Dispose
+        If Not p.HasExited Then p.Kill()
+    End Sub
+End Class

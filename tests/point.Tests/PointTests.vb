@@ -1,0 +1,424 @@
+''' <summary>
+''' The till's jobs, run in-process on its own forms and modules over data made in a temporary
+''' working folder (Util.fil naming company1, which holds catnames.fil, the setups, a stock file and
+''' the customers).
+''' </summary>
+<Collection("point")>
+Public Class PointTests
+    Implements IDisposable
+    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "point" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly closer As New Timer With {.Interval = 200}
+    Private Shared f As pointForm
+    Private pinTry As String = "0000"
+    ' True: message boxes are answered with their first button (OK / Yes) instead of being closed.
+    Private answerYes As Boolean = False
+
+    Public Sub New()
+        Directory.CreateDirectory(Path.Combine(dir, "company1"))
+        ChDir(dir)
+        File.WriteAllText("company1/catnames.fil", "")
+        Utilfile0.serialNum0 = "" : Utilfile0.ComputerNum0 = "1" : Utilfile0.CompanyNum0 = "1" : Utilfile0.memoCompanyNum0 = "1"
+        Utilfile0.Bname10 = "My Shop" : Utilfile0.Bpath10 = "company1/"
+        FileOpen(1, "Util.fil", OpenMode.Random, , , utln) : FilePut(1, Utilfile0, 1) : FileClose(1)
+        NetPath = "company1/" : computer = "1"
+        AllSetup0 = New AllSetup With {.taxdefault0 = "10", .TaxBeforMarkup0 = "0", .InvPerBook0 = "3000", .AllDaytake0 = "0", .PointsPerDoll0 = "1", .cashcat0 = "101", .cashbank0 = "1", .eftposcat0 = "102", .eftposbank0 = "2"}
+        saveone("AllSetup.fil", 0, 1, 6, SUln)
+        posCompSetup0 = New posCompSetup With {.ivprefix0 = "A", .PartFileName0 = "Parts", .logByInv0 = "0", .round0 = "1", .KeepArchives0 = "0", .IDrawPrint0 = "1", .IDrawPort0 = "COM1", .IDrawBaud0 = "9600", .IDocketBrand0 = "0", .poleOn0 = "0"}
+        saveone("posSetup1.fil", 0, 1, 17, posCompSetupln)
+        ivCompSetup0 = New ivCompSetup With {.ivprefix0 = "A", .ivprelist0 = "A"}
+        saveone("invSetup1.fil", 0, 1, 7, compsetupln)
+        pinSetup0 = New pinSetup With {.pinPoint0 = "0", .keysOn0 = "0"}
+        saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
+        AddPart(1, "HAM", "Claw hammer", "12.00", "22.00", "18.00", "10")
+        AddPart(2, "NAIL", "Nails 1kg", "3.00", "5.53", "4.00", "10")
+        AddCust(2, "Smith", "12 High St", "30", "500")
+        ' Message boxes are answered (closed) so that no test waits on one.
+        AddHandler closer.Tick, Sub()
+                                    If PasswordForm.Visible Then PasswordForm.PasswordBox.Text = pinTry : PasswordForm.OK_Button.PerformClick() : Exit Sub
+                                    For Each w As Form In Application.OpenForms
+                                        If w.GetType().Name.Contains("MessageBox") And answerYes Then Console.WriteLine(w.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(w)) : w.Controls.OfType(Of Button)().First().PerformClick() : Exit For
+                                        If w.GetType().Name.Contains("MessageBox") Or TypeOf w Is PrintPreviewDialog Then w.Close() : Exit For
+                                    Next
+                                End Sub
+        closer.Start()
+    End Sub
+
+    Private Sub AddPart(n As Integer, num As String, name As String, cost As String, retail As String, trade As String, stock As String)
+        partrec0 = New Partrec With {.partnum0 = num, .partname0 = name, .cost0 = cost, .Retail0 = retail, .Trade0 = trade, .tax0 = "10", .Stock0 = stock, .Build0 = "0", .Points0 = "1"}
+        saveone("Parts.Pbr", 0, n, 1, partln)
+    End Sub
+
+    Private Sub AddCust(n As Integer, name As String, add As String, terms As String, limit As String)
+        If n = 2 Then ClearcustRecord() : saveone("Anamedata.bw3", 0, 1, 10, custln)
+        ClearcustRecord()
+        custrec0.name0 = name : custrec0.add0 = add : custrec0.ph0 = "0299998888" : custrec0.term0 = terms : custrec0.CredLimit0 = limit : custrec0.deActive0 = "0" : custrec0.pointBAL0 = "0"
+        saveone("Anamedata.bw3", 0, n, 10, custln)
+    End Sub
+
+    Private Function Started() As pointForm
+        tagCompany = 0
+        If f Is Nothing Then f = Global.My.MyProject.Forms.pointForm
+        f.Show()
+        f.pointForm_Load(Nothing, Nothing)
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Private ReadOnly Property PasswordForm As PasswordForm
+        Get
+            Return Global.My.MyProject.Forms.PasswordForm
+        End Get
+    End Property
+
+    Private ReadOnly Property Setup As setupform
+        Get
+            Return Global.My.MyProject.Forms.setupform
+        End Get
+    End Property
+
+    ' A sale of n hammers on account 2, paid as payType.
+    Private Function Sold(p As pointForm, payType As String, amount As Decimal, Optional n As Integer = 1) As Boolean
+        p.resetpos()
+        If payType = "account" Or payType = "layby" Then p.selectCustomer(2)
+        p.qtyBox.Text = n.ToString
+        p.addEntry("HAM")
+        Return p.paySale(payType, amount)
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        closer.Stop()
+        ChDir(Path.GetTempPath())
+        Try : Directory.Delete(dir, True) : Catch : End Try
+    End Sub
+
+    <Fact>
+    Public Sub StartOpensAnEmptyCashSaleOnTheCompany()
+        Dim p As pointForm = Started()
+        Assert.Contains("POS - My Shop", p.Text)
+        Assert.Equal("1", Trim(PosTop0.actnum0))
+        Assert.Equal(0, p.saleList.Items.Count)
+        Assert.Equal(2, partarayENDI)
+    End Sub
+
+    <Fact>
+    Public Sub RingUpAddsLinesAtTheTickedLevelAndKeepsTheSale()
+        Dim p As pointForm = Started()
+        p.resetpos()
+        p.qtyBox.Text = "2"
+        p.addEntry("ham")
+        p.TradeCk.Checked = True
+        p.addEntry("NAIL")
+        p.RetailCk.Checked = True
+        Assert.Equal(2, p.saleList.Items.Count)
+        Assert.Equal(48D, Gtot)
+        ' Tax is inside the price: 44 / 11 + 4 / 11.
+        Assert.Equal(4.36D, taxtot)
+        ' The sale is on file after each change and comes back on the next start.
+        p.resetpos()
+        p.addEntry("HAM")
+        loadone("Curbot1.pos", 0, 1, 27, posbotln)
+        Assert.Equal("HAM", Trim(posBot0.posItem0(0).partnum0))
+        p.addEntry("UNKNOWN")
+        Assert.Contains("not found", p.helpLabel.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CashPayNumbersArchivesLogsAndMovesStock()
+        Dim p As pointForm = Started()
+        p.resetpos()
+        p.addEntry("NAIL")
+        Assert.True(p.paySale("cash", 10D))
+        ' 5.53 rounds to 5.55 for cash; the change shows and a new sale starts.
+        Assert.Equal(Format(4.45D, "c"), p.changeLabel.Text)
+        Assert.Equal(0, p.saleList.Items.Count)
+        Dim mm As String = Format(takdate, "MM-yy")
+        Assert.True(File.Exists("company1/" & mm & "_top.arc1"))
+        Assert.True(File.Exists("company1/" & mm & "_bot.arc1"))
+        Assert.True(File.Exists("company1/DayTake_" & Format(takdate, "dd-MM-yyyy") & ".til1"))
+        loadone("PosInvNo.fil", 0, 1, 29, 10)
+        Assert.Equal(1, CInt(Val(lastinvNo0.Number0)))
+        loadone("Parts.Pbr", 0, 2, 1, partln)
+        Assert.Equal(9D, CDec(Val(partrec0.Stock0)))
+        Assert.True(File.Exists("company1/Parts" & taxYearF(takdate.Month, takdate.Year) & ".Pbs"))
+        ' The drawer opened on COM1: "UUUUUU" then ESC p 0 25 150.
+        Assert.Equal(New Byte() {85, 85, 85, 85, 85, 85, 27, 112, 0, 25, 150}, File.ReadAllBytes("COM1"))
+    End Sub
+
+    <Fact>
+    Public Sub PayRefusesShortCashAndAccountWithoutCustomer()
+        Dim p As pointForm = Started()
+        p.resetpos()
+        p.addEntry("HAM")
+        Assert.False(p.paySale("cash", 5D))
+        Assert.False(p.paySale("account", 0D))
+        Assert.Equal(1, p.saleList.Items.Count)
+    End Sub
+
+    <Fact>
+    Public Sub HoldCopiesTheSaleAwayAndLoadBringsItBack()
+        Dim p As pointForm = Started()
+        p.resetpos()
+        p.addEntry("HAM")
+        Dim h As Holdform = Global.My.MyProject.Forms.Holdform
+        h.Show()
+        Application.DoEvents()
+        Dim held As String() = Directory.GetFiles("company1", "*.H01")
+        Assert.Single(held)
+        Assert.True(File.Exists(held(0).Replace(".H01", ".B01")))
+        Assert.Equal(0, p.saleList.Items.Count)
+        h.fileListBox2.SetSelected(0, True)
+        h.LoadBut.PerformClick()
+        Assert.Equal(1, p.saleList.Items.Count)
+        Assert.Empty(Directory.GetFiles("company1", "*.H01"))
+    End Sub
+
+    <Fact>
+    Public Sub AccountSaleGoesToThePosBookAndCountsAsDue()
+        Dim p As pointForm = Started()
+        Assert.True(Sold(p, "account", 0D))
+        loadone("Ainvtop.iv3", 0, 1, 20, IvTopLn)
+        Assert.Equal("N", IvTopRec0.Stat0)
+        Assert.Equal(22D, CDec(Val(IvTopRec0.invTotal0)))
+        ' The customer now owes it; a sale past the credit limit of 500 cannot go on account.
+        p.resetpos()
+        p.selectCustomer(2)
+        Assert.Equal(Format(22D, "c"), p.totbox.Text)
+        p.qtyBox.Text = "30"
+        p.addEntry("HAM")
+        Assert.False(p.paySale("account", 0D))
+    End Sub
+
+    <Fact>
+    Public Sub AccountNeedsTermsOverSevenDaysWhenSetAndALayByTakesTheDeposit()
+        Dim p As pointForm = Started()
+        posCompSetup0.MustHave8days0 = "1"
+        AddCust(3, "Jones", "1 Low St", "7", "0")
+        p.resetpos()
+        p.selectCustomer(3)
+        p.addEntry("HAM")
+        Assert.False(p.paySale("account", 0D))
+        posCompSetup0.MustHave8days0 = "0"
+        Assert.True(Sold(p, "layby", 5D))
+        loadone("Ainvtop.iv3", 0, 1, 20, IvTopLn)
+        Assert.Equal("L", IvTopRec0.Stat0)
+    End Sub
+
+    <Fact>
+    Public Sub PayingAnOldInvoiceAtTheTillMarksItPartThenFullyPaid()
+        Dim p As pointForm = Started()
+        Sold(p, "account", 0D)
+        Pre = "A" : InvNumber = 1
+        p.loadOldInvToPos()
+        Assert.Equal("1", PosTop0.loadedInv0)
+        Assert.Equal(Format(22D, "c"), p.GtotLabel.Text)
+        Assert.True(p.paySale("cash", 10D))
+        loadInvoice("A", 1)
+        Assert.Equal(10D, CDec(Val(IvTopRec0.PartPaid0)))
+        Assert.Equal("*PART PAID*", Trim(ivlist0(Val(IvTopRec0.PageLen0)).partnum0))
+        Pre = "A" : InvNumber = 1
+        p.loadOldInvToPos()
+        Assert.True(p.paySale("eftpos", 12D))
+        loadInvoice("A", 1)
+        Assert.Equal("P", IvTopRec0.Stat0)
+        Assert.Equal("*FULLY PAID*", Trim(ivlist0(Val(IvTopRec0.PageLen0)).partnum0))
+    End Sub
+
+    <Fact>
+    Public Sub LoggingModesWriteLedgerOrDayRecords()
+        Dim p As pointForm = Started()
+        Dim led As String = "company1/" & Format(takdate, "MM-yyyy") & ".LG3"
+        Dim day As String = "company1/DayTake_" & Format(takdate, "dd-MM-yyyy") & ".til1"
+        ' 1: a Ledger record per pay type and an "I" day record.
+        posCompSetup0.logByInv0 = "1"
+        Sold(p, "cash", 22D)
+        Assert.Equal(320L, New FileInfo(led).Length)
+        Dim rec As LedReccord
+        FileOpen(1, led, OpenMode.Random, , , 320) : FileGet(1, rec, 1) : FileClose(1)
+        Assert.Equal("101", rec.cat0)
+        Assert.Equal(22D, CDec(Val(rec.RecTot0)))
+        Loaddaytake(Path.GetFileName(day), DayTaketop, DayTakeLn)
+        Assert.Contains(DayTakeAy0, Function(d) d.Stat0 = "I")
+        ' 2: a paid cash sale is logged as 0 (day file only).
+        posCompSetup0.logByInv0 = "2"
+        Sold(p, "cash", 22D)
+        Assert.Equal(320L, New FileInfo(led).Length)
+        ' Keeping no day takings writes no day record.
+        posCompSetup0.KeepDaysTakings0 = "1" : posCompSetup0.logByInv0 = "0"
+        Dim size As Long = New FileInfo(day).Length
+        Sold(p, "cash", 22D)
+        Assert.Equal(size, New FileInfo(day).Length)
+    End Sub
+
+    <Fact>
+    Public Sub SaleNumberWrapsAndAFullBookStopsTheSale()
+        Dim p As pointForm = Started()
+        lastinvNo0.Number0 = "10000000"
+        saveone("PosInvNo.fil", 0, 1, 29, 10)
+        Dim n As Integer
+        loadPosInvNo("PosInvNo.fil", n, 10)
+        Assert.Equal(1, n)
+        AllSetup0.InvPerBook0 = "1"
+        Assert.True(Sold(p, "account", 0D))
+        Assert.False(Sold(p, "account", 0D))
+    End Sub
+
+    <Fact>
+    Public Sub StockGoesOutOnSaleAndBackOnReverse()
+        Started()
+        Dim line As POSLine
+        cleanposbot(line)
+        line.FileName0 = "Parts" : line.recordNum0 = "1" : line.Qty0 = "3" : line.Sell0 = "22" : line.cost0 = "12" : line.tax0 = "10" : line.TaxBeforMarkup0 = "0"
+        AdjustStockAndSales(1, line, "S", 3, 2026, 0)
+        loadone("Parts.Pbr", 0, 1, 1, partln)
+        Assert.Equal(7D, CDec(Val(partrec0.Stock0)))
+        AdjustStockAndSales(1, line, "S", 3, 2026, 1)
+        loadone("Parts.Pbr", 0, 1, 1, partln)
+        Assert.Equal(10D, CDec(Val(partrec0.Stock0)))
+        ' Quotes, estimates and paid documents leave the stock.
+        AdjustStockAndSales(1, line, "Q", 3, 2026, 0)
+        loadone("Parts.Pbr", 0, 1, 1, partln)
+        Assert.Equal(10D, CDec(Val(partrec0.Stock0)))
+    End Sub
+
+    <Fact>
+    Public Sub TaxAndRounding()
+        Dim p As pointForm = Started()
+        ' Tax inside a price of 22 at 10%, and after markup when TaxBeforMarkup is set.
+        Assert.Equal(2D, GetTaxF(12, 22, 10, 0))
+        posCompSetup0.round0 = "1" : posCompSetup0.allto5cent0 = "0"
+        Assert.Equal(5.55D, p.round5(5.53D, True))
+        Assert.Equal(5.53D, p.round5(5.53D, False))
+        posCompSetup0.allto5cent0 = "1"
+        Assert.Equal(5.5D, p.round5(5.52D, False))
+        ' A tax-exempt sale carries no tax.
+        posCompSetup0.allto5cent0 = "0"
+        p.resetpos()
+        p.taxexempCk.Checked = True
+        p.addEntry("HAM")
+        Assert.Equal(0D, taxtot)
+    End Sub
+
+    <Fact>
+    Public Sub PinLockedPriceChangeIsRefusedOnAWrongPin()
+        Dim p As pointForm = Started()
+        pinSetup0.pinChangePos0 = "1234"
+        pinTry = "9999"
+        Assert.False(p.pinOk("1"))
+        pinTry = "1234"
+        Assert.True(p.pinOk("1"))
+        Assert.True(p.pinOk("0"))
+    End Sub
+
+    <Fact>
+    Public Sub PoleReceiptAndModemBytesReachThePortFiles()
+        Started()
+        Setup.poleOnCk.Checked = True
+        posCompSetup0.polePort0 = "COM2" : posCompSetup0.poleBaud0 = "9600" : posCompSetup0.poleType0 = "0"
+        Setup.displaypole("Total = $5.55", "Thank you", True)
+        Assert.Equal(Mid("Total = $5.55" & Space(20), 1, 20) & vbCr & Mid("Thank you" & Space(20), 1, 20) & vbCr, File.ReadAllText("COM2"))
+        DialComPort("COM3", "9600", "0299998888")
+        Dim nl As String = Environment.NewLine
+        Assert.Equal("AT&C1&D2Dt 0299998888;" & vbCrLf & nl & "ATH" & vbCrLf & nl, File.ReadAllText("COM3"))
+    End Sub
+
+    <Fact>
+    Public Sub SetupsAreSavedFromTheSetupScreen()
+        Started()
+        Setup.Show()
+        Application.DoEvents()
+        Setup.FiveCentCk.Checked = False
+        Setup.savesetups()
+        loadone("posSetup1.fil", 0, 1, 17, posCompSetupln)
+        Assert.Equal("0", posCompSetup0.round0)
+        Setup.FiveCentCk.Checked = True
+        Setup.savesetups()
+        loadone("posSetup1.fil", 0, 1, 17, posCompSetupln)
+        Assert.Equal("1", posCompSetup0.round0)
+        Setup.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub CustomerSelectFillsTheSaleAndRefusesDeactivatedAccounts()
+        Dim p As pointForm = Started()
+        AddCust(3, "Gone", "1 Old Rd", "30", "0")
+        custrec0.deActive0 = "1" : saveone("Anamedata.bw3", 0, 3, 10, custln)
+        p.resetpos()
+        p.selectCustomer(3)
+        Assert.Equal("1", Trim(PosTop0.actnum0))
+        ' The customer card prefix and account number select the customer too.
+        AllSetup0.custCardPre0 = "CC"
+        p.addEntry("CC2")
+        Assert.Equal("2", Trim(PosTop0.actnum0))
+        Assert.Contains("Smith", p.custLabel.Text)
+        Assert.Equal(Format(500D, "c"), p.CreditBox.Text)
+    End Sub
+
+    <Fact>
+    Public Sub EditingACustomerSavesTheRecordMemoAndNotesUnlocked()
+        Started()
+        Dim c As custInputForm = Global.My.MyProject.Forms.custInputForm
+        loadone("Anamedata.bw3", 0, 2, 10, custln)
+        custrecnum = 2 : CUSTNEW = 0 : memo0.TextMemo0 = "old memo" : notes0.TextNotes0 = "old notes"
+        c.Show()
+        Application.DoEvents()
+        Assert.Equal("Smith", c.namebox.Text)
+        c.namebox.Text = "Smithers"
+        c.memoBox.Text = "rings on Mondays"
+        c.okbut.PerformClick()
+        loadone("Anamedata.bw3", 0, 2, 10, custln)
+        Assert.Equal("Smithers", Trim(custrec0.name0))
+        Assert.Equal("0", custrec0.locktag0)
+        loadone("ANameMemo.bw1", 0, 2, 11, 256)
+        Assert.Equal("rings on Mondays", Trim(memo0.TextMemo0))
+    End Sub
+
+    <Fact>
+    Public Sub ReceiptGoesToTheDocketPrinterPort()
+        Dim p As pointForm = Started()
+        posCompSetup0.IDockPrint0 = "1" : posCompSetup0.IDocketPort0 = "COM4" : posCompSetup0.IDocketBaud0 = "9600"
+        posCompSetup0.Alwaysprint0 = "1" : posCompSetup0.AllToInvoicing0 = "1"
+        Sold(p, "cash", 22D)
+        Assert.Contains("Claw hammer", File.ReadAllText("COM4"))
+        loadone("Ainvtop.iv3", 0, 1, 20, IvTopLn)
+        Assert.Equal("1", IvTopRec0.printStat0)
+    End Sub
+
+    <Fact>
+    Public Sub A4InvoicePrintsItsPagesInEachLayout()
+        Dim p As pointForm = Started()
+        Sold(p, "account", 0D)
+        Dim l As listForm = Global.My.MyProject.Forms.listForm
+        For Each layout As String In {"0", "1", "2", "3"}
+            Dim pc As New System.Drawing.Printing.PreviewPrintController
+            l.PrintDocument1.PrintController = pc
+            posCompSetup0.IDockPrint0 = "0" : posCompSetup0.InvLayout0 = layout : posCompSetup0.printBox0 = "1"
+            Pre = "A" : InvNumber = 1
+            loadInvoice("A", 1)
+            p.PrintInvType()
+            Assert.Equal(1, pc.GetPreviewPageInfo().Length)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub EndOfDayPostsEachPayTypeToTheLedgerAndClearsTheDay()
+        Dim p As pointForm = Started()
+        Sold(p, "cash", 22D)
+        Sold(p, "eftpos", 22D)
+        Dim s As setupform = Setup
+        s.PrintDocument1.PrintController = New System.Drawing.Printing.PreviewPrintController
+        s.Show()
+        Application.DoEvents()
+        fileFillList(s.DayFileList1, NetPath, "DayTake*.til1", 0)
+        s.DayFileList1.SetSelected(0, True)
+        answerYes = True
+        s.LogDaybut.PerformClick()
+        answerYes = False
+        s.Hide()
+        Dim led As String = "company1/" & datemonth0 & "-" & dateyear0 & ".LG3"
+        Assert.Equal(640L, New FileInfo(led).Length)
+        Assert.Empty(Directory.GetFiles("company1", "DayTake_" & Format(Today, "dd-MM-yyyy") & ".til1"))
+        ' Later sales today go to tomorrow's takings.
+        Assert.Equal(Today.AddDays(1), takdate)
+        takdate = Today
+    End Sub
+End Class
