@@ -67,7 +67,7 @@ Public Class RunningProgram
     Public Shared Function NewWorkFolder() As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), "suite-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(dir, "company1"))
-        Dim util As String = Space(1) & Space(15) & "1 " & "1" & " " & "My Business".PadRight(25) & "company1".PadRight(100)
+        Dim util As String = Space(1) & Space(15) & "1 " & "1" & " " & "My Business".PadRight(25) & "company1/".PadRight(100)
         util = util.PadRight(1274)
         Mid(util, 1 + 1 + 15 + 2 + 1 + 1 + 4 * 125 + 125, 4) = "1 1 "
         File.WriteAllText(Path.Combine(dir, "Util.fil"), util)

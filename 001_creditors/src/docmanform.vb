@@ -118,7 +118,7 @@ Public Class docmanform
         FileGet(fn, r, n)
         FileClose(fn)
         If Trim(r.file0) <> "" AndAlso IO.File.Exists(NetPath & "docman/" & Trim(r.file0)) Then IO.File.Delete(NetPath & "docman/" & Trim(r.file0))
-        Docrec0 = New docrec With {.owner0 = "", .file0 = "", .des0 = "", .date0 = ""}
+        Docrec0 = New docrec With {.owner0 = " ", .file0 = " ", .des0 = " ", .date0 = " "}
         saveone("docman/docman.fil", 0, n, 16, docln)
         LoadList()
     End Sub

@@ -251,7 +251,9 @@ AttemptOnPaperSizeFailure:
     Return pDialog
   End Function
 
-  ' The width of text in the font PrintText draws with.
+  Private measureGraphics As Graphics
+
+  ' The width of text in the font PrintText draws with (off a print page: on a screen surface).
   Private Function PrintedWidth(ByRef PrintArgs As Object, ByVal rub As String) As Single
     Dim fStyle As FontStyle
     If PFontBold Then fStyle = FontStyle.Bold
@@ -261,8 +263,8 @@ AttemptOnPaperSizeFailure:
     If TypeOf PrintArgs Is Drawing.Printing.PrintPageEventArgs Then
       Return PrintArgs.Graphics.MeasureString(rub, drawFont).Width
     Else
-      Dim frm As New Control
-      Return frm.CreateGraphics.MeasureString(rub, drawFont).Width
+      If measureGraphics Is Nothing Then measureGraphics = New Control().CreateGraphics
+      Return measureGraphics.MeasureString(rub, drawFont).Width
     End If
   End Function
 

@@ -71,7 +71,7 @@ Partial Public Class Payform
         banklist.BringToFront()
     End Sub
 
-    Private Sub bankbox_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles bankbox.KeyUp, bankbox.TextChanged
+    Private Sub bankbox_KeyUp(ByVal sender As Object, ByVal e As EventArgs) Handles bankbox.KeyUp, bankbox.TextChanged
         banknum = CInt(Val(bankbox.Text))
         If banknum >= 1 And banknum <= 40 Then banklabel.Text = Trim(bank0(banknum).bankname0) Else banklabel.Text = "Bank 1 - 40"
     End Sub
@@ -147,6 +147,14 @@ Partial Public Class Payform
 
     Private Sub Tminbut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tminbut.Click
         WindowState = FormWindowState.Minimized
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono a modal form that only hides itself leaves ShowDialog half-ended and the other
+    ''' windows disabled; a DialogResult ends it as Windows does.
+    ''' </summary>
+    Private Sub ModalHide_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Not Me.Visible AndAlso Me.Modal AndAlso Me.DialogResult = System.Windows.Forms.DialogResult.None Then Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
     End Sub
 
 End Class

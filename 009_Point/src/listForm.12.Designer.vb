@@ -192,138 +192,122 @@ Partial Class listForm
         Me.savebookBut.Location = New System.Drawing.Point(120, 52)
         Me.savebookBut.Size = New System.Drawing.Size(114, 22)
         Me.savebookBut.Text = "savebook"
-        Me.AllBut.Name = "AllBut"
-        Me.AllBut.Location = New System.Drawing.Point(4, 76)
-        Me.AllBut.Size = New System.Drawing.Size(114, 22)
-        Me.AllBut.Text = "All"
-        Me.paidBut.Name = "paidBut"
-        Me.paidBut.Location = New System.Drawing.Point(120, 76)
-        Me.paidBut.Size = New System.Drawing.Size(114, 22)
-        Me.paidBut.Text = "Paid"
-        Me.npaidBut.Name = "npaidBut"
-        Me.npaidBut.Location = New System.Drawing.Point(4, 100)
-        Me.npaidBut.Size = New System.Drawing.Size(114, 22)
-        Me.npaidBut.Text = "Not paid"
-        Me.AllActBut.Name = "AllActBut"
-        Me.AllActBut.Location = New System.Drawing.Point(120, 100)
-        Me.AllActBut.Size = New System.Drawing.Size(114, 22)
-        Me.AllActBut.Text = "AllAct"
         Me.PaidCk.Name = "PaidCk"
-        Me.PaidCk.Location = New System.Drawing.Point(4, 124)
+        Me.PaidCk.Location = New System.Drawing.Point(4, 76)
         Me.PaidCk.Size = New System.Drawing.Size(114, 22)
         Me.PaidCk.Text = "Paid"
         Me.NotPaidCk.Name = "NotPaidCk"
-        Me.NotPaidCk.Location = New System.Drawing.Point(120, 124)
+        Me.NotPaidCk.Location = New System.Drawing.Point(120, 76)
         Me.NotPaidCk.Size = New System.Drawing.Size(114, 22)
         Me.NotPaidCk.Text = "NotPaid"
         Me.LaybuyCk.Name = "LaybuyCk"
-        Me.LaybuyCk.Location = New System.Drawing.Point(4, 148)
+        Me.LaybuyCk.Location = New System.Drawing.Point(4, 100)
         Me.LaybuyCk.Size = New System.Drawing.Size(114, 22)
         Me.LaybuyCk.Text = "Laybuy"
         Me.QuoteCk.Name = "QuoteCk"
-        Me.QuoteCk.Location = New System.Drawing.Point(120, 148)
+        Me.QuoteCk.Location = New System.Drawing.Point(120, 100)
         Me.QuoteCk.Size = New System.Drawing.Size(114, 22)
         Me.QuoteCk.Text = "Quote"
         Me.JobCk.Name = "JobCk"
-        Me.JobCk.Location = New System.Drawing.Point(4, 172)
+        Me.JobCk.Location = New System.Drawing.Point(4, 124)
         Me.JobCk.Size = New System.Drawing.Size(114, 22)
         Me.JobCk.Text = "Job"
         Me.EstCk.Name = "EstCk"
-        Me.EstCk.Location = New System.Drawing.Point(120, 172)
+        Me.EstCk.Location = New System.Drawing.Point(120, 124)
         Me.EstCk.Size = New System.Drawing.Size(114, 22)
         Me.EstCk.Text = "Est"
         Me.BorderCk.Name = "BorderCk"
-        Me.BorderCk.Location = New System.Drawing.Point(4, 196)
+        Me.BorderCk.Location = New System.Drawing.Point(4, 148)
         Me.BorderCk.Size = New System.Drawing.Size(114, 22)
         Me.BorderCk.Text = "Border"
         Me.HireCk.Name = "HireCk"
-        Me.HireCk.Location = New System.Drawing.Point(120, 196)
+        Me.HireCk.Location = New System.Drawing.Point(120, 148)
         Me.HireCk.Size = New System.Drawing.Size(114, 22)
         Me.HireCk.Text = "Hire"
         Me.SalesCk.Name = "SalesCk"
-        Me.SalesCk.Location = New System.Drawing.Point(4, 220)
+        Me.SalesCk.Location = New System.Drawing.Point(4, 172)
         Me.SalesCk.Size = New System.Drawing.Size(114, 22)
         Me.SalesCk.Text = "Sales"
         Me.IvCk.Name = "IvCk"
-        Me.IvCk.Location = New System.Drawing.Point(120, 220)
+        Me.IvCk.Location = New System.Drawing.Point(120, 172)
         Me.IvCk.Size = New System.Drawing.Size(114, 22)
         Me.IvCk.Text = "Iv"
         Me.PayAllCk.Name = "PayAllCk"
-        Me.PayAllCk.Location = New System.Drawing.Point(4, 244)
+        Me.PayAllCk.Location = New System.Drawing.Point(4, 196)
         Me.PayAllCk.Size = New System.Drawing.Size(114, 22)
         Me.PayAllCk.Text = "PayAll"
         Me.FormAllCk.Name = "FormAllCk"
-        Me.FormAllCk.Location = New System.Drawing.Point(120, 244)
+        Me.FormAllCk.Location = New System.Drawing.Point(120, 196)
         Me.FormAllCk.Size = New System.Drawing.Size(114, 22)
         Me.FormAllCk.Text = "FormAll"
         Me.LoadunpaidCk.Name = "LoadunpaidCk"
-        Me.LoadunpaidCk.Location = New System.Drawing.Point(4, 268)
+        Me.LoadunpaidCk.Location = New System.Drawing.Point(4, 220)
         Me.LoadunpaidCk.Size = New System.Drawing.Size(114, 22)
         Me.LoadunpaidCk.Text = "Loadunpaid"
         Me.UserLabel.Name = "UserLabel"
-        Me.UserLabel.Location = New System.Drawing.Point(120, 268)
+        Me.UserLabel.Location = New System.Drawing.Point(120, 220)
         Me.UserLabel.Size = New System.Drawing.Size(114, 22)
         Me.UserLabel.Text = "User"
         Me.salesCombo.Name = "salesCombo"
-        Me.salesCombo.Location = New System.Drawing.Point(4, 292)
+        Me.salesCombo.Location = New System.Drawing.Point(4, 244)
         Me.salesCombo.Size = New System.Drawing.Size(114, 22)
         Me.FindTopLabel.Name = "FindTopLabel"
-        Me.FindTopLabel.Location = New System.Drawing.Point(120, 292)
+        Me.FindTopLabel.Location = New System.Drawing.Point(120, 244)
         Me.FindTopLabel.Size = New System.Drawing.Size(114, 22)
         Me.FindTopLabel.Text = "Find"
         Me.findBox.Name = "findBox"
-        Me.findBox.Location = New System.Drawing.Point(4, 316)
+        Me.findBox.Location = New System.Drawing.Point(4, 268)
         Me.findBox.Size = New System.Drawing.Size(114, 22)
         Me.OkAllBut.Name = "OkAllBut"
-        Me.OkAllBut.Location = New System.Drawing.Point(120, 316)
+        Me.OkAllBut.Location = New System.Drawing.Point(120, 268)
         Me.OkAllBut.Size = New System.Drawing.Size(114, 22)
         Me.OkAllBut.Text = "OkAll"
         Me.Ok20But.Name = "Ok20But"
-        Me.Ok20But.Location = New System.Drawing.Point(4, 340)
+        Me.Ok20But.Location = New System.Drawing.Point(4, 292)
         Me.Ok20But.Size = New System.Drawing.Size(114, 22)
         Me.Ok20But.Text = "Ok20"
         Me.OkTopBut.Name = "OkTopBut"
-        Me.OkTopBut.Location = New System.Drawing.Point(120, 340)
+        Me.OkTopBut.Location = New System.Drawing.Point(120, 292)
         Me.OkTopBut.Size = New System.Drawing.Size(114, 22)
         Me.OkTopBut.Text = "OkTop"
         Me.qkLaybuyBut.Name = "qkLaybuyBut"
-        Me.qkLaybuyBut.Location = New System.Drawing.Point(4, 364)
+        Me.qkLaybuyBut.Location = New System.Drawing.Point(4, 316)
         Me.qkLaybuyBut.Size = New System.Drawing.Size(114, 22)
         Me.qkLaybuyBut.Text = "qkLaybuy"
         Me.QQuoteBut.Name = "QQuoteBut"
-        Me.QQuoteBut.Location = New System.Drawing.Point(120, 364)
+        Me.QQuoteBut.Location = New System.Drawing.Point(120, 316)
         Me.QQuoteBut.Size = New System.Drawing.Size(114, 22)
         Me.QQuoteBut.Text = "QQuote"
         Me.QJobsBut.Name = "QJobsBut"
-        Me.QJobsBut.Location = New System.Drawing.Point(4, 388)
+        Me.QJobsBut.Location = New System.Drawing.Point(4, 340)
         Me.QJobsBut.Size = New System.Drawing.Size(114, 22)
         Me.QJobsBut.Text = "QJobs"
         Me.loadInvProBut.Name = "loadInvProBut"
-        Me.loadInvProBut.Location = New System.Drawing.Point(120, 388)
+        Me.loadInvProBut.Location = New System.Drawing.Point(120, 340)
         Me.loadInvProBut.Size = New System.Drawing.Size(114, 22)
         Me.loadInvProBut.Text = "loadInvPro"
         Me.ExitListSetupBut.Name = "ExitListSetupBut"
-        Me.ExitListSetupBut.Location = New System.Drawing.Point(4, 412)
+        Me.ExitListSetupBut.Location = New System.Drawing.Point(4, 364)
         Me.ExitListSetupBut.Size = New System.Drawing.Size(114, 22)
         Me.ExitListSetupBut.Text = "ExitListSetup"
         Me.PHBox.Name = "PHBox"
-        Me.PHBox.Location = New System.Drawing.Point(120, 412)
+        Me.PHBox.Location = New System.Drawing.Point(120, 364)
         Me.PHBox.Size = New System.Drawing.Size(114, 22)
         Me.PHBox.Text = "PH"
         Me.Mobbox.Name = "Mobbox"
-        Me.Mobbox.Location = New System.Drawing.Point(4, 436)
+        Me.Mobbox.Location = New System.Drawing.Point(4, 388)
         Me.Mobbox.Size = New System.Drawing.Size(114, 22)
         Me.Mobbox.Text = "Mob"
         Me.orderLabel.Name = "orderLabel"
-        Me.orderLabel.Location = New System.Drawing.Point(120, 436)
+        Me.orderLabel.Location = New System.Drawing.Point(120, 388)
         Me.orderLabel.Size = New System.Drawing.Size(114, 22)
         Me.orderLabel.Text = "order"
         Me.LoadingLabel.Name = "LoadingLabel"
-        Me.LoadingLabel.Location = New System.Drawing.Point(4, 460)
+        Me.LoadingLabel.Location = New System.Drawing.Point(4, 412)
         Me.LoadingLabel.Size = New System.Drawing.Size(114, 22)
         Me.LoadingLabel.Text = "Loading"
         Me.countLabel.Name = "countLabel"
-        Me.countLabel.Location = New System.Drawing.Point(120, 460)
+        Me.countLabel.Location = New System.Drawing.Point(120, 412)
         Me.countLabel.Size = New System.Drawing.Size(114, 22)
         Me.countLabel.Text = "count"
         Me.botpanel.Name = "botpanel"
@@ -338,55 +322,63 @@ Partial Class listForm
         Me.listPanel.Size = New System.Drawing.Size(1016, 36)
         Me.PayBut.Name = "PayBut"
         Me.PayBut.Location = New System.Drawing.Point(4, 4)
-        Me.PayBut.Size = New System.Drawing.Size(74, 30)
+        Me.PayBut.Size = New System.Drawing.Size(66, 30)
         Me.PayBut.Text = "&Pay"
         Me.paynumberBut.Name = "paynumberBut"
-        Me.paynumberBut.Location = New System.Drawing.Point(80, 4)
-        Me.paynumberBut.Size = New System.Drawing.Size(74, 30)
+        Me.paynumberBut.Location = New System.Drawing.Point(72, 4)
+        Me.paynumberBut.Size = New System.Drawing.Size(66, 30)
         Me.paynumberBut.Text = "Pay No."
         Me.cashbut.Name = "cashbut"
-        Me.cashbut.Location = New System.Drawing.Point(156, 4)
-        Me.cashbut.Size = New System.Drawing.Size(74, 30)
+        Me.cashbut.Location = New System.Drawing.Point(140, 4)
+        Me.cashbut.Size = New System.Drawing.Size(66, 30)
         Me.cashbut.Text = "Cash"
         Me.printBut.Name = "printBut"
-        Me.printBut.Location = New System.Drawing.Point(232, 4)
-        Me.printBut.Size = New System.Drawing.Size(74, 30)
+        Me.printBut.Location = New System.Drawing.Point(208, 4)
+        Me.printBut.Size = New System.Drawing.Size(66, 30)
         Me.printBut.Text = "&Print"
         Me.OneActBut.Name = "OneActBut"
-        Me.OneActBut.Location = New System.Drawing.Point(308, 4)
-        Me.OneActBut.Size = New System.Drawing.Size(74, 30)
+        Me.OneActBut.Location = New System.Drawing.Point(276, 4)
+        Me.OneActBut.Size = New System.Drawing.Size(66, 30)
         Me.OneActBut.Text = "One Acct"
+        Me.AllActBut.Name = "AllActBut"
+        Me.AllActBut.Location = New System.Drawing.Point(344, 4)
+        Me.AllActBut.Size = New System.Drawing.Size(66, 30)
+        Me.AllActBut.Text = "All Accts"
+        Me.AllBut.Name = "AllBut"
+        Me.AllBut.Location = New System.Drawing.Point(412, 4)
+        Me.AllBut.Size = New System.Drawing.Size(66, 30)
+        Me.AllBut.Text = "All"
+        Me.paidBut.Name = "paidBut"
+        Me.paidBut.Location = New System.Drawing.Point(480, 4)
+        Me.paidBut.Size = New System.Drawing.Size(66, 30)
+        Me.paidBut.Text = "Paid"
+        Me.npaidBut.Name = "npaidBut"
+        Me.npaidBut.Location = New System.Drawing.Point(548, 4)
+        Me.npaidBut.Size = New System.Drawing.Size(66, 30)
+        Me.npaidBut.Text = "Not paid"
         Me.showbut.Name = "showbut"
-        Me.showbut.Location = New System.Drawing.Point(384, 4)
-        Me.showbut.Size = New System.Drawing.Size(74, 30)
+        Me.showbut.Location = New System.Drawing.Point(616, 4)
+        Me.showbut.Size = New System.Drawing.Size(66, 30)
         Me.showbut.Text = "&Show"
         Me.keybut.Name = "keybut"
-        Me.keybut.Location = New System.Drawing.Point(460, 4)
-        Me.keybut.Size = New System.Drawing.Size(74, 30)
+        Me.keybut.Location = New System.Drawing.Point(684, 4)
+        Me.keybut.Size = New System.Drawing.Size(66, 30)
         Me.keybut.Text = "key"
-        Me.keysBut.Name = "keysBut"
-        Me.keysBut.Location = New System.Drawing.Point(536, 4)
-        Me.keysBut.Size = New System.Drawing.Size(74, 30)
-        Me.keysBut.Text = "keys"
         Me.Button1.Name = "Button1"
-        Me.Button1.Location = New System.Drawing.Point(612, 4)
-        Me.Button1.Size = New System.Drawing.Size(74, 30)
-        Me.Button1.Text = "Button1"
+        Me.Button1.Location = New System.Drawing.Point(752, 4)
+        Me.Button1.Size = New System.Drawing.Size(66, 30)
+        Me.Button1.Text = "Clear find"
         Me.Button2.Name = "Button2"
-        Me.Button2.Location = New System.Drawing.Point(688, 4)
-        Me.Button2.Size = New System.Drawing.Size(74, 30)
-        Me.Button2.Text = "Button2"
-        Me.Button3.Name = "Button3"
-        Me.Button3.Location = New System.Drawing.Point(764, 4)
-        Me.Button3.Size = New System.Drawing.Size(74, 30)
-        Me.Button3.Text = "Button3"
+        Me.Button2.Location = New System.Drawing.Point(820, 4)
+        Me.Button2.Size = New System.Drawing.Size(66, 30)
+        Me.Button2.Text = "Help"
         Me.openSBarBut.Name = "openSBarBut"
-        Me.openSBarBut.Location = New System.Drawing.Point(840, 4)
-        Me.openSBarBut.Size = New System.Drawing.Size(74, 30)
+        Me.openSBarBut.Location = New System.Drawing.Point(888, 4)
+        Me.openSBarBut.Size = New System.Drawing.Size(66, 30)
         Me.openSBarBut.Text = "openSBar"
         Me.exitbut.Name = "exitbut"
-        Me.exitbut.Location = New System.Drawing.Point(916, 4)
-        Me.exitbut.Size = New System.Drawing.Size(74, 30)
+        Me.exitbut.Location = New System.Drawing.Point(4, 36)
+        Me.exitbut.Size = New System.Drawing.Size(66, 30)
         Me.exitbut.Text = "E&xit"
         Me.totalPanel.Name = "totalPanel"
         Me.totalPanel.Dock = System.Windows.Forms.DockStyle.Bottom
@@ -507,12 +499,16 @@ Partial Class listForm
         Me.Panel4.Visible = False
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Visible = False
+        Me.Button3.Name = "Button3"
+        Me.Button3.Visible = False
         Me.Label18.Name = "Label18"
         Me.Label18.Visible = False
         Me.Label11.Name = "Label11"
         Me.Label11.Visible = False
         Me.Label1.Name = "Label1"
         Me.Label1.Visible = False
+        Me.keysBut.Name = "keysBut"
+        Me.keysBut.Visible = False
         Me.Listall.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.Statcol, Me.InvNumcol, Me.actcol, Me.NameCol, Me.DateCol, Me.TermCol, Me.crDateCol, Me.araynumcol, Me.printcol, Me.TotalCol, Me.paycol, Me.JobCol, Me.OrderCol, Me.contactCol, Me.salescol})
         Me.Statcol.Text = "No."
         Me.Statcol.Width = 45
@@ -559,10 +555,6 @@ Partial Class listForm
         Me.newIvListPanel.Controls.Add(Me.CurrentBkCk)
         Me.newIvListPanel.Controls.Add(Me.EnteredBkCk)
         Me.newIvListPanel.Controls.Add(Me.savebookBut)
-        Me.newIvListPanel.Controls.Add(Me.AllBut)
-        Me.newIvListPanel.Controls.Add(Me.paidBut)
-        Me.newIvListPanel.Controls.Add(Me.npaidBut)
-        Me.newIvListPanel.Controls.Add(Me.AllActBut)
         Me.newIvListPanel.Controls.Add(Me.PaidCk)
         Me.newIvListPanel.Controls.Add(Me.NotPaidCk)
         Me.newIvListPanel.Controls.Add(Me.LaybuyCk)
@@ -601,12 +593,14 @@ Partial Class listForm
         Me.listPanel.Controls.Add(Me.cashbut)
         Me.listPanel.Controls.Add(Me.printBut)
         Me.listPanel.Controls.Add(Me.OneActBut)
+        Me.listPanel.Controls.Add(Me.AllActBut)
+        Me.listPanel.Controls.Add(Me.AllBut)
+        Me.listPanel.Controls.Add(Me.paidBut)
+        Me.listPanel.Controls.Add(Me.npaidBut)
         Me.listPanel.Controls.Add(Me.showbut)
         Me.listPanel.Controls.Add(Me.keybut)
-        Me.listPanel.Controls.Add(Me.keysBut)
         Me.listPanel.Controls.Add(Me.Button1)
         Me.listPanel.Controls.Add(Me.Button2)
-        Me.listPanel.Controls.Add(Me.Button3)
         Me.listPanel.Controls.Add(Me.openSBarBut)
         Me.listPanel.Controls.Add(Me.exitbut)
         Me.Controls.Add(Me.totalPanel)
@@ -650,9 +644,11 @@ Partial Class listForm
         Me.Controls.Add(Me.Panel3)
         Me.Controls.Add(Me.Panel4)
         Me.Controls.Add(Me.Panel5)
+        Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.Label18)
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.keysBut)
         Me.ClientSize = New System.Drawing.Size(1016, 730)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.KeyPreview = True

@@ -289,7 +289,7 @@ Label5:
             Dim PrintGrtWrap As New PrintGraphicsWrapper(objGraph)
             ' Set common properties
             objGraph.LicenseKey = "YOUR-LICENSE-KEY"
-            objGraph.SelectedFormat = 0
+            objGraph.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.PDF
             objGraph.SilentMode = False
             objGraph.ShowPropertiesDialog = False
         If doctype <> 6 Then

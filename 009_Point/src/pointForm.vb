@@ -472,8 +472,6 @@ Partial Public Class pointForm
 
     Private Sub custBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles custBut.Click
         custForm.ShowDialog()
-        ' Under Mono a dialog that hides itself leaves this window disabled.
-        Enabled = False : Enabled = True : Activate()
         If custrecnum > 1 Then fillCustomer() Else selectCustomer(1)
     End Sub
 

@@ -1575,7 +1575,7 @@ Module wageModule
             Exit Sub
         End If
 
-        Dim DialComport As New System.IO.Ports.SerialPort(Portnum, Val(BaudRate), System.IO.Ports.Parity.None, 8, System.IO.Ports.StopBits.One)
+        Dim DialComport As New SerialPort(Portnum, Val(BaudRate), System.IO.Ports.Parity.None, 8, System.IO.Ports.StopBits.One)
         DialComport.NewLine = System.Environment.NewLine ' Used for ReadLine()
         DialComport.DiscardNull = False
         DialComport.Handshake = System.IO.Ports.Handshake.XOnXOff
@@ -1597,7 +1597,7 @@ l0:     DialComport.Close()
     ''' failure to start shows the path in a message.
     ''' </summary>
     Public Sub loadhelp(ByVal helpfile As String)
-        Rub = CurDir() & "\help\" & helpfile
+        Rub = CurDir() & "/help/" & helpfile
         On Error GoTo l0
         Dim newp As New System.Diagnostics.Process
         newp.StartInfo.FileName = Rub

@@ -69,7 +69,7 @@ Partial Public Class employForm
                                 ' all rub is the adjcodes from employ wage form2 method but must be removed from adjcode array and be seperate for when it all empties in form4.
                                 ' Adjcodes should be setup in the wage1 methods.
 
-                                If Val(Adjline0(I).TupleType0) = 0 Then If Adjmain0(I).AllowType0 = "T" Then Rub = "Additional Tax Payment"
+                                If Val(Adjmain0(I).TupleType0) = 0 Then If Adjmain0(I).AllowType0 = "T" Then Rub = "Additional Tax Payment"
                                 If Val(Adjmain0(I).TupleType0) = 1 Then ' paid leave
                                     If Adjmain0(I).AllowType0 = "C" Then Rub = "Holiday Cashout. "
                                     If Adjmain0(I).AllowType0 = "P" Then Rub = "Paid Parental Leave. "
@@ -88,7 +88,7 @@ Partial Public Class employForm
                                     If Adjmain0(I).AllowType0 = "Q" Then Rub = "Job Qualification/ licenses/ certificates. "
                                     If Adjmain0(I).AllowType0 = "R" Then Rub = "Domestic or overseas travel allowance. "
                                 End If
-                                If Val(Adjline0(I).TupleType0) = 3 Then 'deduction
+                                If Val(Adjmain0(I).TupleType0) = 3 Then 'deduction
                                     If Adjmain0(I).AllowType0 = "O" Then Rub = "Salary Sac Deduction FBT Reportable. "
                                     If Adjmain0(I).AllowType0 = "S" And Val(Adjmain0(I).SpecialDeduct0) = 3 Then Rub = "Super- Different Company Salary Sac. "
                                     If Adjmain0(I).AllowType0 = "S" And Val(Adjmain0(I).SpecialDeduct0) = 5 Then Rub = "Super- Add to Super Salary Sac. "

@@ -52,7 +52,6 @@ Partial Public Class employForm
         If employrecnum < 1 Then Beep() : Exit Sub
         loadone("employdata7.bw1", 0, employrecnum, 10, employln)
         loadone("EmployMemo.bw1", 0, employrecnum, 11, 256)
-        loadone("EmployNote.bw1", 0, employrecnum, 12, 2000)
         loadAdjlist(employrec0.listdata0)
         doctype = 1 : printtype() : Activate() : Me.BringToFront() : notePanel.Visible = False
     End Sub
@@ -219,10 +218,10 @@ ASLFRS:
             Dim pg_gps As New PrintGraphicsWrapper(gdl)
 
             gdl.LicenseKey = "XXXXX-XXXXX-XXXXX-XXXXX-XXXXX"
-            If I = 1 Then gdl.SelectedFormat = DocumentFormats.MicrosoftWord
+            If I = 1 Then gdl.SelectedFormat = DocumentFormats.Pdf
             If I = 2 Then gdl.SelectedFormat = DocumentFormats.HTML
-            If I = 3 Then gdl.SelectedFormat = DocumentFormats.Jpeg
-            If I = 4 Then gdl.SelectedFormat = DocumentFormats.Pdf
+            If I = 3 Then gdl.SelectedFormat = DocumentFormats.MicrosoftWord
+            If I = 4 Then gdl.SelectedFormat = DocumentFormats.Jpeg
             If I = 5 Then gdl.SelectedFormat = DocumentFormats.Excel
             gdl.SilentMode = False
             gdl.ShowPropertiesDialog = True
@@ -232,33 +231,33 @@ ASLFRS:
             If (MsgBox("It is recommended to clear all old export files before doing a new Export" + vbCr + vbCr + "Press Yes to Clear Files", MsgBoxStyle.YesNo Or MsgBoxStyle.Exclamation Or MsgBoxStyle.Question, "Export") = MsgBoxResult.Yes) Then
                 ' This deletes every file in this computer's export folder, not only files from
                 ' earlier exports.
-                Kill(NetPath & "documents\computer" & computer & "\*.*")
+                Kill(NetPath & "documents/computer" & computer & "/*.*")
             End If
             ' Each format writes to a fixed file name inside a folder named after the computer
             ' value under NetPath.
-            gdl.DOCProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.DOC"
+            gdl.DOCProperties.Save.FileName = NetPath & "documents/computer" & computer & "/page.DOC"
             gdl.DOCProperties.Save.ViewCreatedFile = False
             gdl.DOCProperties.Save.OpenFolder = True
             gdl.DOCProperties.Save.CreateNewFolder = False
-            gdl.HTMLProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.HTM"
+            gdl.HTMLProperties.Save.FileName = NetPath & "documents/computer" & computer & "/page.HTM"
             gdl.HTMLProperties.Save.ViewCreatedFile = False
             gdl.HTMLProperties.Save.OpenFolder = True
             gdl.HTMLProperties.Save.CreateNewFolder = False
-            gdl.HTMLProperties.ImageFolder = NetPath & "documents\computer" & computer & "\"
+            gdl.HTMLProperties.ImageFolder = NetPath & "documents/computer" & computer & "/"
             ' HTML is written as one file per page.
             gdl.HTMLProperties.Pages.AllPagesInSingleFile = False
             gdl.HTMLProperties.Pages.PageEndLines = True
             gdl.HTMLProperties.StyleSheet.SaveStylesInCSSFile = False
             gdl.HTMLProperties.Navigator.ShowNavigator = False
-            gdl.ImageProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.JPG"
+            gdl.ImageProperties.Save.FileName = NetPath & "documents/computer" & computer & "/page.JPG"
             gdl.ImageProperties.Save.ViewCreatedFile = False
             gdl.ImageProperties.Save.OpenFolder = True
             gdl.ImageProperties.Save.CreateNewFolder = False
-            gdl.PDFProperties.Save.FileName = NetPath & "documents\computer" & computer & "\Page.PDF"
+            gdl.PDFProperties.Save.FileName = NetPath & "documents/computer" & computer & "/Page.PDF"
             gdl.PDFProperties.Save.ViewCreatedFile = False
             gdl.PDFProperties.Save.OpenFolder = True
             gdl.PDFProperties.Save.CreateNewFolder = False
-            gdl.ExcelProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.XLS"
+            gdl.ExcelProperties.Save.FileName = NetPath & "documents/computer" & computer & "/page.XLS"
             gdl.ExcelProperties.Save.ViewCreatedFile = False
             gdl.ExcelProperties.Save.OpenFolder = True
             gdl.ExcelProperties.Save.CreateNewFolder = False

@@ -61,7 +61,7 @@ Partial Public Class employForm
         PFontItalic = False
 
         If Trim(employrec0.PictName0) <> "" Then
-            employInputForm.PictureBox2.ImageLocation = NetPath & "Pictures\" & Trim(employrec0.PictName0)
+            employInputForm.PictureBox2.ImageLocation = NetPath & "Pictures/" & Trim(employrec0.PictName0)
             ' Load reads the file at once, so Image is set before its size is read below. If the
             ' file is missing, the error handler reports it and the scaling and printing steps
             ' that follow also fail and are skipped.

@@ -259,42 +259,42 @@ err_PrintTopBox:  ' Error handling routine
         A = "0"
         On Error GoTo exporterror
         If doctype = 1 Then
-            Kill(NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & "_rec" & ".PDF")
+            Kill(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_rec" & ".PDF")
             A = "1"
             ' The save path and attachfile must match the path emailRemit adds for the same
             ' doctype. Otherwise the mail attaches a file that was never written.
-            document.PDFProperties.Save.FileName = NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & "_rec" & ".PDF"
-            attachfile = NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & "_rec" & ".PDF"
+            document.PDFProperties.Save.FileName = NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_rec" & ".PDF"
+            attachfile = NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_rec" & ".PDF"
         End If
         If doctype = 2 Then
-            Kill(NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & "_grp" & ".PDF")
+            Kill(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_grp" & ".PDF")
             A = "1"
-            document.PDFProperties.Save.FileName = NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & "_grp" & ".PDF"
-            attachfile = NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & "_grp" & ".PDF"
+            document.PDFProperties.Save.FileName = NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_grp" & ".PDF"
+            attachfile = NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_grp" & ".PDF"
         End If
         If doctype = 4 Then
-            Kill(NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & "_sup" & ".PDF")
+            Kill(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_sup" & ".PDF")
             A = "1"
-            document.PDFProperties.Save.FileName = NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & "_sup" & ".PDF"
-            attachfile = NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & "_sup" & ".PDF"
+            document.PDFProperties.Save.FileName = NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_sup" & ".PDF"
+            attachfile = NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_sup" & ".PDF"
         End If
         If doctype = 12 Then
-            Kill(NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim("Statement")) & "_wages" & ".PDF")
+            Kill(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim("Statement")) & "_wages" & ".PDF")
             A = "1"
-            document.PDFProperties.Save.FileName = NetPath & "documents\computer" & computer & "\" & Trim("Statement") & "_wages" & ".PDF"
-            attachfile = NetPath & "documents\computer" & computer & "\" & Trim("Statement") & "_wages" & ".PDF"
+            document.PDFProperties.Save.FileName = NetPath & "documents/computer" & computer & "/" & Trim("Statement") & "_wages" & ".PDF"
+            attachfile = NetPath & "documents/computer" & computer & "/" & Trim("Statement") & "_wages" & ".PDF"
         End If
         If doctype = 6 Then
-            Kill(NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & "_Adj" & ".PDF")
+            Kill(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_Adj" & ".PDF")
             A = "1"
-            document.PDFProperties.Save.FileName = NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & "_Adj" & ".PDF"
-            attachfile = NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & "_Adj" & ".PDF"
+            document.PDFProperties.Save.FileName = NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_Adj" & ".PDF"
+            attachfile = NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_Adj" & ".PDF"
         End If
         If doctype = 5 Then
-            Kill(NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & Val(paydataRec0.employnum0).ToString & "_" & Mid(paydataRec0.Paydate0, 1, 2) & "-" & Mid(paydataRec0.Paydate0, 4, 2) & ".PDF")
+            Kill(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & Val(paydataRec0.employnum0).ToString & "_" & Mid(paydataRec0.Paydate0, 1, 2) & "-" & Mid(paydataRec0.Paydate0, 4, 2) & ".PDF")
             A = "1"
-            document.PDFProperties.Save.FileName = NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & Val(paydataRec0.employnum0).ToString & "_" & Mid(paydataRec0.Paydate0, 1, 2) & "-" & Mid(paydataRec0.Paydate0, 4, 2) & ".PDF"
-            attachfile = NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & Val(paydataRec0.employnum0).ToString & "_" & Mid(paydataRec0.Paydate0, 1, 2) & "-" & Mid(paydataRec0.Paydate0, 4, 2) & ".PDF"
+            document.PDFProperties.Save.FileName = NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & Val(paydataRec0.employnum0).ToString & "_" & Mid(paydataRec0.Paydate0, 1, 2) & "-" & Mid(paydataRec0.Paydate0, 4, 2) & ".PDF"
+            attachfile = NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & Val(paydataRec0.employnum0).ToString & "_" & Mid(paydataRec0.Paydate0, 1, 2) & "-" & Mid(paydataRec0.Paydate0, 4, 2) & ".PDF"
         End If
         ' From here on, errors are skipped without reaching exporterror.
         On Error Resume Next
@@ -405,12 +405,12 @@ exporterror:
         EmailForm.Attachments = Nothing
 
         ' These paths must stay identical to the ones exportToEmail saves for each doctype.
-        If doctype = 1 Then EmailForm.Attachlst.Items.Add(NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & "_rec" & ".PDF")
-        If doctype = 4 Then EmailForm.Attachlst.Items.Add(NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & "_sup" & ".PDF")
-        If doctype = 2 Then EmailForm.Attachlst.Items.Add(NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & "_grp" & ".PDF")
-        If doctype = 12 Then EmailForm.Attachlst.Items.Add(NetPath & "documents\computer" & computer & "\" & Trim("Statement") & "_wages" & ".PDF")
-        If doctype = 6 Then EmailForm.Attachlst.Items.Add(NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & "_Adj" & ".PDF")
-        If doctype = 5 Then EmailForm.Attachlst.Items.Add(NetPath & "documents\computer" & computer & "\" & xmlclean1(Trim(employrec0.name0)) & Val(paydataRec0.employnum0).ToString & "_" & Mid(paydataRec0.Paydate0, 1, 2) & "-" & Mid(paydataRec0.Paydate0, 4, 2) & ".PDF")
+        If doctype = 1 Then EmailForm.Attachlst.Items.Add(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_rec" & ".PDF")
+        If doctype = 4 Then EmailForm.Attachlst.Items.Add(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_sup" & ".PDF")
+        If doctype = 2 Then EmailForm.Attachlst.Items.Add(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_grp" & ".PDF")
+        If doctype = 12 Then EmailForm.Attachlst.Items.Add(NetPath & "documents/computer" & computer & "/" & Trim("Statement") & "_wages" & ".PDF")
+        If doctype = 6 Then EmailForm.Attachlst.Items.Add(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_Adj" & ".PDF")
+        If doctype = 5 Then EmailForm.Attachlst.Items.Add(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & Val(paydataRec0.employnum0).ToString & "_" & Mid(paydataRec0.Paydate0, 1, 2) & "-" & Mid(paydataRec0.Paydate0, 4, 2) & ".PDF")
         ' Attachments is resized to the list count before the copy, so it holds exactly the listed
         ' files. With an empty list it is zero length.
         Array.Resize(EmailForm.Attachments, EmailForm.Attachlst.Items.Count)

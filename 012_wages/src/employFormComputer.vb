@@ -31,7 +31,7 @@ Partial Public Class employForm
         If TfileCk.Checked Then CompSetup0.findCode0 = "1" Else CompSetup0.findCode0 = "0"
         If MobCk.Checked Then CompSetup0.findmob0 = "1" Else CompSetup0.findmob0 = "0"
         If EmailCk.Checked Then CompSetup0.findemail0 = "1" Else CompSetup0.findemail0 = "0"
-        Call saveone("WageSetup" + computer + ".fil", 0, 1, 7, CompSetupLn)
+        Call saveone("wageSetup" + computer + ".fil", 0, 1, 7, CompSetupLn)
     End Sub
 
     ''' <summary>

@@ -195,8 +195,8 @@ Partial Public Class employInputForm
         Else
             ' Picture names are relative to the Pictures folder under NetPath. A blank name shows
             ' the built-in employ1 image instead.
-            PictureBox2.ImageLocation = NetPath & "Pictures\" & Trim(PictureText.Text)
-            PictureBox1.ImageLocation = NetPath & "Pictures\" & Trim(PictureText.Text)
+            PictureBox2.ImageLocation = NetPath & "Pictures/" & Trim(PictureText.Text)
+            PictureBox1.ImageLocation = NetPath & "Pictures/" & Trim(PictureText.Text)
         End If
         PictureBox2.Load()
         PictureBox1.Load()

@@ -306,7 +306,7 @@ Partial Public Class employInputForm
             memo0.TextMemo0 = "-" & Trim(memoBox.Text) & " "
         End If
         ' The memo is padded or cut to exactly 256 characters, matching the 256 passed to saveone
-        ' for employMemo.bw1. The leading "*" or "-" counts toward that length, so a 300-character
+        ' for EmployMemo.bw1. The leading "*" or "-" counts toward that length, so a 300-character
         ' memo keeps 255 of its own characters.
         memo0.TextMemo0 = Mid(memo0.TextMemo0 + Space(256), 1, 256)
 
@@ -373,7 +373,7 @@ Partial Public Class employInputForm
         ' Employee records use length employln and memos use 256; each is written at index
         ' employrecnum.
         saveone("employdata7.bw1", 0, employrecnum, 10, employln)
-        saveone("employMemo.bw1", 0, employrecnum, 11, 256)
+        saveone("EmployMemo.bw1", 0, employrecnum, 11, 256)
 
 
         If employForm.HideUnemployCk.Checked And Val(employrec0.salarytype0) = 0 Then

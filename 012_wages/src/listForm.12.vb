@@ -15,7 +15,7 @@ Partial Public Class listForm
         ' FileID ends with the seconds, 1 or 2 digits with no padding, then rundate as yyMMdd.
         ' This assumes rundate is dd/MM/yyyy: day at 1, month at 4, two-digit year at 9.
         FileID = goBack(AllSetup0.abnWageBranch0, 4) & fileTag & Format(Val(DateAndTime.TimeOfDay.Second), "0") & "-" & Mid(rundate, 9, 2) & Mid(rundate, 4, 2) & Mid(rundate, 1, 2)
-        pathSTP = NetPath & "ATO-Wages\STP\"
+        pathSTP = NetPath & "ATO-Wages/STP/"
         Dim fs = New FileInfo(pathSTP & FileABN & "-" & FileID & ".XML")
         ' killfileSTP runs on both branches. FileID is rebuilt with a new seconds value only when
         ' a file with this name already exists.

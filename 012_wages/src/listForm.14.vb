@@ -281,7 +281,7 @@ L1:
         ' The ID is the branch number, "sup", the current second and the paid date; branch 3 at
         ' second 7 gives "3sup7-" then the date.
         FileID = Format(Val(AllSetup0.abnWageBranch0), "0") & fileTag & Format(Val(TimeOfDay.Second), "0") & "-" & superPaidDate
-        pathSTP = NetPath & "ATO-Wages\SUPER\"
+        pathSTP = NetPath & "ATO-Wages/SUPER/"
         Dim datepayeF As New FileInfo(pathSTP & FileABN & "-" & FileID & ".csv")
         If datepayeF.Exists Then
             ' If a file with this name already exists, the ID is built again from the current

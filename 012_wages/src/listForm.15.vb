@@ -301,7 +301,7 @@ BadHead:
     Private Sub uploadBut_Click(sender As Object, e As System.EventArgs) Handles uploadBut.Click
         helpstpform.abnbox.Text = cleannumber(AllSetup0.TaxPayRef0)
         helpstpform.clientbox.Text = Trim(AllSetup0.clientid0)
-        helpstpform.Filebox.Text = NetPath & "ATO-Wages\STP\"
+        helpstpform.Filebox.Text = NetPath & "ATO-Wages/STP/"
         Me.WindowState = FormWindowState.Minimized
         helpstpform.ShowDialog()
         Me.WindowState = FormWindowState.Normal

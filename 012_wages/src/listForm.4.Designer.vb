@@ -1671,8 +1671,8 @@ Partial Class listForm
         Me.stpexitbut.Name = "stpexitbut"
         Me.stpexitbut.Size = New System.Drawing.Size(140, 30)
         Me.stpexitbut.TabIndex = 42
-        Me.stpexitbut.Tag = "Leave STP"
-        Me.stpexitbut.Text = "E&xit"
+        Me.stpexitbut.Tag = "Save the details and leave STP"
+        Me.stpexitbut.Text = "E&xit Save"
         '
         'agentPanel
         '
@@ -2237,8 +2237,8 @@ Partial Class listForm
         Me.superExitBut.Name = "superExitBut"
         Me.superExitBut.Size = New System.Drawing.Size(140, 30)
         Me.superExitBut.TabIndex = 34
-        Me.superExitBut.Tag = "Leave the super upload"
-        Me.superExitBut.Text = "E&xit"
+        Me.superExitBut.Tag = "Save the details and leave the super upload"
+        Me.superExitBut.Text = "E&XIT"
         '
         'GroupBox1
         '
@@ -2390,8 +2390,8 @@ Partial Class listForm
         Me.SuperDoneBut.Name = "SuperDoneBut"
         Me.SuperDoneBut.Size = New System.Drawing.Size(140, 30)
         Me.SuperDoneBut.TabIndex = 5
-        Me.SuperDoneBut.Tag = "Finish"
-        Me.SuperDoneBut.Text = "&Done"
+        Me.SuperDoneBut.Tag = "Tag the listed super as paid and print"
+        Me.SuperDoneBut.Text = "Payments Done"
         '
         'Button2
         '
@@ -2399,8 +2399,8 @@ Partial Class listForm
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(140, 30)
         Me.Button2.TabIndex = 6
-        Me.Button2.Tag = "Leave without a change"
-        Me.Button2.Text = "&Cancel"
+        Me.Button2.Tag = "Print the super reports without a file"
+        Me.Button2.Text = "Print Only"
         '
         'Label40
         '

@@ -25,16 +25,16 @@ Partial Public Class listForm
         Dim Printnew As PrintGraphicsWrapper = New PrintGraphicsWrapper(draw)
         draw.LicenseKey = "YOUR-LICENSE-KEY"
         If I = 1 Then
-            draw.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.DOC
+            draw.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.PDF
         End If
         If I = 2 Then
             draw.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.HTML
         End If
         If I = 3 Then
-            draw.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Image
+            draw.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.DOC
         End If
         If I = 4 Then
-            draw.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.PDF
+            draw.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.Image
         End If
         If I = 5 Then
             draw.SelectedFormat = RareFind.DigitalDocumentCreation.DocumentFormats.XLS
@@ -47,34 +47,34 @@ Partial Public Class listForm
         ' raises an error when the folder has no files to delete.
         On Error Resume Next
         If filemsg = MsgBoxResult.Yes Then
-            Kill(NetPath & "documents\computer" & computer & "\*.*")
+            Kill(NetPath & "documents/computer" & computer & "/*.*")
         End If
-        draw.DOCProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.DOC"
+        draw.DOCProperties.Save.FileName = NetPath & "documents/computer" & computer & "/page.DOC"
         draw.DOCProperties.Save.ViewCreatedFile = False
         draw.DOCProperties.Save.OpenFolder = True
         draw.DOCProperties.Save.CreateNewFolder = False
 
-        draw.HTMLProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.HTM"
+        draw.HTMLProperties.Save.FileName = NetPath & "documents/computer" & computer & "/page.HTM"
         draw.HTMLProperties.Save.ViewCreatedFile = False
         draw.HTMLProperties.Save.OpenFolder = True
         draw.HTMLProperties.Save.CreateNewFolder = False
-        draw.HTMLProperties.ImageFolder = NetPath & "documents\computer" & computer & "\"
+        draw.HTMLProperties.ImageFolder = NetPath & "documents/computer" & computer & "/"
         draw.HTMLProperties.Pages.AllPagesInSingleFile = False
         draw.HTMLProperties.Pages.PageEndLines = True
         draw.HTMLProperties.StyleSheet.SaveStylesInCSSFile = False
         draw.HTMLProperties.Navigator.ShowNavigator = False
 
-        draw.ImageProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.JPG"
+        draw.ImageProperties.Save.FileName = NetPath & "documents/computer" & computer & "/page.JPG"
         draw.ImageProperties.Save.ViewCreatedFile = False
         draw.ImageProperties.Save.OpenFolder = True
         draw.ImageProperties.Save.CreateNewFolder = False
 
-        draw.PDFProperties.Save.FileName = NetPath & "documents\computer" & computer & "\Page.PDF"
+        draw.PDFProperties.Save.FileName = NetPath & "documents/computer" & computer & "/Page.PDF"
         draw.PDFProperties.Save.ViewCreatedFile = False
         draw.PDFProperties.Save.OpenFolder = True
         draw.PDFProperties.Save.CreateNewFolder = False
 
-        draw.ExcelProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.XLS"
+        draw.ExcelProperties.Save.FileName = NetPath & "documents/computer" & computer & "/page.XLS"
         draw.ExcelProperties.Save.ViewCreatedFile = False
         draw.ExcelProperties.Save.OpenFolder = True
         draw.ExcelProperties.Save.CreateNewFolder = False

@@ -1253,7 +1253,7 @@ filelock:
                 YTDtaxableINC = YTDtaxableINC + CDec(Val(Mid(New String(buffer), 136, 10)))
                 YTDnet = YTDnet + CDec(Val(Mid(New String(buffer), 156, 10)))
                 YTDsupercon = YTDsupercon + CDec(Val(Mid(New String(buffer), 198, 10)))
-                YTDsuper = YTDsuper + CDec(Val(Mid(New String(buffer), 228, 10)))
+                YTDsuper = YTDsuper + CDec(Val(Mid(New String(buffer), 228, 9)))
                 YTDdeductions = YTDdeductions + CDec(Val(Mid(New String(buffer), 243, 9)))
             End If
 

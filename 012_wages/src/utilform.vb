@@ -10,8 +10,9 @@ Public Class utilform
             condPrintbut.Visible = False
             emailbut.Visible = False
         End If
-        ' This runs on every visibility change, on hide as well as on show.
-        Me.SetTopLevel(True)
+        ' This runs on every visibility change, on hide as well as on show. Mono re-creates the window
+        ' on SetTopLevel even when it is top-level already, and the dialog then never shows.
+        If Not Me.TopLevel Then Me.SetTopLevel(True)
     End Sub
 
     Private Sub utilform_Load(sender As Object, e As EventArgs) Handles MyBase.Load

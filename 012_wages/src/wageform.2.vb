@@ -316,7 +316,7 @@ Def:
         ' Resume Next stays on for the rest of the sub, so Kill finding no files, or a missing
         ' folder, does not stop the load. This folder is cleared on every normal start.
         On Error Resume Next
-        Kill(NetPath & "documents\computer" & computer & "\*.*")
+        Kill(NetPath & "documents/computer" & computer & "/*.*")
 
     End Sub
 

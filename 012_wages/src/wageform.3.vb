@@ -234,7 +234,7 @@ Partial Public Class wageform
     End Sub
 
     Private Sub lettbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lettbut.Click
-        loadprogram("Designer.exe", 0, Space(1))
+        loadprogram("designer.exe", 0, Space(1))
 
     End Sub
 
@@ -247,7 +247,7 @@ Partial Public Class wageform
     End Sub
 
     Private Sub phonebut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles phonebut.Click
-        loadprogram("Phone.exe", 0, Space(1))
+        loadprogram("phone.exe", 0, Space(1))
     End Sub
 
     Private Sub helpBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles helpBut.Click
@@ -267,7 +267,7 @@ Partial Public Class wageform
     End Sub
 
     Private Sub diraybut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles diraybut.Click
-        loadprogram("Diary.exe", 0, Space(1))
+        loadprogram("diary.exe", 0, Space(1))
 
 
     End Sub

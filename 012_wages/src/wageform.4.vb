@@ -406,7 +406,7 @@ Partial Public Class wageform
     End Sub
 
     Private Sub menuBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuBut.Click
-        loadprogram("Menu.exe", 0, " ")
+        loadprogram("menu.exe", 0, " ")
 
     End Sub
 

@@ -206,4 +206,14 @@ Public Class LetterheadTests
                    Assert.Equal("1234", Trim(pinSetup0.pinMaster0))
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub CheckAllOffersTheDictionaryWordForAMisspelling()
+        UI.Run(Sub()
+                   Open("Acme Plumbng")
+                   UI.Answer("changeButton", "cancelButton")
+                   Form.Button1.PerformClick()
+                   Assert.Equal("Acme Plumbing", Form.NameBox.Text)
+               End Sub)
+    End Sub
 End Class

@@ -27,6 +27,16 @@ Public Class StartTests
             Threading.Thread.Sleep(500)
         Next
         Assert.NotEqual("", w)
-        Diagnostics.Process.GetProcessById(CInt(RunningProgram.Xdo("getwindowpid " & w.Split(CChar(vbLf))(0)).Trim())).Kill()
+        Dim menus As Integer = 0
+        For Each p As String In Directory.GetDirectories("/proc")
+            Try
+                If File.ReadAllText(p & "/cmdline").Contains(Path.Combine(dir, "menu.exe")) Then
+                    Diagnostics.Process.GetProcessById(CInt(Path.GetFileName(p))).Kill()
+                    menus += 1
+                End If
+            Catch ex As Exception
+            End Try
+        Next
+        Assert.Equal(1, menus)
     End Sub
 End Class

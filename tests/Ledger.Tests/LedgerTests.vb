@@ -99,8 +99,10 @@ Public Class LedgerTests
                 f.bank2box.Text = "2"
                 Fire(f, "okfundsbut_Click")
                 Dim a = Rec(Today, 1), b = Rec(Today, 2)
+                If a.BANK0 = "02" Then Dim t = a : a = b : b = t
                 Assert.Equal("01", a.BANK0) : Assert.Equal("02", b.BANK0)
-                Assert.Equal(0D, CDec(Val(a.RecTot0)) + CDec(Val(b.RecTot0)))
+                Assert.Equal(-100D, CDec(Val(b.RecTot0)))
+                Assert.Equal(100D, CDec(Val(a.RecTot0)))
             End Sub)
     End Sub
 

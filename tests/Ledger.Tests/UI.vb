@@ -104,8 +104,8 @@ Friend Module UI
         ChDir(Dir)
         NetPath = Dir & "/company1/" : computer = "1"
         ReDim cat0(153)
-        cat0(1).catnam0 = "Supplies" : cat0(1).tag0 = "1" : cat0(1).catper0 = "0" : cat0(1).defBank0 = "1"
-        cat0(101).catnam0 = "Sales" : cat0(101).tag0 = "1" : cat0(101).catper0 = "0" : cat0(101).defBank0 = "1"
+        cat0(1).catnam0 = "Supplies" : cat0(1).tag0 = "1" : cat0(1).catper0 = "0"
+        cat0(101).catnam0 = "Sales" : cat0(101).tag0 = "1" : cat0(101).catper0 = "0"
         For i = 150 To 1 Step -1 : saveone("catnames.fil", 0, i, 2, catln) : Next
         CompSetup0 = New CompSetup With {.ivprelist0 = "A"}
         saveone("invSetup1.fil", 0, 1, 7, compsetupln)
@@ -117,10 +117,11 @@ Friend Module UI
         pinSetup0 = New pinSetup : AllSetup0 = New AllSetup : recENDI = 0 : tempENDI = 0
     End Sub
 
-    ''' <summary>Starts the program as its start does: abkform shown over the data; the box that
-    ''' opens each tax year's first deposit list is answered.</summary>
+    ''' <summary>Starts the program as its start does: abkform shown over the data, which holds this tax
+    ''' year's deposit list for bank 1 (else a box opens the first list).</summary>
     Sub Start()
-        Answer("OK")
+        loaddate() : TaxYearSet()
+        If Not File.Exists(Company(taxyear & "DL01.led")) Then File.WriteAllText(Company(taxyear & "DL01.led"), Space(depln))
         Global.My.MyProject.Forms.abkform.Show()
         Application.DoEvents()
     End Sub
@@ -145,8 +146,8 @@ Friend Module UI
     Sub PickCategory(ByVal n As Integer)
         Answer("catform", Sub(f)
                               Dim cf = Global.My.MyProject.Forms.catform
-                              For Each it As ListViewItem In cf.catlist.Items
-                                  If Val(it.Text) = n Then it.Focused = True : it.Selected = True
+                              For i = 0 To cf.catlist.Items.Count - 1
+                                  If Val(cf.catlist.Items(i).Text) = n Then cf.catlist.Items(i).Focused = True : cf.catlist.Items(i).Selected = True
                               Next
                               Fire(cf, "selectbut_Click")
                           End Sub)

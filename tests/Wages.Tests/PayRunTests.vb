@@ -1,3 +1,4 @@
+Imports System.Windows.Forms
 ''' <summary>
 ''' Jobs 4 to 7: Tag To Pay works the pay out on the summary panel, Save and Tag writes the New.run
 ''' slot, Do Pays commits it to the year file and clears the slot.
@@ -23,5 +24,48 @@ Public Class PayRunTests
         Assert.Equal(50D, CDec(Val(paydataRec0.super0)))
         Assert.Equal(1090D - taxtot + 25D, CDec(Val(paydataRec0.inHandTot0)))
         f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DoPaysCommitsTheRunToTheYearFileAndClearsTheSlot()
+        SaveEmployee(1, Employee())
+        Dim f = PayTab("38")
+        f.TagToPayBut.PerformClick()
+        f.TagSaveBut.PerformClick()
+        Dim t = Answer("No", "OK")
+        f.DoPayPanel.Visible = True
+        f.DoPaysBut.PerformClick()
+        t.Stop()
+        Dim yr As String = taxYearF(12, 2026).ToString
+        loadone("wages" & yr & ".run", 0, 1, 12, payLn)
+        Assert.Equal(188D, CDec(Val(paydataRec0.Tax0)))
+        Assert.Equal("1", Trim(paydataRec0.YearRecnum0))
+        loadone("New.run", 0, 1, 12, payLn)
+        Assert.Equal("", Trim(paydataRec0.Paydate0))
+        loadone("employdata7.bw1", 0, 1, 10, employln)
+        Assert.Equal("14/12/2026", employrec0.datelastpay0)
+        Assert.Equal("", Trim(AllSetup0.PayRunDate0))
+        For Each o As Form In Application.OpenForms.Cast(Of Form).ToArray() : o.Close() : Next
+    End Sub
+
+    <Fact>
+    Public Sub PaySlipTakesYearToDateFromTheYearFileAndPrints()
+        SaveEmployee(1, Employee(), Adj("0", "3", 50))
+        Dim f = PayTab("38")
+        f.TagToPayBut.PerformClick()
+        f.TagSaveBut.PerformClick()
+        Dim t = Answer("No", "OK")
+        f.DoPayPanel.Visible = True
+        f.DoPaysBut.PerformClick()
+        t.Stop()
+        getYTDtotals("wages" & taxYearF(12, 2026).ToString & ".run", payyearendi, 1, payLn)
+        Assert.Equal(50D, YTDsuper)                 ' the sent flag beside it is not read
+        Assert.Equal(172D, YTDtaxTot)                ' 1090 taxable after the salary sacrifice
+        loadone("employdata7.bw1", 0, 1, 10, employln)
+        loadone("wages" & taxYearF(12, 2026).ToString & ".run", 0, 1, 12, payLn)
+        doctype = 5 : pageNum = 1 : J = 0 : I = 0
+        Dim pages = PrintedPages(f.PrintDocument1)
+        Assert.Equal(1, pages)
+        For Each o As Form In Application.OpenForms.Cast(Of Form).ToArray() : o.Close() : Next
     End Sub
 End Class

@@ -19,6 +19,7 @@ Friend Module TestData
         ChDir(dir)
         NetPath = dir & "/company1/"
         computer = "1"
+        WriteScale("taxscale1.fil", Scale2)
         WriteScale("taxscale2.fil", Scale2)
         WriteScale("taxscale4.fil", {{10000000, 45, 0}, {10000000, 15, 0}, {10000000, 15, 0}})
         ReDim medicare0.taxline0(11)
@@ -33,6 +34,8 @@ Friend Module TestData
         saveone("wageSetup1.fil", 0, 1, 7, compsetupln)
         pinSetup0 = New pinSetup
         tagCompany = 0
+        loaddate()
+        listyear = ""
         Return dir
     End Function
 
@@ -53,14 +56,16 @@ Friend Module TestData
             .StdHourRate10 = "30", .StdHourRate20 = "40", .StdHourRate30 = "50", .overTimeRate10 = "45", .overTimeRate20 = "60",
             .HoursPerDay0 = "7.6", .taxScale0 = "2", .TAXindex0 = "1", .super0 = "1", .LevLoading0 = "17.5", .notax0 = "0",
             .medicarelevy0 = "0", .Rdotype0 = "0", .RdoPerweek0 = "0", .children0 = "0", .spouse0 = "0", .KlmRate0 = "0",
-            .incomeStream0 = "SAW", .TAXcode0 = "XXXXXX", .listdata0 = "", .PaidToDate0 = "07/12/2026", .datelastpay0 = "07/12/2026"}
+            .incomeStream0 = "SAW", .TAXcode0 = "XXXXXX", .listdata0 = "", .PaidToDate0 = "07/12/2026", .datelastpay0 = "07/12/2026",
+            .add0 = "1 High St", .city0 = "Sydney", .State0 = "NSW", .post0 = "2000", .datebirth0 = "01/01/1990", .DateEmploy0 = "01/07/2025",
+            .taxfileno0 = "123456782", .sex0 = "F"}
     End Function
 
     ''' <summary>An adjustment slot: allowance type "1" or deduction "0", special type, amount, how it is calculated.</summary>
     Public Function Adj(ByVal type As String, ByVal special As String, ByVal cost As Decimal, Optional ByVal calcBy As String = "0",
                         Optional ByVal beforetax As String = "0") As AdjustLine
-        Dim a As New AdjustLine With {.reccord0 = "01", .Deactivate0 = "0", .AdjustType0 = type, .DesAdjust0 = "Adjust", .AllowType0 = " ",
-            .TupleType0 = " ", .beforetax0 = beforetax, .calcBy0 = calcBy, .cost0 = cost.ToString, .SpecialDeduct0 = "0", .SpecialAlowType0 = "0",
+        Dim a As New AdjustLine With {.reccord0 = "01", .Deactivate0 = "0", .AdjustType0 = type, .DesAdjust0 = "Adjust", .AllowType0 = "O",
+            .TupleType0 = "1", .beforetax0 = beforetax, .calcBy0 = calcBy, .cost0 = cost.ToString, .SpecialDeduct0 = "0", .SpecialAlowType0 = "0",
             .UseStopDate0 = "0", .CheckAmount0 = "0", .BulkTax0 = "0", .calcinSuperCon0 = "0", .StopDate0 = "01/01/2030"}
         If type = "1" Then a.SpecialAlowType0 = special Else a.SpecialDeduct0 = special
         Return a
@@ -111,6 +116,19 @@ Friend Module Company
         LoadPayRun("New.run", 0, payLn)
     End Sub
 
+    ''' <summary>Tags employee 1 for 38 hours and commits the run, answering the questions with No / OK.</summary>
+    Public Function CommitOnePay(ByVal emp As employ, ByVal ParamArray adjs() As AdjustLine) As employForm
+        SaveEmployee(1, emp, adjs)
+        Dim f = PayTab("38")
+        f.TagToPayBut.PerformClick()
+        f.TagSaveBut.PerformClick()
+        Dim t = Answer("No", "OK")
+        f.DoPayPanel.Visible = True
+        f.DoPaysBut.PerformClick()
+        t.Stop()
+        Return f
+    End Function
+
     ''' <summary>employForm on its pay tab with employee n selected and its hours typed.</summary>
     Public Function PayTab(ByVal hours As String) As employForm
         Dim f As New employForm()
@@ -122,5 +140,40 @@ Friend Module Company
         f.daysBox.Text = "7" : f.workdaysBox.Text = "5" : f.RunHoursStd1Box.Text = hours
         f.PaidToDateBox.Value = CDate(AllSetup0.PayRunDate0)
         Return f
+    End Function
+End Module
+
+Friend Module Dialogs
+    ''' <summary>
+    ''' Answers every message box or small dialog the program shows while it runs: the first of the
+    ''' given button texts that the dialog has is clicked (e.g. "No", "OK").
+    ''' </summary>
+    Public Function Answer(ByVal ParamArray texts() As String) As System.Windows.Forms.Timer
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each o As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
+                                   If Not o.Modal Then Continue For
+                                   For Each want In texts
+                                       For Each c As System.Windows.Forms.Control In o.Controls
+                                           If TypeOf c Is System.Windows.Forms.Button AndAlso c.Text.Replace("&", "") = want Then
+                                               If Environment.GetEnvironmentVariable("WAGES_TEST_LOG") <> "" Then Console.WriteLine("[dialog] " & o.Text & ": " & String.Join(" | ", o.Controls.Cast(Of System.Windows.Forms.Control).Select(Function(x) x.Text)))
+                                               CType(c, System.Windows.Forms.Button).PerformClick() : Exit Sub
+                                           End If
+                                       Next
+                                   Next
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+End Module
+
+Friend Module Pages
+    ''' <summary>Prints the document into a preview controller and returns its page count.</summary>
+    Public Function PrintedPages(ByVal doc As System.Drawing.Printing.PrintDocument) As Integer
+        Dim pc As New System.Drawing.Printing.PreviewPrintController()
+        doc.PrintController = pc
+        doc.Print()
+        Return pc.GetPreviewPageInfo().Length
     End Function
 End Module

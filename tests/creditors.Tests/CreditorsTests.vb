@@ -347,7 +347,7 @@ Public Class CreditorsTests
                                         End Sub)
                     Fire(Prog.Forms.custForm, "Emailbut_Click")
                     Dim got As String = smtp.Received()
-                    Assert.Contains("X-RcptTo: alpha@example.com", got)
+                    Assert.Contains("RCPT alpha@example.com" & vbLf, got)
                     Assert.Contains("Hello Alpha", got)
                 End Using
             End Sub)
@@ -470,8 +470,8 @@ Public Class CreditorsTests
                     pinSetup0.port0 = ""
                     Assert.Equal(EmailForm.EmailModError.None, m.SendSMTPEmail("127.0.0.1:" & smtp.Port, "body", "", "me@example.com", " ", "a@example.com, ,b@example.com,a@example.com", "Bulk", Nothing))
                     Dim got As String = smtp.Received()
-                    Assert.Contains("X-RcptTo: a@example.com, b@example.com", got)
-                    Assert.DoesNotContain("a@example.com", got.Substring(got.IndexOf("Subject")))
+                    Assert.Contains("RCPT a@example.com,b@example.com" & vbLf, got)
+                    Assert.DoesNotContain("Cc:", got)
                 End Using
                 mailSent = False
                 Assert.Equal(EmailForm.EmailModError.AttachmentMissing, Prog.Forms.EmailForm.SendSMTPEmail("127.0.0.1:1", "b", "", "me@example.com", "x@example.com", "", "s", {"nofile.pdf"}))
@@ -504,7 +504,8 @@ Public Class CreditorsTests
     <Fact> Sub A_memo_goes_to_the_first_free_record_of_the_users_memo_file()
         Run(Sub()
                 memoPath = Dir & "/company1/"
-                User0(2).userNum0 = "2" : User0(2).username0 = "Kim" : User0(2).userEmail0 = "kim@example.com"
+                User0(1).username0 = " " : User0(2).userNum0 = "2" : User0(2).username0 = "Kim" : User0(2).userEmail0 = "kim@example.com"
+                saveNoPath(memoPath & "UserName6.fil", 0, 1, 4, Userln)
                 saveNoPath(memoPath & "UserName6.fil", 0, 2, 4, Userln)
                 pinSetup0.user0 = "3"
                 Dim m = Prog.Forms.MemoNewForm
@@ -524,7 +525,7 @@ Public Class CreditorsTests
     End Sub
 End Class
 
-''' <summary>A local SMTP listener (python3 -m aiosmtpd) that prints what it receives.</summary>
+''' <summary>A local SMTP listener (aiosmtpd) that prints each mail's recipients and content.</summary>
 Friend Class Smtp
     Implements IDisposable
     Public ReadOnly Port As Integer = New Random().Next(20000, 40000)
@@ -532,7 +533,12 @@ Friend Class Smtp
     Private ReadOnly got As New Text.StringBuilder
 
     Sub New()
-        Dim info As New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:" & Port) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim script As String = Path.Combine(Path.GetTempPath(), "smtp-listener.py")
+        File.WriteAllText(script, String.Join(vbLf, {"import sys, time", "from aiosmtpd.controller import Controller", "class H:",
+            "    async def handle_DATA(self, server, session, env):",
+            "        print('RCPT ' + ','.join(env.rcpt_tos)); print(env.content.decode('utf8', 'replace')); print('END MESSAGE', flush=True)",
+            "        return '250 OK'", "c = Controller(H(), hostname='127.0.0.1', port=int(sys.argv[1])); c.start(); time.sleep(600)"}))
+        Dim info As New ProcessStartInfo("/usr/bin/python3", script & " " & Port) With {.UseShellExecute = False, .RedirectStandardOutput = True}
         p = Process.Start(info)
         AddHandler p.OutputDataReceived, Sub(s, e)
                                               SyncLock got

@@ -11,6 +11,7 @@ Friend Module UI
     Private ReadOnly work As New BlockingCollection(Of Action)
     Private ReadOnly answers As New ConcurrentQueue(Of Func(Of Form, Boolean))
     Private uiThread As Thread
+    Private ReadOnly seen As New Collections.Generic.Dictionary(Of Form, Integer)
     Public Dir As String
 
     Sub Run(ByVal body As Action)
@@ -79,7 +80,12 @@ Friend Module UI
         Dim nextOne As Func(Of Form, Boolean) = Nothing
         If Not answers.TryPeek(nextOne) Then Exit Sub
         For Each f As Form In Application.OpenForms
-            If f.Visible AndAlso f.Modal AndAlso nextOne(f) Then
+            ' A box is answered once it has been up for a few ticks, not while it is still being shown.
+            If Not (f.Visible AndAlso f.Modal) Then seen.Remove(f) : Continue For
+            If Not seen.ContainsKey(f) Then seen(f) = 0
+            seen(f) += 1
+            If seen(f) > 3 AndAlso nextOne(f) Then
+                seen.Remove(f)
                 answers.TryDequeue(nextOne)
                 Exit Sub
             End If
@@ -94,6 +100,11 @@ Friend Module UI
     Sub Fresh()
         For Each prop As Reflection.PropertyInfo In GetType(creditors.My.MyProject.MyForms).GetProperties()
             If prop.CanWrite Then prop.SetValue(creditors.My.MyProject.Forms, Nothing)
+        Next
+        ' Mono leaves disposed forms in its list of open forms, and its next modal loop trips on them.
+        Dim open As ArrayList = CType(GetType(ReadOnlyCollectionBase).GetProperty("InnerList", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(Application.OpenForms), ArrayList)
+        For Each f As Form In open.ToArray()
+            If f.IsDisposed Then open.Remove(f)
         Next
         Dir = Path.Combine(Path.GetTempPath(), "cred-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(Dir, "company1"))

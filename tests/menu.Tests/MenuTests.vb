@@ -13,6 +13,8 @@ Public Class MenuTests
     Private ReadOnly co1 As String = dir & "/company1/"
 
     Public Sub New()
+        ' A restore restarts the program, here the test runner: the restarted run ends at once.
+        If Environment.GetEnvironmentVariable("MENU_TESTS_RESTARTED") = "1" Then Environment.Exit(0)
         Directory.CreateDirectory(dir & "/company2")
         Directory.CreateDirectory(co1)
         File.WriteAllText(co1 & "catnames.fil", "")
@@ -179,6 +181,38 @@ Public Class MenuTests
     End Sub
 
     <Fact>
+    Public Sub RestoreKeepsTheLiveDataAsideCopiesTheBackupBackAndRestarts()
+        Run(Sub()
+                Dim m = Menu()
+                CompanyFiles()
+                Directory.CreateDirectory(dir & "/drive")
+                CompSetup0.BackDrive0 = dir & "/drive" : CompSetup0.backcopys0 = "1"
+                MP.Forms.BackForm.Show() : Pump()
+                backFrom = NetPath
+                MP.Forms.BackForm.backupsub()
+                File.WriteAllText(co1 & "Snamedata.bw3", "changed")
+                Environment.SetEnvironmentVariable("MENU_TESTS_RESTARTED", "1")
+                Handler(MP.Forms.BackForm, "restoreBut_Click")
+                Environment.SetEnvironmentVariable("MENU_TESTS_RESTARTED", Nothing)
+            End Sub, True)
+        Assert.Equal("Snamedata.bw3", File.ReadAllText(co1 & "Snamedata.bw3"))
+        Assert.Equal("changed", File.ReadAllText(dir & "/company1old/Snamedata.bw3"))
+        Assert.True(File.Exists(co1 & Format(Now, "0-d-M-yy.ddd") & "-Res"))
+    End Sub
+
+    <Fact>
+    Public Sub DesignerButtonStartsTheDesignerAndEndsTheMenu()
+        Run(Sub()
+                Dim m = Menu()
+                loadheadfile = 1
+                Handler(m, "DesignerBut_Click")
+                Assert.Equal(0, loadheadfile)
+                Assert.Contains(dir & "/designer.exe", Messages.Single())
+                Assert.False(m.Visible)
+            End Sub, True)
+    End Sub
+
+    <Fact>
     Public Sub TheTimerStartsTheScheduledBackupOfTickedCompanies()
         Run(Sub()
                 Dim m = Menu()
@@ -219,14 +253,12 @@ Public Class MenuTests
                 CompSetup0.BackDrive0 = dir & "/drive"
                 b.Show() : Pump()
                 Assert.Equal(dir & "/drive", b.drivelistBox.Text)
-                b.CoCk7.Checked = True
                 Raise(b.CoCk7, "OnClick")
                 loadone("MuSetup1.fil", 0, 1, 7, compsetupln)
                 Assert.Equal("1", CompSetup0.backcompany70)
                 Assert.Equal(dir & "/drive", Trim(CompSetup0.BackDrive0))
                 pinSetup0.pinBackup0 = "4321"
                 Answers.Enqueue(Pin("1111"))
-                b.CoCk8.Checked = True
                 Raise(b.CoCk8, "OnClick")
                 Assert.False(b.CoCk8.Checked)
                 loadone("MuSetup1.fil", 0, 1, 7, compsetupln)
@@ -284,8 +316,9 @@ Public Class MenuTests
                 Answers.Enqueue(Sub(f)
                                     Dim o = MP.Forms.orderForm
                                     o.contactbox.Text = "Jo Citizen" : o.Qty1.Text = "2"
-                                    o.DDPanel.Visible = True : o.dateBox.Text = "14/12/2026" : o.receiptbox.Text = "R123"
-                                    o.PrtEmlbut.PerformClick()
+                                    Handler(o, "ddbut_Click")
+                                    o.dateBox.Text = "14/12/2026" : o.receiptbox.Text = "R123"
+                                    Handler(o, "PrtEmlbut_Click")
                                 End Sub)
                 Answers.Enqueue(Sub(f) MP.Forms.EmailForm.sendbut.PerformClick())
                 m.PurchaseBut_Click(m, EventArgs.Empty)
@@ -295,6 +328,7 @@ Public Class MenuTests
         server.Join(10000)
         listener.Stop()
         Assert.Contains("RCPT TO:<info@ledgerapps.example>", mail)
+        mail = mail.Replace("=" & vbLf, "").Replace("=3D", "=")
         Assert.Contains("DDeposit Receipt = R123", mail)
         Assert.Contains("= Order Total inc GST", mail)
     End Sub
@@ -440,7 +474,7 @@ Public Class MenuTests
     Public Sub UninstallInfoToolbarAndTabs()
         Run(Sub()
                 Dim m = Menu()
-                m.UninstallBut.PerformClick()
+                Handler(m, "UninstallBut_Click")
                 Assert.Contains("How to Uninstall", Messages.Single())
                 Handler(m, "UtilityBut_MouseEnter")
                 Assert.True(m.UtilityPanel.Visible And Not m.ProgramPanel.Visible)

@@ -28,22 +28,32 @@ Module UI
         Return t
     End Function
 
-    Public Sub Run(ByVal body As Action)
+    ''' <summary>Runs body on the UI thread; alone: on a thread of its own, for a job that ends the
+    ''' menu (Application.Exit ends the message loop of its thread).</summary>
+    Public Sub Run(ByVal body As Action, Optional ByVal alone As Boolean = False)
         Dim err As Exception = Nothing
         Dim done As New ManualResetEventSlim()
-        work.Add(Sub()
-                     Try
-                         If driver Is Nothing Then
-                             driver = New Windows.Forms.Timer With {.Interval = 200}
-                             AddHandler driver.Tick, AddressOf Answer
-                             driver.Start()
-                         End If
-                         body()
-                     Catch ex As Exception
-                         err = ex
-                     End Try
-                     done.Set()
-                 End Sub)
+        Dim job As Action = Sub()
+                                Try
+                                    If driver Is Nothing Or alone Then
+                                        driver = New Windows.Forms.Timer With {.Interval = 200}
+                                        AddHandler driver.Tick, AddressOf Answer
+                                        driver.Start()
+                                    End If
+                                    body()
+                                Catch ex As Exception
+                                    err = ex
+                                End Try
+                                If alone Then driver = Nothing
+                                done.Set()
+                            End Sub
+        If alone Then
+            Dim t As New Thread(Sub() job())
+            t.SetApartmentState(ApartmentState.STA)
+            t.Start()
+        Else
+            work.Add(job)
+        End If
         If Not done.Wait(60000) Then Throw New TimeoutException("the UI thread is still busy")
         If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(If(TypeOf err Is TargetInvocationException, err.InnerException, err)).Throw()
     End Sub

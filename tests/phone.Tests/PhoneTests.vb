@@ -218,6 +218,7 @@ Public Class PhoneTests
     <Fact>
     Public Sub ItemFindListsTheCustomersWhoBoughtIt()
         ivCompSetup0.ivprelist0 = "A"
+        ReDim IvBot10.line0(19)
         For n As Integer = 1 To 3
             For i As Integer = 1 To 80 : cleanInvline(ivlist0(i)) : Next
             IvTopRec0.PageLen0 = "1" : IvTopRec0.Page2recnum0 = "0" : IvTopRec0.Stat0 = If(n = 3, "P", "N")
@@ -243,12 +244,15 @@ Public Class PhoneTests
         Dim listener As New TcpListener(IPAddress.Loopback, 0)
         listener.Start()
         Dim mail As String = ""
-        Dim server As New Threading.Thread(Sub() mail = Smtp(listener))
+        Dim server As New Threading.Thread(Sub()
+                                               Try : mail = Smtp(listener) : Catch : End Try
+                                           End Sub)
         server.Start()
         pinSetup0.EmailSMTP0 = "127.0.0.1:" & CType(listener.LocalEndpoint, IPEndPoint).Port
         pinSetup0.EmailAdd0 = "me@localhost"
         Dim f As custForm = Shown()
-        f.custlist.Items(2).Focused = True : f.custlist.Items(2).Selected = True
+        ' The list highlights the current contact: customer 2, Smith.
+        custrecnum = 2 : credORcust = 0 : f.resetlistall()
         f.Emailbut.PerformClick()
         server.Join(10000)
         listener.Stop()

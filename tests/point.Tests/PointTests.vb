@@ -12,6 +12,8 @@ Public Class PointTests
     Private pinTry As String = "0000"
     ' True: message boxes are answered with their first button (OK / Yes) instead of being closed.
     Private answerYes As Boolean = False
+    ' Fills and confirms the Payform dialog when it shows.
+    Private payformFill As Action
 
     Public Sub New()
         Directory.CreateDirectory(Path.Combine(dir, "company1"))
@@ -34,9 +36,11 @@ Public Class PointTests
         AddCust(2, "Smith", "12 High St", "30", "500")
         ' Message boxes are answered (closed) so that no test waits on one.
         AddHandler closer.Tick, Sub()
+                                    If Global.My.MyProject.Forms.utilform.Visible Then Global.My.MyProject.Forms.utilform.PExitbut.PerformClick() : Exit Sub
+                                    If payformFill IsNot Nothing AndAlso Global.My.MyProject.Forms.Payform.Visible Then payformFill() : payformFill = Nothing : Exit Sub
                                     If PasswordForm.Visible Then PasswordForm.PasswordBox.Text = pinTry : PasswordForm.OK_Button.PerformClick() : Exit Sub
                                     For Each w As Form In Application.OpenForms
-                                        If w.GetType().Name.Contains("MessageBox") And answerYes Then Console.WriteLine(w.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(w)) : w.Controls.OfType(Of Button)().First().PerformClick() : Exit For
+                                        If w.GetType().Name.Contains("MessageBox") And answerYes Then w.Controls.OfType(Of Button)().First().PerformClick() : Exit For
                                         If w.GetType().Name.Contains("MessageBox") Or TypeOf w Is PrintPreviewDialog Then w.Close() : Exit For
                                     Next
                                 End Sub
@@ -410,6 +414,8 @@ Public Class PointTests
         Application.DoEvents()
         fileFillList(s.DayFileList1, NetPath, "DayTake*.til1", 0)
         s.DayFileList1.SetSelected(0, True)
+        ' The user clicks the day file in the list.
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s.DayFileList1, {EventArgs.Empty})
         answerYes = True
         s.LogDaybut.PerformClick()
         answerYes = False
@@ -420,5 +426,62 @@ Public Class PointTests
         ' Later sales today go to tomorrow's takings.
         Assert.Equal(Today.AddDays(1), takdate)
         takdate = Today
+    End Sub
+
+    <Fact>
+    Public Sub PayingSeveralInvoicesFromTheListPostsOneLedgerRecord()
+        Dim p As pointForm = Started()
+        Sold(p, "account", 0D)
+        Sold(p, "account", 0D)
+        Dim l As listForm = Global.My.MyProject.Forms.listForm
+        l.Show()
+        l.AllActBut.PerformClick()
+        l.FormAllCk.Checked = True : l.PayAllCk.Checked = True : l.SalesCk.Checked = True
+        l.OkTopBut.PerformClick()
+        Application.DoEvents()
+        l.Listall.Items(0).Selected = True
+        l.Listall.Items(1).Selected = True
+        l.Listall.Items(1).Focused = True
+        payformFill = Sub()
+                          Dim pf As Payform = Global.My.MyProject.Forms.Payform
+                          pf.cashCk.PerformClick()
+                          pf.amtbox.Text = "44.00" : pf.taxbox.Text = "4.00" : pf.personbox.Text = "0" : pf.daybox.Text = dateday0
+                          pf.okbut.PerformClick()
+                      End Sub
+        l.PayBut.PerformClick()
+        l.Hide()
+        For n As Integer = 1 To 2
+            loadone("Ainvtop.iv3", 0, n, 20, IvTopLn)
+            Assert.Equal("P", IvTopRec0.Stat0)
+        Next
+        Assert.Equal(320L, New FileInfo("company1/" & datemonth0 & "-" & dateyear0 & ".LG3").Length)
+    End Sub
+
+    <Fact>
+    Public Sub ArchivesListTheDaysSalesAndSalesHistoryTheirItems()
+        Dim p As pointForm = Started()
+        Sold(p, "cash", 22D)
+        p.resetpos() : p.addEntry("NAIL") : p.paySale("cash", 10D)
+        Dim a As ArcForm = Global.My.MyProject.Forms.ArcForm
+        a.Show()
+        Application.DoEvents()
+        Assert.Equal(2, a.archall.VirtualListSize)
+        answerYes = True
+        a.salesbut.PerformClick()
+        answerYes = False
+        Dim h As salesForm = Global.My.MyProject.Forms.salesForm
+        Assert.Equal(2, h.salesarch.VirtualListSize)
+        h.Hide() : a.Hide()
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceEmailWritesItsPdfForTheMail()
+        Dim p As pointForm = Started()
+        Sold(p, "account", 0D)
+        Directory.CreateDirectory("company1/documents/computer1")
+        Pre = "A" : InvNumber = 1
+        loadInvoice("A", 1)
+        Global.My.MyProject.Forms.listForm.exportToEmail()
+        Assert.NotEmpty(Directory.GetFiles("company1/documents/computer1", "*.PDF"))
     End Sub
 End Class

@@ -67,7 +67,8 @@ Public Class XmlToInvTests
     End Function
 
     Private Sub CloseDialogs()
-        For Each f As Form In Application.OpenForms
+        ' The newest dialog first: a file dialog may show a message box of its own.
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse()
             If TypeOf f Is mainform Then Continue For
             If TypeOf f Is PrintPreviewDialog Then Previewed += 1
             If Browse <> "" AndAlso f.GetType().Name = "DialogForm" Then
@@ -80,7 +81,7 @@ Public Class XmlToInvTests
             Dim t = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             If t IsNot Nothing Then Messages.Add(CStr(t.GetValue(f)))
             For Each b As Control In Buttons(f)
-                If b.Text = Answer Then CType(b, Button).PerformClick() : Exit Sub
+                If b.Text = Answer Then f.BeginInvoke(New Action(AddressOf CType(b, Button).PerformClick)) : Exit Sub
             Next
             f.Close()
             Exit Sub
@@ -125,8 +126,12 @@ Public Class XmlToInvTests
     Private Function Started() As mainform
         Dim f As New mainform
         f.PrintDoc1.PrintController = New PreviewPrintController
+        Dim printed As Integer
+        AddHandler f.PrintDoc1.BeginPrint, Sub(s, e) printed = 0
+        ' A document that never ends is cut off after 9 pages.
         AddHandler f.PrintDoc1.PrintPage, Sub(s, e)
-                                               If Pages.Count > 8 Then e.HasMorePages = False
+                                               printed += 1
+                                               If printed > 8 Then e.HasMorePages = False
                                            End Sub
         AddHandler f.PrintDoc1.EndPrint, Sub(s, e)
                                              If TypeOf f.PrintDoc1.PrintController IsNot PreviewPrintController Then Exit Sub
@@ -316,13 +321,15 @@ Public Class XmlToInvTests
     <Fact>
     Public Sub SetFtpsyncFolderKeepsTheChosenFolder()
         Dim f = Started()
-        File.WriteAllText(dir & "/ftpsync.exe", "")
-        Browse = dir & "/ftpsync.exe"
+        Directory.CreateDirectory(dir & "/tools")
+        File.WriteAllText(dir & "/tools/ftpsync.exe", "")
+        xmlUtilfil0.Infile0 = dir & "/"
+        Browse = dir & "/tools/ftpsync.exe"
         f.BrowseBut1.PerformClick()
         Answer = "OK"
         Dim saved As New xmlUtilfil
         FileOpen(1, C & "xmlUtilfil.fil", OpenMode.Random, , , utln) : FileGet(1, saved, 1) : FileClose(1)
-        Assert.Equal(dir & "/", Trim(saved.Infile0))
+        Assert.Equal(dir & "/tools/", Trim(saved.Infile0))
         Assert.Equal(dir, CurDir())
     End Sub
 

@@ -1,0 +1,66 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+
+''' <summary>
+''' Job 13: the setup panel (OK needs an e-mail address) and the tax tables kept as 12-row grids
+''' (scale 4 as three rates).
+''' </summary>
+Public Class SetupTests
+    Private ReadOnly f As wageform
+
+    Public Sub New()
+        NewCompany()
+        f = New wageform()
+        f.Show()
+    End Sub
+
+    Private Sub ClickCell(ByVal handler As String, ByVal cell As Label)
+        GetType(wageform).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {cell, EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub SetupOkNeedsAnEmailAddressThenSavesTheSetup()
+        f.setupBut.PerformClick()
+        f.EmailBox.Text = "" : f.companybox.Text = "Smith Plumbing" : f.taxReferBox.Text = "53 004 085 616"
+        Dim t = Answer("OK")
+        f.setupOkBut.PerformClick()
+        Assert.True(f.asetupPanel.Visible)
+        f.EmailBox.Text = "pay@smith.example"
+        f.setupOkBut.PerformClick()
+        t.Stop()
+        Assert.True(f.amainpanel.Visible)
+        AllSetup0 = Nothing
+        loadone("AllSetup.fil", 0, 1, 6, SUln)
+        Assert.Equal("Smith Plumbing", Trim(AllSetup0.BizName0))
+        Assert.Equal("53004085616", Trim(AllSetup0.TaxPayRef0))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ATaxScaleCellEditedOnTheGridIsSavedToItsTable()
+        f.ageBut.PerformClick()
+        f.Button2.PerformClick()
+        Assert.Equal("1282", f.row1_5.Text)
+        ClickCell("row2_0_Click", f.row2_5)
+        f.EditBox.Text = "0.33"
+        ClickCell("row1_0_Click", f.row1_0)
+        f.savescaleBut.PerformClick()
+        ReDim scale0.taxline0(11)
+        loadNoPath("taxscale2.fil", 0, 1, 21, scaleln)
+        Assert.Equal("0.33", Trim(scale0.taxline0(5).A0))
+        Assert.Equal("180.0385", Trim(scale0.taxline0(5).B0))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ScaleFourKeepsThreeRatesInTheFirstRows()
+        f.ageBut.PerformClick()
+        f.Button4.PerformClick()
+        f.Tax4Box1.Text = "47" : f.tax4Box2.Text = "15" : f.Tax4box3.Text = "30"
+        f.savescale4But.PerformClick()
+        ReDim scale0.taxline0(11)
+        loadNoPath("taxscale4.fil", 0, 1, 21, scaleln)
+        Assert.Equal({"47", "15", "30", "0"}, {Trim(scale0.taxline0(0).A0), Trim(scale0.taxline0(1).A0), Trim(scale0.taxline0(2).A0), Trim(scale0.taxline0(3).A0)})
+        f.Close()
+    End Sub
+End Class
