@@ -63,4 +63,24 @@ Public Class SetupTests
         Assert.Equal({"47", "15", "30", "0"}, {Trim(scale0.taxline0(0).A0), Trim(scale0.taxline0(1).A0), Trim(scale0.taxline0(2).A0), Trim(scale0.taxline0(3).A0)})
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub TaxCreditorIsEditedAndSavedUnlocked()
+        custnum = 2
+        custrec0 = New cust With {.name0 = "Tax Office", .locktag0 = "1", .contactNum0 = "1"}
+        ReDim contactaray0.cLine0(4)
+        Dim c As New custInputForm()
+        c.Show()
+        Assert.Equal("Tax Office", c.namebox.Text)
+        c.namebox.Text = "Australian Taxation Office" : c.bsbNoBox.Text = "092009" : c.bankactbox.Text = "12345678"
+        c.okbut.PerformClick()
+        custrec0 = Nothing
+        loadone("Snamedata.bw3", 0, 2, 9, custln)
+        Assert.Equal("Australian Taxation Office", Trim(custrec0.name0))
+        Assert.Equal("0", custrec0.locktag0)
+        loadone("SNamebank.bw1", 0, 2, 14, 128)
+        Assert.Equal("092-00912345678", Trim(custbank0.BsbAcct0))
+        c.Close()
+        f.Close()
+    End Sub
 End Class

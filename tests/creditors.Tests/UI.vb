@@ -60,7 +60,7 @@ Friend Module UI
     Sub Answer(ByVal formName As String, ByVal act As Action(Of Form))
         answers.Enqueue(Function(f)
                             If f.Name <> formName Then Return False
-                            act(f)
+                            f.BeginInvoke(Sub() act(f))
                             Return True
                         End Function)
     End Sub
@@ -68,7 +68,8 @@ Friend Module UI
     Function Click(ByVal f As Control, ByVal name As String) As Boolean
         For Each c As Control In f.Controls
             If TypeOf c Is Button AndAlso c.Visible AndAlso (c.Name = name OrElse c.Text.Replace("&", "").Trim() = name) Then
-                CType(c, Button).PerformClick()
+                ' Posted, so a box the click opens is answered by a later tick.
+                c.BeginInvoke(New Action(AddressOf CType(c, Button).PerformClick))
                 Return True
             End If
             If Click(c, name) Then Return True

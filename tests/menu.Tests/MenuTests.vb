@@ -9,6 +9,7 @@ Imports MP = mainmenu.My.MyProject
 ''' and three users.
 ''' </summary>
 Public Class MenuTests
+    Implements IDisposable
     Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "menu-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly co1 As String = dir & "/company1/"
 
@@ -42,6 +43,11 @@ Public Class MenuTests
                 Messages.Clear()
                 Answers.Clear()
             End Sub)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Run(Sub() ChDir(Path.GetTempPath()))
+        Directory.Delete(dir, True)
     End Sub
 
     Private Shared Function Head(ByVal name As String) As String

@@ -288,6 +288,7 @@ Public Class PhoneTests
     Public Sub AWrongPinEndsTheProgramBeforeItsWindow()
         pinSetup0.pinPhone0 = "1234" : pinSetup0.pinMaster0 = "0"
         saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
+        Console.WriteLine("DBG [" & File.ReadAllText("company1/pinSetup1.fil").Substring(0, 20) & "] " & CurDir())
         pinSetup0.pinPhone0 = ""
         Dim run As New RunningProgram(GetType(custForm).Assembly.Location, dir)
         Assert.NotEqual("", run.WaitWindow("Form3"))
