@@ -61,7 +61,7 @@ Public Class addForm
         Else
             Dim calcdate As Date
             calcdate = New Date(CInt(Val(diaryRec0.todoYear0)), CInt(Val(diaryRec0.todoMonth0)), CInt(Val(diaryRec0.todoDay0)))
-            DatePickerToDo.Value = CDate(diaryRec0.todoDay0 & "-" & diaryRec0.todoMonth0 & "-" & diaryRec0.todoYear0)
+            DatePickerToDo.Value = calcdate
         End If
     End Sub
     Private Sub OkButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
@@ -382,7 +382,7 @@ Public Class addForm
         If custtype = 0 Then
             loadone("Anamedata.bw3", 0, custrecnum, 10, custln)
         Else
-            loadone("snamedata.bw3", 0, custrecnum, 10, custln)
+            loadone("Snamedata.bw3", 0, custrecnum, 10, custln)
         End If
         ' 0 opens the client form on the record just loaded rather than on a new one.
         PhModule.CUSTNEW = 0

@@ -95,7 +95,7 @@ Partial Public Class mainWindow
         ' A blank serial, or one starting with Chr(0), is replaced with "Trial" and written back.
         If Trim(Utilfile0.serialNum0) = "" Or Mid(Utilfile0.serialNum0, 1, 1) = Chr(0) Then
             Utilfile0.serialNum0 = "Trial"
-            saveone("AllSetup.fil", 0, 1, 6, SUln)
+            saveNoPath("Util.fil", 0, 1, 2, utln)
         End If
         PUP(Mid(Utilfile0.serialNum0, 1, 3), D, 4) : interval = Val(AllSetup0.interval0)
         ' Values under 10, including a blank field read as 0, fall back to 15 minutes.
@@ -259,7 +259,7 @@ label1:
         DayOpt.Text = Format(thedate, "dddd d  ")
         MonthOpt.Text = Format(thedate, "MMMM")
         YearOpt.Text = Format(thedate, "yyyy")
-        WeekOpt.Text = "All Week " & Format(StartofWeek, "%d") & "/" & Format(EndOfWeek, "&d")
+        WeekOpt.Text = "All Week " & Format(StartofWeek, "%d") & "/" & Format(EndOfWeek, "%d")
 
 
         ' Each option reruns only when the list is not already in its mode. Calendar_DateSelected

@@ -201,7 +201,7 @@ err1:
         If Val(listArray0(dyListIndex).custType0) = 0 Then
             loadone("Anamedata.bw3", 0, custrecnum, 10, custln)
         Else
-            loadone("snamedata.bw3", 0, custrecnum, 10, custln)
+            loadone("Snamedata.bw3", 0, custrecnum, 10, custln)
         End If
         ' MsgBox returns 2 for Cancel. OK lets the user edit a record another user has tagged as
         ' in use.
@@ -216,9 +216,9 @@ err1:
         ' see the record as open while it is being edited.
         If custrec0.ActType0 = "1" Then
             custrec0.locktag0 = "1"
-            saveone("snamedata.bw3", 0, custrecnum, 10, custln)
-            loadone("sNameMemo.bw1", 0, custrecnum, 11, 256)
-            loadone("sNameNote.bw1", 0, custrecnum, 12, 2000)
+            saveone("Snamedata.bw3", 0, custrecnum, 10, custln)
+            loadone("SNameMemo.bw1", 0, custrecnum, 11, 256)
+            loadone("SNameNote.bw1", 0, custrecnum, 12, 2000)
         Else
             custrec0.locktag0 = "1"
             saveone("Anamedata.bw3", 0, custrecnum, 10, custln)
@@ -380,7 +380,7 @@ entry:
     End Sub
 
     Private Sub pointbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pointbut.Click
-        loadprogram("Point.exe")
+        loadprogram("point.exe")
     End Sub
 
     Private Sub abkbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles abkbut.Click
@@ -388,11 +388,11 @@ entry:
     End Sub
 
     Private Sub credBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles credBut.Click
-        loadprogram("Creditors.exe")
+        loadprogram("creditors.exe")
     End Sub
 
     Private Sub phbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles phBut.Click
-        loadprogram("Phone.exe")
+        loadprogram("phone.exe")
     End Sub
 
     Private Sub phBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles _

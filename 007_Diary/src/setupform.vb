@@ -50,7 +50,7 @@ Public Class setupform
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Shell("Alarm.exe A", AppWinStyle.NormalFocus)
+        Shell(CurDir() & "/Alarm.exe A", AppWinStyle.NormalFocus)
         Application.DoEvents()
         Beep()
         If Not alarmUserCk.Checked Then

@@ -15,7 +15,7 @@ Public Class todoForm
 
     Private Sub ToDoForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = CurDir() & "\" & " Diary - " & bizName
-        ssort = 1
+        ssort = 0
 
         ReDim Due(1)
         ReDim overDue(1)
@@ -474,6 +474,7 @@ Lerror:
                 SelYear = mainWindow.Calendar.SelectionEnd.Year
 
                 StopRelist = 1
+                mainWindow.DayOpt_Click(Nothing, Nothing)
                 StopRelist = 0
 
                 AddChangeMode = 0
@@ -553,7 +554,7 @@ Lerror:
         If Val(diaryfound0(todoListIndex).custType0) = 0 Then
             loadone("Anamedata.bw3", 0, custrecnum, 10, custln)
         Else
-            loadone("snamedata.bw3", 0, custrecnum, 10, custln)
+            loadone("Snamedata.bw3", 0, custrecnum, 10, custln)
         End If
 
         ' Before editing, the record is saved with locktag0 = "1". Anyone opening it while that
@@ -564,12 +565,12 @@ Lerror:
         End If
         If custrec0.ActType0 = "1" Then
             custrec0.locktag0 = "1"
-            saveone("snamedata.bw3", 0, custrecnum, 10, custln)
+            saveone("Snamedata.bw3", 0, custrecnum, 10, custln)
 
 
-            loadone("sNameMemo.bw1", 0, custrecnum, 11, 256)
+            loadone("SNameMemo.bw1", 0, custrecnum, 11, 256)
 
-            loadone("sNameNote.bw1", 0, custrecnum, 12, 2000)
+            loadone("SNameNote.bw1", 0, custrecnum, 12, 2000)
         Else
             custrec0.locktag0 = "1"
             saveone("Anamedata.bw3", 0, custrecnum, 10, custln)
@@ -732,7 +733,7 @@ Lerror:
     End Sub
 
     Private Sub pointbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pointbut.Click
-        loadprogram("Point.exe")
+        loadprogram("point.exe")
 
     End Sub
 
@@ -741,11 +742,11 @@ Lerror:
     End Sub
 
     Private Sub credBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles credBut.Click
-        loadprogram("Creditors.exe")
+        loadprogram("creditors.exe")
 
     End Sub
     Private Sub phbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles phBut.Click
-        loadprogram("Phone.exe")
+        loadprogram("phone.exe")
 
     End Sub
     Private Sub FindBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindBut.Click

@@ -967,7 +967,7 @@ filelock:
 
         ReDim paydata0(employendi + 5)
         ReDim buffer(ln)
-        For I = 1 To employendi
+        For I = 1 To Math.Min(employendi, endi) ' slots past the end of the file stay empty
             sr.ReadBlock(buffer, 0, ln)
             reccord = New String(buffer)
             paydata0(I).employnum0 = Mid(reccord, 1, 5)

@@ -76,7 +76,7 @@ Partial Public Class orderForm
     End Sub
 
     Private Sub texitbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles texitbut.Click
-        Me.Hide()
+        Me.Close()
         Form1.Show()
         Form1.Select()
     End Sub

@@ -26,10 +26,11 @@ Public Class unlockForm
     End Sub
 
     ''' <summary>
-    ''' Hide keeps the instance and its field values for the next time it is shown.
+    ''' The form is shown as a dialog, so Close only hides it and keeps the instance and its field
+    ''' values for the next time; unlike Hide, it also gives the menu back its input under Mono.
     ''' </summary>
     Private Sub ExitBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitBut.Click, texitbut.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub emailBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles emailBut.Click
@@ -201,7 +202,7 @@ Public Class unlockForm
             PUP(Mid(Utilfile0.serialNum0, 1, 3), "7", 1)
             d = "7"
             saveNoPath("Util.fil", 0, 1, 2, utln)
-            Me.Hide()
+            Me.Close()
         Else
             MsgBox("You have used all your emergency unlocks")
         End If
@@ -274,7 +275,7 @@ Public Class unlockForm
 
 
     Private Sub PurchaseBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PurchaseBut.Click
-        Me.Hide()
+        Me.Close()
         Form1.PurchaseBut_Click(sender, e)
     End Sub
 

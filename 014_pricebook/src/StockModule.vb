@@ -262,6 +262,7 @@ Module StockModule
         <VBFixedString(12)> Dim partsoldQut0 As String
     End Structure
     Public Structure pinSetup
+        '500
         <VBFixedString(4)> Dim pinMaster0 As String
         <VBFixedString(4)> Dim pinBackup0 As String
         <VBFixedString(4)> Dim pinUNins0 As String
@@ -274,7 +275,7 @@ Module StockModule
         <VBFixedString(4)> Dim pinLedger0 As String
         <VBFixedString(4)> Dim pinInvoice0 As String
         <VBFixedString(4)> Dim pinChangeiv0 As String
-        <VBFixedString(4)> Dim pincredlimit0 As String
+        <VBFixedString(4)> Dim pinRemote0 As String
         <VBFixedString(4)> Dim pinChangeOrd0 As String
         <VBFixedString(4)> Dim pinChangePos0 As String
         <VBFixedString(4)> Dim pinChangeSk0 As String
@@ -284,7 +285,7 @@ Module StockModule
         <VBFixedString(1)> Dim SSL0 As String
         <VBFixedString(3)> Dim port0 As String
         <VBFixedString(12)> Dim notused0 As String
-        <VBFixedString(40)> Dim EmailAdd0 As String
+        <VBFixedString(40)> Dim EmailAdd0 As String 'your email address
         <VBFixedString(1)> Dim useOutlook0 As String
         <VBFixedString(2)> Dim user0 As String
         <VBFixedString(1)> Dim catsort0 As String
@@ -309,6 +310,9 @@ Module StockModule
         <VBFixedString(1)> Dim scrollbut0 As String
         <VBFixedString(1)> Dim autoKeys0 As String
         <VBFixedString(1)> Dim keysOn0 As String
+        ''' <summary>
+        ''' LOADHEAD sets this to "1" when it creates the letterhead file for this computer.
+        ''' </summary>
         <VBFixedString(1)> Dim letterheadnum0 As String
         <VBFixedString(1)> Dim autohideoff0 As String
         <VBFixedString(100)> Dim cloudDrive0 As String
@@ -413,38 +417,37 @@ Module StockModule
         Dim Bnote0 As String
     End Structure
     ''' <summary>
-    ''' One exported line: fixed widths, each field followed by a one-character delimiter, then
-    ''' ExportLN (CR LF); 347 characters in all.
+    ''' One exported line: each field with its one-character delimiter, the note with CR LF;
+    ''' ExportLN (347) characters in all.
     ''' </summary>
     Public Structure ExportData
-        <VBFixedString(15)> Dim group0 As String
-        <VBFixedString(15)> Dim partnum0 As String
-        <VBFixedString(45)> Dim des0 As String
-        <VBFixedString(20)> Dim catalog0 As String
-        <VBFixedString(10)> Dim buy0 As String
-        <VBFixedString(10)> Dim cost0 As String
-        <VBFixedString(4)> Dim tax0 As String
-        <VBFixedString(10)> Dim Wsale0 As String
-        <VBFixedString(10)> Dim bulk0 As String
-        <VBFixedString(10)> Dim trade0 As String
-        <VBFixedString(10)> Dim retail0 As String
-        <VBFixedString(6)> Dim pack0 As String
-        <VBFixedString(6)> Dim held0 As String
-        <VBFixedString(6)> Dim reOrd0 As String
-        <VBFixedString(8)> Dim stock0 As String
-        <VBFixedString(6)> Dim order0 As String
-        <VBFixedString(5)> Dim supp0 As String
-        <VBFixedString(1)> Dim gst0 As String
-        <VBFixedString(3)> Dim cat0 As String
-        <VBFixedString(35)> Dim picture0 As String
-        <VBFixedString(6)> Dim bin0 As String
-        <VBFixedString(50)> Dim note0 As String
-        <VBFixedString(4)> Dim Height0 As String
-        <VBFixedString(4)> Dim Width0 As String
-        <VBFixedString(4)> Dim depth0 As String
-        <VBFixedString(8)> Dim weight0 As String
-        <VBFixedString(1)> Dim points0 As String
-        <VBFixedString(2)> Dim ExportLN As String
+        <VBFixedString(16)> Dim partnum0 As String
+        <VBFixedString(21)> Dim catalog0 As String
+        <VBFixedString(16)> Dim group0 As String
+        <VBFixedString(46)> Dim des0 As String
+        <VBFixedString(11)> Dim buy0 As String
+        <VBFixedString(11)> Dim cost0 As String
+        <VBFixedString(5)> Dim tax0 As String
+        <VBFixedString(4)> Dim gst0 As String
+        <VBFixedString(11)> Dim Wsale0 As String
+        <VBFixedString(11)> Dim bulk0 As String
+        <VBFixedString(11)> Dim trade0 As String
+        <VBFixedString(11)> Dim retail0 As String
+        <VBFixedString(7)> Dim points0 As String
+        <VBFixedString(9)> Dim stock0 As String
+        <VBFixedString(7)> Dim order0 As String
+        <VBFixedString(7)> Dim pack0 As String
+        <VBFixedString(7)> Dim held0 As String
+        <VBFixedString(7)> Dim reOrd0 As String
+        <VBFixedString(7)> Dim bin0 As String
+        <VBFixedString(6)> Dim supp0 As String
+        <VBFixedString(4)> Dim cat0 As String
+        <VBFixedString(9)> Dim weight0 As String
+        <VBFixedString(5)> Dim Height0 As String
+        <VBFixedString(5)> Dim Width0 As String
+        <VBFixedString(5)> Dim depth0 As String
+        <VBFixedString(36)> Dim picture0 As String
+        <VBFixedString(52)> Dim note0 As String
     End Structure
 
     Public Utilfile0 As Utilfil
@@ -532,4 +535,5 @@ Module StockModule
     Public compsetupln As Integer = 2048
     Public saleLn As Integer = 624
     Public hotkeyln As Integer = 80
+    Public ExportLN As Integer = 347
 End Module

@@ -362,9 +362,9 @@ Partial Public Class barcodeForm
         End If
 
         If CompSetup0.soundoff0 <> "1" Then
-            ' The wave file is found relative to the current directory.
-            Dim soundPlayer As New System.Media.SoundPlayer("posdone.wav")
-            soundPlayer.Play()
+            ' The wave file is found in the current directory; a missing one is not played.
+            Dim soundPlayer As New System.Media.SoundPlayer(CurDir() & "/posdone.wav")
+            If System.IO.File.Exists(soundPlayer.SoundLocation) Then soundPlayer.Play()
         End If
 
         For I = 1 To Val(seqcountbox.Text)

@@ -19,8 +19,8 @@ Partial Public Class barcodeForm
         Else
             If CompSetup0.soundoff0 <> "1" Then
                 Dim sndp As System.Media.SoundPlayer
-                sndp = New System.Media.SoundPlayer("posdone.wav")
-                sndp.Play()
+                sndp = New System.Media.SoundPlayer(CurDir() & "/posdone.wav")
+                If System.IO.File.Exists(sndp.SoundLocation) Then sndp.Play()
             End If
 
             If stickercount = 0 Then

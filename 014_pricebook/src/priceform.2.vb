@@ -11,7 +11,7 @@ Imports printcontrol
 Partial Public Class priceform
     Inherits System.Windows.Forms.Form
 #Region "Stock File Emtry/Delete Stuff"
-    Private Sub setupBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub setupBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles setupBut.Click
         If Val(pinSetup0.pinChangeSk0) <> 0 Then
             PasswordForm.Label2.Text = "Stock Change Pin"
             ' A zero left in password after the dialog means the change is refused and nothing
@@ -97,19 +97,19 @@ Partial Public Class priceform
         alineleftbox.Text = Trim(CompSetup0.LEFTaline0)
     
     End Sub
-    Private Sub texitbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub texitbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles texitbut.Click
         mainExitbut_Click(0, e)
 
     End Sub
-    Private Sub Tminbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tminbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tminbut.Click
         Me.WindowState = FormWindowState.Minimized
     End Sub
-    Private Sub tmaxbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tmaxbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmaxbut.Click
         Me.Height = 635
         Me.Width = 726
     End Sub
 
-    Private Sub newFilebut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub newFilebut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles newFilebut.Click
         If Val(pinSetup0.pinChangeSk0) <> 0 Then
             PasswordForm.Label2.Text = "Stock Change Pin"
             password = 16
@@ -128,14 +128,14 @@ Partial Public Class priceform
         newlabel.Text = "Start a new stock file"
 
     End Sub
-    Private Sub newexitbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub newexitbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles newexitbut.Click
         newfilepanel.Visible = False
         buttonPanel.Enabled = True
         amainpanel.Enabled = True
         asetupPanel.Enabled = True
     End Sub
 
-    Private Sub newOkBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub newOkBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles newOkBut.Click
 
         Rub = UCase(Trim(NewfileBox.Text))
 
@@ -217,7 +217,7 @@ Partial Public Class priceform
 
     End Sub
 
-    Private Sub renameBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub renameBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles renameBut.Click
 
         Rub = UCase(Trim(NewfileBox.Text))
 
@@ -299,7 +299,7 @@ Partial Public Class priceform
             newexitbut_Click(sender, e)
         End If
     End Sub
-    Private Sub NewfileBox_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub NewfileBox_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles NewfileBox.KeyDown
 
         ' Enter only moves focus to OK and does not press it; suppressing the key stops it
         ' reaching the text box.
@@ -308,7 +308,7 @@ Partial Public Class priceform
         If e.KeyData = Keys.Up Then newexitbut.Focus()
 
     End Sub
-    Private Sub chFileNameBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chFileNameBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chFileNameBut.Click
 
         newfilepanel.Top = 130 : newfilepanel.Left = 210 : newfilepanel.Visible = True
         buttonPanel.Enabled = False
@@ -326,7 +326,7 @@ Partial Public Class priceform
 
     End Sub
 
-    Private Sub noteBox2_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub noteBox2_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles noteBox2.Leave
         fileNote0.Note0 = (Trim(noteBox2.Text))
 
         filenoteLabel.Text = fileNote0.Note0
@@ -335,7 +335,7 @@ Partial Public Class priceform
         saveone(FILENAME & ".Pbn", 0, 1, 11, 40)
     End Sub
 
-    Private Sub delfilebut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub delfilebut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles delfilebut.Click
 
         ' No is the default button, so pressing Enter by mistake does not delete.
         If MsgBox("You are about to Delete the [ " & FILENAME & " ] Stock file" & Chr(13) & "As well as Build and Sales files!" & Chr(13) & "To Continue Deleting this File press Yes", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, " DELETE FILE ") <> MsgBoxResult.Yes Then Exit Sub
@@ -365,7 +365,7 @@ Partial Public Class priceform
         ' The timer shows the note of the newly selected file once the list has settled.
         Timer1.Enabled = True
     End Sub
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         ' The timer fires once per start.
         Timer1.Enabled = False
@@ -386,16 +386,16 @@ Partial Public Class priceform
     ''' Releasing the mouse or a key restarts the delay, and pressing a key stops it, so holding an
     ''' arrow key does not load every note it passes.
     ''' </summary>
-    Private Sub FileListBox_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub FileListBox_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles fileListBx1.MouseUp
         Timer1.Enabled = True
 
     End Sub
-    Private Sub FileListBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub FileListBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles fileListBx1.KeyUp
         Timer1.Enabled = True
 
     End Sub
 
-    Private Sub FileListBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub FileListBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles fileListBx1.KeyDown
 
         Timer1.Enabled = False
 

@@ -9,7 +9,7 @@ Partial Public Class priceform
     ''' with its option code 1 to 9, while option 10 resets sales files. Any failed check or Cancel
     ''' leaves the file untouched.
     ''' </summary>
-    Private Sub optimiseBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub optimiseBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optimiseBut.Click
         Dim decnum As Integer
         Dim takeNum As Decimal
         Dim givenum As Decimal
@@ -244,7 +244,7 @@ Partial Public Class priceform
 
     End Sub
 
-    Private Sub savesetupBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub savesetupBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles savesetupBut.Click
         Dim fileNA As String
         Dim firstrec As Integer
         Dim reccount As Integer
@@ -319,7 +319,7 @@ Partial Public Class priceform
     ''' Opens the buy-price panel for the whole file. Group filtering is allowed here, and the main
     ''' and setup panels stay disabled until updatepartbut_Click re-enables them.
     ''' </summary>
-    Private Sub updatefileBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub updatefileBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles updatefileBut.Click
 
         Label56.Text = "Update File Buy Prices"
         fileBuyButPanel.Visible = True
@@ -341,7 +341,7 @@ Partial Public Class priceform
     ''' Same panel as the whole-file update, but group filtering is turned off and the per-item
     ''' button and instructions are shown instead.
     ''' </summary>
-    Private Sub up1By1But_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub up1By1But_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles up1By1But.Click
 
         Label56.Text = "Update Item Buy Prices 1 By 1"
         fileBuyButPanel.Visible = True
@@ -359,7 +359,7 @@ Partial Public Class priceform
         upBuyBox.Focus()
     End Sub
 
-    Private Sub updatepartbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub updatepartbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles updatepartbut.Click
 
         MarkPanel.Visible = False
         asetupPanel.Enabled = True
@@ -408,7 +408,7 @@ Partial Public Class priceform
     End Sub
 
 
-    Private Sub mainExitbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mainExitbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mainExitbut.Click
         Dim firstrec As Integer
         Dim reccount As Integer
         Dim fileNA As String
@@ -425,7 +425,7 @@ Partial Public Class priceform
 
     End Sub
 
-    Private Sub StockTakeBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StockTakeBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StockTakeBut.Click
 
         fileListBx1.Focus()
 

@@ -14,7 +14,7 @@ Imports System.Windows.Forms
 Partial Public Class priceform
     Inherits System.Windows.Forms.Form
 
-    Private Sub CopyOneBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CopyOneBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyOneBut.Click
         delpart = 0
         Dim oneinfo As System.IO.FileInfo
         Dim twoinfo As System.IO.FileInfo
@@ -116,11 +116,11 @@ Partial Public Class priceform
         Me.Hide()
     End Sub
 
-    Private Sub FileListBox_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FileListBox_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fileListBx1.DoubleClick
         If Not acopypanel.Visible Then Selectbut_Click(sender, e)
     End Sub
 
-    Private Sub copyAllBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub copyAllBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles copyAllBut.Click
         Me.fileListBx1.Focus()
         Dim oneinfo As System.IO.FileInfo
         Dim twoinfo As System.IO.FileInfo

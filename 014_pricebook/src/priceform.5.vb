@@ -1,7 +1,7 @@
 Partial Public Class priceform
     Inherits System.Windows.Forms.Form
 
-    Private Sub mergebut_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub mergebut_Click(sender As System.Object, e As System.EventArgs) Handles mergebut.Click
         Dim part As String
         Dim savestart As Integer
         fileListBx1.Focus()
@@ -181,7 +181,7 @@ Partial Public Class priceform
                         Application.DoEvents()
                     End If
                     ' Blank part numbers and -LABOUR- records are never merged or copied.
-                    If Trim(parttemp0(J).partnum0) = "" Or Mid(Trim(part0(I).partnum0), 1, 1) = Chr(0) Or Trim(parttemp0(J).partnum0) = "-LABOUR-" Then
+                    If Trim(parttemp0(J).partnum0) = "" Or Mid(Trim(parttemp0(J).partnum0), 1, 1) = Chr(0) Or Trim(parttemp0(J).partnum0) = "-LABOUR-" Then
                         H = 1
                         Continue For
                     End If
@@ -312,11 +312,11 @@ Partial Public Class priceform
         ' built by subtracting from taxyear.
         If mergeckBox7.CheckState = CheckState.Checked Then
             '//////adjust sales history
-            Call loadone(FILENAME & taxyear & ".Pbs", 0, Val(partrec0.recordNum0), 8, saleLn)
+            Call loadone(FILENAME & taxyear & ".Pbs", 0, Val(parttemp0(J).recordNum0), 8, saleLn)
             Call saveone(TOFILENAME & taxyear & ".Pbs", 0, Val(partcopy0(recnum).recordNum0), 8, saleLn)
-            Call loadone(FILENAME & Trim(Str(Val(taxyear) - 1)) & ".Pbs", 0, Val(partrec0.recordNum0), 8, saleLn)
+            Call loadone(FILENAME & Trim(Str(Val(taxyear) - 1)) & ".Pbs", 0, Val(parttemp0(J).recordNum0), 8, saleLn)
             Call saveone(TOFILENAME & Trim(Str(Val(taxyear) - 1)) & ".Pbs", 0, Val(partcopy0(recnum).recordNum0), 8, saleLn)
-            Call loadone(FILENAME & Trim(Str(Val(taxyear) - 2)) & ".Pbs", 0, Val(partrec0.recordNum0), 8, saleLn)
+            Call loadone(FILENAME & Trim(Str(Val(taxyear) - 2)) & ".Pbs", 0, Val(parttemp0(J).recordNum0), 8, saleLn)
             Call saveone(TOFILENAME & Trim(Str(Val(taxyear) - 2)) & ".Pbs", 0, Val(partcopy0(recnum).recordNum0), 8, saleLn)
         End If
     End Sub
@@ -324,7 +324,7 @@ Partial Public Class priceform
     ''' Enter and Down move to the next control and Up to the previous one. The key press is
     ''' suppressed so the box does not also act on it.
     ''' </summary>
-    Private Sub noteBox2_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub noteBox2_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles noteBox2.KeyDown
         If e.KeyData = Keys.Enter Or e.KeyData = Keys.Down Then
             Me.SelectNextControl(sender, True, True, True, True)
             e.SuppressKeyPress = True

@@ -1,7 +1,7 @@
 Partial Public Class priceform
     Inherits System.Windows.Forms.Form
 
-    Private Sub totalsBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub totalsBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles totalsBut.Click
       Dim filename1, namefix As String
         fileListBx1.Focus()
         If fileListBx1.SelectedIndex = -1 Or Trim(fileListBx1.Text) = "" Then MsgBox("No File was selected", MsgBoxStyle.Critical) : Exit Sub
@@ -66,7 +66,7 @@ Partial Public Class priceform
         listForm.printtype()
         FILENAME = "" : Activate() : BringToFront() : Me.Cursor = Cursors.Default
     End Sub
-    Private Sub printSalesBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub printSalesBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles printSalesBut.Click
       Dim filename1, partdat, namefix As String
       fileListBx1.Focus()
       If fileListBx1.SelectedIndex = -1 Or Trim(fileListBx1.Text) = "" Then MsgBox("No File was selected", MsgBoxStyle.Critical) : Exit Sub
@@ -129,7 +129,7 @@ Partial Public Class priceform
         FILENAME = "" : Activate() : BringToFront() : Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub filesalesgrphbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub filesalesgrphbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles filesalesgrphbut.Click
       Dim filename1, partdat, namefix As String
 
       fileListBx1.Focus()
@@ -169,7 +169,7 @@ Partial Public Class priceform
         Activate() : BringToFront() : FILENAME = "" : Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub fileCatGraphBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub fileCatGraphBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fileCatGraphBut.Click
       Dim filename1, partdat, namefix As String
       ' CAT
       fileListBx1.Focus()
@@ -213,52 +213,52 @@ Partial Public Class priceform
     ''' The hovered or focused control's Tag is shown as help text, so each control's Tag holds its
     ''' help message.
     ''' </summary>
-    Private Sub copyExitBut_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub copyExitBut_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles copyExitBut.Enter
         helpbox.Text = sender.tag
     End Sub
 
-    Private Sub savesetupBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub savesetupBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles savesetupBut.MouseEnter
         helpbox.Text = sender.tag
     End Sub
 
-    Private Sub taxfromBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub taxfromBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles taxfromBox.Enter
         helpbox.Text = sender.tag
     End Sub
 
-    Private Sub OPT0_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OPT0_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles OPT0.MouseEnter
         helpbox.Text = sender.tag
     End Sub
-    Private Sub Selectbut_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Selectbut_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Selectbut.Enter
         helpbox.Text = sender.tag
     End Sub
-    Private Sub NewfileBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NewfileBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles NewfileBox.Enter
         helpbox.Text = sender.tag
     End Sub
 
-    Private Sub gstck_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub gstck_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gstck.CheckedChanged
         ' Sales tax and GST are kept mutually exclusive. Clearing the other box runs its handler,
         ' but that handler does nothing when unchecked, so there is no loop.
         If gstck.Checked Then
             saletaxck.Checked = False
         End If
     End Sub
-    Private Sub saletaxck_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub saletaxck_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles saletaxck.CheckedChanged
         If saletaxck.Checked Then
             gstck.Checked = False
         End If
     End Sub
-    Private Sub importButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub importButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles importButton.Click
         Importform.countbox.Text = "0"
         Me.Cursor = Cursors.Default
         ' mainbut_Click runs before this form is hidden and the import form is shown.
         mainbut_Click(sender, e) : Importform.Show() : Me.Hide()
     End Sub
 
-    Private Sub calcubut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub calcubut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles calcubut.Click
         loadprogram("calc.exe", 1, " ")
     End Sub
 
-    Private Sub browseBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub browseBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles browseBut.Click
         ' The label text decides the mode: "Export" picks a file to save to, anything else picks a
         ' file to read.
         If Mid(Label41.Text, 1, 6) = "Export" Then
@@ -266,9 +266,9 @@ Partial Public Class priceform
             Dim curpat, filpat, listfile As String
             ' The current directory is saved here and put back with ChDir after the dialog,
             ' because browsing in a file dialog can change it.
-            filpat = CurDir() & "\"
+            filpat = CurDir() & "/"
             If Trim(NetPath) = "" Then
-                curpat = CurDir() & "\"
+                curpat = CurDir() & "/"
             Else
                 curpat = NetPath
             End If
@@ -291,16 +291,16 @@ Partial Public Class priceform
 
             ' A cancelled dialog leaves FileName empty. LastIndexOf then gives -1, Substring(0)
             ' returns "", and the method exits without changing filebox.
-            If listfile.Substring(listfile.LastIndexOf("\") + 1) = "" Then Exit Sub
+            If listfile.Substring(listfile.LastIndexOf("/") + 1) = "" Then Exit Sub
             filebox.Text = listfile
         Else
             On Error Resume Next
             Dim curpat, filpat, listfile As String
             Dim setuppath1 As String = " "
-            filpat = CurDir() & "\"
+            filpat = CurDir() & "/"
             setuppath1 = Trim(CompSetup0.PDAdataPath0)
             If Trim(setuppath1) = "" Then
-                setuppath1 = "c:\"
+                setuppath1 = CurDir() & "/"
             End If
             OpenFileDialog.InitialDirectory = setuppath1
 
@@ -315,7 +315,7 @@ Partial Public Class priceform
             Activate() : BringToFront()
             ChDir(filpat)
 
-            If listfile.Substring(listfile.LastIndexOf("\") + 1) = "" Then Exit Sub
+            If listfile.Substring(listfile.LastIndexOf("/") + 1) = "" Then Exit Sub
             filebox.Text = listfile
 
             ' The path is kept with a leading space. It is trimmed when read back above.
@@ -326,7 +326,7 @@ Partial Public Class priceform
             saveone(filpat, 0, 1, 7, compsetupln)
         End If
     End Sub
-    Private Sub exportExitBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub exportExitBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles importExitBut.Click
         ' The export panel is hidden and the button and setup panels are turned back on.
         exportPanel.Visible = False
         buttonPanel.Enabled = True

@@ -13,7 +13,7 @@ Partial Public Class priceform
 
 #End Region
 
-    Private Sub doExportBut_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub doExportBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles doExportBut.Click
         Dim cc As Integer
         Dim fil As String
         Dim delm As Integer
@@ -115,7 +115,7 @@ Partial Public Class priceform
             Dim fi As New System.IO.FileInfo(filebox.Text)
             If fi.Exists = False Then Cursor = Cursors.Default : MsgBox("No Import File found!", MsgBoxStyle.Critical) : Exit Sub
             If Trim(filebox.Text) = "" Then Beep() : Cursor = Cursors.Default : MsgBox("A file to Import to has not been entered or Selected", MsgBoxStyle.Critical) : Exit Sub
-            Dim pth As String = filebox.Text.Substring(filebox.Text.LastIndexOf("\") + 1)
+            Dim pth As String = filebox.Text.Substring(filebox.Text.LastIndexOf("/") + 1)
             If Trim(pth) = "" Then Cursor = Cursors.Default : MsgBox("A file to Import to has not been entered or path is not right. ", MsgBoxStyle.Critical) : Exit Sub
             Me.Enabled = False
 
@@ -139,7 +139,7 @@ Partial Public Class priceform
             Next
             If temparayENDI > 1 Then ArraySort(parttemp0, 1, 1, temparayENDI)
             Dim fil1 As String = ""
-            Dim fil2 As String = filebox.Text.Substring(0, filebox.Text.LastIndexOf("\") + 1) & "unfound.txt"
+            Dim fil2 As String = filebox.Text.Substring(0, filebox.Text.LastIndexOf("/") + 1) & "unfound.txt"
             loadfiletext(fil2, " ", False, 1)
             For row = 1 To dataendi
                 countbox.Text = row.ToString

@@ -66,41 +66,41 @@ Partial Public Class priceform
 10:     MsgBox("error in setexport" & j.ToString & Rub)
     End Sub
 
-    Private Sub doExportBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub doExportBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles doExportBut.MouseEnter
         ' Shows the hovered control's Tag as its help text.
         helpbox.Text = sender.tag
     End Sub
-    Private Sub Credbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Credbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Credbut.Click
         Call loadprogram("creditors.exe", 0, " ")
     End Sub
 
-    Private Sub abkbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub abkbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles abkbut.Click
         Call loadprogram("Ledger.exe", 0, " ")
     End Sub
 
-    Private Sub lettbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Call loadprogram("Designer.exe", 0, " ")
+    Private Sub lettbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lettbut.Click
+        Call loadprogram("designer.exe", 0, " ")
     End Sub
 
-    Private Sub invbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub invbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles invbut.Click
         Call loadprogram("Invoice.exe", 0, " ")
     End Sub
 
-    Private Sub ordbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ordbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ordbut.Click
         Call loadprogram("Order.exe", 0, " ")
     End Sub
 
-    Private Sub phonebut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Call loadprogram("Phone.exe", 0, " ")
+    Private Sub phonebut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles phonebut.Click
+        Call loadprogram("phone.exe", 0, " ")
     End Sub
 
-    Private Sub amainpanel_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub amainpanel_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles amainpanel.VisibleChanged
         If amainpanel.Visible = True Then
             fileListBx1.Height = 315
         End If
     End Sub
 
-    Private Sub exportButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub exportButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exportButton.Click
 
         ' A non-zero PIN setting asks for the PIN first. password is preset to 16, and a 0 after
         ' the dialog means no entry, so nothing opens.
@@ -132,12 +132,12 @@ Partial Public Class priceform
 
     End Sub
 
-    Private Sub noteBox2_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub noteBox2_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles noteBox2.Enter
         ' Turns on spelling checks as the user types once the note box gets focus.
         C1Spell1.CheckTyping(noteBox2)
     End Sub
 
-    Private Sub helpBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub helpBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles helpBut.Click
         Call loadhelp("stmain.htm")
     End Sub
 
@@ -153,15 +153,15 @@ Partial Public Class priceform
         End If
     End Sub
 
-    Private Sub diraybut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Call loadprogram("Diary.exe", 0, " ")
+    Private Sub diraybut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles diraybut.Click
+        Call loadprogram("diary.exe", 0, " ")
     End Sub
 
-    Private Sub pointbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub pointbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pointbut.Click
         Call loadprogram("point.exe", 0, " ")
     End Sub
 
-    Private Sub markexitbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub markexitbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles markexitBut.Click
         ' Re-enables the panels that opening MarkPanel disabled.
         MarkPanel.Visible = False
         asetupPanel.Enabled = True
@@ -172,7 +172,7 @@ Partial Public Class priceform
     ''' Shows the markup buttons and hides the buy-price ones, since MarkPanel is shared.
     ''' asetupPanel stays disabled until markexitbut_Click.
     ''' </summary>
-    Private Sub EditMarkupBUT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EditMarkupBUT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditMarkupBUT.Click
         Label56.Text = "Update Markups"
         fileBuyButPanel.Visible = False
         markbutPanel.Visible = True
@@ -188,7 +188,7 @@ Partial Public Class priceform
 
     End Sub
 
-    Private Sub WmarkBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub WmarkBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WmarkBut.Click
 
         Me.Cursor = Cursors.WaitCursor
         OPT0.Checked = True
@@ -237,7 +237,7 @@ Partial Public Class priceform
 
     End Sub
 
-    Private Sub BmarkBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BmarkBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BmarkBut.Click
 
         Me.Cursor = Cursors.WaitCursor
         OPT0.Checked = True
@@ -278,7 +278,7 @@ Partial Public Class priceform
 
     End Sub
 
-    Private Sub TmarkBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TmarkBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmarkBut.Click
 
         Me.Cursor = Cursors.WaitCursor
         OPT0.Checked = True
@@ -319,7 +319,7 @@ Partial Public Class priceform
 
     End Sub
 
-    Private Sub RmarkBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RmarkBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RmarkBut.Click
         Me.Cursor = Cursors.WaitCursor
         OPT0.Checked = True
         Dim optgrp As String, round As Integer, ver As Integer
@@ -358,12 +358,12 @@ Partial Public Class priceform
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub rollBkBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub rollBkBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rollBkBut.Click
 
         Me.Cursor = Cursors.WaitCursor
         ' The default key is Month*31+Day, which gives each calendar date its own number. 5 March
         ' is 3*31+5 = 98.
-        If rollBkBox.Text.Trim = "" Then rollBkBox.Text = Trim(Str((Month(Now) * 31) + Day(Now)))
+        If rollBkBox.Text.Trim = "" Then rollBkBox.Text = Trim(Str((Month(Now) * 31) + DateAndTime.Day(Now)))
         rollBack = rollBkBox.Text.Trim
         ' Stays disabled after this click, including on Cancel, until rollBkBox is entered again.
         rollBkBut.Enabled = False
@@ -396,38 +396,38 @@ Partial Public Class priceform
 
     End Sub
 
-    Private Sub markexitBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub markexitBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles markexitBut.MouseEnter
         helpbox.Text = sender.tag
     End Sub
 
-    Private Sub mainbut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mainbut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles mainbut.MouseEnter
         ' Raises the button two pixels while the pointer is over it; MouseLeave puts it back at 3.
         ' sender is late-bound, so any control with Top and Tag can share this handler.
         sender.top = 1
         helpbox.Text = sender.tag
     End Sub
 
-    Private Sub mainbut_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub mainbut_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles mainbut.MouseLeave
         sender.top = 3
     End Sub
 
-    Private Sub wagesbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub wagesbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles wagesbut.Click
         Call loadprogram("Wages.exe", 0, " ")
     End Sub
 
-    Private Sub memoBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub memoBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles memoBut.Click
         Call loadprogram("MemoMail.exe", 0, " ")
     End Sub
 
-    Private Sub menuBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Call loadprogram("Menu.exe", 0, " ")
+    Private Sub menuBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuBut.Click
+        Call loadprogram("menu.exe", 0, " ")
     End Sub
 
-    Private Sub menuBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub menuBut_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuBut.MouseEnter
         helpbox.Text = sender.tag
     End Sub
 
-    Private Sub groupCk_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub groupCk_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles groupCk.CheckedChanged
         If groupCk.Checked Then
             groupComboBox.Enabled = True
             Label16.Enabled = True
@@ -437,7 +437,7 @@ Partial Public Class priceform
         End If
     End Sub
 
-    Private Sub optGrpCk_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub optGrpCk_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles optGrpCk.CheckedChanged
         If optGrpCk.Checked Then
             optGrpCombo.Enabled = True
         Else
@@ -445,7 +445,7 @@ Partial Public Class priceform
         End If
     End Sub
 
-    Private Sub upBuyBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub upBuyBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles upBuyBut.Click
         Dim optgrp As String, round As Integer
 
         Dim buyamount As Decimal
@@ -482,11 +482,11 @@ Partial Public Class priceform
 
     End Sub
 
-    Private Sub soundCk_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub soundCk_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles soundCk.CheckedChanged
 
     End Sub
 
-    Private Sub keepsellCk_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub keepsellCk_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles keepsellCk.CheckedChanged
         If keepsellCk.Checked Then
             ' Keeping sell prices cannot be combined with either rounding option.
             roundCk.Checked = False
@@ -494,12 +494,12 @@ Partial Public Class priceform
         End If
     End Sub
 
-    Private Sub roundCk_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub roundCk_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles roundCk.CheckedChanged
         ' Uses sender, so one handler can serve more than one box.
         If sender.Checked = True Then keepsellCk.Checked = False
     End Sub
 
-    Private Sub PDABut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PDABut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PDABut.Click
         If Val(pinSetup0.pinChangeSk0) <> 0 Then
             PasswordForm.Label2.Text = "Stock Change Pin"
             password = 16
@@ -527,19 +527,19 @@ Partial Public Class priceform
 
     End Sub
 
-    Private Sub rollBkBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
-        If rollBkBox.Text.Trim = "" Then rollBkBox.Text = Trim(Str((Month(Now) * 31) + Day(Now)))
+    Private Sub rollBkBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles rollBkBox.Enter
+        If rollBkBox.Text.Trim = "" Then rollBkBox.Text = Trim(Str((Month(Now) * 31) + DateAndTime.Day(Now)))
         rollBack = rollBkBox.Text.Trim
         rollBkBut.Enabled = True
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         ' CheckBox1 and RmPriceCk exclude each other. Clearing the other box fires its handler,
         ' but that handler acts only on a tick, so the two do not loop.
         If CheckBox1.Checked = True Then RmPriceCk.Checked = False
     End Sub
 
-    Private Sub RmPriceCk_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RmPriceCk_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RmPriceCk.CheckedChanged
         If RmPriceCk.Checked = True Then CheckBox1.Checked = False
     End Sub
 

@@ -1,11 +1,9 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class priceform
 
     'Written for the Windows Form Designer from the controls PriceForm.vb declares.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(priceform))
         Me.asetupPanel = New System.Windows.Forms.Panel()
         Me.BarcodeCk = New System.Windows.Forms.CheckBox()
         Me.alineleftbox = New System.Windows.Forms.TextBox()
@@ -246,7 +244,9 @@ Partial Public Class priceform
         Me.asetupPanel.Controls.Add(Me.Label1)
         Me.asetupPanel.Controls.Add(Me.savesetupBut)
         Me.asetupPanel.Controls.Add(Me.soundCk)
+        Me.asetupPanel.Controls.Add(Me.chFileNameBut)
         Me.asetupPanel.Controls.Add(Me.updatefileBut)
+        Me.asetupPanel.Controls.Add(Me.delfilebut)
         Me.asetupPanel.Controls.Add(Me.Label31)
         Me.asetupPanel.Controls.Add(Me.opt10)
         Me.asetupPanel.Controls.Add(Me.opt9)
@@ -319,7 +319,7 @@ Partial Public Class priceform
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(8, 608)
+        Me.Label27.Location = New System.Drawing.Point(8, 648)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(290, 24)
         Me.Label27.TabIndex = 5
@@ -333,14 +333,14 @@ Partial Public Class priceform
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(8, 554)
+        Me.Label7.Location = New System.Drawing.Point(8, 596)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(290, 24)
         Me.Label7.TabIndex = 7
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(8, 527)
+        Me.Label6.Location = New System.Drawing.Point(8, 570)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(290, 24)
         Me.Label6.TabIndex = 8
@@ -387,7 +387,7 @@ Partial Public Class priceform
         '
         'savesetupBut
         '
-        Me.savesetupBut.Location = New System.Drawing.Point(8, 392)
+        Me.savesetupBut.Location = New System.Drawing.Point(8, 388)
         Me.savesetupBut.Name = "savesetupBut"
         Me.savesetupBut.Size = New System.Drawing.Size(290, 24)
         Me.savesetupBut.TabIndex = 14
@@ -576,7 +576,7 @@ Partial Public Class priceform
         '
         'mainExitbut
         '
-        Me.mainExitbut.Location = New System.Drawing.Point(8, 568)
+        Me.mainExitbut.Location = New System.Drawing.Point(8, 498)
         Me.mainExitbut.Name = "mainExitbut"
         Me.mainExitbut.Size = New System.Drawing.Size(174, 30)
         Me.mainExitbut.TabIndex = 34
@@ -748,8 +748,6 @@ Partial Public Class priceform
         Me.buttonPanel.Controls.Add(Me.AddStockBut)
         Me.buttonPanel.Controls.Add(Me.Selectbut)
         Me.buttonPanel.Controls.Add(Me.newFilebut)
-        Me.buttonPanel.Controls.Add(Me.chFileNameBut)
-        Me.buttonPanel.Controls.Add(Me.delfilebut)
         Me.buttonPanel.Controls.Add(Me.importButton)
         Me.buttonPanel.Controls.Add(Me.totalsBut)
         Me.buttonPanel.Controls.Add(Me.printSalesBut)
@@ -784,16 +782,16 @@ Partial Public Class priceform
         Me.acopypanel.Controls.Add(Me.Label38)
         Me.acopypanel.Controls.Add(Me.FiletoBox1)
         Me.acopypanel.Visible = False
-        Me.acopypanel.Location = New System.Drawing.Point(302, 34)
+        Me.acopypanel.Location = New System.Drawing.Point(650, 34)
         Me.acopypanel.Name = "acopypanel"
-        Me.acopypanel.Size = New System.Drawing.Size(698, 640)
+        Me.acopypanel.Size = New System.Drawing.Size(350, 640)
         Me.acopypanel.TabIndex = 51
         '
         'Label12
         '
         Me.Label12.Location = New System.Drawing.Point(10, 8)
         Me.Label12.Name = "Label12"
-        Me.Label12.Size = New System.Drawing.Size(400, 22)
+        Me.Label12.Size = New System.Drawing.Size(330, 22)
         Me.Label12.TabIndex = 52
         Me.Label12.Text = "Copy / Merge Stock Files"
         '
@@ -801,30 +799,30 @@ Partial Public Class priceform
         '
         Me.Label13.Location = New System.Drawing.Point(10, 34)
         Me.Label13.Name = "Label13"
-        Me.Label13.Size = New System.Drawing.Size(200, 20)
+        Me.Label13.Size = New System.Drawing.Size(150, 20)
         Me.Label13.TabIndex = 53
         Me.Label13.Text = "To file"
         '
         'Label14
         '
-        Me.Label14.Location = New System.Drawing.Point(330, 184)
+        Me.Label14.Location = New System.Drawing.Point(170, 176)
         Me.Label14.Name = "Label14"
-        Me.Label14.Size = New System.Drawing.Size(170, 28)
+        Me.Label14.Size = New System.Drawing.Size(170, 26)
         Me.Label14.TabIndex = 54
         Me.Label14.Text = "Parts done:"
         '
         'Label15
         '
-        Me.Label15.Location = New System.Drawing.Point(330, 248)
+        Me.Label15.Location = New System.Drawing.Point(170, 236)
         Me.Label15.Name = "Label15"
-        Me.Label15.Size = New System.Drawing.Size(170, 28)
+        Me.Label15.Size = New System.Drawing.Size(170, 26)
         Me.Label15.TabIndex = 55
         '
         'Label17
         '
-        Me.Label17.Location = New System.Drawing.Point(330, 280)
+        Me.Label17.Location = New System.Drawing.Point(170, 266)
         Me.Label17.Name = "Label17"
-        Me.Label17.Size = New System.Drawing.Size(170, 28)
+        Me.Label17.Size = New System.Drawing.Size(170, 26)
         Me.Label17.TabIndex = 56
         '
         'newfilepanel
@@ -943,9 +941,9 @@ Partial Public Class priceform
         '
         'chFileNameBut
         '
-        Me.chFileNameBut.Location = New System.Drawing.Point(8, 253)
+        Me.chFileNameBut.Location = New System.Drawing.Point(8, 492)
         Me.chFileNameBut.Name = "chFileNameBut"
-        Me.chFileNameBut.Size = New System.Drawing.Size(174, 30)
+        Me.chFileNameBut.Size = New System.Drawing.Size(290, 24)
         Me.chFileNameBut.TabIndex = 70
         Me.chFileNameBut.Text = "&Rename File"
         Me.chFileNameBut.UseVisualStyleBackColor = True
@@ -968,7 +966,7 @@ Partial Public Class priceform
         '
         'updatefileBut
         '
-        Me.updatefileBut.Location = New System.Drawing.Point(8, 446)
+        Me.updatefileBut.Location = New System.Drawing.Point(8, 440)
         Me.updatefileBut.Name = "updatefileBut"
         Me.updatefileBut.Size = New System.Drawing.Size(290, 24)
         Me.updatefileBut.TabIndex = 73
@@ -977,9 +975,9 @@ Partial Public Class priceform
         '
         'delfilebut
         '
-        Me.delfilebut.Location = New System.Drawing.Point(8, 288)
+        Me.delfilebut.Location = New System.Drawing.Point(8, 518)
         Me.delfilebut.Name = "delfilebut"
-        Me.delfilebut.Size = New System.Drawing.Size(174, 30)
+        Me.delfilebut.Size = New System.Drawing.Size(290, 24)
         Me.delfilebut.TabIndex = 74
         Me.delfilebut.Text = "&Delete File"
         Me.delfilebut.UseVisualStyleBackColor = True
@@ -1002,7 +1000,7 @@ Partial Public Class priceform
         '
         'Label31
         '
-        Me.Label31.Location = New System.Drawing.Point(8, 635)
+        Me.Label31.Location = New System.Drawing.Point(8, 674)
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(290, 24)
         Me.Label31.TabIndex = 77
@@ -1143,14 +1141,14 @@ Partial Public Class priceform
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(8, 581)
+        Me.Label25.Location = New System.Drawing.Point(8, 622)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(290, 24)
         Me.Label25.TabIndex = 94
         '
         'setupOkBut
         '
-        Me.setupOkBut.Location = New System.Drawing.Point(8, 500)
+        Me.setupOkBut.Location = New System.Drawing.Point(8, 544)
         Me.setupOkBut.Name = "setupOkBut"
         Me.setupOkBut.Size = New System.Drawing.Size(290, 24)
         Me.setupOkBut.TabIndex = 95
@@ -1159,7 +1157,7 @@ Partial Public Class priceform
         '
         'importButton
         '
-        Me.importButton.Location = New System.Drawing.Point(8, 533)
+        Me.importButton.Location = New System.Drawing.Point(8, 463)
         Me.importButton.Name = "importButton"
         Me.importButton.Size = New System.Drawing.Size(174, 30)
         Me.importButton.TabIndex = 96
@@ -1201,20 +1199,20 @@ Partial Public Class priceform
         '
         'saletaxck
         '
-        Me.saletaxck.Location = New System.Drawing.Point(608, 270)
+        Me.saletaxck.Location = New System.Drawing.Point(558, 270)
         Me.saletaxck.Name = "saletaxck"
-        Me.saletaxck.Size = New System.Drawing.Size(200, 24)
+        Me.saletaxck.Size = New System.Drawing.Size(150, 24)
         Me.saletaxck.TabIndex = 101
-        Me.saletaxck.Text = "Sales tax (tax before markup)"
+        Me.saletaxck.Text = "Sales tax (before)"
         Me.saletaxck.UseVisualStyleBackColor = True
         '
         'gstck
         '
         Me.gstck.Location = New System.Drawing.Point(404, 270)
         Me.gstck.Name = "gstck"
-        Me.gstck.Size = New System.Drawing.Size(200, 24)
+        Me.gstck.Size = New System.Drawing.Size(150, 24)
         Me.gstck.TabIndex = 102
-        Me.gstck.Text = "GST (tax after markup)"
+        Me.gstck.Text = "GST (after markup)"
         Me.gstck.UseVisualStyleBackColor = True
         '
         'supToBox
@@ -1233,7 +1231,7 @@ Partial Public Class priceform
         '
         'totalsBut
         '
-        Me.totalsBut.Location = New System.Drawing.Point(8, 323)
+        Me.totalsBut.Location = New System.Drawing.Point(8, 253)
         Me.totalsBut.Name = "totalsBut"
         Me.totalsBut.Size = New System.Drawing.Size(174, 30)
         Me.totalsBut.TabIndex = 105
@@ -1242,7 +1240,7 @@ Partial Public Class priceform
         '
         'printSalesBut
         '
-        Me.printSalesBut.Location = New System.Drawing.Point(8, 358)
+        Me.printSalesBut.Location = New System.Drawing.Point(8, 288)
         Me.printSalesBut.Name = "printSalesBut"
         Me.printSalesBut.Size = New System.Drawing.Size(174, 30)
         Me.printSalesBut.TabIndex = 106
@@ -1251,7 +1249,7 @@ Partial Public Class priceform
         '
         'filesalesgrphbut
         '
-        Me.filesalesgrphbut.Location = New System.Drawing.Point(8, 393)
+        Me.filesalesgrphbut.Location = New System.Drawing.Point(8, 323)
         Me.filesalesgrphbut.Name = "filesalesgrphbut"
         Me.filesalesgrphbut.Size = New System.Drawing.Size(174, 30)
         Me.filesalesgrphbut.TabIndex = 107
@@ -1278,51 +1276,51 @@ Partial Public Class priceform
         '
         'Label34
         '
-        Me.Label34.Location = New System.Drawing.Point(330, 312)
+        Me.Label34.Location = New System.Drawing.Point(170, 296)
         Me.Label34.Name = "Label34"
-        Me.Label34.Size = New System.Drawing.Size(170, 28)
+        Me.Label34.Size = New System.Drawing.Size(170, 26)
         Me.Label34.TabIndex = 110
         '
         'Label32
         '
-        Me.Label32.Location = New System.Drawing.Point(520, 34)
+        Me.Label32.Location = New System.Drawing.Point(10, 320)
         Me.Label32.Name = "Label32"
-        Me.Label32.Size = New System.Drawing.Size(170, 20)
+        Me.Label32.Size = New System.Drawing.Size(330, 20)
         Me.Label32.TabIndex = 111
         Me.Label32.Text = "Merge options"
         '
         'copyExitBut
         '
-        Me.copyExitBut.Location = New System.Drawing.Point(330, 152)
+        Me.copyExitBut.Location = New System.Drawing.Point(170, 146)
         Me.copyExitBut.Name = "copyExitBut"
-        Me.copyExitBut.Size = New System.Drawing.Size(170, 28)
+        Me.copyExitBut.Size = New System.Drawing.Size(170, 26)
         Me.copyExitBut.TabIndex = 112
         Me.copyExitBut.Text = "&Back"
         Me.copyExitBut.UseVisualStyleBackColor = True
         '
         'mergebut
         '
-        Me.mergebut.Location = New System.Drawing.Point(330, 120)
+        Me.mergebut.Location = New System.Drawing.Point(170, 116)
         Me.mergebut.Name = "mergebut"
-        Me.mergebut.Size = New System.Drawing.Size(170, 28)
+        Me.mergebut.Size = New System.Drawing.Size(170, 26)
         Me.mergebut.TabIndex = 113
         Me.mergebut.Text = "&Merge Files"
         Me.mergebut.UseVisualStyleBackColor = True
         '
         'copyAllBut
         '
-        Me.copyAllBut.Location = New System.Drawing.Point(330, 88)
+        Me.copyAllBut.Location = New System.Drawing.Point(170, 86)
         Me.copyAllBut.Name = "copyAllBut"
-        Me.copyAllBut.Size = New System.Drawing.Size(170, 28)
+        Me.copyAllBut.Size = New System.Drawing.Size(170, 26)
         Me.copyAllBut.TabIndex = 114
         Me.copyAllBut.Text = "Copy &All Parts"
         Me.copyAllBut.UseVisualStyleBackColor = True
         '
         'CopyOneBut
         '
-        Me.CopyOneBut.Location = New System.Drawing.Point(330, 56)
+        Me.CopyOneBut.Location = New System.Drawing.Point(170, 56)
         Me.CopyOneBut.Name = "CopyOneBut"
-        Me.CopyOneBut.Size = New System.Drawing.Size(170, 28)
+        Me.CopyOneBut.Size = New System.Drawing.Size(170, 26)
         Me.CopyOneBut.TabIndex = 115
         Me.CopyOneBut.Text = "Copy &One by One"
         Me.CopyOneBut.UseVisualStyleBackColor = True
@@ -1331,9 +1329,9 @@ Partial Public Class priceform
         '
         Me.mergeckBox1.Location = New System.Drawing.Point(4, 4)
         Me.mergeckBox1.Name = "mergeckBox1"
-        Me.mergeckBox1.Size = New System.Drawing.Size(160, 24)
+        Me.mergeckBox1.Size = New System.Drawing.Size(300, 24)
         Me.mergeckBox1.TabIndex = 116
-        Me.mergeckBox1.Text = "Update buy prices"
+        Me.mergeckBox1.Text = "Match on catalogue number"
         Me.mergeckBox1.UseVisualStyleBackColor = True
         '
         'Panel1
@@ -1348,103 +1346,104 @@ Partial Public Class priceform
         Me.Panel1.Controls.Add(Me.mergeckBox9)
         Me.Panel1.Controls.Add(Me.mergeckBox8)
         Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel1.Location = New System.Drawing.Point(520, 56)
+        Me.Panel1.Location = New System.Drawing.Point(10, 342)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(170, 300)
+        Me.Panel1.Size = New System.Drawing.Size(330, 250)
         Me.Panel1.TabIndex = 117
         '
         'mergeckBox7
         '
         Me.mergeckBox7.Location = New System.Drawing.Point(4, 172)
         Me.mergeckBox7.Name = "mergeckBox7"
-        Me.mergeckBox7.Size = New System.Drawing.Size(160, 24)
+        Me.mergeckBox7.Size = New System.Drawing.Size(300, 24)
         Me.mergeckBox7.TabIndex = 118
-        Me.mergeckBox7.Text = "Update suppliers"
+        Me.mergeckBox7.Text = "Sales history"
         Me.mergeckBox7.UseVisualStyleBackColor = True
         '
         'mergeckBox6
         '
         Me.mergeckBox6.Location = New System.Drawing.Point(4, 144)
         Me.mergeckBox6.Name = "mergeckBox6"
-        Me.mergeckBox6.Size = New System.Drawing.Size(160, 24)
+        Me.mergeckBox6.Size = New System.Drawing.Size(300, 24)
         Me.mergeckBox6.TabIndex = 119
-        Me.mergeckBox6.Text = "Update groups"
+        Me.mergeckBox6.Text = "Add stock"
         Me.mergeckBox6.UseVisualStyleBackColor = True
         '
         'mergeckBox5
         '
         Me.mergeckBox5.Location = New System.Drawing.Point(4, 116)
         Me.mergeckBox5.Name = "mergeckBox5"
-        Me.mergeckBox5.Size = New System.Drawing.Size(160, 24)
+        Me.mergeckBox5.Size = New System.Drawing.Size(300, 24)
         Me.mergeckBox5.TabIndex = 120
-        Me.mergeckBox5.Text = "Add stock"
+        Me.mergeckBox5.Text = "Replace stock"
         Me.mergeckBox5.UseVisualStyleBackColor = True
         '
         'mergeckBox4
         '
         Me.mergeckBox4.Location = New System.Drawing.Point(4, 88)
         Me.mergeckBox4.Name = "mergeckBox4"
-        Me.mergeckBox4.Size = New System.Drawing.Size(160, 24)
+        Me.mergeckBox4.Size = New System.Drawing.Size(300, 24)
         Me.mergeckBox4.TabIndex = 121
-        Me.mergeckBox4.Text = "Update descriptions"
+        Me.mergeckBox4.Text = "Sell prices"
         Me.mergeckBox4.UseVisualStyleBackColor = True
         '
         'mergeckBox3
         '
         Me.mergeckBox3.Location = New System.Drawing.Point(4, 60)
         Me.mergeckBox3.Name = "mergeckBox3"
-        Me.mergeckBox3.Size = New System.Drawing.Size(160, 24)
+        Me.mergeckBox3.Size = New System.Drawing.Size(300, 24)
         Me.mergeckBox3.TabIndex = 122
-        Me.mergeckBox3.Text = "Update sell prices"
+        Me.mergeckBox3.Text = "Buy and cost prices"
         Me.mergeckBox3.UseVisualStyleBackColor = True
         '
         'mergeckBox2
         '
         Me.mergeckBox2.Location = New System.Drawing.Point(4, 32)
         Me.mergeckBox2.Name = "mergeckBox2"
-        Me.mergeckBox2.Size = New System.Drawing.Size(160, 24)
+        Me.mergeckBox2.Size = New System.Drawing.Size(300, 24)
         Me.mergeckBox2.TabIndex = 123
-        Me.mergeckBox2.Text = "Update cost prices"
+        Me.mergeckBox2.Text = "Add parts not found"
         Me.mergeckBox2.UseVisualStyleBackColor = True
         '
         'Label35
         '
-        Me.Label35.Location = New System.Drawing.Point(520, 370)
+        Me.Label35.Location = New System.Drawing.Point(10, 600)
         Me.Label35.Name = "Label35"
-        Me.Label35.Size = New System.Drawing.Size(170, 20)
+        Me.Label35.Size = New System.Drawing.Size(330, 8)
         Me.Label35.TabIndex = 124
         '
         'Label36
         '
-        Me.Label36.Location = New System.Drawing.Point(520, 394)
+        Me.Label36.Location = New System.Drawing.Point(10, 609)
         Me.Label36.Name = "Label36"
-        Me.Label36.Size = New System.Drawing.Size(170, 20)
+        Me.Label36.Size = New System.Drawing.Size(330, 8)
         Me.Label36.TabIndex = 125
         '
         'countlabel
         '
-        Me.countlabel.Location = New System.Drawing.Point(330, 216)
+        Me.countlabel.Location = New System.Drawing.Point(170, 206)
         Me.countlabel.Name = "countlabel"
-        Me.countlabel.Size = New System.Drawing.Size(170, 28)
+        Me.countlabel.Size = New System.Drawing.Size(170, 26)
         Me.countlabel.TabIndex = 126
         Me.countlabel.Text = "0"
         '
         'Label37
         '
-        Me.Label37.Location = New System.Drawing.Point(520, 418)
+        Me.Label37.Location = New System.Drawing.Point(10, 618)
         Me.Label37.Name = "Label37"
-        Me.Label37.Size = New System.Drawing.Size(170, 20)
+        Me.Label37.Size = New System.Drawing.Size(330, 8)
         Me.Label37.TabIndex = 127
         '
         'Label38
         '
-        Me.Label38.Location = New System.Drawing.Point(520, 442)
+        Me.Label38.Location = New System.Drawing.Point(10, 627)
         Me.Label38.Name = "Label38"
-        Me.Label38.Size = New System.Drawing.Size(170, 20)
+        Me.Label38.Size = New System.Drawing.Size(330, 8)
         Me.Label38.TabIndex = 128
         '
         'loadnote
         '
+        Me.loadnote.Visible = False
         Me.loadnote.Location = New System.Drawing.Point(350, 136)
         Me.loadnote.Name = "loadnote"
         Me.loadnote.Size = New System.Drawing.Size(330, 22)
@@ -1453,7 +1452,7 @@ Partial Public Class priceform
         '
         'fileCatGraphBut
         '
-        Me.fileCatGraphBut.Location = New System.Drawing.Point(8, 428)
+        Me.fileCatGraphBut.Location = New System.Drawing.Point(8, 358)
         Me.fileCatGraphBut.Name = "fileCatGraphBut"
         Me.fileCatGraphBut.Size = New System.Drawing.Size(174, 30)
         Me.fileCatGraphBut.TabIndex = 130
@@ -1609,7 +1608,7 @@ Partial Public Class priceform
         '
         'exportButton
         '
-        Me.exportButton.Location = New System.Drawing.Point(8, 463)
+        Me.exportButton.Location = New System.Drawing.Point(8, 393)
         Me.exportButton.Name = "exportButton"
         Me.exportButton.Size = New System.Drawing.Size(174, 30)
         Me.exportButton.TabIndex = 147
@@ -1627,7 +1626,7 @@ Partial Public Class priceform
         '
         'EditMarkupBUT
         '
-        Me.EditMarkupBUT.Location = New System.Drawing.Point(8, 419)
+        Me.EditMarkupBUT.Location = New System.Drawing.Point(8, 414)
         Me.EditMarkupBUT.Name = "EditMarkupBUT"
         Me.EditMarkupBUT.Size = New System.Drawing.Size(290, 24)
         Me.EditMarkupBUT.TabIndex = 149
@@ -1790,7 +1789,7 @@ Partial Public Class priceform
         '
         'notheldCk
         '
-        Me.notheldCk.Location = New System.Drawing.Point(8, 338)
+        Me.notheldCk.Location = New System.Drawing.Point(8, 336)
         Me.notheldCk.Name = "notheldCk"
         Me.notheldCk.Size = New System.Drawing.Size(290, 24)
         Me.notheldCk.TabIndex = 168
@@ -1799,7 +1798,7 @@ Partial Public Class priceform
         '
         'nonStockCk
         '
-        Me.nonStockCk.Location = New System.Drawing.Point(8, 365)
+        Me.nonStockCk.Location = New System.Drawing.Point(8, 362)
         Me.nonStockCk.Name = "nonStockCk"
         Me.nonStockCk.Size = New System.Drawing.Size(290, 24)
         Me.nonStockCk.TabIndex = 169
@@ -1837,7 +1836,7 @@ Partial Public Class priceform
         '
         'chDateQTYCk
         '
-        Me.chDateQTYCk.Location = New System.Drawing.Point(8, 311)
+        Me.chDateQTYCk.Location = New System.Drawing.Point(8, 310)
         Me.chDateQTYCk.Name = "chDateQTYCk"
         Me.chDateQTYCk.Size = New System.Drawing.Size(290, 24)
         Me.chDateQTYCk.TabIndex = 173
@@ -1992,7 +1991,7 @@ Partial Public Class priceform
         '
         'up1By1But
         '
-        Me.up1By1But.Location = New System.Drawing.Point(8, 473)
+        Me.up1By1But.Location = New System.Drawing.Point(8, 466)
         Me.up1By1But.Name = "up1By1But"
         Me.up1By1But.Size = New System.Drawing.Size(290, 24)
         Me.up1By1But.TabIndex = 189
@@ -2009,7 +2008,7 @@ Partial Public Class priceform
         '
         'PDABut
         '
-        Me.PDABut.Location = New System.Drawing.Point(8, 498)
+        Me.PDABut.Location = New System.Drawing.Point(8, 428)
         Me.PDABut.Name = "PDABut"
         Me.PDABut.Size = New System.Drawing.Size(174, 30)
         Me.PDABut.TabIndex = 191
@@ -2020,18 +2019,18 @@ Partial Public Class priceform
         '
         Me.mergeckBox9.Location = New System.Drawing.Point(4, 228)
         Me.mergeckBox9.Name = "mergeckBox9"
-        Me.mergeckBox9.Size = New System.Drawing.Size(160, 24)
+        Me.mergeckBox9.Size = New System.Drawing.Size(300, 24)
         Me.mergeckBox9.TabIndex = 192
-        Me.mergeckBox9.Text = "Merge sales"
+        Me.mergeckBox9.Text = "Pack, held, re-order, bin"
         Me.mergeckBox9.UseVisualStyleBackColor = True
         '
         'mergeckBox8
         '
         Me.mergeckBox8.Location = New System.Drawing.Point(4, 200)
         Me.mergeckBox8.Name = "mergeckBox8"
-        Me.mergeckBox8.Size = New System.Drawing.Size(160, 24)
+        Me.mergeckBox8.Size = New System.Drawing.Size(300, 24)
         Me.mergeckBox8.TabIndex = 193
-        Me.mergeckBox8.Text = "Add new parts"
+        Me.mergeckBox8.Text = "Part details"
         Me.mergeckBox8.UseVisualStyleBackColor = True
         '
         'RmPriceCk
@@ -2099,7 +2098,7 @@ Partial Public Class priceform
         Me.FiletoBox1.IntegralHeight = False
         Me.FiletoBox1.Location = New System.Drawing.Point(10, 56)
         Me.FiletoBox1.Name = "FiletoBox1"
-        Me.FiletoBox1.Size = New System.Drawing.Size(300, 400)
+        Me.FiletoBox1.Size = New System.Drawing.Size(150, 250)
         Me.FiletoBox1.TabIndex = 201
         '
         'Label61
@@ -2111,7 +2110,6 @@ Partial Public Class priceform
         '
         'Timer1
         '
-        Me.Timer1.Enabled = True
         Me.Timer1.Interval = 500
         '
         'C1Spell1
@@ -2133,7 +2131,6 @@ Partial Public Class priceform
         Me.Controls.Add(Me.botpanel)
         Me.Controls.Add(Me.topbarPanel)
         Me.Controls.Add(Me.asetupPanel)
-        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.KeyPreview = True
         Me.Name = "priceform"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen

@@ -398,6 +398,24 @@ errline:
     End Function
 
     ''' <summary>
+    ''' Puts a part's buy and cost prices up by per %; its sell prices keep their markups unless
+    ''' dec = 9 (keep sell prices), rounded per dec as RoundPrice does.
+    ''' </summary>
+    Sub UpBuyPart(ByRef p As Partrec, ByVal per As Decimal, ByVal dec As Integer)
+        Dim tax As Decimal = Val(p.tax0)
+        Dim tb As Decimal = Val(p.TaxBeforMarkup0)
+        Dim oldcost As Decimal = Val(p.cost0)
+        Dim mk() As Decimal = {GetMarkupF(oldcost, Val(p.wholeSale0), tax, tb), GetMarkupF(oldcost, Val(p.Bulk0), tax, tb), GetMarkupF(oldcost, Val(p.Trade0), tax, tb), GetMarkupF(oldcost, Val(p.Retail0), tax, tb)}
+        p.buy0 = Format(Val(p.buy0) * (1 + per / 100), "0.00##")
+        p.cost0 = Format(oldcost * (1 + per / 100), "0.00##")
+        If dec = 9 Then Exit Sub
+        p.wholeSale0 = RoundPrice(GetSellF(Val(p.cost0), mk(0), tax, tb), dec)
+        p.Bulk0 = RoundPrice(GetSellF(Val(p.cost0), mk(1), tax, tb), dec)
+        p.Trade0 = RoundPrice(GetSellF(Val(p.cost0), mk(2), tax, tb), dec)
+        p.Retail0 = RoundPrice(GetSellF(Val(p.cost0), mk(3), tax, tb), dec)
+    End Sub
+
+    ''' <summary>
     ''' Bulk change of a stock file's parts whose groupNam0 is group (" " = all); take -1 or
     ''' -10000 matches any value. Codes: 1 tax, 2 category, 3 supplier, 4/5/6 delete parts,
     ''' 7 roll back by number, 8 tax type, 9 stock reset, 11 buy price %, 12-15 markups,
@@ -447,16 +465,7 @@ errline:
                     If typ = 6 Then p.oldStock0 = p.Stock0
                     p.Stock0 = "0"
                 Case 11
-                    Dim oldcost As Decimal = Val(p.cost0)
-                    Dim mk() As Decimal = {GetMarkupF(oldcost, Val(p.wholeSale0), tax, tb), GetMarkupF(oldcost, Val(p.Bulk0), tax, tb), GetMarkupF(oldcost, Val(p.Trade0), tax, tb), GetMarkupF(oldcost, Val(p.Retail0), tax, tb)}
-                    p.buy0 = Format(Val(p.buy0) * (1 + take / 100), "0.00##")
-                    p.cost0 = Format(oldcost * (1 + take / 100), "0.00##")
-                    If dec <> 9 Then
-                        p.wholeSale0 = RoundPrice(GetSellF(Val(p.cost0), mk(0), tax, tb), dec)
-                        p.Bulk0 = RoundPrice(GetSellF(Val(p.cost0), mk(1), tax, tb), dec)
-                        p.Trade0 = RoundPrice(GetSellF(Val(p.cost0), mk(2), tax, tb), dec)
-                        p.Retail0 = RoundPrice(GetSellF(Val(p.cost0), mk(3), tax, tb), dec)
-                    End If
+                    UpBuyPart(p, take, dec)
                 Case 12, 13, 14, 15
                     Dim price() As String = {p.wholeSale0, p.Bulk0, p.Trade0, p.Retail0}
                     m = code - 12

@@ -97,6 +97,7 @@ Public Class LedgerTests
                 Fire(f, "fundsbut_Click")
                 Assert.True(f.fundspanel.Visible)
                 f.bank2box.Text = "2"
+                Answer("catform", Sub(c) Fire(c, "exitBut_Click"))
                 Fire(f, "okfundsbut_Click")
                 Dim a = Rec(Today, 1), b = Rec(Today, 2)
                 If a.BANK0 = "02" Then Dim t = a : a = b : b = t

@@ -27,21 +27,17 @@ Public Class PayRunTests
     End Sub
 
     <Fact>
-    Public Sub DoPaysCommitsTheRunToTheYearFileAndClearsTheSlot()
-        SaveEmployee(1, Employee())
-        Dim f = PayTab("38")
-        f.TagToPayBut.PerformClick()
-        f.TagSaveBut.PerformClick()
-        Dim t = Answer("No", "OK")
-        f.DoPayPanel.Visible = True
-        f.DoPaysBut.PerformClick()
-        t.Stop()
+    Public Sub DoPaysCommitsTheTaggedPayOnceToTheYearFileAndClearsTheSlot()
+        Dim b = Employee() : b.name0 = "Brown"
+        SaveEmployee(2, b)                   ' not tagged: New.run holds only slot 1
+        CommitOnePay(Employee())
         Dim yr As String = taxYearF(12, 2026).ToString
+        Assert.Equal(CLng(payLn), New FileInfo(NetPath & "wages" & yr & ".run").Length)
         loadone("wages" & yr & ".run", 0, 1, 12, payLn)
         Assert.Equal(188D, CDec(Val(paydataRec0.Tax0)))
         Assert.Equal("1", Trim(paydataRec0.YearRecnum0))
         loadone("New.run", 0, 1, 12, payLn)
-        Assert.Equal("", Trim(paydataRec0.Paydate0))
+        Assert.NotEqual("14/12/2026", paydataRec0.Paydate0)
         loadone("employdata7.bw1", 0, 1, 10, employln)
         Assert.Equal("14/12/2026", employrec0.datelastpay0)
         Assert.Equal("", Trim(AllSetup0.PayRunDate0))

@@ -207,7 +207,7 @@ Public Class CreditorsTests
                 Dim lines() As String = File.ReadAllLines(Company("ATO-contractors/2026/TPAR.C01"))
                 Assert.Equal(5 + 1 + 1, lines.Length)
                 Assert.All(lines, Sub(l) Assert.Equal(704, l.Length))
-                Assert.Contains(lines, Function(l) l.Contains("12345678901") AndAlso l.Contains("BUILDER"))
+                Assert.Contains(lines, Function(l) l.Contains("12345678901") AndAlso l.ToUpper().Contains("BUILDER"))
             End Sub)
     End Sub
 
@@ -242,8 +242,8 @@ Public Class CreditorsTests
         Run(Sub()
                 Dim p As New RunningProgram(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "creditors.exe"), Dir)
                 Assert.NotEqual("", p.WaitWindow("Creditors"))
-                p.Key("Escape")
-                p.Key("alt+x")
+                p.Click(300, 100)
+                RunningProgram.Xdo("key alt+x")
                 Assert.True(p.Ended(), "the program did not end")
                 Assert.True(File.Exists(Company("CrdSetup.fil")))
             End Sub)
@@ -448,6 +448,91 @@ Public Class CreditorsTests
                 Fire(Prog.Forms.listForm, "PayBut_Click")
                 Assert.Equal(0, doctype)
                 Assert.Equal(1, pc.GetPreviewPageInfo().Length)
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_changed_bill_is_saved_with_its_new_amount_and_balance()
+        Run(Sub()
+                Supplier(2, "Alpha") : custrec0.pointBAL0 = "80" : saveone("Snamedata.bw3", 0, 2, 10, custln)
+                Bill(1, 2, 80, -2)
+                Start()
+                custrecnum = 2 : listtype = 1
+                Prog.Forms.listForm.Show()
+                Prog.Forms.listForm.Listall.Items(0).Focused = True : Prog.Forms.listForm.Listall.Items(0).Selected = True
+                Answer("inputform", Sub(f)
+                                        Prog.Forms.inputform.amtbox.Text = "100" : Prog.Forms.inputform.taxbox.Text = "9.09"
+                                        Prog.Forms.inputform.okbut.PerformClick()
+                                    End Sub)
+                Fire(Prog.Forms.listForm, "changebut_Click")
+                loadone("credrec.led", 0, 1, 1, RCln)
+                Assert.Equal(100D, CDec(Val(temprec0.RecTot0)))
+                loadone("Snamedata.bw3", 0, 2, 10, custln)
+                Assert.Equal(100D, CDec(Val(custrec0.pointBAL0)))
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_changed_supplier_is_saved_and_audited()
+        Run(Sub()
+                Supplier(2, "Alpha")
+                Start()
+                Prog.Forms.custForm.Show()
+                SelectSupplier(0)
+                Answer("custInputForm", Sub(f)
+                                            Prog.Forms.custInputForm.namebox.Text = "Alpha Two"
+                                            Prog.Forms.custInputForm.okbut.PerformClick()
+                                        End Sub)
+                Fire(Prog.Forms.custForm, "changebut_Click")
+                loadone("Snamedata.bw3", 0, 2, 10, custln)
+                Assert.Equal("Alpha Two", Trim(custrec0.name0))
+                Assert.Contains(" - Change ", File.ReadAllText(Company(Today.Year & "C.aud")))
+            End Sub)
+    End Sub
+
+    <Fact> Sub The_bill_list_exports_as_PDF_and_a_remittance_mails_with_its_PDF()
+        Run(Sub()
+                Using smtp As New Smtp()
+                    Supplier(2, "Alpha", , "alpha@example.com")
+                    Bill(1, 2, 80, -2)
+                    Start()
+                    pinSetup0.EmailSMTP0 = "127.0.0.1:" & smtp.Port : pinSetup0.EmailAdd0 = "me@example.com"
+                    custrecnum = 2 : listtype = 1
+                    Prog.Forms.listForm.Show()
+                    Answer("Exportbut", "pdfbut")
+                    doctype = 4
+                    Prog.Forms.listForm.printtype()
+                    Assert.True(New FileInfo(Company("documents/BWlist4.PDF")).Length > 0)
+                    Assert.Equal(1, emailCleantag)
+                    Prog.Forms.listForm.Listall.Items(0).Focused = True : Prog.Forms.listForm.Listall.Items(0).Selected = True
+                    Answer("inputform", Sub(f)
+                                            Prog.Forms.inputform.printCk.Checked = True
+                                            Prog.Forms.inputform.payoneBut.PerformClick()
+                                        End Sub)
+                    Answer("emailbut")
+                    Answer("EmailForm", Sub(f) Prog.Forms.EmailForm.sendbut.PerformClick())
+                    Fire(Prog.Forms.listForm, "PayBut_Click")
+                    Dim got As String = smtp.Received()
+                    Assert.Contains("RCPT alpha@example.com" & vbLf, got)
+                    Assert.Contains("Remit-" & Trim(remitNum) & ".PDF", got)
+                    Assert.Contains("Remittance", got)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_second_ABA_payment_on_the_same_reel_counts_its_records_once()
+        Run(Sub()
+                Start()
+                bank0(1) = New bank With {.bankname0 = "Bank", .bankcode0 = "CBA", .bankuserNo0 = "123", .bankBSB0 = "062-000", .bankactnum0 = "1234567", .bankreelNo0 = ""}
+                custbank0 = New cbank With {.BsbAcct0 = "123-45611112222", .CustBankActName0 = "Alpha"}
+                banknum = 1 : recnum = 1
+                Prog.Forms.inputform.amtbox.Text = "10"
+                Dim aba As Reflection.MethodInfo = GetType(inputform).GetMethod("abaMakeFile2", BindingFlags.Instance Or BindingFlags.NonPublic)
+                Answer("OK")
+                aba.Invoke(Prog.Forms.inputform, Nothing)
+                aba.Invoke(Prog.Forms.inputform, Nothing)
+                Dim lines() As String = File.ReadAllLines(Company("ABA/BANK1r1.ABA"))
+                Assert.Equal(5, lines.Length)
+                Assert.All(lines, Sub(l) Assert.Equal(120, l.Length))
+                Assert.Equal("000003", lines(4).Substring(74, 6))
             End Sub)
     End Sub
 

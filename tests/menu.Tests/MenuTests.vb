@@ -276,19 +276,24 @@ Public Class MenuTests
     Public Sub UnlockShowsKeyCodeAndDaysAndRefusesEveryCode()
         Run(Sub()
                 Dim m = Menu()
-                Dim u = MP.Forms.unlockForm
-                u.Show() : Pump()
+                Dim shown As String = ""
+                Answers.Enqueue(Sub(f)
+                                    Dim u = MP.Forms.unlockForm
+                                    shown = u.codeLabel.Text
+                                    u.unlockBox.Text = "ABC123"
+                                    Handler(u, "okBut_Click")
+                                    shown &= "|" & u.unlockBox.Text & "|" & d
+                                    u.unlockBox.Text = "ABC129"
+                                    Handler(u, "okBut_Click")
+                                    u.ExitBut.PerformClick()
+                                End Sub)
+                Handler(m, "UnlockBut_Click")
                 Dim key As String = "" : PUP("TRI", key, 2)
-                Assert.Equal("V27/IA -  - " & key & " - D30", u.codeLabel.Text)
-                u.unlockBox.Text = "ABC123"
-                Handler(u, "okBut_Click")
-                Assert.Equal("ABC123", u.unlockBox.Text)
-                Assert.Equal("", d)
-                u.unlockBox.Text = "ABC129"
-                Handler(u, "okBut_Click")
+                Assert.Equal("V27/IA -  - " & key & " - D30|ABC123|", shown)
                 Assert.Contains("do not match", Messages.Single())
                 Dim days As String = "" : PUP("TRI", days, 5)
                 Assert.Equal("30", days)
+                Assert.True(m.Enabled)
             End Sub)
     End Sub
 

@@ -41,7 +41,7 @@ Public Class PointTests
                                     If PasswordForm.Visible Then PasswordForm.PasswordBox.Text = pinTry : PasswordForm.OK_Button.PerformClick() : Exit Sub
                                     For Each w As Form In Application.OpenForms
                                         If w.GetType().Name.Contains("MessageBox") And answerYes Then w.Controls.OfType(Of Button)().First().PerformClick() : Exit For
-                                        If w.GetType().Name.Contains("MessageBox") Or TypeOf w Is PrintPreviewDialog Then w.Close() : Exit For
+                                        If w.GetType().Name.Contains("MessageBox") Or TypeOf w Is PrintPreviewDialog Then Console.WriteLine("MSG " & CStr(w.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(w))) : w.Close() : Exit For
                                     Next
                                 End Sub
         closer.Start()
