@@ -4,7 +4,8 @@ Partial Public Class custForm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' 2 prints the list, 3 the stickers and 4 the letters; PrintDocument1_PrintPage branches on it.
+    ''' 2 prints the list, 3 the stickers, 4 the letters and 5 one contact's card; PrintDocument1_PrintPage
+    ''' branches on it.
     ''' </summary>
     Friend doctype As Integer
 
@@ -519,6 +520,7 @@ Partial Public Class custForm
         If doctype = 2 Then printlist(e)
         If doctype = 3 Then stickerprint(e)
         If doctype = 4 Then letterprint(e)
+        If doctype = 5 Then printcard(e)
         e.HasMorePages = pageNum <> 0
     End Sub
 
@@ -569,6 +571,31 @@ Partial Public Class custForm
 fail:
         MsgBox("line" & Str(J) & " Error in document " & Str(Err.Number) & Err.Description)
         pageNum = 0
+    End Sub
+
+
+    ''' <summary>
+    ''' One contact's card from custrec0, its contacts, memo and notes, in the list's long layout
+    ''' (row 0 of custtemparay0, which the list never shows, holds it).
+    ''' </summary>
+    Sub printcard(e As Object)
+        Dim T As Integer = 75
+        PrintTopBox(e, Trim(custrec0.name0) & "  " & Trim(custrec0.first0))
+        PFontName = "Arial"
+        PFontSize = 8
+        custtemparay0(0) = custrec0
+        P = 0 : prContact = 1
+        PrintListLine(e, T, 0)
+        T += 10
+        TextLongprint(e, "Memo: " & Trim(memo0.TextMemo0), 730, 30, T, 3, 13)
+        T += 10
+        TextLongprint(e, Trim(notes0.TextNotes0), 730, 30, T, 60, 13)
+        pageNum = 0
+    End Sub
+
+    Sub printcust()
+        doctype = 5
+        printdoc()
     End Sub
 
     '--------------------------------------------------------------------------- stickers

@@ -146,6 +146,13 @@ Partial Public Class custInputForm
         custForm.EmailCust()
     End Sub
 
+    Private Sub Printbut_Click(sender As Object, e As EventArgs) Handles Printbut.Click
+        ' The record is saved before its card is printed.
+        okbut_Click(sender, e)
+        If Visible Then Exit Sub
+        custForm.printcust()
+    End Sub
+
     Private Sub Docbut_Click(sender As Object, e As EventArgs) Handles Docbut.Click
         docmanform.listNameLabel.Text = "For " + Trim(custrec0.name0)
         DocManType = Val(custrec0.ActType0)

@@ -280,7 +280,7 @@ Partial Public Class employForm
         employForm_VisibleChanged(0, Nothing)
     End Sub
 
-    Private Sub PrintOnBlankBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintOnBlankBut.Click
+    Private Sub PrintOnBlankBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintOnBlankBut.Click, PrintOnFromBut.Click
         ' formtype 1 prints once through printtype with doctype 12 and skips the employee loops.
         If formtype = 1 Then  'defined in layoutprint
             doctype = 12
@@ -292,7 +292,7 @@ Partial Public Class employForm
 
         ' This J is local, so groupformload setting the shared J to 0 cannot restart this loop.
         Dim J As Integer = 1
-        doctype = 2
+        If sender Is PrintOnFromBut Then doctype = 22 Else doctype = 2
         If employlist.SelectedIndices.Count = 1 And CNT = vbYes Then
             ' employtemparay0 is 1-based while list indexes start at 0, hence the +1.
             employrecnum = Val(employtemparay0(employlist.FocusedItem.Index + 1).employnum0)

@@ -267,4 +267,56 @@ Partial Public Class employForm
         Return Math.Floor(adj + 0.5D) * payWeeks
     End Function
 
+
+    ''' <summary>
+    ''' The statement button: the same year loading as the payment summaries, with the statement
+    ''' offsets and copies (formtype 1 makes Print on Blank print one statement, doctype 12).
+    ''' </summary>
+    Private Sub statmentBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles statmentBut.Click
+        GroupPrintbut_Click(sender, e)
+        formtype = 1
+        If Val(CompSetup0.statementTaxCopys0) = 0 Then CompSetup0.statementTaxCopys0 = "1"
+        alinetopbox.Text = Trim(CompSetup0.TOPalineStatement0)
+        alineleftbox.Text = Trim(CompSetup0.LEFTalineStatement0)
+        copysBox.Text = Trim(CompSetup0.statementTaxCopys0)
+    End Sub
+
+    ''' <summary>
+    ''' Doctype 12: one page of the year totals of the listed employees (the selected ones when
+    ''' CNT is Yes), one line each, from groupformload's totals (ato 20 loads without printing).
+    ''' </summary>
+    Sub printStatement(ByVal e As Object)
+        Dim linep As Integer = 60
+        Dim keepRec As Integer = employrecnum
+        Dim ptext As String
+        PrintTopBox(e, "Statement of Wages Paid - Year ending 30 June " & groupyear, 0)
+        PFontSize = 9
+        PFontBold = True
+        PrintText(e, "Employee", 20, linep, True)
+        PrintText(e, "Gross", 330, linep, False)
+        PrintText(e, "PAYG", 420, linep, False)
+        PrintText(e, "Super", 510, linep, False)
+        PrintText(e, "Allowances", 610, linep, False)
+        PrintText(e, "Deductions", 720, linep, False)
+        PFontBold = False
+        linep += 20
+        ato = 20
+        For row As Integer = 1 To employtempendi
+            If CNT = vbYes AndAlso Not employlist.Items(row - 1).Selected Then Continue For
+            employrecnum = Val(employtemparay0(row).employnum0)
+            groupformload()
+            ptext = Trim(employrec0.first0) & " " & Trim(employrec0.name0)
+            PrintText(e, ptext, 20, linep, True)
+            PrintText(e, Format(GGross, "c"), 330, linep, False)
+            PrintText(e, Format(Gtaxtot, "c"), 420, linep, False)
+            PrintText(e, Format(Gsupercon + Gsuper, "c"), 510, linep, False)
+            PrintText(e, Format(Gallowance, "c"), 610, linep, False)
+            PrintText(e, Format(Gdeduct, "c"), 720, linep, False)
+            linep += 16
+        Next
+        ato = 0
+        employrecnum = keepRec
+        pageNum = 0
+    End Sub
+
 End Class

@@ -299,6 +299,8 @@ ASLFRS:
         If doctype = 8 Then printEmploylist(e)
         If doctype = 9 Then printPayrunTotals(e)
         If doctype = 10 Then printAccualholidays(e)
+        If doctype = 12 Then printStatement(e)
+        If doctype = 22 Then printGroupTotals(e)
         ' Printing continues while pageNum is non-zero. The page routine for the current doctype
         ' must set it to 0 on the last page.
         If pageNum = 0 Then e.HasMorePages = False Else e.HasMorePages = True

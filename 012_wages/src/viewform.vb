@@ -17,6 +17,7 @@ Public Class viewform
             Exit Sub
         End If
         PrintPreviewControl1.Document = reportDocument()
+        PrintPreviewControl1.InvalidatePreview()
         PrintPreviewControl1.Rows = 1
         toplabel.Text = "Preview"
     End Sub

@@ -1,4 +1,5 @@
 Imports Prog = My.MyProject
+Imports System.Collections.Generic
 Imports System.Linq
 
 ''' <summary>
@@ -157,10 +158,7 @@ Public Class LedgerTests
                 lf.Listall.Items(0).Selected = True : lf.Listall.Items(1).Selected = True : lf.Listall.Items(0).Focused = True
                 Fire(lf, "multiChangebut_Click")
                 Assert.True(lf.multiChangePanel.Visible)
-                Answer("InputForm", Sub(f)
-                                        f.Controls.OfType(Of TextBox).First.Text = "3"
-                                        Click(f, "OK")
-                                    End Sub)
+                AnswerText("3")
                 Fire(lf, "multiBankChangeBut_Click")
                 Assert.Equal("03", Rec(Today, 1).BANK0)
                 Assert.Equal("03", Rec(Today, 2).BANK0)
@@ -178,6 +176,173 @@ Public Class LedgerTests
                 Answer("OK")
                 Fire(lf, "multiChangebut_Click")
                 Assert.False(lf.multiChangePanel.Visible)
+            End Sub)
+    End Sub
+
+    ' ---- 18 bank setup, 19 statement date, 27 setup values ----
+
+    <Fact> Sub Bank_setup_saves_the_bank_details()
+        Run(Sub()
+                Start()
+                Dim a = Prog.Forms.abkform
+                Fire(a, "setupbut_Click")
+                a.banklist.Items(1).Focused = True : a.banklist.Items(1).Selected = True
+                a.banknambox.Text = "savings acc" : a.accnumbox.Text = "123456" : a.BSBBox.Text = "062000"
+                Fire(a, "chbankbut_mouseClick")
+                LOADFile("bank.fil", 40, 8, bkln)
+                Assert.Equal("Savings Acc", Trim(bank0(2).bankname0))
+                Assert.Equal("062000", Trim(bank0(2).bankBSB0))
+            End Sub)
+    End Sub
+
+    <Fact> Sub Tax_rate_and_invoice_books_are_saved_in_the_setup_files()
+        Run(Sub()
+                Start()
+                Dim a = Prog.Forms.abkform
+                a.taxbox.Text = "10" : a.Accrualck.Checked = True
+                Fire(a, "savetaxbut_Click")
+                a.prefixBox.Text = "A B"
+                Fire(a, "saveprefixbut_Click")
+                loadone("AllSetup.fil", 0, 1, 6, SUln)
+                Assert.Equal("10", Trim(AllSetup0.taxdefault0))
+                Assert.Equal("1", AllSetup0.gstaccrual0)
+                loadone("invSetup1.fil", 0, 1, 7, compsetupln)
+                Assert.Equal("A B", Trim(CompSetup0.ivprelist0))
+            End Sub)
+    End Sub
+
+    <Fact> Sub Statement_date_is_kept_per_bank_in_AllSetup()
+        Run(Sub()
+                Start()
+                Dim a = Prog.Forms.abkform
+                Answer("OK")
+                Fire(a, "bankbut_Click")
+                banknum = 2
+                a.reconDatebox.Value = New Date(2026, 3, 31)
+                Fire(a, "reconDatebox_CloseUp")
+                loadone("AllSetup.fil", 0, 1, 6, SUln)
+                Assert.Equal("31/03/2026", Mid(AllSetup0.bankdate0, 11, 10))
+            End Sub)
+    End Sub
+
+    ' ---- 20 bank listings, 21 reconcile ----
+
+    <Fact> Sub Bank_unreconciled_lists_only_that_bank()
+        Run(Sub()
+                Trans(1, Today, 1, "Bank one open", 5D, 1)
+                Trans(2, Today, 1, "Bank one done", 6D, 1, Today.ToString("dd/MM/yyyy"))
+                Trans(3, Today, 1, "Bank two", 7D, 2)
+                Start()
+                Dim a = Prog.Forms.abkform
+                Fire(a, "bankbut_Click")
+                Fire(a, "allunrecbut_Click")
+                Dim lf = Prog.Forms.listForm
+                Assert.Equal(1, lf.Listall.VirtualListSize)
+                Assert.Equal("Bank one open", lf.Listall.Items(0).SubItems(3).Text)
+            End Sub)
+    End Sub
+
+    ' ---- 23 QIF import ----
+
+    <Fact> Sub A_qif_statement_is_imported_into_bankin_file()
+        Run(Sub()
+                Start()
+                Dim qif = Path.Combine(Dir, "st.qif")
+                File.WriteAllText(qif, "!Type:Bank" & vbCrLf & "D03/12/2026" & vbCrLf & "T-45.50" & vbCrLf & "PPower bill" & vbCrLf & "^" & vbCrLf &
+                                  "D05/12/2026" & vbCrLf & "T120.00" & vbCrLf & "MDeposit" & vbCrLf & "^" & vbCrLf)
+                Dim n As Integer
+                Loadimportfields(qif, n, 1)
+                Assert.Equal(2, n)
+                Assert.Equal(2 * 128, New FileInfo(Company("bankin1.lg3")).Length)
+                Assert.Equal("-45.50", Trim(bankinrec0(1).RecTot0))
+                Assert.Equal("Power bill", Trim(bankinrec0(1).nam0))
+                Assert.Equal("12", bankinrec0(2).mon0)
+            End Sub)
+    End Sub
+
+    ' ---- 24 reports ----
+
+    <Fact> Sub Category_totals_report_gives_a_page_in_preview()
+        Run(Sub()
+                Trans(1, Today, 1, "Paper", 12.5D)
+                Trans(2, Today, 101, "Sale", 40D)
+                Start()
+                Fire(Prog.Forms.abkform, "categorybut_Click")
+                Assert.True(Prog.Forms.viewform.Visible)
+                Assert.True(ReportPages() >= 1)
+            End Sub)
+    End Sub
+
+    <Fact> Sub Profit_and_loss_report_gives_a_page_in_preview()
+        Run(Sub()
+                Trans(1, Today, 101, "Sale", 40D)
+                Start()
+                Answer("No")
+                Fire(Prog.Forms.abkform, "ProfLossbut_Click")
+                Assert.True(ReportPages() >= 1)
+            End Sub)
+    End Sub
+
+    ' ---- 28 launch, help ----
+
+    <Fact> Sub A_program_outside_the_suite_fails_with_the_programs_message()
+        Run(Sub()
+                Start()
+                Answer("OK")
+                loadprogram("calc.exe")
+                Assert.Equal(CurDir() & "/calc.exe", Rub)
+            End Sub)
+    End Sub
+
+    ' ---- 29 PIN ----
+
+    <Fact> Sub A_wrong_ledger_PIN_ends_the_program()
+        Run(Sub()
+                pinSetup0.pinLedger0 = "1234"
+                saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
+                loaddate() : TaxYearSet()
+                File.WriteAllText(Company(taxyear & "DL01.led"), Space(depln))
+                Dim p As New RunningProgram(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Ledger.exe"), Dir)
+                Assert.NotEqual("", p.WaitWindow("PIN"))
+                p.Key("9 9 9 9 Return")
+                Assert.True(p.Ended(), "the program went on after a wrong PIN")
+            End Sub)
+    End Sub
+
+    ' ---- slips and file names ----
+
+    <Fact> Sub Export_writes_the_format_of_the_utilform_button()
+        Run(Sub()
+                Trans(1, Today, 1, "Paper", 12.5D)
+                Start()
+                Directory.CreateDirectory(Company("documents/computer1"))
+                Fire(Prog.Forms.abkform, "categorybut_Click")
+                Answer("utilform", Sub(f) Fire(f, "Jpegbut_Click"))
+                Answer("No")
+                Fire(Prog.Forms.viewform, "pdfbut_Click")
+                Assert.True(File.Exists(Company("documents/computer1/page.JPG")))
+                Assert.False(File.Exists(Company("documents/computer1/Page.PDF")))
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_new_second_invoice_page_is_appended()
+        Run(Sub()
+                Dim j As Integer = 0
+                saveone("Ainvbot2.iv4", 0, j, 23, Ivbot2Ln)
+                saveone("Ainvbot2.iv4", 0, j, 23, Ivbot2Ln)
+                Assert.Equal(2, j)
+                Assert.Equal(2 * Ivbot2Ln, New FileInfo(Company("Ainvbot2.iv4")).Length)
+            End Sub)
+    End Sub
+
+    <Fact> Sub The_opening_balances_are_read_from_START_LED()
+        Run(Sub()
+                loaddate() : TaxYearSet()
+                start0(1) = "250.00"
+                saveone(taxyear & "START.LED", 0, 1, 10, 15)
+                start0(1) = ""
+                Start()
+                Assert.Equal("250.00", Trim(start0(1)))
             End Sub)
     End Sub
 

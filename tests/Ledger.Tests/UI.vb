@@ -1,5 +1,6 @@
 Imports System.Collections.Concurrent
 Imports System.Threading
+Imports System.Linq
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
@@ -76,6 +77,11 @@ Friend Module UI
     End Function
 
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
+        ' The shared printer setup asks about the paper size when the test machine has a printer
+        ' of another size: keep the printer's own size.
+        For Each f As Form In Application.OpenForms
+            If f.Visible AndAlso f.Modal AndAlso f.Text = "Paper Size set incorrectly" Then Click(f, "No") : Exit Sub
+        Next
         Dim nextOne As Func(Of Form, Boolean) = Nothing
         If Not answers.TryPeek(nextOne) Then Exit Sub
         For Each f As Form In Application.OpenForms
@@ -157,6 +163,26 @@ Friend Module UI
     Function Rec(ByVal d As Date, ByVal n As Integer) As reccord
         loadone(d.ToString("MM-yyyy") & ".LG3", 0, n, 1, RCln)
         Return temprec0
+    End Function
+
+    ''' <summary>Answers the next box that asks for text (InputBox) with text, then OK.</summary>
+    Sub AnswerText(ByVal text As String)
+        answers.Enqueue(Function(f)
+                            Dim box = f.Controls.OfType(Of TextBox).FirstOrDefault()
+                            If box Is Nothing Then Return False
+                            box.Text = text
+                            Return Click(f, "OK")
+                        End Function)
+    End Sub
+
+    ''' <summary>The pages the viewform's report gives, read from a PreviewPrintController.</summary>
+    Function ReportPages() As Integer
+        Dim pc As New Drawing.Printing.PreviewPrintController
+        Dim doc = Global.My.MyProject.Forms.viewform.totalreport
+        doc.PrintController = pc
+        pageNum = 1 : J = 0
+        doc.Print()
+        Return pc.GetPreviewPageInfo().Length
     End Function
 
 End Module

@@ -64,4 +64,22 @@ Public Class PayRunTests
         Assert.Equal(1, pages)
         For Each o As Form In Application.OpenForms.Cast(Of Form).ToArray() : o.Close() : Next
     End Sub
+
+    <Fact>
+    Public Sub EndOfYearStatementAndPaymentSummaryPrint()
+        Dim f = CommitOnePay(Employee())
+        f.Show()
+        Dim t = Answer("OK")
+        f.endYearBut.PerformClick()
+        t.Stop()
+        Assert.True(f.groupFormPanel.Visible)
+        f.statmentBut.PerformClick()
+        Assert.True(f.layoutPanel.Visible)
+        doctype = 12 : J = 0 : pageNum = 1
+        Assert.Equal(1, PrintedPages(f.PrintDocument1))
+        Assert.Equal(188D, Gtaxtot)                  ' the year's PAYG of the one pay
+        doctype = 2 : J = 0 : pageNum = 1 : employrecnum = 1
+        Assert.Equal(1, PrintedPages(f.PrintDocument1))
+        f.Close()
+    End Sub
 End Class

@@ -11,6 +11,9 @@ Friend Module TestData
         {865, 0.189D, 64.3365D}, {1282, 0.3227D, 180.0385D}, {2596, 0.32D, 176.5769D}, {3653, 0.39D, 358.3077D}, {999999, 0.47D, 650.6154D}}
 
     Public Function NewCompany() As String
+        For Each o As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).ToArray()
+            o.Close()
+        Next
         Dim dir As String = Path.Combine(Path.GetTempPath(), "wagestest" & Guid.NewGuid().ToString("N").Substring(0, 8))
         Directory.CreateDirectory(Path.Combine(dir, "company1"))
         For Each f In Directory.GetFiles("/work/main/data", "*", SearchOption.AllDirectories)
@@ -134,8 +137,11 @@ Friend Module Company
         Dim f As New employForm()
         f.Show()
         f.payTabBut_Click(Nothing, Nothing)
-        f.employlist.Items(0).Selected = True
-        f.employlist.FocusedItem = f.employlist.Items(0)
+        Dim row As Integer = 0
+        While Val(employtemparay0(row + 1).employnum0) <> 1 : row += 1 : End While
+        f.employlist.SelectedIndices.Clear()
+        f.employlist.Items(row).Selected = True
+        f.employlist.FocusedItem = f.employlist.Items(row)
         employrecnum = 1
         f.daysBox.Text = "7" : f.workdaysBox.Text = "5" : f.RunHoursStd1Box.Text = hours
         f.PaidToDateBox.Value = CDate(AllSetup0.PayRunDate0)

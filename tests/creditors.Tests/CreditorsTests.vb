@@ -148,6 +148,14 @@ Public Class CreditorsTests
                 Assert.Equal(5D, listtype)
                 Assert.Equal(1, tempENDI)
                 Assert.Equal("INV2", Trim(temp0(1).inv0))
+                For n As Integer = 1 To 150 : cat0(n).tag0 = "0" : Next
+                Prog.Forms.listForm.findTextBox.Text = "inv"
+                Fire(Prog.Forms.listForm, "findOkBut_Click")
+                Assert.Equal(0, tempENDI)
+                cat0(1).tag0 = "1"
+                Fire(Prog.Forms.listForm, "findOkBut_Click")
+                Assert.Equal(3D, listtype)
+                Assert.Equal(3, tempENDI)
             End Sub)
     End Sub
 
@@ -427,6 +435,10 @@ Public Class CreditorsTests
                 Dim due As Date = Today.AddDays(-2)
                 Assert.Equal(due.Year + 1, CInt(Val(temprec0.year0)))
                 Assert.Equal(due.Month, CInt(Val(temprec0.mon0)))
+                listtype = 4 : finddata = " "
+                Fire(Prog.Forms.listForm, "listForm_VisibleChanged")
+                Assert.Equal(2, tempENDI)
+                Assert.Contains("Paid", {temp0(1).Age0, temp0(2).Age0})
             End Sub)
     End Sub
 
@@ -533,6 +545,23 @@ Public Class CreditorsTests
                 Assert.Equal(5, lines.Length)
                 Assert.All(lines, Sub(l) Assert.Equal(120, l.Length))
                 Assert.Equal("000003", lines(4).Substring(74, 6))
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_renamed_category_is_saved_in_catnames()
+        Run(Sub()
+                Start()
+                Dim c = Prog.Forms.catform
+                CredNew = 1
+                Answer("catform", Sub(f)
+                                      c.catlist.Items(0).Focused = True : c.catlist.Items(0).Selected = True
+                                      Fire(c, "changebut_Click")
+                                      c.catnamebox.Text = "Stationery"
+                                      Fire(c, "chokbut_Click")
+                                      Fire(c, "exitBut_Click")
+                                  End Sub)
+                c.ShowDialog()
+                Assert.Equal("Stationery", File.ReadAllText(Company("catnames.fil")).Substring(3, 25).Trim())
             End Sub)
     End Sub
 

@@ -283,11 +283,11 @@ Public Class MenuTests
                                     u.unlockBox.Text = "ABC123"
                                     Handler(u, "okBut_Click")
                                     shown &= "|" & u.unlockBox.Text & "|" & d
-                                    u.unlockBox.Text = "ABC129"
-                                    Handler(u, "okBut_Click")
                                     u.ExitBut.PerformClick()
                                 End Sub)
                 Handler(m, "UnlockBut_Click")
+                MP.Forms.unlockForm.unlockBox.Text = "ABC129"
+                Handler(MP.Forms.unlockForm, "okBut_Click")
                 Dim key As String = "" : PUP("TRI", key, 2)
                 Assert.Equal("V27/IA -  - " & key & " - D30|ABC123|", shown)
                 Assert.Contains("do not match", Messages.Single())

@@ -35,6 +35,7 @@ Public Class PhoneTests
                                     For Each f As Form In Application.OpenForms
                                         If f.GetType().Name.Contains("MessageBox") Then f.Close() : Exit Sub
                                         If TypeOf f Is EmailForm AndAlso f.Visible Then CType(f, EmailForm).sendbut.PerformClick() : Exit Sub
+                                        If TypeOf f Is docmanform AndAlso f.Visible Then f.Hide() : Exit Sub
                                     Next
                                     For Each f As Form In Application.OpenForms
                                         If TypeOf f Is PrintPreviewDialog Then f.Close() : Exit Sub
@@ -119,6 +120,8 @@ Public Class PhoneTests
         Assert.Equal("0", custrec0.locktag0)
         loadone("ANameMemo.bw1", 0, 5, 11, 256)
         Assert.Equal("call after 3", Trim(memo0.TextMemo0))
+        ' Its card (Print) is one page.
+        Assert.Equal(1, Pages(f, 5))
         f.refreshBut.PerformClick()
         Assert.Contains("Zed Electrics;", Listed())
         inp.Dispose()
@@ -286,15 +289,23 @@ Public Class PhoneTests
 
     <Fact>
     Public Sub AWrongPinEndsTheProgramBeforeItsWindow()
-        pinSetup0.pinPhone0 = "1234" : pinSetup0.pinMaster0 = "0"
-        saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
-        Console.WriteLine("DBG [" & File.ReadAllText("company1/pinSetup1.fil").Substring(0, 20) & "] " & CurDir())
-        pinSetup0.pinPhone0 = ""
+        ' pinSetup1.fil: the master PIN none, the phone book's PIN (the fourth of four characters) 1234.
+        File.WriteAllText("company1/pinSetup1.fil", Space(12) & "1234" & Space(484))
         Dim run As New RunningProgram(GetType(custForm).Assembly.Location, dir)
         Assert.NotEqual("", run.WaitWindow("Form3"))
         run.Key("9 9 Return")
         Assert.True(run.Ended())
         Assert.Equal("", RunningProgram.Xdo("search --onlyvisible --name ""Phone Book - My Business""").Trim())
+    End Sub
+
+    <Fact>
+    Public Sub DocumentsOpenForTheHighlightedContact()
+        Dim f As custForm = Shown()
+        custrecnum = 2 : credORcust = 0 : f.resetlistall()
+        f.DocBut.PerformClick()
+        Assert.Equal("For Smith", Trim(Phone.My.MyProject.Forms.docmanform.listNameLabel.Text))
+        Assert.Equal(0, DocManType)
+        Assert.True(f.Visible)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
