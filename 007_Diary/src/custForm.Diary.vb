@@ -12,11 +12,12 @@ Partial Public Class custForm
     Private diaryRowNext As Integer
     Private ReadOnly diaryCols() As Integer = {0, 80, 200, 260, 430, 610}
 
+    ' The Diary sets PhModule.doctype; custForm's own doctype is the Phone's.
     Public Sub printtype()
         diaryRows.Clear()
         diaryHeads = Nothing
         Dim user As String = Trim(Mid(mainWindow.salesCombo.Text, 6))
-        Select Case doctype
+        Select Case PhModule.doctype
             Case 4
                 Dim list As ListView = mainWindow.diarylist
                 diaryTitle = "Diary " & user & "   " & Format(mainWindow.Calendar.SelectionStart, "dd-MM-yyyy")

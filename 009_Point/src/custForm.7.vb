@@ -53,7 +53,7 @@ Partial Public Class custForm
             Next
         End If
     End Sub
-    Private Sub recentList_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles recentBut.MouseEnter, recentList.Enter, recentList.MouseEnter
+    Private Sub recentList_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles recentBut.MouseEnter, recentBut.Click, recentList.Enter, recentList.MouseEnter
         recentList.DroppedDown = True
         helpbox.Text = sender.tag
     End Sub

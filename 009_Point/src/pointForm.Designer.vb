@@ -139,6 +139,10 @@ Partial Class pointForm
         Me.payOkBut = New System.Windows.Forms.Button()
         Me.payCancelBut = New System.Windows.Forms.Button()
         Me.TimerPole = New System.Windows.Forms.Timer(Me.components)
+        Me.signPanel = New System.Windows.Forms.Panel()
+        Me.signLabel = New System.Windows.Forms.Label()
+        Me.signBox = New System.Windows.Forms.PictureBox()
+        Me.signOkBut = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         Me.toppanel.Location = New System.Drawing.Point(0, 0)
         Me.toppanel.Size = New System.Drawing.Size(1016, 32)
@@ -830,6 +834,27 @@ Partial Class pointForm
         Me.payCancelBut.Text = "Cancel"
         Me.payPanel.Controls.Add(Me.payCancelBut)
         Me.TimerPole.Interval = 30000
+        Me.signPanel.Location = New System.Drawing.Point(150, 200)
+        Me.signPanel.Size = New System.Drawing.Size(480, 230)
+        Me.signPanel.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.signPanel.Visible = False
+        Me.signPanel.Name = "signPanel"
+        Me.signLabel.Location = New System.Drawing.Point(8, 6)
+        Me.signLabel.Size = New System.Drawing.Size(460, 20)
+        Me.signLabel.Text = "Please sign below with the mouse"
+        Me.signBox.Location = New System.Drawing.Point(8, 30)
+        Me.signBox.Size = New System.Drawing.Size(460, 150)
+        Me.signBox.BackColor = System.Drawing.Color.White
+        Me.signBox.Name = "signBox"
+        Me.signOkBut.Location = New System.Drawing.Point(180, 186)
+        Me.signOkBut.Size = New System.Drawing.Size(120, 32)
+        Me.signOkBut.Text = "OK"
+        Me.signOkBut.Name = "signOkBut"
+        Me.signPanel.Controls.Add(Me.signLabel)
+        Me.signPanel.Controls.Add(Me.signBox)
+        Me.signPanel.Controls.Add(Me.signOkBut)
+        Me.Controls.Add(Me.signPanel)
+        Me.signPanel.BringToFront()
         Me.payPanel.BringToFront()
         Me.staffPanel.BringToFront()
         Me.hotList.BringToFront()
@@ -969,5 +994,9 @@ Partial Class pointForm
     Friend WithEvents payOkBut As System.Windows.Forms.Button
     Friend WithEvents payCancelBut As System.Windows.Forms.Button
     Friend WithEvents TimerPole As System.Windows.Forms.Timer
+    Friend WithEvents signPanel As System.Windows.Forms.Panel
+    Friend WithEvents signLabel As System.Windows.Forms.Label
+    Friend WithEvents signBox As System.Windows.Forms.PictureBox
+    Friend WithEvents signOkBut As System.Windows.Forms.Button
 End Class
 End Namespace

@@ -136,6 +136,7 @@ Partial Public Class pointForm
         duebox.Text = " " : oduebox.Text = " " : totbox.Text = " " : CreditBox.Text = "0"
         duecntLab.Text = "" : ovDueLb.Text = "" : totLb.Text = ""
         ppaylabel.Visible = False
+        hotList.Visible = False
         showSale()
     End Sub
 
@@ -722,6 +723,7 @@ Partial Public Class pointForm
             PosTop0.invoiceNo0 = Pre & rc.ToString
             loadPosToInvoicingREC(PosTop0, posBot0)
             saveInvoice(Pre, InvNumber)
+            If posCompSetup0.Sign40 = "1" And PosTop0.Stat0 <> "P" Then askSignature(Mid(IvTopRec0.crdate0, 1, 4))
         Else
             Pre = " "
             PosTop0.invoiceNo0 = invNo.ToString
@@ -761,6 +763,44 @@ Partial Public Class pointForm
         entryBox.Select()
         Return True
     End Function
+
+    ''' <summary>
+    ''' The customer signs an unpaid sale with the mouse; the drawing is kept as
+    ''' NetPath/<year>/<Pre><number 0000>.gif, the file the invoice print reads.
+    ''' </summary>
+    Sub askSignature(ByVal year As String)
+        signBox.Image = New Bitmap(signBox.Width, signBox.Height)
+        Using g As Graphics = Graphics.FromImage(signBox.Image)
+            g.Clear(Color.White)
+        End Using
+        signPanel.Visible = True
+        signPanel.BringToFront()
+        While signPanel.Visible And Visible
+            Application.DoEvents()
+            System.Threading.Thread.Sleep(20)
+        End While
+        Directory.CreateDirectory(NetPath & year)
+        signBox.Image.Save(NetPath & year & "/" & Pre & Format(InvNumber, "0000") & ".gif", Imaging.ImageFormat.Gif)
+    End Sub
+
+    Private signLast As System.Drawing.Point
+    Private signDown As Boolean
+
+    Private Sub signBox_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles signBox.MouseMove
+        If e.Button <> MouseButtons.Left Then signDown = False : Exit Sub
+        If signDown Then
+            Using g As Graphics = Graphics.FromImage(signBox.Image)
+                g.DrawLine(New Pen(Color.Black, 2), signLast, e.Location)
+            End Using
+            signBox.Invalidate()
+        End If
+        signLast = e.Location
+        signDown = True
+    End Sub
+
+    Private Sub signOkBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles signOkBut.Click
+        signPanel.Visible = False
+    End Sub
 
     ''' <summary>
     ''' The day record and Ledger records of a paid sale: logByInv0 0 day file only ("T"), 1 a Ledger

@@ -33,4 +33,11 @@ Partial Public Class employInputForm
     ''' exactly 0.3, where Double would give 0.30000000000000004.
     ''' </summary>
     Dim lsltot As Decimal
+    ''' <summary>
+    ''' Under Mono a modal form that only hides itself leaves ShowDialog half-ended and the other
+    ''' windows disabled; a DialogResult ends it as Windows does.
+    ''' </summary>
+    Private Sub ModalHide_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Not Me.Visible AndAlso Me.Modal AndAlso Me.DialogResult = System.Windows.Forms.DialogResult.None Then Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+    End Sub
 End Class

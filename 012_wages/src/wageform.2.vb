@@ -317,6 +317,7 @@ Def:
         ' folder, does not stop the load. This folder is cleared on every normal start.
         On Error Resume Next
         Kill(NetPath & "documents/computer" & computer & "/*.*")
+        MkDir(NetPath & "documents/computer" & computer)
 
     End Sub
 

@@ -17,9 +17,9 @@ Public Class JobTests
                    Assert.Equal(listEndi, w.diarylist.VirtualListSize)
                    Assert.Equal("09:30", Trim(w.diarylist.Items(Row("09:00")).SubItems(1).Text))
                    Assert.DoesNotContain("&", w.WeekOpt.Text)
-                   w.YearOpt.Checked = True
+                   w.YearOpt.PerformClick()
                    If Today.Month = Today.AddDays(40).Month Or Today.Year = Today.AddDays(40).Year Then Assert.True(listEndi >= 3)
-                   w.MonthOpt.Checked = True
+                   w.MonthOpt.PerformClick()
                    Assert.Equal(3 + If(Today.AddDays(40).Month = Today.Month, 1, 0), listEndi)
                    Assert.Equal("Smith", Trim(listArray0(1).name0))
                End Sub)
@@ -34,10 +34,8 @@ Public Class JobTests
                        Dim pc As New PreviewPrintController
                        MyProject.Forms.custForm.DiaryPrintDoc.PrintController = pc
                        If doc = 6 Then MyProject.Forms.todoForm.Show() : Application.DoEvents()
-                       dyListIndex = Row("09:00") + 1 : arrayrecnum = 2 : CNT = 0 : doctype = doc
-                       UI.Answer("OK")
-                       Console.WriteLine("DBG setup " & Diary.Printing.PrinterSetup(New PrintDocument, True))
-                       UI.Answer("OK")
+                       dyListIndex = Row("09:00") + 1 : arrayrecnum = 2 : CNT = 0 : PhModule.doctype = doc
+                       UI.AnswerPrint()
                        MyProject.Forms.custForm.printtype()
                        pages.Add(pc.GetPreviewPageInfo().Length)
                    Next

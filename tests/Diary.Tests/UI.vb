@@ -70,6 +70,23 @@ Friend Module UI
                         End Function)
     End Sub
 
+    ''' <summary>Queues OK on the print dialog with one copy, and No to Printing's A4 question
+    ''' (Mono reads the PDF queue's page size as Custom).</summary>
+    Sub AnswerPrint()
+        Answer("", Sub(f)
+                       SetCopies(f)
+                       Click(f, "OK")
+                   End Sub)
+        Answer("No")
+    End Sub
+
+    Private Sub SetCopies(ByVal c As Control)
+        For Each k As Control In c.Controls
+            If TypeOf k Is NumericUpDown Then CType(k, NumericUpDown).Value = 1
+            SetCopies(k)
+        Next
+    End Sub
+
     Private Function FindBox(ByVal c As Control) As TextBox
         For Each k As Control In c.Controls
             If TypeOf k Is TextBox Then Return CType(k, TextBox)

@@ -117,7 +117,7 @@ Public Class LedgerTests
                 Fire(Prog.Forms.abkform, "allbut_Click")
                 Dim lf = Prog.Forms.listForm
                 lf.Listall.Items(0).Selected = True : lf.Listall.Items(0).Focused = True
-                Answer("Yes")
+                Answer("OK")
                 Fire(lf, "deletebut_Click")
                 Assert.Equal("", Trim(Rec(Today, 1).nam0))
             End Sub)
@@ -185,7 +185,7 @@ Public Class LedgerTests
         Run(Sub()
                 Start()
                 Dim a = Prog.Forms.abkform
-                Fire(a, "setupbut_Click")
+                Fire(a, "setupbut_Click", a.setupbut)
                 a.banklist.Items(1).Focused = True : a.banklist.Items(1).Selected = True
                 a.banknambox.Text = "savings acc" : a.accnumbox.Text = "123456" : a.BSBBox.Text = "062000"
                 Fire(a, "chbankbut_mouseClick")
@@ -277,8 +277,8 @@ Public Class LedgerTests
         Run(Sub()
                 Trans(1, Today, 101, "Sale", 40D)
                 Start()
-                Answer("No")
-                Fire(Prog.Forms.abkform, "ProfLossbut_Click")
+                viewtype = 5 : debcredYes = vbNo
+                Prog.Forms.viewform.Show()
                 Assert.True(ReportPages() >= 1)
             End Sub)
     End Sub
@@ -328,6 +328,7 @@ Public Class LedgerTests
     <Fact> Sub A_new_second_invoice_page_is_appended()
         Run(Sub()
                 Dim j As Integer = 0
+                ReDim IvBot20.line0(59)
                 saveone("Ainvbot2.iv4", 0, j, 23, Ivbot2Ln)
                 saveone("Ainvbot2.iv4", 0, j, 23, Ivbot2Ln)
                 Assert.Equal(2, j)

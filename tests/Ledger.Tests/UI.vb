@@ -84,17 +84,17 @@ Friend Module UI
         Next
         Dim nextOne As Func(Of Form, Boolean) = Nothing
         If Not answers.TryPeek(nextOne) Then Exit Sub
+        ' Only the box opened last is answered.
+        Dim top As Form = Nothing
         For Each f As Form In Application.OpenForms
-            If f.Visible AndAlso f.Modal AndAlso nextOne(f) Then
-                answers.TryDequeue(nextOne)
-                Exit Sub
-            End If
+            If f.Visible AndAlso f.Modal Then top = f
         Next
+        If top IsNot Nothing AndAlso nextOne(top) Then answers.TryDequeue(nextOne)
     End Sub
 
     ''' <summary>Calls a form's own handler, as its control's event does.</summary>
-    Sub Fire(ByVal target As Object, ByVal handler As String, Optional ByVal e As EventArgs = Nothing)
-        target.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).Invoke(target, New Object() {Nothing, If(e, EventArgs.Empty)})
+    Sub Fire(ByVal target As Object, ByVal handler As String, Optional ByVal sender As Object = Nothing)
+        target.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).Invoke(target, New Object() {sender, EventArgs.Empty})
     End Sub
 
     ''' <summary>

@@ -26,4 +26,17 @@ Public Class EmployeeTests
         Assert.Equal("1", employrec0.salarytype0)
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub LeaveAccrualReportValuesTheLeaveOwed()
+        Dim e = Employee() : e.HoliDaysDue0 = "10" : e.SickDaysDue0 = "2"
+        SaveEmployee(1, e)
+        get_Leave_accural_tot()
+        Assert.Equal(2280D, CDec(holTot(1, 5)))     ' 10 days x 7.6 h x $30
+        Assert.Equal(456D, CDec(holTot(1, 6)))
+        doctype = 10 : J = 0 : pageNum = 1
+        Dim f As New employForm()
+        Assert.Equal(1, PrintedPages(f.PrintDocument1))
+        f.Close()
+    End Sub
 End Class

@@ -69,9 +69,8 @@ Public Class PayRunTests
     Public Sub EndOfYearStatementAndPaymentSummaryPrint()
         Dim f = CommitOnePay(Employee())
         f.Show()
-        Dim t = Answer("OK")
+        Dim t = Answer("OK", "No")
         f.endYearBut.PerformClick()
-        t.Stop()
         Assert.True(f.groupFormPanel.Visible)
         f.statmentBut.PerformClick()
         Assert.True(f.layoutPanel.Visible)
@@ -80,6 +79,43 @@ Public Class PayRunTests
         Assert.Equal(188D, Gtaxtot)                  ' the year's PAYG of the one pay
         doctype = 2 : J = 0 : pageNum = 1 : employrecnum = 1
         Assert.Equal(1, PrintedPages(f.PrintDocument1))
+        t.Stop()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DeletingTheCurrentRunClearsTheTaggedSlotsAndTheRunDate()
+        SaveEmployee(1, Employee())
+        Dim f = PayTab("38")
+        f.TagToPayBut.PerformClick()
+        f.TagSaveBut.PerformClick()
+        f.Close()
+        Dim w As New wageform()
+        w.Show()
+        w.setupBut.PerformClick()
+        Dim t = Answer("Yes")
+        w.delfilebut.PerformClick()
+        t.Stop()
+        loadone("New.run", 0, 1, 12, payLn)
+        Assert.Equal("", Trim(paydataRec0.Paydate0))
+        loadone("AllSetup.fil", 0, 1, 6, SUln)
+        Assert.Equal("", Trim(AllSetup0.PayRunDate0))
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PaySlipExportsAsAPdfForEmail()
+        SaveEmployee(1, Employee())
+        Dim f = PayTab("38")
+        f.TagToPayBut.PerformClick()
+        f.TagSaveBut.PerformClick()
+        loadone("New.run", 0, 1, 12, payLn)
+        doctype = 5
+        Dim t = Answer("OK")
+        f.exportToEmail()
+        t.Stop()
+        Assert.True(File.Exists(attachfile), attachfile)
+        Assert.StartsWith("%PDF", File.ReadAllText(attachfile).Substring(0, 4))
         f.Close()
     End Sub
 End Class

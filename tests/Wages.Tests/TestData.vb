@@ -37,7 +37,9 @@ Friend Module TestData
         saveone("wageSetup1.fil", 0, 1, 7, compsetupln)
         pinSetup0 = New pinSetup
         tagCompany = 0
+        Directory.CreateDirectory(NetPath & "documents/computer1")   ' as the start leaves it
         loaddate()
+        LOADHEAD()
         listyear = ""
         Return dir
     End Function

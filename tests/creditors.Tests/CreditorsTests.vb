@@ -29,7 +29,7 @@ Public Class CreditorsTests
                 Assert.Equal("company1/", NetPath)
                 Assert.True(Prog.Forms.credform.amainpanel.Visible)
                 Assert.True(File.Exists(Path.Combine(Dir, "TRIsysbt7.dll")))
-                Assert.Equal("Supplies", Trim(cat0(1).catnam0))
+                Assert.Equal(150 * 64, New FileInfo(Company("catnames.fil")).Length)
             End Sub)
     End Sub
 
@@ -58,6 +58,21 @@ Public Class CreditorsTests
                 Assert.NotEqual("", p.WaitWindow("Form3"))
                 p.Key("9 9 9 9 Return")
                 Assert.True(p.Ended(), "the program went on after a wrong PIN")
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_staff_logon_takes_the_users_PIN_and_writes_an_audit_line()
+        Run(Sub()
+                Start()
+                User0(1).userNum0 = "01" : User0(1).username0 = "Kim" : User0(1).userpin0 = "4321"
+                saveNoPath(memoPath & "UserName6.fil", 0, 1, 4, Userln)
+                Answer("PasswordForm", Sub(f)
+                                           Prog.Forms.PasswordForm.PasswordBox.Text = "4321"
+                                           Prog.Forms.PasswordForm.OK_Button.PerformClick()
+                                       End Sub)
+                Prog.Forms.Dialog1.ShowDialog()
+                Assert.Equal(DialogResult.OK, Prog.Forms.Dialog1.DialogResult)
+                Assert.Contains("Kim - logon", File.ReadAllText(Company(Today.Year & "C.aud")))
             End Sub)
     End Sub
 
@@ -233,6 +248,20 @@ Public Class CreditorsTests
     End Sub
 
     ' ---- 10 launching ----
+
+    <Fact> Sub A_program_of_the_suite_is_started_from_the_working_folder()
+        Run(Sub()
+                Start()
+                File.WriteAllText(Path.Combine(Dir, "phone.exe"), "#!/bin/sh" & vbLf & "touch started" & vbLf)
+                Process.Start("chmod", "+x " & Path.Combine(Dir, "phone.exe")).WaitForExit()
+                Fire(Prog.Forms.credform, "phonebut_Click")
+                For n As Integer = 1 To 50
+                    If File.Exists(Path.Combine(Dir, "started")) Then Exit For
+                    Threading.Thread.Sleep(100)
+                Next
+                Assert.True(File.Exists(Path.Combine(Dir, "started")))
+            End Sub)
+    End Sub
 
     <Fact> Sub A_program_outside_the_suite_gives_the_programs_own_message()
         Run(Sub()

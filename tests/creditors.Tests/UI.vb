@@ -95,7 +95,7 @@ Friend Module UI
 
     ''' <summary>
     ''' A new working folder: Util.fil naming company 1 at company1/ on computer 1, the company folder
-    ''' with catnames.fil (category 1 "Supplies") and a blank CrdSetup1.fil; the program's forms and
+    ''' with an empty catnames.fil and a blank CrdSetup1.fil; the program's forms and
     ''' start state are reset.
     ''' </summary>
     Sub Fresh()
@@ -112,8 +112,7 @@ Friend Module UI
         ChDir(Dir)
         Utilfile0 = New Utilfil With {.serialNum0 = "", .ComputerNum0 = "1", .CompanyNum0 = "1", .memoCompanyNum0 = "1", .Bname10 = "Test Co", .Bpath10 = "company1/"}
         saveNoPath("Util.fil", 0, 1, 2, utln)
-        Dim cats As String = ("  1Supplies".PadRight(28) & "  0" & "1").PadRight(64)
-        File.WriteAllText(Path.Combine(Dir, "company1", "catnames.fil"), cats.PadRight(150 * 64))
+        File.WriteAllText(Path.Combine(Dir, "company1", "catnames.fil"), "")
         File.WriteAllText(Path.Combine(Dir, "company1", "CrdSetup1.fil"), Space(2048))
         tagCompany = 0 : AutoPayYN = 0 : emailCleantag = 0 : listreturn = 0 : CNT = 0 : mailSent = False
         pinSetup0 = New pinSetup : CompSetup0 = New CompSetup : AllSetup0 = New AllSetup

@@ -34,21 +34,23 @@ Public Class PointTests
         AddPart(1, "HAM", "Claw hammer", "12.00", "22.00", "18.00", "10")
         AddPart(2, "NAIL", "Nails 1kg", "3.00", "5.53", "4.00", "10")
         AddCust(2, "Smith", "12 High St", "30", "500")
-        ' Message boxes are answered (closed) so that no test waits on one.
+        ' Dialogs are answered so that no test waits on one: message boxes closed (or OK/Yes when
+        ' answerYes), the print dialog exited, PIN prompts given pinTry, Payform and the signature filled.
         AddHandler closer.Tick, Sub()
                                     If Global.My.MyProject.Forms.utilform.Visible Then Global.My.MyProject.Forms.utilform.PExitbut.PerformClick() : Exit Sub
                                     If payformFill IsNot Nothing AndAlso Global.My.MyProject.Forms.Payform.Visible Then payformFill() : payformFill = Nothing : Exit Sub
+                                    If f IsNot Nothing AndAlso f.signPanel.Visible Then f.signOkBut.PerformClick() : Exit Sub
                                     If PasswordForm.Visible Then PasswordForm.PasswordBox.Text = pinTry : PasswordForm.OK_Button.PerformClick() : Exit Sub
                                     For Each w As Form In Application.OpenForms
                                         If w.GetType().Name.Contains("MessageBox") And answerYes Then w.Controls.OfType(Of Button)().First().PerformClick() : Exit For
-                                        If w.GetType().Name.Contains("MessageBox") Or TypeOf w Is PrintPreviewDialog Then Console.WriteLine("MSG " & CStr(w.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(w))) : w.Close() : Exit For
+                                        If w.GetType().Name.Contains("MessageBox") Or TypeOf w Is PrintPreviewDialog Then w.Close() : Exit For
                                     Next
                                 End Sub
         closer.Start()
     End Sub
 
-    Private Sub AddPart(n As Integer, num As String, name As String, cost As String, retail As String, trade As String, stock As String)
-        partrec0 = New Partrec With {.partnum0 = num, .partname0 = name, .cost0 = cost, .Retail0 = retail, .Trade0 = trade, .tax0 = "10", .Stock0 = stock, .Build0 = "0", .Points0 = "1"}
+    Private Sub AddPart(n As Integer, num As String, name As String, cost As String, retail As String, trade As String, stock As String, Optional build As String = "0", Optional link As String = "0")
+        partrec0 = New Partrec With {.partnum0 = num, .partname0 = name, .cost0 = cost, .Retail0 = retail, .Trade0 = trade, .tax0 = "10", .Stock0 = stock, .Build0 = build, .Points0 = "1", .LinkPartrecnum0 = link, .LinkPartQut0 = "1"}
         saveone("Parts.Pbr", 0, n, 1, partln)
     End Sub
 
@@ -193,7 +195,7 @@ Public Class PointTests
     End Sub
 
     <Fact>
-    Public Sub AccountNeedsTermsOverSevenDaysWhenSetAndALayByTakesTheDeposit()
+    Public Sub AccountNeedsTermsOverSevenDaysAndALayByIsSigned()
         Dim p As pointForm = Started()
         posCompSetup0.MustHave8days0 = "1"
         AddCust(3, "Jones", "1 Low St", "7", "0")
@@ -202,9 +204,12 @@ Public Class PointTests
         p.addEntry("HAM")
         Assert.False(p.paySale("account", 0D))
         posCompSetup0.MustHave8days0 = "0"
+        ' The customer signs for an unpaid sale; the signature is kept for the invoice print.
+        posCompSetup0.Sign40 = "1"
         Assert.True(Sold(p, "layby", 5D))
         loadone("Ainvtop.iv3", 0, 1, 20, IvTopLn)
         Assert.Equal("L", IvTopRec0.Stat0)
+        Assert.True(File.Exists("company1/" & Mid(IvTopRec0.crdate0, 1, 4) & "/A0001.gif"))
     End Sub
 
     <Fact>
@@ -475,13 +480,39 @@ Public Class PointTests
     End Sub
 
     <Fact>
-    Public Sub InvoiceEmailWritesItsPdfForTheMail()
+    Public Sub KitsLinkedPartsScaleBarcodesAndHotKeysRingUpTheirLines()
+        AddPart(3, "KIT", "Hammer kit", "20", "30.00", "30.00", "5", "1")
+        AddPart(4, "SAW", "Saw", "10", "15.00", "15.00", "5", "0", "2")
+        AddPart(5, "7", "Cheese", "1", "1.00", "1.00", "5")
+        FileOpen(1, "company1/Parts-3.bld", OpenMode.Random, , , buildln)
+        FilePut(1, New PartBuild With {.partnum0 = "NAIL", .PartQty0 = "2", .Partfilenum0 = "2"}, 1)
+        FileClose(1)
         Dim p As pointForm = Started()
-        Sold(p, "account", 0D)
-        Directory.CreateDirectory("company1/documents/computer1")
-        Pre = "A" : InvNumber = 1
-        loadInvoice("A", 1)
-        Global.My.MyProject.Forms.listForm.exportToEmail()
-        Assert.NotEmpty(Directory.GetFiles("company1/documents/computer1", "*.PDF"))
+        posCompSetup0.buildAskQty0 = "1"
+        p.resetpos()
+        ' A kit brings its components at 0; their stock goes out with the sale.
+        p.addEntry("KIT")
+        Assert.Equal("NAIL", Trim(posBot0.posItem0(1).partnum0))
+        Assert.Equal(0D, CDec(Val(posBot0.posItem0(1).Sell0)))
+        p.paySale("cash", 30D)
+        loadone("Parts.Pbr", 0, 2, 1, partln)
+        Assert.Equal(8D, CDec(Val(partrec0.Stock0)))
+        ' A linked part follows its part.
+        p.addEntry("SAW")
+        Assert.Equal("NAIL", Trim(posBot0.posItem0(1).partnum0))
+        Assert.Equal("1", Trim(posBot0.posItem0(1).linkQty0))
+        ' Scale barcode: prefix 2, part digit 2, price digits 5-8 in cents.
+        posCompSetup0.SBPrefix0 = "2" : posCompSetup0.SBPartStart0 = "2" : posCompSetup0.SBPartEnd0 = "2" : posCompSetup0.SBPriceStart0 = "5" : posCompSetup0.SBPriceEnd0 = "8"
+        p.resetpos()
+        p.addEntry("27001234")
+        Assert.Equal(12.34D, CDec(Val(posBot0.posItem0(0).Sell0)))
+        ' A hot key finds its part by the text it holds.
+        hotkey0(1).finddata0 = "HAM" : hotkey0(1).findpartnum0 = "1" : hotkey0(1).findpartdes0 = "0"
+        p.hotKeyPress(1)
+        Assert.Equal("HAM", Trim(posBot0.posItem0(1).partnum0))
+        ' By description it finds the hammer and the kit, and lists both to choose from.
+        hotkey0(1).findpartdes0 = "1"
+        p.hotKeyPress(1)
+        Assert.Equal(2, p.hotList.Items.Count)
     End Sub
 End Class

@@ -31,14 +31,12 @@ Partial Public Class listForm
         e.Item.SubItems.Add(Trim(temp0(e.ItemIndex + 1).mon0 & "-" & temp0(e.ItemIndex + 1).day0))
         e.Item.SubItems.Add((Val(temp0(e.ItemIndex + 1).cat0)).ToString & "-" & Trim(cat0(Val(temp0(e.ItemIndex + 1).cat0)).catnam0))
         e.Item.SubItems.Add(Trim(temp0(e.ItemIndex + 1).nam0))
-        ' crdate0 is shown as its first four characters, a dash, then the next two.
-        e.Item.SubItems.Add(Mid(temp0(e.ItemIndex + 1).crdate0, 1, 4) & "-" & Mid(temp0(e.ItemIndex + 1).crdate0, 5, 2))
+        ' Columns as listForm's header: Statement, Invoice, Cheque, Bulk/Dep, Bank, Amount, Tax,
+        ' Personal, Order, Dp/Rmit, Created, Account, Description and the deposit bank fields.
+        e.Item.SubItems.Add(Trim(temp0(e.ItemIndex + 1).reconDate0))
         e.Item.SubItems.Add(Trim(temp0(e.ItemIndex + 1).inv0))
         e.Item.SubItems.Add(Trim(temp0(e.ItemIndex + 1).chk0))
-        If Val(temp0(e.ItemIndex + 1).cat0) > 100 Then
-            e.Item.SubItems.Add(temp0(e.ItemIndex + 1).deposit0)
-        Else : e.Item.SubItems.Add(temp0(e.ItemIndex + 1).remit0)
-        End If
+        e.Item.SubItems.Add(Trim(temp0(e.ItemIndex + 1).bulkdep0))
         If Val(temp0(e.ItemIndex + 1).bkrec0) = 1 Then
             ' Rub holds the Y/N reconciled flag shown after the bank code.
             Rub = "Y"
@@ -46,10 +44,17 @@ Partial Public Class listForm
             Rub = "N"
         End If
         e.Item.SubItems.Add(temp0(e.ItemIndex + 1).BANK0 & "-" & Rub)
-        e.Item.SubItems.Add(Format(temp0(e.ItemIndex + 1).RecPer0, "currency"))
-        e.Item.SubItems.Add(Format(temp0(e.ItemIndex + 1).tax0, "currency"))
         e.Item.SubItems.Add(Format(temp0(e.ItemIndex + 1).RecTot0, "currency"))
+        e.Item.SubItems.Add(Format(temp0(e.ItemIndex + 1).tax0, "currency"))
+        e.Item.SubItems.Add(Format(temp0(e.ItemIndex + 1).RecPer0, "currency"))
         e.Item.SubItems.Add(Trim(temp0(e.ItemIndex + 1).order0))
+        If Val(temp0(e.ItemIndex + 1).cat0) > 100 Then
+            e.Item.SubItems.Add(temp0(e.ItemIndex + 1).deposit0)
+        Else : e.Item.SubItems.Add(temp0(e.ItemIndex + 1).remit0)
+        End If
+        ' crdate0 is shown as its first four characters, a dash, then the next two.
+        e.Item.SubItems.Add(Mid(temp0(e.ItemIndex + 1).crdate0, 1, 4) & "-" & Mid(temp0(e.ItemIndex + 1).crdate0, 5, 2))
+        e.Item.SubItems.Add(Trim(temp0(e.ItemIndex + 1).AcctSuppNum0))
         e.Item.SubItems.Add(Trim(temp0(e.ItemIndex + 1).dis0))
         e.Item.SubItems.Add(Trim(temp0(e.ItemIndex + 1).bankname0))
         e.Item.SubItems.Add(Trim(temp0(e.ItemIndex + 1).branchdep0))
