@@ -851,8 +851,8 @@ Module PhModule
     Public User0(50) As User
     'invoices'
     Public IvTopRec0 As InvTop
-    Public IvBot10 As ivbot1
-    Public IvBot20 As ivbot2
+    Public IvBot10 As New ivbot1 With {.line0 = New InvLine(19) {}}
+    Public IvBot20 As New ivbot2 With {.line0 = New InvLine(59) {}}
     Public ivlist0(80) As InvLine
     Public IvListOrig0(80) As InvLine
     'import'

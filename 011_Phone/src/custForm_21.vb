@@ -441,10 +441,11 @@ Pnext3:
                 Else
                     bcc = bcc + emailAddress
                 End If
-                ' A batch goes out when it holds 25 valid addresses, or when the address being
-                ' processed is the last one selected. Addresses with no "@" are skipped and do not
-                ' count toward the 25.
-                If CNT = 25 Or CNTend = custlist.SelectedIndices.Count Then
+            End If
+                ' A batch goes out when it holds 25 valid addresses, or at the last one selected
+                ' (with or without an address of its own). Addresses with no "@" are skipped and
+                ' do not count toward the 25.
+                If (CNT = 25 Or CNTend = custlist.SelectedIndices.Count) And bcc > "" Then
 Redo:
                     redone = 0
                     mailSent = False
@@ -471,7 +472,6 @@ Redo:
                     CNT = 0
                     bcc = ""
                 End If
-            End If
         Next J
         ' The copy is sent once, after all batches, from the sender to the same address.
         If EmailForm.copyCk.Checked Then

@@ -37,7 +37,7 @@ Module rwmod
         Dim startn As Integer
         For Each onDir In My.Computer.FileSystem.GetFiles(frompath1, FileIO.SearchOption.SearchTopLevelOnly, patern) 'patern
             ' LastIndexOf is 0-based and Mid is 1-based, so +2 lands on the first character after
-            ' the last backslash. For example, "C:\a\b.fil" gives 4 + 2 = 6, which keeps "b.fil".
+            ' the last slash. For example, "/a/b/c.fil" gives 4 + 2 = 6, which keeps "c.fil".
             startn = (onDir.ToString.LastIndexOf("/")) + 2
             listtofill.Items.Add(Mid(onDir, startn))
         Next

@@ -1618,7 +1618,7 @@ l100:
     Public Sub loadprogram(ByVal program As String, Optional ByVal noDir As Integer = 0, Optional ByVal Comands As String = " ")
         Dim Rub As String
 l0:     On Error GoTo l1
-        If noDir = 0 Then Rub = CurDir() & "\" & program Else Rub = program
+        If noDir = 0 Then Rub = CurDir() & "/" & program Else Rub = program
         Dim newp As New System.Diagnostics.Process
         newp.StartInfo.FileName = Rub
         newp.StartInfo.WindowStyle = ProcessWindowStyle.Normal

@@ -347,7 +347,7 @@ Module StockModule
     End Structure
     ''' <summary>
     ''' The stock program's own settings, StkSetup(computer).fil (compsetupln bytes): alignment,
-    ''' list options and the barcode label layout of barcodeForm.
+    ''' list options, the barcode label layout of barcodeForm and the find ticks of listForm.
     ''' </summary>
     Public Structure CompSetup
         <VBFixedString(6)> Dim TOPaline0 As String
@@ -389,7 +389,17 @@ Module StockModule
         <VBFixedString(1)> Dim catOnBarcode0 As String
         <VBFixedString(1)> Dim hidenote0 As String
         <VBFixedString(1)> Dim lcfmod0 As String
-        <VBFixedString(1616)> Dim spare0 As String
+        <VBFixedString(1)> Dim findpartnum0 As String
+        <VBFixedString(1)> Dim finddescrip0 As String
+        <VBFixedString(1)> Dim findcatalog0 As String
+        <VBFixedString(1)> Dim findgroup0 As String
+        <VBFixedString(1)> Dim findbackord0 As String
+        <VBFixedString(1)> Dim findbuild0 As String
+        <VBFixedString(1)> Dim findlink0 As String
+        <VBFixedString(1)> Dim findreord0 As String
+        <VBFixedString(1)> Dim findcat0 As String
+        <VBFixedString(1)> Dim findsupp0 As String
+        <VBFixedString(1606)> Dim spare0 As String
     End Structure
     Public Structure fileNote
         <VBFixedString(40)> Dim Note0 As String
@@ -403,6 +413,44 @@ Module StockModule
     End Structure
     Public Structure salearay
         Dim salemonth0() As saleamt
+    End Structure
+    ''' <summary>
+    ''' An import layout of Importform (<name>.phi, importLN bytes): the source file, its
+    ''' delimiter and the column number (Rec) or default (Df) of each part field.
+    ''' </summary>
+    Public Structure importsetup
+        <VBFixedString(3)> Dim fields0 As String
+        <VBFixedString(250)> Dim csvFile0 As String
+        <VBFixedString(1)> Dim comma0 As String
+        <VBFixedString(3)> Dim partnumRec0 As String
+        <VBFixedString(3)> Dim descRec0 As String
+        <VBFixedString(3)> Dim descRec20 As String
+        <VBFixedString(3)> Dim catalogRec0 As String
+        <VBFixedString(3)> Dim buyRec0 As String
+        <VBFixedString(3)> Dim costRec0 As String
+        <VBFixedString(3)> Dim wholeRec0 As String
+        <VBFixedString(3)> Dim bulkRec0 As String
+        <VBFixedString(3)> Dim tradeRec0 As String
+        <VBFixedString(3)> Dim retailRec0 As String
+        <VBFixedString(3)> Dim stockRec0 As String
+        <VBFixedString(3)> Dim groupRec0 As String
+        <VBFixedString(15)> Dim groupDf0 As String
+        <VBFixedString(3)> Dim taxRec0 As String
+        <VBFixedString(4)> Dim taxDf0 As String
+        <VBFixedString(3)> Dim packRec0 As String
+        <VBFixedString(6)> Dim packDf0 As String
+        <VBFixedString(3)> Dim heldRec0 As String
+        <VBFixedString(6)> Dim heldDf0 As String
+        <VBFixedString(3)> Dim reorderRec0 As String
+        <VBFixedString(3)> Dim suppRec0 As String
+        <VBFixedString(5)> Dim suppDf0 As String
+        <VBFixedString(3)> Dim catRec0 As String
+        <VBFixedString(3)> Dim catDf0 As String
+        <VBFixedString(3)> Dim binRec0 As String
+        <VBFixedString(3)> Dim pictRec0 As String
+        <VBFixedString(3)> Dim NoteRec10 As String
+        <VBFixedString(3)> Dim NoteRec20 As String
+        <VBFixedString(665)> Dim spare0 As String
     End Structure
     ''' <summary>
     ''' One label queued for printing by barcodeForm.
@@ -535,5 +583,10 @@ Module StockModule
     Public compsetupln As Integer = 2048
     Public saleLn As Integer = 624
     Public hotkeyln As Integer = 80
+    Public importLN As Integer = 1024
+    Public importsetup0 As importsetup
+    Public importnum As Integer
+    Public fieldlist() As String
+    Public fielddata() As String
     Public ExportLN As Integer = 347
 End Module

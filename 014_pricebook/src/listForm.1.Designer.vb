@@ -230,7 +230,6 @@ Partial Class listForm
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponentPart1()
         Me.components = New System.ComponentModel.Container()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(listForm))
         Me.BackOrderCk = New System.Windows.Forms.CheckBox()
         Me.BuildCk = New System.Windows.Forms.CheckBox()
         Me.BuyLabel = New System.Windows.Forms.Label()
@@ -486,122 +485,6 @@ Partial Class listForm
         Me.findPanel.Size = New System.Drawing.Size(450, 446)
         Me.findPanel.TabIndex = 1
         Me.findPanel.Visible = False
-        '
-        'findBox
-        '
-        Me.findBox.Location = New System.Drawing.Point(15, 40)
-        Me.findBox.Name = "findBox"
-        Me.findBox.Size = New System.Drawing.Size(300, 23)
-        Me.findBox.TabIndex = 0
-        Me.findBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        '
-        'Label18
-        '
-        Me.Label18.Location = New System.Drawing.Point(15, 14)
-        Me.Label18.Name = "Label18"
-        Me.Label18.Size = New System.Drawing.Size(150, 20)
-        Me.Label18.TabIndex = 1
-        Me.Label18.Text = "Find Data Box"
-        '
-        'Findallbut
-        '
-        Me.Findallbut.Location = New System.Drawing.Point(320, 40)
-        Me.Findallbut.Name = "Findallbut"
-        Me.Findallbut.Size = New System.Drawing.Size(115, 28)
-        Me.Findallbut.TabIndex = 2
-        Me.Findallbut.Text = "&Find in All  ="
-        Me.Findallbut.Tag = "Click to do the find on the Full Stock File."
-        Me.Findallbut.UseVisualStyleBackColor = True
-        '
-        'listFindbut
-        '
-        Me.listFindbut.Location = New System.Drawing.Point(320, 72)
-        Me.listFindbut.Name = "listFindbut"
-        Me.listFindbut.Size = New System.Drawing.Size(115, 28)
-        Me.listFindbut.TabIndex = 3
-        Me.listFindbut.Text = "Find in &List  +"
-        Me.listFindbut.Tag = "Click to do the find on the list already showing on screen."
-        Me.listFindbut.UseVisualStyleBackColor = True
-        '
-        'exitfindbut
-        '
-        Me.exitfindbut.Location = New System.Drawing.Point(320, 104)
-        Me.exitfindbut.Name = "exitfindbut"
-        Me.exitfindbut.Size = New System.Drawing.Size(115, 28)
-        Me.exitfindbut.TabIndex = 4
-        Me.exitfindbut.Text = "E&xit"
-        Me.exitfindbut.Tag = "Click to exit the find window."
-        Me.exitfindbut.UseVisualStyleBackColor = True
-        '
-        'groupCk
-        '
-        Me.groupCk.Location = New System.Drawing.Point(15, 80)
-        Me.groupCk.Name = "groupCk"
-        Me.groupCk.Size = New System.Drawing.Size(290, 20)
-        Me.groupCk.TabIndex = 5
-        Me.groupCk.Text = "Search on &Group Name"
-        Me.groupCk.Checked = True
-        Me.groupCk.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.groupCk.UseVisualStyleBackColor = True
-        '
-        'catalogCk
-        '
-        Me.catalogCk.Location = New System.Drawing.Point(15, 102)
-        Me.catalogCk.Name = "catalogCk"
-        Me.catalogCk.Size = New System.Drawing.Size(290, 20)
-        Me.catalogCk.TabIndex = 6
-        Me.catalogCk.Text = "Search on Catalogue &Number"
-        Me.catalogCk.Checked = True
-        Me.catalogCk.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.catalogCk.UseVisualStyleBackColor = True
-        '
-        'descripCk
-        '
-        Me.descripCk.Location = New System.Drawing.Point(15, 124)
-        Me.descripCk.Name = "descripCk"
-        Me.descripCk.Size = New System.Drawing.Size(290, 20)
-        Me.descripCk.TabIndex = 7
-        Me.descripCk.Text = "Search on &Description"
-        Me.descripCk.Checked = True
-        Me.descripCk.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.descripCk.UseVisualStyleBackColor = True
-        '
-        'partnumCk
-        '
-        Me.partnumCk.Location = New System.Drawing.Point(15, 146)
-        Me.partnumCk.Name = "partnumCk"
-        Me.partnumCk.Size = New System.Drawing.Size(290, 20)
-        Me.partnumCk.TabIndex = 8
-        Me.partnumCk.Text = "Search on &Part number"
-        Me.partnumCk.Checked = True
-        Me.partnumCk.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.partnumCk.UseVisualStyleBackColor = True
-        '
-        'savebut
-        '
-        Me.savebut.Location = New System.Drawing.Point(320, 136)
-        Me.savebut.Name = "savebut"
-        Me.savebut.Size = New System.Drawing.Size(115, 28)
-        Me.savebut.TabIndex = 9
-        Me.savebut.Text = "Sa&ve Settings"
-        Me.savebut.Tag = "Click to save setting on this panel."
-        Me.savebut.BackgroundImage = CType(resources.GetObject("savebut.BackgroundImage"), System.Drawing.Image)
-        Me.savebut.UseVisualStyleBackColor = True
-        '
-        'PictureBox2
-        '
-        Me.PictureBox2.Location = New System.Drawing.Point(320, 380)
-        Me.PictureBox2.Name = "PictureBox2"
-        Me.PictureBox2.Size = New System.Drawing.Size(100, 50)
-        Me.PictureBox2.TabIndex = 10
-        '
-        'Label25
-        '
-        Me.Label25.Location = New System.Drawing.Point(15, 180)
-        Me.Label25.Name = "Label25"
-        Me.Label25.Size = New System.Drawing.Size(150, 20)
-        Me.Label25.TabIndex = 11
-        Me.Label25.Text = "Searc&h by"
         Me.Label22.Location = New System.Drawing.Point(0, 0)
         Me.Label22.Name = "Label22"
         '

@@ -14,6 +14,8 @@ Partial Class listForm
     ''' 5 total value, 6 re-order, 7 dead stock, 10 stock difference, 11 client price list,
     ''' 12 part details, 13 sales list, 14 month spread, 16 category GP, 17/18 supplier sales.</summary>
     Private report As Integer
+    ''' <summary>The page of hot keys showing (m1-m4 set 0-3).</summary>
+    Private hotmenu As Integer
 
     Private Sub listForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Listall.Columns.Clear()
@@ -23,17 +25,57 @@ Partial Class listForm
         For n As Integer = 1 To 40
             AddHandler HotKeyPanel.Controls("b" & n.ToString).Click, AddressOf HotKey_Click
         Next
+        ' The find ticks saved by savebut ("0"/"1"); a file that never saved them keeps the defaults.
+        If InStr("01", CompSetup0.findpartnum0) > 0 Then
+            Dim saved() As String = {CompSetup0.findpartnum0, CompSetup0.finddescrip0, CompSetup0.findcatalog0, CompSetup0.findgroup0, CompSetup0.findbackord0, CompSetup0.findbuild0, CompSetup0.findlink0, CompSetup0.findreord0, CompSetup0.findcat0, CompSetup0.findsupp0}
+            For n As Integer = 0 To 9
+                FindTicks()(n).Checked = (saved(n) = "1")
+            Next
+        End If
+    End Sub
+
+    Private Function FindTicks() As CheckBox()
+        Return New CheckBox() {partnumCk, descripCk, catalogCk, groupCk, BackOrderCk, BuildCk, linkCk, reordCk, catck, suppck}
+    End Function
+
+    ''' <summary>
+    ''' Keeps the find ticks in this computer's StkSetup file.
+    ''' </summary>
+    Private Sub savebut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles savebut.Click
+        Dim t() As String = Array.ConvertAll(FindTicks(), Function(c As CheckBox) IIf(c.Checked, "1", "0").ToString)
+        CompSetup0.findpartnum0 = t(0) : CompSetup0.finddescrip0 = t(1) : CompSetup0.findcatalog0 = t(2) : CompSetup0.findgroup0 = t(3)
+        CompSetup0.findbackord0 = t(4) : CompSetup0.findbuild0 = t(5) : CompSetup0.findlink0 = t(6) : CompSetup0.findreord0 = t(7)
+        CompSetup0.findcat0 = t(8) : CompSetup0.findsupp0 = t(9)
+        saveone("StkSetup" & computer & ".fil", 0, 1, 7, compsetupln)
     End Sub
 
     ''' <summary>
     ''' A hot key finds its text (finddata0) in the whole file, in the fields it ticks.
     ''' </summary>
     Private Sub HotKey_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim h As hotkey = hotkey0(CInt(Val(Mid(CType(sender, Control).Name, 2))))
+        Dim h As hotkey = hotkey0(CInt(Val(Mid(CType(sender, Control).Name, 2))) + hotmenu * 40)
         findBox.Text = Trim(h.finddata0)
         partnumCk.Checked = (h.findpartnum0 = "1") : descripCk.Checked = (h.findpartdes0 = "1")
         catalogCk.Checked = (h.findpartcatalog0 = "1") : groupCk.Checked = (h.findpartgroup0 = "1")
         Findallbut_Click(Findallbut, e)
+    End Sub
+
+    ''' <summary>
+    ''' m1-m4 turn to a page of 40 hot keys (records 1-40, 41-80, 81-120, 121-160); records
+    ''' 161-164 hold the menu captions.
+    ''' </summary>
+    Private Sub m1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m1.Click, m2.Click, m3.Click, m4.Click
+        hotmenu = CInt(Val(Mid(CType(sender, Control).Name, 2))) - 1
+        FillHotKeys()
+    End Sub
+
+    Private Sub FillHotKeys()
+        For n As Integer = 1 To 40
+            HotKeyPanel.Controls("b" & n.ToString).Text = Trim(hotkey0(n + hotmenu * 40).caption0)
+        Next
+        For n As Integer = 1 To 4
+            HotKeyPanel.Controls("m" & n.ToString).Text = Trim(hotkey0(160 + n).caption0)
+        Next
     End Sub
 
     Private Sub HotkeyExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HotkeyExit.Click
@@ -70,11 +112,7 @@ Partial Class listForm
         HotKeyPanel.Visible = (CompSetup0.showHkey0 = "1")
         If HotKeyPanel.Visible Then
             Loadhotkeys(FILENAME & ".Pbh", 0, hotkeyln)
-            Dim n As Integer
-            For n = 1 To 40
-                Dim b As Control = HotKeyPanel.Controls("b" & n.ToString)
-                If b IsNot Nothing Then b.Text = Trim(hotkey0(n).caption0)
-            Next
+            FillHotKeys()
         End If
     End Sub
 
@@ -230,14 +268,17 @@ Partial Class listForm
                     CopyToFile(n + 1)
             End Select
         Next
+        If selectOpt = 4 And delpart = 6 Then FillFromPart0()
         Listall.Invalidate()
         Listall_SelectedIndexChanged(Me, EventArgs.Empty)
     End Sub
 
     ''' <summary>
     ''' Copies parttemp0(n) into TOFILENAME: a part already there (same part number) gets the
-    ''' stock added, else it is added at the end with a zeroed sales record. presetcopy 6 copies
-    ''' all the stock, else 1; the copied stock leaves the source part.
+    ''' stock added, else it is added at the end. presetcopy 6 copies all the stock, else 1; the
+    ''' copied stock leaves the source part, which is deleted (blanked) when delpart is 6 and no
+    ''' stock is left. presetsales 6 copies its three years of sales, else a new part gets zeroed
+    ''' sales, as copypart does.
     ''' </summary>
     Private Sub CopyToFile(ByVal n As Integer)
         Dim src As Partrec = parttemp0(n)
@@ -251,6 +292,7 @@ Partial Class listForm
         For k = 1 To copyarayENDI
             If Trim(partcopy0(k).partnum0) = Trim(src.partnum0) Then found = k : Exit For
         Next
+        Dim isnew As Boolean = (found = 0)
         If found > 0 Then
             partrec0 = partcopy0(found)
             partrec0.Stock0 = (Val(partrec0.Stock0) + qty).ToString
@@ -263,16 +305,28 @@ Partial Class listForm
             partrec0 = src
             partrec0.Stock0 = qty.ToString
             partrec0.recordNum0 = rec.ToString
+        End If
+        partcopy0(found) = partrec0
+        saveone(TOFILENAME & ".Pbr", 0, rec, 1, partln)
+        For y As Integer = 0 To 2
+            Dim yr As String = Trim(Str(Val(taxyear) - y))
+            If presetsales <> 6 And Not isnew Then Exit For
             ReDim salefileRec0.salesmonth0(12)
             For m As Integer = 0 To 12
                 salefileRec0.salesmonth0(m).partcost0 = "0" : salefileRec0.salesmonth0(m).partSoldEx0 = "0"
                 salefileRec0.salesmonth0(m).partsold0 = "0" : salefileRec0.salesmonth0(m).partsoldQut0 = "0"
             Next
-            saveone(TOFILENAME & taxyear & ".Pbs", 0, rec, 8, saleLn)
-        End If
-        partcopy0(found) = partrec0
-        saveone(TOFILENAME & ".Pbr", 0, rec, 1, partln)
+            If presetsales = 6 Then loadone(FILENAME & yr & ".Pbs", 0, CInt(Val(src.recordNum0)), 8, saleLn)
+            saveone(TOFILENAME & yr & ".Pbs", 0, rec, 8, saleLn)
+        Next
         SavePart(n, "Stock0", (Val(src.Stock0) - qty).ToString)
+        If delpart = 6 And Val(src.Stock0) - qty <= 0 Then
+            clearpart(partrec0)
+            partrec0.recordNum0 = src.recordNum0
+            parttemp0(n) = partrec0
+            saveone(FILENAME & ".Pbr", 0, CInt(Val(src.recordNum0)), 1, partln)
+            part0(CInt(Val(src.recordNum0))) = partrec0
+        End If
     End Sub
 
     Private Sub texitbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles texitbut.Click, listexitBut.Click

@@ -370,7 +370,7 @@ Partial Public Class priceform
         ' The timer fires once per start.
         Timer1.Enabled = False
 
-        If fileListBx1.Items.Count > 0 Then
+        If fileListBx1.SelectedIndex <> -1 Then
 
             Dim temp As String = Trim(fileListBx1.Text)
             temp = BCaseF(Mid(temp, 1, Len(temp) - 4), 0, 0)

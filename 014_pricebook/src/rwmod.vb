@@ -84,7 +84,7 @@ Failoutfalse:
     ''' <summary>
     ''' Reads record rcnum of NetPath + openname: typ 0 only counts records into endi, 1 partrec0,
     ''' 5 HEAD0(rcnum), 6 AllSetup0, 7 CompSetup0, 8 salefileRec0's 13 months, 11 fileNote0,
-    ''' 26 pinSetup0. A missing file gives endi 0 and leaves the record as it was.
+    ''' 24 importsetup0, 26 pinSetup0. A missing file gives endi 0 and leaves the record as it was.
     ''' </summary>
     Sub loadone(ByVal openname As String, ByRef endi As Integer, ByRef rcnum As Integer, ByVal typ As Integer, ByVal ln As Integer)
         Dim cnt As Integer
@@ -101,6 +101,7 @@ Failoutfalse:
             FileGet(1, salefileRec0.salesmonth0, rcnum)
         End If
         If typ = 11 Then FileGet(1, fileNote0, rcnum)
+        If typ = 24 Then FileGet(1, importsetup0, rcnum)
         If typ = 26 Then FileGet(1, pinSetup0, rcnum)
         FileClose(1)
         Exit Sub
@@ -124,6 +125,7 @@ Failoutfalse:
         If typ = 7 Then FilePut(1, CompSetup0, rcnum)
         If typ = 8 Then FilePut(1, salefileRec0.salesmonth0, rcnum)
         If typ = 11 Then FilePut(1, fileNote0, rcnum)
+        If typ = 24 Then FilePut(1, importsetup0, rcnum)
         If typ = 26 Then FilePut(1, pinSetup0, rcnum)
         FileClose(1)
         Exit Sub
@@ -245,7 +247,7 @@ errline:
 
     ''' <summary>
     ''' Reads the 164 hot keys of openname into hotkey0(1 To 164); a new file gets numbered keys
-    ''' (161-164 "Menu 1" to "Menu 4"), written back.
+    ''' (161-164 "Menu 1" to "Menu 4") that search every field, written back as 009_Point does.
     ''' </summary>
     Sub Loadhotkeys(ByVal openname As String, ByVal endi As Integer, ByVal ln As Integer)
         Dim n As Integer
@@ -255,8 +257,12 @@ errline:
         endi = Format(LOF(2) / ln, "0")
         For n = 1 To 164
             If endi = 0 Then
-                hotkey0(n).finddata0 = " "
-                hotkey0(n).caption0 = IIf(n > 160, "Menu " & (n - 160).ToString, n.ToString)
+                With hotkey0(n)
+                    .AskQut0 = "0" : .AskPrice0 = "0" : .AskDis0 = "0" : .finddata0 = " "
+                    .findpartnum0 = "1" : .findpartdes0 = "1" : .findpartcatalog0 = "1" : .findpartgroup0 = "1" : .findpartnote0 = "1"
+                    .caption0 = IIf(n > 160, "Menu " & (n - 160).ToString, n.ToString)
+                    .color0 = "1" : .hotmode0 = "1" : .fullList0 = "0" : .exstend0 = "0" : .Precode0 = "0" : .discount0 = "0"
+                End With
                 FilePut(2, hotkey0(n), n)
             Else
                 FileGet(2, hotkey0(n), n)
@@ -332,17 +338,110 @@ errline:
     End Sub
 
     ''' <summary>
-    ''' Blanks a part record: text fields empty, numbers 0.
+    ''' The fields of a delimited text file (a full path), in order: a line break and the
+    ''' delimiter Chr(DL) end a field, quotes are dropped. Each line is one part when fields is 99
+    ''' (Use CR); otherwise a part also ends after fields fields. found gets each part's fields
+    ''' (1-based), and returns False to stop.
+    ''' </summary>
+    Private Sub ReadImportFile(ByVal openname As String, ByVal fields As Integer, ByVal DL As Integer, ByVal found As Func(Of List(Of String), Boolean))
+        Dim cells As New List(Of String)
+        cells.Add("")
+        For Each textline As String In File.ReadAllLines(openname)
+            For Each cell As String In Split(Replace(textline, Chr(34), ""), Chr(DL))
+                cells.Add(cell)
+                If cells.Count - 1 = fields Then
+                    If Not found(cells) Then Exit Sub
+                    cells = New List(Of String) From {""}
+                End If
+            Next
+            If cells.Count > 1 AndAlso Trim(String.Join("", cells.ToArray)) <> "" Then
+                If Not found(cells) Then Exit Sub
+            End If
+            cells = New List(Of String) From {""}
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Fills fieldlist(1 To endi) with the first fields fields of the file for Importform's
+    ''' list; the first field of each part after the first is marked "CR -".
+    ''' </summary>
+    Public Sub Loadimportfields(ByVal openname As String, ByRef endi As Integer, ByVal fields As Integer, ByVal DL As Integer)
+        endi = 0
+        If Not File.Exists(openname) Then
+            MsgBox("No file was found at " & openname, MsgBoxStyle.Critical)
+            Importform.noFileLabel.Visible = True
+            Importform.FieldsBox.Text = "0"
+            Exit Sub
+        End If
+        Importform.noFileLabel.Visible = False
+        ReDim fieldlist(fields + 2)
+        Dim n As Integer = 0
+        ReadImportFile(openname, fields, DL, Function(cells As List(Of String))
+                                                 For c As Integer = 1 To cells.Count - 1
+                                                     If n = fields Then Return False
+                                                     n = n + 1
+                                                     fieldlist(n) = IIf(c = 1 And n > 1, "CR -", "") & cells(c)
+                                                 Next
+                                                 Return n < fields
+                                             End Function)
+        endi = n
+    End Sub
+
+    ''' <summary>
+    ''' Appends a part to openname2 (a stock file) for each part of the import file, made by
+    ''' Importform.MakeImportrec from fielddata; each gets a zeroed record in this year's sales
+    ''' file and in the earlier years' files there are. importnum keeps the part count from
+    ''' before; endi returns the number of parts added. A part without a part number is skipped.
+    ''' </summary>
+    Public Sub Loadimportdata(ByVal openname As String, ByVal openname2 As String, ByRef endi As Integer, ByVal fields As Integer, ByVal DL As Integer)
+        endi = 0
+        If Not File.Exists(openname) Then
+            MsgBox("No file was found at " & openname, MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+        Dim recnum As Integer
+        loadone(openname2, recnum, 1, 0, partln)
+        importnum = recnum
+        Dim basename As String = Mid(openname2, 1, Len(openname2) - 4)
+        Dim added As Integer = 0
+        ReadImportFile(openname, fields, DL, Function(cells As List(Of String))
+                                                 cells.AddRange(New String(Math.Max(fields + 2 - cells.Count, 0)) {})
+                                                 fielddata = cells.ToArray
+                                                 Importform.MakeImportrec(added + 1)
+                                                 If Trim(partrec0.partnum0) = "" Then Return True
+                                                 recnum = recnum + 1
+                                                 added = added + 1
+                                                 partrec0.recordNum0 = recnum.ToString
+                                                 saveone(openname2, 0, recnum, 1, partln)
+                                                 ReDim salefileRec0.salesmonth0(12)
+                                                 For m As Integer = 0 To 12
+                                                     salefileRec0.salesmonth0(m).partcost0 = "0" : salefileRec0.salesmonth0(m).partSoldEx0 = "0"
+                                                     salefileRec0.salesmonth0(m).partsold0 = "0" : salefileRec0.salesmonth0(m).partsoldQut0 = "0"
+                                                 Next
+                                                 For y As Integer = 0 To 2
+                                                     Dim salesname As String = basename & Trim(Str(Val(taxyear) - y)) & ".Pbs"
+                                                     If y = 0 Or File.Exists(NetPath & salesname) Then saveone(salesname, 0, recnum, 8, saleLn)
+                                                 Next
+                                                 Return True
+                                             End Function)
+        endi = added
+    End Sub
+
+    ''' <summary>
+    ''' Blanks a part record: every field a space (an empty or unset field is written as NULs),
+    ''' numbers 0.
     ''' </summary>
     Sub clearpart(ByRef p As Partrec)
-        p = New Partrec
-        p.groupNam0 = "" : p.partnum0 = "" : p.partname0 = "" : p.catalogNum0 = "" : p.LinkPartNum0 = ""
+        Dim blank As ValueType = New Partrec
+        For Each fi As Reflection.FieldInfo In GetType(Partrec).GetFields()
+            fi.SetValue(blank, " ")
+        Next
+        p = CType(blank, Partrec)
         p.LinkPartQut0 = "0" : p.LinkPartrecnum0 = "0"
         p.buy0 = "0" : p.cost0 = "0" : p.tax0 = "10" : p.wholeSale0 = "0" : p.Bulk0 = "0" : p.Trade0 = "0" : p.Retail0 = "0"
         p.PerPack0 = "1" : p.NormHeld0 = "0" : p.ReOrderAt0 = "0" : p.Stock0 = "0" : p.OnOrder0 = "0"
         p.SuppAct0 = "0" : p.TaxBeforMarkup0 = "0" : p.categoryNum0 = "101" : p.TempTag0 = "0"
-        p.partpict0 = "" : p.bin0 = "" : p.backord0 = "0" : p.oldStock0 = "0" : p.partnote0 = ""
-        p.PartDate0 = "" : p.RollBackCode0 = ""
+        p.backord0 = "0" : p.oldStock0 = "0"
     End Sub
 
     ''' <summary>

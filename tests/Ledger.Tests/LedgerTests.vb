@@ -234,6 +234,7 @@ Public Class LedgerTests
                 Trans(3, Today, 1, "Bank two", 7D, 2)
                 Start()
                 Dim a = Prog.Forms.abkform
+                Answer("OK")
                 Fire(a, "bankbut_Click")
                 Fire(a, "allunrecbut_Click")
                 Dim lf = Prog.Forms.listForm
@@ -344,6 +345,61 @@ Public Class LedgerTests
                 start0(1) = ""
                 Start()
                 Assert.Equal("250.00", Trim(start0(1)))
+            End Sub)
+    End Sub
+
+    ' ---- 4 account picker ----
+
+    <Fact> Sub Accounts_list_fills_the_name_from_the_chosen_supplier()
+        Run(Sub()
+                custrec0 = New cust With {.name0 = "Holding"} : saveone("Snamedata.bw3", 0, 1, 9, custln)
+                custrec0.name0 = "Power Co" : saveone("Snamedata.bw3", 0, 2, 9, custln)
+                Start()
+                PickCategory(1)
+                Fire(Prog.Forms.abkform, "addbut_Click")
+                Dim f = Prog.Forms.inputform
+                Answer("CustSuppform", Sub(c)
+                                           Dim cs = Prog.Forms.CustSuppform
+                                           cs.custlist.Items(1).Selected = True
+                                           Fire(cs, "selectbut_Click")
+                                       End Sub)
+                Fire(f, "listcustBut_Click")
+                Assert.Equal("Power Co", Trim(f.namebox.Text))
+                Assert.Equal("2", f.AccountBox.Text)
+            End Sub)
+    End Sub
+
+    ' ---- 22 deposit slips ----
+
+    <Fact> Sub Deposit_list_shows_the_income_on_the_current_slip()
+        Run(Sub()
+                Start()
+                LOADFile(taxyear & "DL01.led", deposENDI, 7, depln)
+                Trans(1, Today, 101, "Banked sale", 30D)
+                temprec0.deposit0 = deposit0(deposENDI).deposnum0
+                saveone(Today.ToString("MM-yyyy") & ".LG3", 0, 1, 1, RCln)
+                Trans(2, Today, 101, "Not banked", 20D)
+                loadedyear = 0 : loadYearFile()
+                Fire(Prog.Forms.abkform, "depbut_Click")
+                Dim lf = Prog.Forms.listForm
+                Assert.Equal(1, lf.Listall.VirtualListSize)
+                Assert.Equal("Banked sale", lf.Listall.Items(0).SubItems(3).Text)
+            End Sub)
+    End Sub
+
+    ' ---- 25 stock value ----
+
+    <Fact> Sub Stock_value_sums_the_price_books_into_START_LED()
+        Run(Sub()
+                Dim part As String = Space(448)
+                Mid(part, 21, 15) = "Widget" : Mid(part, 145, 10) = "10.00" : Mid(part, 281, 8) = "3" : Mid(part, 305, 1) = "Y"
+                File.WriteAllText(Company("A.Pbr"), part)
+                Start()
+                Answer("OK")
+                Fire(Prog.Forms.abkform, "setstockbut_Click")
+                Assert.Equal("30.00", Prog.Forms.abkform.stocktotBox.Text)
+                loadedyear = 0 : start0(41) = "" : TaxYearSet() : LOADFile(Trim(taxyear) & "START.LED", 41, 3, 15)
+                Assert.Equal("30.00", Trim(start0(41)))
             End Sub)
     End Sub
 

@@ -163,6 +163,13 @@ Public Class StockTests
     End Sub
 
     <Fact>
+    Public Sub TheNoteTimerWithNoFileHighlightedDoesNothing()
+        Dim f = Started("")
+        Invoke(f, "Timer1_Tick")
+        Assert.Equal("", f.filenoteLabel.Text)
+    End Sub
+
+    <Fact>
     Public Sub StartListsTheStockFilesBehindTheTrialCheck()
         Dim f = Started("")
         Assert.Equal({"HARDWARE.Pbr", "SHED.Pbr"}, f.fileListBx1.Items.Cast(Of String))
@@ -433,6 +440,23 @@ Public Class StockTests
     End Sub
 
     <Fact>
+    Public Sub CopyOneByOneTakesTheSalesAndDeletesTheEmptiedPart()
+        Dim f = Started()
+        f.ageBut.PerformClick()
+        f.FiletoBox1.SelectedItem = "SHED.Pbr"
+        Answers.Enqueue("Yes") : Answers.Enqueue("Yes") : Answers.Enqueue("Yes")
+        f.CopyOneBut.PerformClick()
+        Dim l = Global.pricebook.My.MyProject.Forms.listForm
+        l.Listall.SelectedIndices.Clear() : l.Listall.SelectedIndices.Add(0)
+        InputText = "5"
+        l.DoSelectOpt()
+        Assert.Equal({"A100", "5"}, {Trim(Part("SHED", 3).partnum0), Trim(Part("SHED", 3).Stock0)})
+        Assert.Equal({"30", "30"}, {Trim(Sold("SHED" & ty, 3).partcost0), Trim(Sold("SHED" & (ty - 2), 3).partcost0)})
+        Assert.Equal("", Trim(Part("HARDWARE", 1).partnum0))
+        Assert.Equal(2, l.Listall.VirtualListSize)
+    End Sub
+
+    <Fact>
     Public Sub CopyAllAddsTheMissingPartsToTheOtherFile()
         Dim f = Started()
         f.ageBut.PerformClick()
@@ -501,18 +525,61 @@ Public Class StockTests
     End Sub
 
     <Fact>
-    Public Sub ImportAddsThePartsOfACsvWithZeroedSales()
-        File.WriteAllText("parts.csv", "Part,Name,Cost" & vbCrLf & "d400,Ladder,50" & vbCrLf & "E500,Sheet,5" & vbCrLf)
+    Public Sub ImportMapsColumnsToPartsKeepsTheLayoutAndUndoes()
+        File.WriteAllText("parts.csv", "d400,Ladder,$50" & vbCrLf & "E500,Sheet,5" & vbCrLf)
         Dim f = Started()
         f.importButton.PerformClick()
         Dim imp = Global.pricebook.My.MyProject.Forms.Importform
-        Assert.True(imp.Visible)
-        imp.filebox.Text = "parts.csv" : imp.headck.Checked = True
-        imp.fieldsGrid.Rows(0).Cells(1).Value = "1" : imp.fieldsGrid.Rows(1).Cells(1).Value = "2" : imp.fieldsGrid.Rows(5).Cells(1).Value = "3"
+        Assert.Equal("HARDWARE.Pbr", imp.stockLabel.Text)
+        imp.bwNameBox.Text = "SHOP" : imp.FieldsBox.Text = "3" : imp.FromFileBox.Text = Path.Combine(dir, "parts.csv")
+        imp.partnumRecBox.Text = "1" : imp.descRecBox.Text = "2" : imp.costRecBox.Text = "3" : imp.groupDfBox.Text = "new"
         imp.ImportBut.PerformClick()
+        Assert.Equal("2", imp.countbox.Text)
         Assert.Equal(5, Count("HARDWARE"))
-        Assert.Equal({"D400", "Ladder", "50"}, {Trim(Part("HARDWARE", 4).partnum0), Trim(Part("HARDWARE", 4).partname0), Trim(Part("HARDWARE", 4).cost0)})
+        Dim p = Part("HARDWARE", 4)
+        Assert.Equal({"4", "D400", "Ladder", "50", "NEW", "", "101"}, {Trim(p.recordNum0), Trim(p.partnum0), Trim(p.partname0), Trim(p.cost0), Trim(p.groupNam0), Trim(p.catalogNum0), Trim(p.categoryNum0)})
         Assert.Equal(5 * saleLn, New FileInfo(C & "HARDWARE" & ty & ".Pbs").Length)
+        Assert.Equal("0", Trim(Sold("HARDWARE" & (ty - 2), 5).partcost0))
+        imp.partnumRecBox.Text = ""
+        imp.FileListBox1.SelectedItem = "SHOP.phi"
+        imp.GetType().GetMethod("FileListBox1_MouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(imp, {imp, Nothing})
+        Assert.Equal({"1", "3"}, {imp.partnumRecBox.Text, imp.costRecBox.Text})
+        Assert.Equal({"d400", "$50"}, {fieldlist(1), fieldlist(3)})
+        imp.UndoButton.PerformClick()
+        Assert.Equal(3, Count("HARDWARE"))
+        imp.exitbut.PerformClick()
+        Assert.True(f.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub FindTicksAreSavedForThisComputerAndComeBack()
+        Dim f = Started()
+        f.Selectbut.PerformClick()
+        Dim l = Global.pricebook.My.MyProject.Forms.listForm
+        l.groupCk.Checked = False : l.reordCk.Checked = True
+        Invoke(l, "savebut_Click")
+        l.listexitBut.PerformClick()
+        l.Dispose() : Global.pricebook.My.MyProject.Forms.listForm = Nothing
+        CompSetup0 = Nothing
+        loadone("StkSetup1.fil", 0, 1, 7, compsetupln)
+        f.Selectbut.PerformClick()
+        l = Global.pricebook.My.MyProject.Forms.listForm
+        Assert.Equal({False, True, True}, {l.groupCk.Checked, l.reordCk.Checked, l.partnumCk.Checked})
+    End Sub
+
+    <Fact>
+    Public Sub HotKeyMenusTurnToTheirPageOfFortyKeys()
+        Put("StkSetup1.fil", New CompSetup With {.showHkey0 = "1"}, compsetupln)
+        Dim f = Started()
+        f.Selectbut.PerformClick()
+        Dim l = Global.pricebook.My.MyProject.Forms.listForm
+        Assert.Equal({"1", "Menu 2"}, {l.b1.Text, l.m2.Text})
+        l.m2.PerformClick()
+        Assert.Equal({"41", "80"}, {l.b1.Text, l.b40.Text})
+        hotkey0(41).finddata0 = "brush"
+        l.b1.PerformClick()
+        Assert.Equal(1, temparayENDI)
+        Assert.Equal("C300", Trim(parttemp0(1).partnum0))
     End Sub
 
     <Fact>

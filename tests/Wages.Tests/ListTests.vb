@@ -45,4 +45,48 @@ Public Class ListTests
         Assert.Contains("188", xml)
         CloseAll()
     End Sub
+
+    <Fact>
+    Public Sub ACommittedPayIsDeletedAndUndeleted()
+        CommitOnePay(Employee())
+        Dim l = wages.My.MyProject.Forms.listForm
+        Dim t = Answer("OK", "Yes")
+        FillPayer(l)
+        l.stpexitbut.PerformClick()
+        l.Listall.SelectedIndices.Add(0)
+        l.Listall.FocusedItem = l.Listall.Items(0)
+        l.deletebut.PerformClick()
+        Dim yr As String = taxYearF(12, 2026).ToString
+        loadone("wages" & yr & ".run", 0, 1, 12, payLn)
+        Assert.Equal(0D, CDec(Val(paydataRec0.Tax0)))
+        l.undeletebut.PerformClick()
+        t.Stop()
+        loadone("wages" & yr & ".run", 0, 1, 12, payLn)
+        Assert.Equal(188D, CDec(Val(paydataRec0.Tax0)))
+        CloseAll()
+    End Sub
+
+    <Fact>
+    Public Sub SuperUploadWritesTheContributionFile()
+        Dim e = Employee() : e.superCredActNo0 = "2" : e.WageCredActNo0 = "2" : e.superbankNo0 = "1"
+        e.email0 = "jo@smith.example" : e.ph0 = "0299998888" : e.superPayRefer0 = "MEM123"
+        custrec0 = New cust With {.name0 = "Super Fund", .contactNum0 = "1", .taxnum0 = "53004085616", .spare20 = "STA0100AU", .SMSF0 = "0"}
+        saveone("Snamedata.bw3", 0, 1, 9, custln) : saveone("Snamedata.bw3", 0, 2, 9, custln)
+        bank0(1).bankBSB0 = "062-000" : bank0(1).bankactnum0 = "12345678" : bank0(1).cardname0 = "My Business"
+        CommitOnePay(e)
+        Dim l = wages.My.MyProject.Forms.listForm
+        Dim t = Answer("OK", "No")
+        FillPayer(l)
+        l.stpexitbut.PerformClick()
+        l.SuperUpBut.PerformClick()
+        Assert.True(l.SuperPanel.Visible)
+        l.companybox2.Text = "My Business" : l.ABNBox2.Text = "53004085616" : l.AddBox2.Text = "1 High St" : l.CityBox2.Text = "Sydney"
+        l.stateBox2.Text = "NSW" : l.pcodeBox2.Text = "2000" : l.contactBox2.Text = "Fred" : l.BizPhBox2.Text = "0299998888"
+        l.uploadSuperbut.PerformClick()
+        t.Stop()
+        Dim files = Directory.GetFiles(NetPath & "ATO-Wages/SUPER", "*.csv")
+        Assert.Equal(1, files.Length)
+        Assert.Contains("131.1", File.ReadAllText(files(0)))
+        CloseAll()
+    End Sub
 End Class

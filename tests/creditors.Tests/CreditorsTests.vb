@@ -228,7 +228,7 @@ Public Class CreditorsTests
                 Answer("OK")
                 Fire(c, "contractorOKBut_Click")
                 Dim lines() As String = File.ReadAllLines(Company("ATO-contractors/2026/TPAR.C01"))
-                Assert.Equal(5 + 1 + 1, lines.Length)
+                Assert.Equal(7, lines.Length)
                 Assert.All(lines, Sub(l) Assert.Equal(704, l.Length))
                 Assert.Contains(lines, Function(l) l.Contains("12345678901") AndAlso l.ToUpper().Contains("BUILDER"))
             End Sub)
@@ -330,9 +330,9 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
-    <Fact> Sub A_supplier_with_open_bills_is_not_deleted()
+    <Fact> Sub A_supplier_with_open_bills_is_not_deleted_and_the_last_delete_can_be_undone()
         Run(Sub()
-                Supplier(2, "Alpha") : Bill(1, 2, 10, 1)
+                Supplier(2, "Alpha") : Bill(1, 2, 10, 1) : Supplier(3, "Beta")
                 Start()
                 Prog.Forms.custForm.Show()
                 SelectSupplier(0)
@@ -340,6 +340,15 @@ Public Class CreditorsTests
                 Fire(Prog.Forms.custForm, "deletebut_Click")
                 loadone("Snamedata.bw3", 0, 2, 10, custln)
                 Assert.Equal("Alpha", Trim(custrec0.name0))
+                Prog.Forms.custForm.custlist.SelectedIndices.Clear()
+                SelectSupplier(1)
+                Answer("OK")
+                Fire(Prog.Forms.custForm, "deletebut_Click")
+                loadone("Snamedata.bw3", 0, 3, 10, custln)
+                Assert.Equal("", Trim(custrec0.name0))
+                Fire(Prog.Forms.custForm, "undeletebut_Click")
+                loadone("Snamedata.bw3", 0, 3, 10, custln)
+                Assert.Equal("Beta", Trim(custrec0.name0))
             End Sub)
     End Sub
 
@@ -408,7 +417,7 @@ Public Class CreditorsTests
                 d.RemoveDocument(1)
                 Assert.Equal(1, d.docList.Items.Count)
                 Assert.False(File.Exists(Company("docman/quote.txt")))
-                Assert.Equal(3 - 2, d.AddDocument(Path.Combine(Dir, "quote.txt"), "again"))
+                Assert.Equal(1, d.AddDocument(Path.Combine(Dir, "quote.txt"), "again"))
             End Sub)
     End Sub
 

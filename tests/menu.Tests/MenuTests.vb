@@ -283,7 +283,7 @@ Public Class MenuTests
                                     u.unlockBox.Text = "ABC123"
                                     Handler(u, "okBut_Click")
                                     shown &= "|" & u.unlockBox.Text & "|" & d
-                                    u.ExitBut.PerformClick()
+                                    Handler(u, "ExitBut_Click")
                                 End Sub)
                 Handler(m, "UnlockBut_Click")
                 MP.Forms.unlockForm.unlockBox.Text = "ABC129"

@@ -34,6 +34,8 @@ Public Class PhoneTests
         AddHandler closer.Tick, Sub()
                                     For Each f As Form In Application.OpenForms
                                         If f.GetType().Name.Contains("MessageBox") Then f.Close() : Exit Sub
+                                        If f.Text = "Send Timer" Then f.Controls.OfType(Of TextBox)().First().Text = "1" : f.AcceptButton.PerformClick() : Exit Sub
+                                        If TypeOf f Is custInputForm AndAlso f.Modal Then CType(f, custInputForm).okbut.PerformClick() : Exit Sub
                                         If TypeOf f Is EmailForm AndAlso f.Visible Then CType(f, EmailForm).sendbut.PerformClick() : Exit Sub
                                         If TypeOf f Is docmanform AndAlso f.Visible Then f.Hide() : Exit Sub
                                     Next
@@ -221,7 +223,6 @@ Public Class PhoneTests
     <Fact>
     Public Sub ItemFindListsTheCustomersWhoBoughtIt()
         ivCompSetup0.ivprelist0 = "A"
-        ReDim IvBot10.line0(19)
         For n As Integer = 1 To 3
             For i As Integer = 1 To 80 : cleanInvline(ivlist0(i)) : Next
             IvTopRec0.PageLen0 = "1" : IvTopRec0.Page2recnum0 = "0" : IvTopRec0.Stat0 = If(n = 3, "P", "N")
@@ -306,6 +307,112 @@ Public Class PhoneTests
         Assert.Equal("For Smith", Trim(Phone.My.MyProject.Forms.docmanform.listNameLabel.Text))
         Assert.Equal(0, DocManType)
         Assert.True(f.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub DiallingWritesTheModemLinesToThePortFileAndABadPortIsRefused()
+        DialComPort("COM1", "9600", "0299998888")
+        Assert.Equal("AT&C1&D2Dt 0299998888;" & vbCrLf & vbLf & "ATH" & vbCrLf & vbLf, File.ReadAllText("COM1"))
+        DialComPort("LPT1", "9600", "0299998888")
+        DialComPort("COM2", "0", "0299998888")
+        Assert.False(File.Exists("LPT1") Or File.Exists("COM2"))
+    End Sub
+
+    <Fact>
+    Public Sub BulkEmailSendsTheSelectedAddressesAsOneBccBatch()
+        ' Zed, last in the list, has no address: the batch before it still goes.
+        Add("Anamedata.bw3", 5, "Zed Motors", "", "7 Car St", "2000", "", "0")
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        Dim mail As String = ""
+        Dim server As New Threading.Thread(Sub()
+                                               Try : mail = Smtp(listener) : Catch : End Try
+                                           End Sub)
+        server.Start()
+        pinSetup0.EmailSMTP0 = "127.0.0.1:" & CType(listener.LocalEndpoint, IPEndPoint).Port
+        pinSetup0.EmailAdd0 = "me@localhost"
+        Dim f As custForm = Shown()
+        f.selectAllBut.PerformClick()
+        f.Emailbut.PerformClick()
+        server.Join(10000)
+        listener.Stop()
+        Assert.Contains("RCPT TO:<sales@acme.com.au>", mail)
+        Assert.Contains("RCPT TO:<john@smith.com.au>", mail)
+        Assert.Equal(4, CNTend)
+    End Sub
+
+    <Fact>
+    Public Sub ChangingAContactPutsItInTheRecentListWhichPicksItAgain()
+        Dim f As custForm = Shown()
+        custrecnum = 2 : credORcust = 0 : f.resetlistall()
+        f.changebut.PerformClick()
+        ' The edit dialog ended (okbut hides it) and the list is usable again.
+        Assert.True(f.Enabled)
+        Phone.My.MyProject.Forms.custForm = Nothing
+        f = Shown()
+        Assert.StartsWith("00002 - Smith", f.recentcList.Items(0).ToString())
+        f.recentcList.SelectedIndex = 0
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.recentcList, {EventArgs.Empty})
+        Assert.Equal("Smith", Trim(custtemparay0(f.custlist.FocusedItem.Index + 1).name0))
+    End Sub
+
+    <Fact>
+    Public Sub AnImportLayoutIsSavedAndLoadedBack()
+        File.WriteAllText("in.txt", "jones,amy" & vbCrLf & Space(40))
+        Dim imp As Importform = Phone.My.MyProject.Forms.Importform
+        imp.Show() : Application.DoEvents()
+        imp.bwNameBox.Text = "shop" : imp.FromFileBox.Text = "in.txt" : imp.commaOpt.Checked = True : imp.FieldsBox.Text = "2"
+        imp.nameRecBox.Text = "2" : imp.firstRecBox.Text = "1"
+        imp.savebut.PerformClick()
+        Assert.True(File.Exists("company1/shop.phi"))
+        imp.Dispose()
+        imp = Phone.My.MyProject.Forms.Importform
+        imp.Show() : Application.DoEvents()
+        imp.FindBut.PerformClick()
+        imp.FileListBox1.SelectedIndex = 0
+        GetType(Importform).GetMethod("FileListBox1_MouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(imp, {Nothing, Nothing})
+        Assert.Equal("shop", imp.bwNameBox.Text)
+        Assert.Equal("2", imp.nameRecBox.Text) : Assert.Equal("1", imp.firstRecBox.Text)
+        Assert.True(imp.commaOpt.Checked)
+        Phone.My.MyProject.Forms.Importform = Nothing
+    End Sub
+
+    <Fact>
+    Public Sub LastInvoiceShowsTheHighlightedCustomersInvoice()
+        ivCompSetup0.ivprelist0 = "A"
+        For i As Integer = 1 To 80 : cleanInvline(ivlist0(i)) : Next
+        IvTopRec0.PageLen0 = "1" : IvTopRec0.Page2recnum0 = "0" : IvTopRec0.Actnum0 = "00002"
+        ivlist0(1).partname0 = "Blue Widget"
+        saveInvoice("A", 1)
+        ivlist0(1).partname0 = ""
+        loadone("Anamedata.bw3", 0, 2, 10, custln) : custrec0.lastinv0 = "1" : saveone("Anamedata.bw3", 0, 2, 10, custln)
+        Dim f As custForm = Shown()
+        custrecnum = 2 : credORcust = 0 : f.resetlistall()
+        f.LastInvBut.PerformClick()
+        Assert.Contains("Blue Widget", Rub)
+    End Sub
+
+    <Fact>
+    Public Sub LaunchButtonsStartTheSuitesBuiltNames()
+        Dim f As custForm = Shown()
+        ' None of them is in this folder, so each ends in the program's own message.
+        f.credBut.PerformClick() : Assert.Equal(CurDir() & "/creditors.exe", Rub)
+        f.abkbut.PerformClick() : Assert.Equal(CurDir() & "/Ledger.exe", Rub)
+        f.pricebut.PerformClick() : Assert.Equal(CurDir() & "/Stock.exe", Rub)
+        f.setupBut.PerformClick() : Assert.Equal(CurDir() & "/designer.exe", Rub)
+    End Sub
+
+    <Fact>
+    Public Sub ScrollButtonsMoveTheHighlight()
+        Dim f As custForm = Shown()
+        f.openSBarBut.PerformClick()
+        Assert.True(f.scrollPanel.Visible)
+        f.PTopBut.PerformClick() : f.DnBut.PerformClick()
+        Assert.Equal(1, f.custlist.FocusedItem.Index)
+        f.PBotBut.PerformClick()
+        Assert.Equal(2, f.custlist.FocusedItem.Index)
+        f.upBut.PerformClick()
+        Assert.Equal(1, f.custlist.FocusedItem.Index)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -40,6 +40,7 @@ Public Class PointTests
                                     If Global.My.MyProject.Forms.utilform.Visible Then Global.My.MyProject.Forms.utilform.PExitbut.PerformClick() : Exit Sub
                                     If payformFill IsNot Nothing AndAlso Global.My.MyProject.Forms.Payform.Visible Then payformFill() : payformFill = Nothing : Exit Sub
                                     If f IsNot Nothing AndAlso f.signPanel.Visible Then f.signOkBut.PerformClick() : Exit Sub
+                                    If Global.My.MyProject.Forms.EmailForm.Visible Then Global.My.MyProject.Forms.EmailForm.sendbut.PerformClick() : Exit Sub
                                     If PasswordForm.Visible Then PasswordForm.PasswordBox.Text = pinTry : PasswordForm.OK_Button.PerformClick() : Exit Sub
                                     For Each w As Form In Application.OpenForms
                                         If w.GetType().Name.Contains("MessageBox") And answerYes Then w.Controls.OfType(Of Button)().First().PerformClick() : Exit For
@@ -514,5 +515,31 @@ Public Class PointTests
         hotkey0(1).findpartdes0 = "1"
         p.hotKeyPress(1)
         Assert.Equal(2, p.hotList.Items.Count)
+    End Sub
+    <Fact>
+    Public Sub InvoiceIsEMailedAsAPdfToTheSmtpHost()
+        Dim port As Integer = New Random().Next(20000, 60000)
+        Dim smtp As Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:" & port & " -c aiosmtpd.handlers.Mailbox " & dir & "/mail") With {.UseShellExecute = False})
+        Try
+            Dim p As pointForm = Started()
+            AddCust(3, "Brown", "3 Hill Rd", "30", "0")
+            loadone("Anamedata.bw3", 0, 3, 10, custln) : custrec0.email0 = "brown@example.com" : saveone("Anamedata.bw3", 0, 3, 10, custln)
+            pinSetup0.EmailSMTP0 = "127.0.0.1:" & port : pinSetup0.EmailAdd0 = "shop@example.com" : pinSetup0.useOutlook0 = "0"
+            p.resetpos() : p.selectCustomer(3) : p.addEntry("HAM")
+            Assert.True(p.paySale("account", 0D))
+            Directory.CreateDirectory("company1/documents/computer1")
+            Threading.Thread.Sleep(1500)
+            loadInvoice("A", 1) : doctype = 0
+            answerYes = True
+            p.emailInvType()
+            loadone("Ainvtop.iv3", 0, 1, 20, IvTopLn)
+            Assert.Equal("2", IvTopRec0.sentEmail0)
+            Dim msg As String = File.ReadAllText(Directory.GetFiles(dir & "/mail/new")(0))
+            Assert.Contains("brown@example.com", msg)
+            Assert.Contains(".PDF", msg)
+            Assert.True(File.Exists(Directory.GetFiles("company1/documents/computer1", "*.PDF")(0)))
+        Finally
+            smtp.Kill()
+        End Try
     End Sub
 End Class
