@@ -13,7 +13,7 @@ Partial Public Class employForm
         End If
         ' The handler is set after the letterhead, so errors while drawing the letterhead are not
         ' caught here. Any later error abandons the rest of the slip.
-        'On Error GoTo lineToGo
+        On Error GoTo lineToGo
         If exportboxs = 1 Or CompSetup0.noprintBoxs0 = "0" Then
             PrintlongformBoxs(e)
         End If
