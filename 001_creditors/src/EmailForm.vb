@@ -96,7 +96,7 @@ Public Class EmailForm
                                   Optional ByVal [to] As String = "", Optional ByVal cc As String = "", Optional ByVal subject As String = "",
                                   Optional ByVal attachments() As String = Nothing) As EmailModError
         Try
-            If Trim(from) = "" Then Return EmailModError.NoRecipient
+            If Trim(from) = "" Then Rub = "From address" : Return EmailModError.NoRecipient
             Dim mail As New MailMessage()
             mail.From = New MailAddress(Trim(from))
             Dim sent As New System.Collections.Generic.List(Of String)
@@ -109,11 +109,11 @@ Public Class EmailForm
                     sent.Add(LCase(Trim(a)))
                 End If
             Next
-            If sent.Count = 0 Then Return EmailModError.NoRecipient
+            If sent.Count = 0 Then Rub = "To address" : Return EmailModError.NoRecipient
             If attachments IsNot Nothing Then
                 For Each f As String In attachments
                     If f Is Nothing OrElse Trim(f) = "" Then Continue For
-                    If Not IO.File.Exists(Trim(f)) Then Return EmailModError.AttachmentMissing
+                    If Not IO.File.Exists(Trim(f)) Then Rub = "attachment " & Trim(f) : Return EmailModError.AttachmentMissing
                     mail.Attachments.Add(New Attachment(Trim(f)))
                 Next
             End If
@@ -149,7 +149,7 @@ Public Class EmailForm
             mail.Dispose()
             Return EmailModError.None
         Catch ex As Exception
-            Return EmailModError.SendFailed
+            Rub = "email settings (" & host & "): " & ex.Message : Return EmailModError.SendFailed
         Finally
             mailSent = True
         End Try

@@ -1132,7 +1132,7 @@ Module creditorModule
         Dim sw As New Stopwatch
         keyrept = 1
         list.Focus()
-        My.Computer.Keyboard.SendKeys(keystr, True)
+        SendListKey(keystr, list)
         sw.Start()
         Do While sw.Elapsed.Milliseconds < 500
             Application.DoEvents()
@@ -1141,7 +1141,7 @@ Module creditorModule
         sw.Reset()
         Application.DoEvents()
         Do While keyrept <> 0
-            My.Computer.Keyboard.SendKeys(keystr, True)
+            SendListKey(keystr, list)
             ' This empty loop is the only pause between repeats.
             For index = 1 To 20000000
 
@@ -1150,6 +1150,29 @@ Module creditorModule
             list.Focus()
         Loop
         If Not timer1 Is Nothing Then timer1.Enabled = True
+    End Sub
+    ''' <summary>
+    ''' Sends keystr to the list. Mono's SendKeys does not reach it, so on Linux the key's move is made
+    ''' on the list itself: the focused row for UP, DOWN, PGUP and PGDN (LEFT and RIGHT do nothing).
+    ''' </summary>
+    Private Sub SendListKey(ByVal keystr As String, ByVal list As ListView)
+        If Environment.OSVersion.Platform <> PlatformID.Unix Then My.Computer.Keyboard.SendKeys(keystr, True) : Exit Sub
+        If list.Items.Count = 0 Then Exit Sub
+        Dim n As Integer = 0
+        If list.FocusedItem IsNot Nothing Then n = list.FocusedItem.Index
+        Dim page As Integer = Math.Max(1, list.ClientSize.Height \ Math.Max(1, list.GetItemRect(0).Height) - 1)
+        Select Case keystr
+            Case "{UP}" : n -= 1
+            Case "{DOWN}" : n += 1
+            Case "{PGUP}" : n -= page
+            Case "{PGDN}" : n += page
+            Case Else : Exit Sub
+        End Select
+        n = Math.Max(0, Math.Min(list.Items.Count - 1, n))
+        list.SelectedIndices.Clear()
+        list.Items(n).Focused = True
+        list.Items(n).Selected = True
+        list.EnsureVisible(n)
     End Sub
     ''' <summary>
     ''' Dials number on a Hayes-style modem and hangs up after OK is clicked. Any error jumps to

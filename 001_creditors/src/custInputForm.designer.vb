@@ -1582,7 +1582,7 @@ Partial Class custInputForm
         Me.helpbox.TextAlign = System.Drawing.ContentAlignment.TopCenter
         'custInputForm
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(836, 623)
         Me.ControlBox = False
         Me.Controls.Add(Me.mainpanel)

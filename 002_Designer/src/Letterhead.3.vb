@@ -265,6 +265,8 @@ Partial Public Class Letterhead
         CursorLabelX.Text = Format(e.X / 3.94, "0.0")
         CursorLabelY.Text = Format(e.Y / 3.94, "0.0")
         If MouseIsDown Then
+            ' Mono can lose the button release of a disabled item; a move with no button down ends the drag.
+            If e.Button = Windows.Forms.MouseButtons.None Then DisplayPanel_MouseUp(DisplayPanel, Nothing) : Exit Sub
             If SelectedObject.Equals(logoResizeLabel) Then
                 ' PAY2PIC, PAY2TEXT and PAY3PIC act here as plain pixel margins (14, 10 and 15),
                 ' not record indexes. Example: Top 20, grabbed at offset_y 5, pointer at Y 150
@@ -366,6 +368,7 @@ Partial Public Class Letterhead
         If e.KeyCode = Keys.F1 Then
             NameBox.Focus()
             HelpBut_Click(HelpBut, Nothing)
+            e.Handled = True
         End If
         ' F9 to F12 toggle payment options 1 to 4, moving focus to that option's font button
         ' first.

@@ -390,7 +390,7 @@ Partial Public Class Letterhead
            "All Image Files (*.bmp *.jpg *.gif *.wmf *.ico)|*.bmp;*.gif;*.jpg;*.wmf;*.ico|" +
            "GIF (*.gif)|*.gif|JPG (*jpg)|*.jpg;*.jpeg|WMF (*.wmf)|*.wmf|" +
            "Icon (*.ico)|*.ico"
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         Me.BringToFront()
 
         origname = OpenFileDialog1.FileName

@@ -597,7 +597,6 @@ Partial Class Letterhead
         Me.Panel1.Controls.Add(Me.PrintBut)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.Panel1.Location = New System.Drawing.Point(0, 233)
-        Me.Panel1.MaximumSize = New System.Drawing.Size(787, 421)
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(779, 421)
         Me.Panel1.TabIndex = 70

@@ -115,12 +115,14 @@ Module DiaryModule
     Public dyln As Integer = 529
     Public alarmLn As Integer = 460
 
+    ' Every field blank: spaces, as an empty string would go to the file as nulls.
     Public Sub CleanDiaryRec(ByRef rec As diaryRec)
-        rec.Recnum0 = "" : rec.day0 = "" : rec.month0 = "" : rec.year0 = "" : rec.time0 = "" : rec.min0 = ""
-        rec.name0 = "" : rec.first0 = "" : rec.description0 = "" : rec.contact0 = "" : rec.address0 = ""
-        rec.city0 = "" : rec.postCode0 = "" : rec.phone0 = "" : rec.mob0 = "" : rec.todo0 = "" : rec.alarm0 = ""
-        rec.alarmtime0 = "" : rec.Alarmrec0 = "" : rec.custNo0 = "" : rec.custType0 = "" : rec.highlight0 = ""
-        rec.priority0 = "" : rec.todoDay0 = "" : rec.todoMonth0 = "" : rec.todoYear0 = "" : rec.LastInvNo0 = ""
+        rec.Recnum0 = Space(10) : rec.day0 = Space(2) : rec.month0 = Space(2) : rec.year0 = Space(4) : rec.time0 = Space(5)
+        rec.min0 = Space(5) : rec.name0 = Space(40) : rec.first0 = Space(15) : rec.description0 = Space(251)
+        rec.contact0 = Space(30) : rec.address0 = Space(50) : rec.city0 = Space(40) : rec.postCode0 = Space(8)
+        rec.phone0 = Space(14) : rec.mob0 = Space(14) : rec.todo0 = " " : rec.alarm0 = " " : rec.alarmtime0 = Space(5)
+        rec.Alarmrec0 = Space(10) : rec.custNo0 = Space(5) : rec.custType0 = " " : rec.highlight0 = " " : rec.priority0 = " "
+        rec.todoDay0 = Space(2) : rec.todoMonth0 = Space(2) : rec.todoYear0 = Space(4) : rec.LastInvNo0 = Space(6)
     End Sub
 
     ''' <summary>

@@ -10,7 +10,14 @@ Partial Public Class custForm
     Private diaryHeads() As String
     Private diaryRows As New List(Of String())
     Private diaryRowNext As Integer
-    Private ReadOnly diaryCols() As Integer = {0, 80, 200, 260, 430, 610}
+    Private ReadOnly diaryCols() As Integer = {0, 55, 140, 195, 340, 490}
+
+    ' Under Mono a picker that only hides itself (Me.Hide() while Modal) never returns from
+    ' ShowDialog; a DialogResult ends it as Windows does.
+    Protected Overrides Sub SetVisibleCore(ByVal value As Boolean)
+        MyBase.SetVisibleCore(value)
+        If Not value AndAlso Modal AndAlso DialogResult = DialogResult.None Then DialogResult = DialogResult.Cancel
+    End Sub
 
     ' The Diary sets PhModule.doctype; custForm's own doctype is the Phone's.
     Public Sub printtype()

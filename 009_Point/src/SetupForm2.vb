@@ -101,6 +101,7 @@ Partial Public Class setupform
         copys = Val(InputBox("How Many pages do you wish to print?", "Copies", "1"))
         If copys = 0 Then copys = 1
         doctype = 6
+        listForm.printtype(1)
 
     End Sub
 

@@ -167,7 +167,6 @@ Partial Class custForm
         Me.PhBox.Location = New System.Drawing.Point(35, 9)
         Me.PhBox.Size = New System.Drawing.Size(110, 20)
         Me.PhBox.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.PhBox.Text = "PhBox"
         Me.mobLabel.Name = "mobLabel"
         Me.mobLabel.AutoSize = True
         Me.mobLabel.BackColor = System.Drawing.Color.Transparent
@@ -200,7 +199,6 @@ Partial Class custForm
         Me.sparebox.Location = New System.Drawing.Point(568, 9)
         Me.sparebox.Size = New System.Drawing.Size(153, 20)
         Me.sparebox.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.sparebox.Text = "sparebox"
         Me.mobbox.Name = "mobbox"
         Me.mobbox.BackColor = System.Drawing.Color.AntiqueWhite
         Me.mobbox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -208,7 +206,6 @@ Partial Class custForm
         Me.mobbox.Location = New System.Drawing.Point(336, 9)
         Me.mobbox.Size = New System.Drawing.Size(110, 20)
         Me.mobbox.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.mobbox.Text = "mobbox"
         Me.totalPanel.Name = "totalPanel"
         Me.totalPanel.BackColor = System.Drawing.Color.Silver
         Me.totalPanel.Dock = System.Windows.Forms.DockStyle.Bottom
@@ -222,7 +219,6 @@ Partial Class custForm
         Me.codebox.Location = New System.Drawing.Point(847, 9)
         Me.codebox.Size = New System.Drawing.Size(153, 20)
         Me.codebox.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.codebox.Text = "codebox"
         Me.findPanel.Name = "findPanel"
         Me.findPanel.BackColor = System.Drawing.Color.LightGray
         Me.findPanel.Location = New System.Drawing.Point(276, 157)
@@ -248,7 +244,7 @@ Partial Class custForm
         Me.tmaxbut.ForeColor = System.Drawing.Color.White
         Me.tmaxbut.Location = New System.Drawing.Point(59, 0)
         Me.tmaxbut.Size = New System.Drawing.Size(28, 28)
-        Me.tmaxbut.Text = "tmax"
+        Me.tmaxbut.Text = "[]"
         Me.texitbut.Name = "texitbut"
         Me.texitbut.BackColor = System.Drawing.Color.Red
         Me.texitbut.Dock = System.Windows.Forms.DockStyle.Right
@@ -256,14 +252,14 @@ Partial Class custForm
         Me.texitbut.ForeColor = System.Drawing.Color.White
         Me.texitbut.Location = New System.Drawing.Point(87, 0)
         Me.texitbut.Size = New System.Drawing.Size(28, 28)
-        Me.texitbut.Text = "    X"
+        Me.texitbut.Text = "X"
         Me.Tminbut.Name = "Tminbut"
         Me.Tminbut.BackColor = System.Drawing.Color.Blue
         Me.Tminbut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Tminbut.ForeColor = System.Drawing.Color.White
         Me.Tminbut.Location = New System.Drawing.Point(31, 0)
         Me.Tminbut.Size = New System.Drawing.Size(28, 28)
-        Me.Tminbut.Text = "Tmin"
+        Me.Tminbut.Text = "_"
         Me.topbutpanel.Name = "topbutpanel"
         Me.topbutpanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.topbutpanel.Location = New System.Drawing.Point(887, 7)
@@ -274,7 +270,7 @@ Partial Class custForm
         Me.helpBut.ForeColor = System.Drawing.Color.White
         Me.helpBut.Location = New System.Drawing.Point(3, 0)
         Me.helpBut.Size = New System.Drawing.Size(28, 28)
-        Me.helpBut.Text = "help"
+        Me.helpBut.Text = "?"
         Me.helpbox.Name = "helpbox"
         Me.helpbox.BackColor = System.Drawing.Color.Transparent
         Me.helpbox.ForeColor = System.Drawing.Color.Indigo
@@ -286,36 +282,36 @@ Partial Class custForm
         Me.Selectbut.BackColor = System.Drawing.Color.Transparent
         Me.Selectbut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Selectbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.Selectbut.Location = New System.Drawing.Point(84, 6)
-        Me.Selectbut.Size = New System.Drawing.Size(72, 68)
+        Me.Selectbut.Location = New System.Drawing.Point(80, 4)
+        Me.Selectbut.Size = New System.Drawing.Size(70, 44)
         Me.Selectbut.Text = "&Select"
         Me.changebut.Name = "changebut"
         Me.changebut.BackColor = System.Drawing.Color.LightGray
         Me.changebut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.changebut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.changebut.Location = New System.Drawing.Point(148, 6)
-        Me.changebut.Size = New System.Drawing.Size(68, 68)
+        Me.changebut.Location = New System.Drawing.Point(228, 4)
+        Me.changebut.Size = New System.Drawing.Size(70, 44)
         Me.changebut.Text = "&Change"
         Me.deletebut.Name = "deletebut"
         Me.deletebut.BackColor = System.Drawing.Color.LightGray
         Me.deletebut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.deletebut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.deletebut.Location = New System.Drawing.Point(219, 6)
-        Me.deletebut.Size = New System.Drawing.Size(68, 68)
+        Me.deletebut.Location = New System.Drawing.Point(302, 4)
+        Me.deletebut.Size = New System.Drawing.Size(70, 44)
         Me.deletebut.Text = "&Delete"
         Me.addbut.Name = "addbut"
         Me.addbut.BackColor = System.Drawing.Color.LightGray
         Me.addbut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.addbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.addbut.Location = New System.Drawing.Point(77, 6)
-        Me.addbut.Size = New System.Drawing.Size(68, 68)
+        Me.addbut.Location = New System.Drawing.Point(154, 4)
+        Me.addbut.Size = New System.Drawing.Size(70, 44)
         Me.addbut.Text = "&Add"
         Me.exitbut.Name = "exitbut"
         Me.exitbut.BackColor = System.Drawing.Color.LightGray
         Me.exitbut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.exitbut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.exitbut.Location = New System.Drawing.Point(6, 6)
-        Me.exitbut.Size = New System.Drawing.Size(68, 68)
+        Me.exitbut.Location = New System.Drawing.Point(6, 4)
+        Me.exitbut.Size = New System.Drawing.Size(70, 44)
         Me.exitbut.Text = "E&xit"
         Me.listPanel.Name = "listPanel"
         Me.listPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(241, Byte), Integer), CType(CType(221, Byte), Integer), CType(CType(158, Byte), Integer))
@@ -327,19 +323,19 @@ Partial Class custForm
         Me.findBut.BackColor = System.Drawing.Color.LightGray
         Me.findBut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.findBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.findBut.Location = New System.Drawing.Point(290, 6)
-        Me.findBut.Size = New System.Drawing.Size(68, 68)
+        Me.findBut.Location = New System.Drawing.Point(376, 4)
+        Me.findBut.Size = New System.Drawing.Size(70, 44)
         Me.findBut.Text = "&Find"
         Me.upbut.Name = "upbut"
-        Me.upbut.Location = New System.Drawing.Point(4, 740)
-        Me.upbut.Size = New System.Drawing.Size(90, 24)
+        Me.upbut.Location = New System.Drawing.Point(850, 138)
+        Me.upbut.Size = New System.Drawing.Size(90, 20)
         Me.upbut.Text = "up"
         Me.printBut.Name = "printBut"
         Me.printBut.BackColor = System.Drawing.Color.LightGray
         Me.printBut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.printBut.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.printBut.Location = New System.Drawing.Point(432, 6)
-        Me.printBut.Size = New System.Drawing.Size(68, 68)
+        Me.printBut.Location = New System.Drawing.Point(450, 4)
+        Me.printBut.Size = New System.Drawing.Size(70, 44)
         Me.printBut.Text = "&Print List"
         Me.botpanel.Name = "botpanel"
         Me.botpanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
@@ -362,7 +358,6 @@ Partial Class custForm
         Me.FaxBox.Location = New System.Drawing.Point(183, 9)
         Me.FaxBox.Size = New System.Drawing.Size(110, 20)
         Me.FaxBox.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        Me.FaxBox.Text = "FaxBox"
         Me.findLabel.Name = "findLabel"
         Me.findLabel.BackColor = System.Drawing.Color.Lavender
         Me.findLabel.ForeColor = System.Drawing.Color.Indigo
@@ -556,10 +551,11 @@ Partial Class custForm
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(84, 400)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Left
+        Me.Panel1.Visible = False
         Me.Panel1.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.toplabel.Name = "toplabel"
         Me.toplabel.BackColor = System.Drawing.Color.Transparent
-        Me.toplabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.toplabel.Dock = System.Windows.Forms.DockStyle.Top
         Me.toplabel.Font = New System.Drawing.Font("Arial Narrow", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.toplabel.ForeColor = System.Drawing.Color.Indigo
         Me.toplabel.Location = New System.Drawing.Point(0, 0)
@@ -567,215 +563,215 @@ Partial Class custForm
         Me.toplabel.Text = "List Screen"
         Me.toplabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.ClearKey.Name = "ClearKey"
-        Me.ClearKey.Location = New System.Drawing.Point(98, 740)
-        Me.ClearKey.Size = New System.Drawing.Size(90, 24)
-        Me.ClearKey.Text = "ClearKey"
+        Me.ClearKey.Location = New System.Drawing.Point(662, 138)
+        Me.ClearKey.Size = New System.Drawing.Size(90, 20)
+        Me.ClearKey.Text = "Clear"
         Me.RightKey.Name = "RightKey"
-        Me.RightKey.Location = New System.Drawing.Point(192, 740)
-        Me.RightKey.Size = New System.Drawing.Size(90, 24)
-        Me.RightKey.Text = "RightKey"
+        Me.RightKey.Location = New System.Drawing.Point(380, 138)
+        Me.RightKey.Size = New System.Drawing.Size(90, 20)
+        Me.RightKey.Text = ">"
         Me.LeftKey.Name = "LeftKey"
-        Me.LeftKey.Location = New System.Drawing.Point(286, 740)
-        Me.LeftKey.Size = New System.Drawing.Size(90, 24)
-        Me.LeftKey.Text = "LeftKey"
+        Me.LeftKey.Location = New System.Drawing.Point(286, 138)
+        Me.LeftKey.Size = New System.Drawing.Size(90, 20)
+        Me.LeftKey.Text = "<"
         Me.DelKey.Name = "DelKey"
-        Me.DelKey.Location = New System.Drawing.Point(380, 740)
-        Me.DelKey.Size = New System.Drawing.Size(90, 24)
-        Me.DelKey.Text = "DelKey"
+        Me.DelKey.Location = New System.Drawing.Point(474, 138)
+        Me.DelKey.Size = New System.Drawing.Size(90, 20)
+        Me.DelKey.Text = "Del"
         Me.enterKey.Name = "enterKey"
-        Me.enterKey.Location = New System.Drawing.Point(474, 740)
-        Me.enterKey.Size = New System.Drawing.Size(90, 24)
-        Me.enterKey.Text = "enterKey"
+        Me.enterKey.Location = New System.Drawing.Point(756, 138)
+        Me.enterKey.Size = New System.Drawing.Size(90, 20)
+        Me.enterKey.Text = "Enter"
         Me.Label62.Name = "Label62"
-        Me.Label62.Location = New System.Drawing.Point(568, 740)
-        Me.Label62.Size = New System.Drawing.Size(90, 24)
-        Me.Label62.Text = "Label62"
+        Me.Label62.Location = New System.Drawing.Point(850, 117)
+        Me.Label62.Size = New System.Drawing.Size(90, 20)
+        Me.Label62.Text = "&"
         Me.Spacekey.Name = "Spacekey"
-        Me.Spacekey.Location = New System.Drawing.Point(662, 740)
-        Me.Spacekey.Size = New System.Drawing.Size(90, 24)
-        Me.Spacekey.Text = "Spacekey"
+        Me.Spacekey.Location = New System.Drawing.Point(98, 138)
+        Me.Spacekey.Size = New System.Drawing.Size(90, 20)
+        Me.Spacekey.Text = "Space"
         Me.key11.Name = "key11"
-        Me.key11.Location = New System.Drawing.Point(756, 740)
-        Me.key11.Size = New System.Drawing.Size(90, 24)
-        Me.key11.Text = "key11"
+        Me.key11.Location = New System.Drawing.Point(662, 96)
+        Me.key11.Size = New System.Drawing.Size(90, 20)
+        Me.key11.Text = "K"
         Me.key12.Name = "key12"
-        Me.key12.Location = New System.Drawing.Point(850, 740)
-        Me.key12.Size = New System.Drawing.Size(90, 24)
-        Me.key12.Text = "key12"
+        Me.key12.Location = New System.Drawing.Point(756, 96)
+        Me.key12.Size = New System.Drawing.Size(90, 20)
+        Me.key12.Text = "L"
         Me.Label57.Name = "Label57"
-        Me.Label57.Location = New System.Drawing.Point(4, 768)
-        Me.Label57.Size = New System.Drawing.Size(90, 24)
-        Me.Label57.Text = "Label57"
+        Me.Label57.Location = New System.Drawing.Point(850, 96)
+        Me.Label57.Size = New System.Drawing.Size(90, 20)
+        Me.Label57.Text = "@"
         Me.key13.Name = "key13"
-        Me.key13.Location = New System.Drawing.Point(98, 768)
-        Me.key13.Size = New System.Drawing.Size(90, 24)
-        Me.key13.Text = "key13"
+        Me.key13.Location = New System.Drawing.Point(568, 117)
+        Me.key13.Size = New System.Drawing.Size(90, 20)
+        Me.key13.Text = "M"
         Me.Label54.Name = "Label54"
-        Me.Label54.Location = New System.Drawing.Point(192, 768)
-        Me.Label54.Size = New System.Drawing.Size(90, 24)
-        Me.Label54.Text = "Label54"
+        Me.Label54.Location = New System.Drawing.Point(662, 117)
+        Me.Label54.Size = New System.Drawing.Size(90, 20)
+        Me.Label54.Text = "-"
         Me.key16.Name = "key16"
-        Me.key16.Location = New System.Drawing.Point(286, 768)
-        Me.key16.Size = New System.Drawing.Size(90, 24)
-        Me.key16.Text = "key16"
+        Me.key16.Location = New System.Drawing.Point(850, 75)
+        Me.key16.Size = New System.Drawing.Size(90, 20)
+        Me.key16.Text = "P"
         Me.key15.Name = "key15"
-        Me.key15.Location = New System.Drawing.Point(380, 768)
-        Me.key15.Size = New System.Drawing.Size(90, 24)
-        Me.key15.Text = "key15"
+        Me.key15.Location = New System.Drawing.Point(756, 75)
+        Me.key15.Size = New System.Drawing.Size(90, 20)
+        Me.key15.Text = "O"
         Me.key14.Name = "key14"
-        Me.key14.Location = New System.Drawing.Point(474, 768)
-        Me.key14.Size = New System.Drawing.Size(90, 24)
-        Me.key14.Text = "key14"
+        Me.key14.Location = New System.Drawing.Point(474, 117)
+        Me.key14.Size = New System.Drawing.Size(90, 20)
+        Me.key14.Text = "N"
         Me.key10.Name = "key10"
-        Me.key10.Location = New System.Drawing.Point(568, 768)
-        Me.key10.Size = New System.Drawing.Size(90, 24)
-        Me.key10.Text = "key10"
+        Me.key10.Location = New System.Drawing.Point(568, 96)
+        Me.key10.Size = New System.Drawing.Size(90, 20)
+        Me.key10.Text = "J"
         Me.key9.Name = "key9"
-        Me.key9.Location = New System.Drawing.Point(662, 768)
-        Me.key9.Size = New System.Drawing.Size(90, 24)
-        Me.key9.Text = "key9"
+        Me.key9.Location = New System.Drawing.Point(662, 75)
+        Me.key9.Size = New System.Drawing.Size(90, 20)
+        Me.key9.Text = "I"
         Me.key2.Name = "key2"
-        Me.key2.Location = New System.Drawing.Point(756, 768)
-        Me.key2.Size = New System.Drawing.Size(90, 24)
-        Me.key2.Text = "key2"
+        Me.key2.Location = New System.Drawing.Point(380, 117)
+        Me.key2.Size = New System.Drawing.Size(90, 20)
+        Me.key2.Text = "B"
         Me.key22.Name = "key22"
-        Me.key22.Location = New System.Drawing.Point(850, 768)
-        Me.key22.Size = New System.Drawing.Size(90, 24)
-        Me.key22.Text = "key22"
+        Me.key22.Location = New System.Drawing.Point(286, 117)
+        Me.key22.Size = New System.Drawing.Size(90, 20)
+        Me.key22.Text = "V"
         Me.key3.Name = "key3"
-        Me.key3.Location = New System.Drawing.Point(4, 796)
-        Me.key3.Size = New System.Drawing.Size(90, 24)
-        Me.key3.Text = "key3"
+        Me.key3.Location = New System.Drawing.Point(192, 117)
+        Me.key3.Size = New System.Drawing.Size(90, 20)
+        Me.key3.Text = "C"
         Me.key24.Name = "key24"
-        Me.key24.Location = New System.Drawing.Point(98, 796)
-        Me.key24.Size = New System.Drawing.Size(90, 24)
-        Me.key24.Text = "key24"
+        Me.key24.Location = New System.Drawing.Point(98, 117)
+        Me.key24.Size = New System.Drawing.Size(90, 20)
+        Me.key24.Text = "X"
         Me.key26.Name = "key26"
-        Me.key26.Location = New System.Drawing.Point(192, 796)
-        Me.key26.Size = New System.Drawing.Size(90, 24)
-        Me.key26.Text = "key26"
+        Me.key26.Location = New System.Drawing.Point(4, 117)
+        Me.key26.Size = New System.Drawing.Size(90, 20)
+        Me.key26.Text = "Z"
         Me.key21.Name = "key21"
-        Me.key21.Location = New System.Drawing.Point(286, 796)
-        Me.key21.Size = New System.Drawing.Size(90, 24)
-        Me.key21.Text = "key21"
+        Me.key21.Location = New System.Drawing.Point(568, 75)
+        Me.key21.Size = New System.Drawing.Size(90, 20)
+        Me.key21.Text = "U"
         Me.key8.Name = "key8"
-        Me.key8.Location = New System.Drawing.Point(380, 796)
-        Me.key8.Size = New System.Drawing.Size(90, 24)
-        Me.key8.Text = "key8"
+        Me.key8.Location = New System.Drawing.Point(474, 96)
+        Me.key8.Size = New System.Drawing.Size(90, 20)
+        Me.key8.Text = "H"
         Me.key25.Name = "key25"
-        Me.key25.Location = New System.Drawing.Point(474, 796)
-        Me.key25.Size = New System.Drawing.Size(90, 24)
-        Me.key25.Text = "key25"
+        Me.key25.Location = New System.Drawing.Point(474, 75)
+        Me.key25.Size = New System.Drawing.Size(90, 20)
+        Me.key25.Text = "Y"
         Me.key7.Name = "key7"
-        Me.key7.Location = New System.Drawing.Point(568, 796)
-        Me.key7.Size = New System.Drawing.Size(90, 24)
-        Me.key7.Text = "key7"
+        Me.key7.Location = New System.Drawing.Point(380, 96)
+        Me.key7.Size = New System.Drawing.Size(90, 20)
+        Me.key7.Text = "G"
         Me.key20.Name = "key20"
-        Me.key20.Location = New System.Drawing.Point(662, 796)
-        Me.key20.Size = New System.Drawing.Size(90, 24)
-        Me.key20.Text = "key20"
+        Me.key20.Location = New System.Drawing.Point(380, 75)
+        Me.key20.Size = New System.Drawing.Size(90, 20)
+        Me.key20.Text = "T"
         Me.key6.Name = "key6"
-        Me.key6.Location = New System.Drawing.Point(756, 796)
-        Me.key6.Size = New System.Drawing.Size(90, 24)
-        Me.key6.Text = "key6"
+        Me.key6.Location = New System.Drawing.Point(286, 96)
+        Me.key6.Size = New System.Drawing.Size(90, 20)
+        Me.key6.Text = "F"
         Me.key4.Name = "key4"
-        Me.key4.Location = New System.Drawing.Point(850, 796)
-        Me.key4.Size = New System.Drawing.Size(90, 24)
-        Me.key4.Text = "key4"
+        Me.key4.Location = New System.Drawing.Point(192, 96)
+        Me.key4.Size = New System.Drawing.Size(90, 20)
+        Me.key4.Text = "D"
         Me.key19.Name = "key19"
-        Me.key19.Location = New System.Drawing.Point(4, 824)
-        Me.key19.Size = New System.Drawing.Size(90, 24)
-        Me.key19.Text = "key19"
+        Me.key19.Location = New System.Drawing.Point(98, 96)
+        Me.key19.Size = New System.Drawing.Size(90, 20)
+        Me.key19.Text = "S"
         Me.key18.Name = "key18"
-        Me.key18.Location = New System.Drawing.Point(98, 824)
-        Me.key18.Size = New System.Drawing.Size(90, 24)
-        Me.key18.Text = "key18"
+        Me.key18.Location = New System.Drawing.Point(286, 75)
+        Me.key18.Size = New System.Drawing.Size(90, 20)
+        Me.key18.Text = "R"
         Me.Label23.Name = "Label23"
         Me.Label23.Location = New System.Drawing.Point(220, 34)
         Me.Label23.Size = New System.Drawing.Size(120, 20)
         Me.Label23.Text = "Points per $"
         Me.Label23.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.key1.Name = "key1"
-        Me.key1.Location = New System.Drawing.Point(192, 824)
-        Me.key1.Size = New System.Drawing.Size(90, 24)
-        Me.key1.Text = "key1"
+        Me.key1.Location = New System.Drawing.Point(4, 96)
+        Me.key1.Size = New System.Drawing.Size(90, 20)
+        Me.key1.Text = "A"
         Me.Spacekey1.Name = "Spacekey1"
-        Me.Spacekey1.Location = New System.Drawing.Point(286, 824)
-        Me.Spacekey1.Size = New System.Drawing.Size(90, 24)
-        Me.Spacekey1.Text = "Spacekey1"
+        Me.Spacekey1.Location = New System.Drawing.Point(192, 138)
+        Me.Spacekey1.Size = New System.Drawing.Size(90, 20)
+        Me.Spacekey1.Text = "Space"
         Me.key5.Name = "key5"
-        Me.key5.Location = New System.Drawing.Point(380, 824)
-        Me.key5.Size = New System.Drawing.Size(90, 24)
-        Me.key5.Text = "key5"
+        Me.key5.Location = New System.Drawing.Point(192, 75)
+        Me.key5.Size = New System.Drawing.Size(90, 20)
+        Me.key5.Text = "E"
         Me.key17.Name = "key17"
-        Me.key17.Location = New System.Drawing.Point(474, 824)
-        Me.key17.Size = New System.Drawing.Size(90, 24)
-        Me.key17.Text = "key17"
+        Me.key17.Location = New System.Drawing.Point(4, 75)
+        Me.key17.Size = New System.Drawing.Size(90, 20)
+        Me.key17.Text = "Q"
         Me.key23.Name = "key23"
-        Me.key23.Location = New System.Drawing.Point(568, 824)
-        Me.key23.Size = New System.Drawing.Size(90, 24)
-        Me.key23.Text = "key23"
+        Me.key23.Location = New System.Drawing.Point(98, 75)
+        Me.key23.Size = New System.Drawing.Size(90, 20)
+        Me.key23.Text = "W"
         Me.capskey.Name = "capskey"
-        Me.capskey.Location = New System.Drawing.Point(662, 824)
-        Me.capskey.Size = New System.Drawing.Size(90, 24)
-        Me.capskey.Text = "capskey"
+        Me.capskey.Location = New System.Drawing.Point(4, 138)
+        Me.capskey.Size = New System.Drawing.Size(90, 20)
+        Me.capskey.Text = "Caps"
         Me.Nkey3.Name = "Nkey3"
-        Me.Nkey3.Location = New System.Drawing.Point(756, 824)
-        Me.Nkey3.Size = New System.Drawing.Size(90, 24)
-        Me.Nkey3.Text = "Nkey3"
+        Me.Nkey3.Location = New System.Drawing.Point(192, 54)
+        Me.Nkey3.Size = New System.Drawing.Size(90, 20)
+        Me.Nkey3.Text = "3"
         Me.Nkey2.Name = "Nkey2"
-        Me.Nkey2.Location = New System.Drawing.Point(850, 824)
-        Me.Nkey2.Size = New System.Drawing.Size(90, 24)
-        Me.Nkey2.Text = "Nkey2"
+        Me.Nkey2.Location = New System.Drawing.Point(98, 54)
+        Me.Nkey2.Size = New System.Drawing.Size(90, 20)
+        Me.Nkey2.Text = "2"
         Me.Nkey1.Name = "Nkey1"
-        Me.Nkey1.Location = New System.Drawing.Point(4, 852)
-        Me.Nkey1.Size = New System.Drawing.Size(90, 24)
-        Me.Nkey1.Text = "Nkey1"
+        Me.Nkey1.Location = New System.Drawing.Point(4, 54)
+        Me.Nkey1.Size = New System.Drawing.Size(90, 20)
+        Me.Nkey1.Text = "1"
         Me.Nkey6.Name = "Nkey6"
-        Me.Nkey6.Location = New System.Drawing.Point(98, 852)
-        Me.Nkey6.Size = New System.Drawing.Size(90, 24)
-        Me.Nkey6.Text = "Nkey6"
+        Me.Nkey6.Location = New System.Drawing.Point(474, 54)
+        Me.Nkey6.Size = New System.Drawing.Size(90, 20)
+        Me.Nkey6.Text = "6"
         Me.Nkey5.Name = "Nkey5"
-        Me.Nkey5.Location = New System.Drawing.Point(192, 852)
-        Me.Nkey5.Size = New System.Drawing.Size(90, 24)
-        Me.Nkey5.Text = "Nkey5"
+        Me.Nkey5.Location = New System.Drawing.Point(380, 54)
+        Me.Nkey5.Size = New System.Drawing.Size(90, 20)
+        Me.Nkey5.Text = "5"
         Me.Nkey4.Name = "Nkey4"
-        Me.Nkey4.Location = New System.Drawing.Point(286, 852)
-        Me.Nkey4.Size = New System.Drawing.Size(90, 24)
-        Me.Nkey4.Text = "Nkey4"
+        Me.Nkey4.Location = New System.Drawing.Point(286, 54)
+        Me.Nkey4.Size = New System.Drawing.Size(90, 20)
+        Me.Nkey4.Text = "4"
         Me.Nkey9.Name = "Nkey9"
-        Me.Nkey9.Location = New System.Drawing.Point(380, 852)
-        Me.Nkey9.Size = New System.Drawing.Size(90, 24)
-        Me.Nkey9.Text = "Nkey9"
+        Me.Nkey9.Location = New System.Drawing.Point(756, 54)
+        Me.Nkey9.Size = New System.Drawing.Size(90, 20)
+        Me.Nkey9.Text = "9"
         Me.Nkey8.Name = "Nkey8"
-        Me.Nkey8.Location = New System.Drawing.Point(474, 852)
-        Me.Nkey8.Size = New System.Drawing.Size(90, 24)
-        Me.Nkey8.Text = "Nkey8"
+        Me.Nkey8.Location = New System.Drawing.Point(662, 54)
+        Me.Nkey8.Size = New System.Drawing.Size(90, 20)
+        Me.Nkey8.Text = "8"
         Me.Nkey7.Name = "Nkey7"
-        Me.Nkey7.Location = New System.Drawing.Point(568, 852)
-        Me.Nkey7.Size = New System.Drawing.Size(90, 24)
-        Me.Nkey7.Text = "Nkey7"
+        Me.Nkey7.Location = New System.Drawing.Point(568, 54)
+        Me.Nkey7.Size = New System.Drawing.Size(90, 20)
+        Me.Nkey7.Text = "7"
         Me.backkey.Name = "backkey"
-        Me.backkey.Location = New System.Drawing.Point(662, 852)
-        Me.backkey.Size = New System.Drawing.Size(90, 24)
-        Me.backkey.Text = "backkey"
+        Me.backkey.Location = New System.Drawing.Point(568, 138)
+        Me.backkey.Size = New System.Drawing.Size(90, 20)
+        Me.backkey.Text = "Back"
         Me.Label56.Name = "Label56"
-        Me.Label56.Location = New System.Drawing.Point(756, 852)
-        Me.Label56.Size = New System.Drawing.Size(90, 24)
-        Me.Label56.Text = "Label56"
+        Me.Label56.Location = New System.Drawing.Point(756, 117)
+        Me.Label56.Size = New System.Drawing.Size(90, 20)
+        Me.Label56.Text = "."
         Me.Nkey0.Name = "Nkey0"
-        Me.Nkey0.Location = New System.Drawing.Point(850, 852)
-        Me.Nkey0.Size = New System.Drawing.Size(90, 24)
-        Me.Nkey0.Text = "Nkey0"
+        Me.Nkey0.Location = New System.Drawing.Point(850, 54)
+        Me.Nkey0.Size = New System.Drawing.Size(90, 20)
+        Me.Nkey0.Text = "0"
         Me.butPanel.Name = "butPanel"
-        Me.butPanel.Location = New System.Drawing.Point(4, 880)
-        Me.butPanel.Size = New System.Drawing.Size(90, 24)
+        Me.butPanel.Location = New System.Drawing.Point(4, 159)
+        Me.butPanel.Size = New System.Drawing.Size(90, 20)
         Me.hiddenTextBox.Name = "hiddenTextBox"
-        Me.hiddenTextBox.Location = New System.Drawing.Point(98, 880)
-        Me.hiddenTextBox.Size = New System.Drawing.Size(90, 24)
+        Me.hiddenTextBox.Location = New System.Drawing.Point(98, 159)
+        Me.hiddenTextBox.Size = New System.Drawing.Size(90, 20)
         Me.KeyBdBut.Name = "KeyBdBut"
-        Me.KeyBdBut.Location = New System.Drawing.Point(192, 880)
-        Me.KeyBdBut.Size = New System.Drawing.Size(90, 24)
+        Me.KeyBdBut.Location = New System.Drawing.Point(524, 4)
+        Me.KeyBdBut.Size = New System.Drawing.Size(90, 44)
         Me.KeyBdBut.Text = "KeyBd"
         Me.finduntickBut.Name = "finduntickBut"
         Me.finduntickBut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -838,11 +834,11 @@ Partial Class custForm
         Me.recentBut.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.recentBut.ForeColor = System.Drawing.Color.Navy
         Me.recentBut.Location = New System.Drawing.Point(163, 5)
-        Me.recentBut.Size = New System.Drawing.Size(35, 32)
+        Me.recentBut.Size = New System.Drawing.Size(60, 32)
         Me.recentBut.Text = "recent"
         Me.recentList.Name = "recentList"
         Me.recentList.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.recentList.Location = New System.Drawing.Point(163, 10)
+        Me.recentList.Location = New System.Drawing.Point(225, 10)
         Me.recentList.Size = New System.Drawing.Size(20, 23)
         Me.refreshBut.Name = "refreshBut"
         Me.refreshBut.BackColor = System.Drawing.Color.Transparent
@@ -903,7 +899,7 @@ Partial Class custForm
         Me.listPanel.Controls.Add(Me.exitbut)
         Me.Controls.Add(Me.listPanel)
         Me.listPanel.Controls.Add(Me.findBut)
-        Me.Controls.Add(Me.upbut)
+        Me.listPanel.Controls.Add(Me.upbut)
         Me.listPanel.Controls.Add(Me.printBut)
         Me.Controls.Add(Me.botpanel)
         Me.totalPanel.Controls.Add(Me.FaxLabel)
@@ -937,59 +933,59 @@ Partial Class custForm
         Me.findPanel.Controls.Add(Me.SubFindBut)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.toplabel)
-        Me.Controls.Add(Me.ClearKey)
-        Me.Controls.Add(Me.RightKey)
-        Me.Controls.Add(Me.LeftKey)
-        Me.Controls.Add(Me.DelKey)
-        Me.Controls.Add(Me.enterKey)
-        Me.Controls.Add(Me.Label62)
-        Me.Controls.Add(Me.Spacekey)
-        Me.Controls.Add(Me.key11)
-        Me.Controls.Add(Me.key12)
-        Me.Controls.Add(Me.Label57)
-        Me.Controls.Add(Me.key13)
-        Me.Controls.Add(Me.Label54)
-        Me.Controls.Add(Me.key16)
-        Me.Controls.Add(Me.key15)
-        Me.Controls.Add(Me.key14)
-        Me.Controls.Add(Me.key10)
-        Me.Controls.Add(Me.key9)
-        Me.Controls.Add(Me.key2)
-        Me.Controls.Add(Me.key22)
-        Me.Controls.Add(Me.key3)
-        Me.Controls.Add(Me.key24)
-        Me.Controls.Add(Me.key26)
-        Me.Controls.Add(Me.key21)
-        Me.Controls.Add(Me.key8)
-        Me.Controls.Add(Me.key25)
-        Me.Controls.Add(Me.key7)
-        Me.Controls.Add(Me.key20)
-        Me.Controls.Add(Me.key6)
-        Me.Controls.Add(Me.key4)
-        Me.Controls.Add(Me.key19)
-        Me.Controls.Add(Me.key18)
+        Me.listPanel.Controls.Add(Me.ClearKey)
+        Me.listPanel.Controls.Add(Me.RightKey)
+        Me.listPanel.Controls.Add(Me.LeftKey)
+        Me.listPanel.Controls.Add(Me.DelKey)
+        Me.listPanel.Controls.Add(Me.enterKey)
+        Me.listPanel.Controls.Add(Me.Label62)
+        Me.listPanel.Controls.Add(Me.Spacekey)
+        Me.listPanel.Controls.Add(Me.key11)
+        Me.listPanel.Controls.Add(Me.key12)
+        Me.listPanel.Controls.Add(Me.Label57)
+        Me.listPanel.Controls.Add(Me.key13)
+        Me.listPanel.Controls.Add(Me.Label54)
+        Me.listPanel.Controls.Add(Me.key16)
+        Me.listPanel.Controls.Add(Me.key15)
+        Me.listPanel.Controls.Add(Me.key14)
+        Me.listPanel.Controls.Add(Me.key10)
+        Me.listPanel.Controls.Add(Me.key9)
+        Me.listPanel.Controls.Add(Me.key2)
+        Me.listPanel.Controls.Add(Me.key22)
+        Me.listPanel.Controls.Add(Me.key3)
+        Me.listPanel.Controls.Add(Me.key24)
+        Me.listPanel.Controls.Add(Me.key26)
+        Me.listPanel.Controls.Add(Me.key21)
+        Me.listPanel.Controls.Add(Me.key8)
+        Me.listPanel.Controls.Add(Me.key25)
+        Me.listPanel.Controls.Add(Me.key7)
+        Me.listPanel.Controls.Add(Me.key20)
+        Me.listPanel.Controls.Add(Me.key6)
+        Me.listPanel.Controls.Add(Me.key4)
+        Me.listPanel.Controls.Add(Me.key19)
+        Me.listPanel.Controls.Add(Me.key18)
         Me.Controls.Add(Me.Label23)
-        Me.Controls.Add(Me.key1)
-        Me.Controls.Add(Me.Spacekey1)
-        Me.Controls.Add(Me.key5)
-        Me.Controls.Add(Me.key17)
-        Me.Controls.Add(Me.key23)
-        Me.Controls.Add(Me.capskey)
-        Me.Controls.Add(Me.Nkey3)
-        Me.Controls.Add(Me.Nkey2)
-        Me.Controls.Add(Me.Nkey1)
-        Me.Controls.Add(Me.Nkey6)
-        Me.Controls.Add(Me.Nkey5)
-        Me.Controls.Add(Me.Nkey4)
-        Me.Controls.Add(Me.Nkey9)
-        Me.Controls.Add(Me.Nkey8)
-        Me.Controls.Add(Me.Nkey7)
-        Me.Controls.Add(Me.backkey)
-        Me.Controls.Add(Me.Label56)
-        Me.Controls.Add(Me.Nkey0)
-        Me.Controls.Add(Me.butPanel)
-        Me.Controls.Add(Me.hiddenTextBox)
-        Me.Controls.Add(Me.KeyBdBut)
+        Me.listPanel.Controls.Add(Me.key1)
+        Me.listPanel.Controls.Add(Me.Spacekey1)
+        Me.listPanel.Controls.Add(Me.key5)
+        Me.listPanel.Controls.Add(Me.key17)
+        Me.listPanel.Controls.Add(Me.key23)
+        Me.listPanel.Controls.Add(Me.capskey)
+        Me.listPanel.Controls.Add(Me.Nkey3)
+        Me.listPanel.Controls.Add(Me.Nkey2)
+        Me.listPanel.Controls.Add(Me.Nkey1)
+        Me.listPanel.Controls.Add(Me.Nkey6)
+        Me.listPanel.Controls.Add(Me.Nkey5)
+        Me.listPanel.Controls.Add(Me.Nkey4)
+        Me.listPanel.Controls.Add(Me.Nkey9)
+        Me.listPanel.Controls.Add(Me.Nkey8)
+        Me.listPanel.Controls.Add(Me.Nkey7)
+        Me.listPanel.Controls.Add(Me.backkey)
+        Me.listPanel.Controls.Add(Me.Label56)
+        Me.listPanel.Controls.Add(Me.Nkey0)
+        Me.listPanel.Controls.Add(Me.butPanel)
+        Me.listPanel.Controls.Add(Me.hiddenTextBox)
+        Me.listPanel.Controls.Add(Me.KeyBdBut)
         Me.GroupBox1.Controls.Add(Me.finduntickBut)
         Me.GroupBox1.Controls.Add(Me.findtickBut)
         Me.Controls.Add(Me.openSBarBut)
@@ -1008,6 +1004,7 @@ Partial Class custForm
         Me.Controls.Add(Me.DeactivateCK)
         Me.GroupBox1.Controls.Add(Me.otherCk)
         Me.GroupBox1.Controls.Add(Me.noteCk)
+        Me.toplabel.SendToBack()
         Me.ClientSize = New System.Drawing.Size(1016, 730)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.KeyPreview = True

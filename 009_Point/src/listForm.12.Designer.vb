@@ -171,11 +171,11 @@ Partial Class listForm
         Me.newIvListPanel.Size = New System.Drawing.Size(236, 600)
         Me.Label8.Name = "Label8"
         Me.Label8.Location = New System.Drawing.Point(4, 4)
-        Me.Label8.Size = New System.Drawing.Size(114, 22)
+        Me.Label8.Size = New System.Drawing.Size(44, 22)
         Me.Label8.Text = "Books"
         Me.bookBox.Name = "bookBox"
-        Me.bookBox.Location = New System.Drawing.Point(120, 4)
-        Me.bookBox.Size = New System.Drawing.Size(114, 22)
+        Me.bookBox.Location = New System.Drawing.Point(50, 4)
+        Me.bookBox.Size = New System.Drawing.Size(184, 22)
         Me.BookAllCk.Name = "BookAllCk"
         Me.BookAllCk.Location = New System.Drawing.Point(4, 28)
         Me.BookAllCk.Size = New System.Drawing.Size(114, 22)

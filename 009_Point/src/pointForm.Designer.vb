@@ -315,7 +315,7 @@ Partial Class pointForm
         Me.entryBox.Font = New System.Drawing.Font("Arial", 14.0!, System.Drawing.FontStyle.Bold)
         Me.Controls.Add(Me.entryBox)
         Me.helpLabel.Location = New System.Drawing.Point(410, 118)
-        Me.helpLabel.Size = New System.Drawing.Size(300, 20)
+        Me.helpLabel.Size = New System.Drawing.Size(245, 20)
         Me.helpLabel.Name = "helpLabel"
         Me.helpLabel.Text = "Part number, barcode or hot key"
         Me.Controls.Add(Me.helpLabel)

@@ -76,7 +76,7 @@ Partial Public Class pointForm
         ReDim Due(0)
         ReDim overDue(0)
         ReDim contactaray0.cLine0(4)
-        If Trim(posCompSetup0.PartFileName0) = "" Then posCompSetup0.PartFileName0 = "Parts"
+        If Trim(posCompSetup0.PartFileName0) = "" Or Asc(posCompSetup0.PartFileName0 & " ") = 0 Then posCompSetup0.PartFileName0 = "Parts"
         LOADpartFile(Trim(posCompSetup0.PartFileName0) & ".Pbr", partarayENDI, partln)
         Loadhotkeys(Trim(posCompSetup0.PartFileName0) & ".Pbh", 0, hotln)
 

@@ -58,7 +58,9 @@ Public Class utilform
     End Sub
 
     Private Sub utilform_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing the window is Exit.
+        ' Closing the window is Exit. Mono also raises this when a button has hidden the dialog:
+        ' that keeps its K, and is not cancelled, or the forms behind stay disabled.
+        If Not Visible Then Exit Sub
         K = 0
         e.Cancel = True
         Hide()

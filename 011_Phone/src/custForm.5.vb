@@ -347,11 +347,12 @@ Partial Public Class custForm
     Private Sub LastInvBut_Click(sender As Object, e As EventArgs) Handles LastInvBut.Click
         If custlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         With custtemparay0(custlist.FocusedItem.Index + 1)
-            If .ActType0 <> "0" Or Val(.lastinv0) = 0 Then
+            Dim book As String = Mid(Trim(ivCompSetup0.ivprelist0) & "A", 1, 1)
+            If .ActType0 <> "0" Or Val(.lastinv0) = 0 Or Not File.Exists(NetPath & book & "invtop.iv3") Then
                 MsgBox("No invoice was found for " & Trim(.name0), vbInformation, "Last Invoice")
                 Exit Sub
             End If
-            loadInvoice(Mid(Trim(ivCompSetup0.ivprelist0) & "A", 1, 1), Val(.lastinv0))
+            loadInvoice(book, Val(.lastinv0))
         End With
         Rub = "Invoice " & Trim(IvTopRec0.IPre0) & Trim(IvTopRec0.recordnum0) & "  " & Trim(IvTopRec0.IDay0) & "/" & Trim(IvTopRec0.IMonth0) & "/" & Trim(IvTopRec0.IYear0) & vbCr & Trim(IvTopRec0.name0) & vbCr
         For I = 1 To 80

@@ -25,7 +25,8 @@ Namespace RareFind.DigitalDocumentCreation
         Private Class TextRun
             Public X, Y, H As Single, S As String
         End Class
-        Private Pages As New List(Of Byte())
+        ' Each finished page as a PNG file in the temp folder, deleted by EndDoc.
+        Private Pages As New List(Of String)
         Private Texts As New List(Of List(Of TextRun))
         Private Page As Bitmap, G As System.Drawing.Graphics
 
@@ -51,7 +52,7 @@ Namespace RareFind.DigitalDocumentCreation
         End Sub
 
         Public Sub BeginDoc()
-            Pages.Clear() : Texts.Clear()
+            DeletePages() : Texts.Clear()
         End Sub
 
         Public Sub BeginPage()
@@ -67,9 +68,14 @@ Namespace RareFind.DigitalDocumentCreation
         Public Sub EndPage()
             If Page Is Nothing Then Exit Sub
             G.Dispose()
-            Using ms As New MemoryStream
-                Page.Save(ms, ImageFormat.Png) : Pages.Add(ms.ToArray())
-            End Using
+            ' libgdiplus is not safe against another thread (the finalizer, freeing the callers'
+            ' fonts) using it at the same time. A save to a stream calls back into managed code for
+            ' each block, so a collection can run those finalizers mid-save (a hang was seen there
+            ' in a long test run). So pending finalizers run first, and the page is saved to a
+            ' file, which stays inside libgdiplus.
+            GC.Collect() : GC.WaitForPendingFinalizers()
+            Dim file = Path.Combine(Path.GetTempPath(), "rarefind-" & Guid.NewGuid().ToString("N") & ".png")
+            Page.Save(file, ImageFormat.Png) : Pages.Add(file)
             Page.Dispose() : Page = Nothing
         End Sub
 
@@ -83,12 +89,20 @@ Namespace RareFind.DigitalDocumentCreation
                 Case DocumentFormats.Excel : file = SaveXls()
                 Case Else : file = SaveImages()
             End Select
+            DeletePages()
             If Settings().Save.ViewCreatedFile Then
                 Try
                     Process.Start(file)
                 Catch
                 End Try
             End If
+        End Sub
+
+        Private Sub DeletePages()
+            For Each f In Pages
+                Try : System.IO.File.Delete(f) : Catch : End Try
+            Next
+            Pages.Clear()
         End Sub
 
         ' Drawing, as on System.Drawing.Graphics.
@@ -151,7 +165,7 @@ Namespace RareFind.DigitalDocumentCreation
             Dim file = Target()
             Dim fmt = If(SelectedFormat = DocumentFormats.BMP, ImageFormat.Bmp, ImageFormat.Jpeg)
             For n = 1 To Pages.Count
-                Using img As New Bitmap(New MemoryStream(Pages(n - 1)))
+                Using img As New Bitmap(Pages(n - 1))
                     img.SetResolution(Dpi, Dpi)
                     img.Save(PageFile(file, n, Path.GetExtension(file)), fmt)
                 End Using
@@ -165,7 +179,7 @@ Namespace RareFind.DigitalDocumentCreation
                 For Each p In Pages
                     Dim pg = doc.AddPage()
                     pg.Width = XUnit.FromInch(PageW / 100) : pg.Height = XUnit.FromInch(PageH / 100)
-                    Using gfx = XGraphics.FromPdfPage(pg), img = XImage.FromStream(New MemoryStream(p))
+                    Using gfx = XGraphics.FromPdfPage(pg), img = XImage.FromFile(p)
                         gfx.DrawImage(img, 0, 0, pg.Width.Point, pg.Height.Point)
                     End Using
                 Next
@@ -181,7 +195,7 @@ Namespace RareFind.DigitalDocumentCreation
             Dim html As New System.Text.StringBuilder("<html><head><title>" & Path.GetFileNameWithoutExtension(file) & "</title></head><body>" & vbLf)
             For n = 1 To Pages.Count
                 Dim img = Path.Combine(dir, Path.GetFileNameWithoutExtension(file) & "_" & n & ".png")
-                System.IO.File.WriteAllBytes(img, Pages(n - 1))
+                System.IO.File.Copy(Pages(n - 1), img, True)
                 html.Append("<p><img src=""" & Uri.UnescapeDataString(New Uri(file).MakeRelativeUri(New Uri(img)).ToString()) & """ width=""" & PageW & """ alt=""page " & n & """></p>" & vbLf)
             Next
             System.IO.File.WriteAllText(file, html.Append("</body></html>" & vbLf).ToString())

@@ -216,4 +216,125 @@ Public Class LetterheadTests
                    Assert.Equal("Acme Plumbing", Form.NameBox.Text)
                End Sub)
     End Sub
+
+    Private Shared Function Picture(ByVal file As String, ByVal w As Integer, ByVal h As Integer) As String
+        Using b As New Bitmap(w, h)
+            b.Save(file)
+        End Using
+        Return file
+    End Function
+
+    ''' <summary>Answers the next file dialog with that file (Nothing: Cancel).</summary>
+    Private Shared Sub ChooseFile(ByVal file As String)
+        UI.Answer(Nothing, Sub(f)
+                               If file IsNot Nothing Then
+                                   For Each c As ComboBox In f.Controls.OfType(Of ComboBox)()
+                                       If c.DropDownStyle = ComboBoxStyle.DropDown Then c.Text = file
+                                   Next
+                               End If
+                               UI.Click(f, If(file Is Nothing, "Cancel", "Open"))
+                           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SpellAsYouTypeChecksABoxWhenItIsLeft()
+        UI.Run(Sub()
+                   Open()
+                   Handler("NameBox_Enter", Form.CityBox, EventArgs.Empty)
+                   Form.CityBox.Text = "Plumbng"
+                   UI.Answer("changeButton")
+                   GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form.CityBox, {EventArgs.Empty})
+                   Assert.Equal("Plumbing", Form.CityBox.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F1InABoxGivesTheMissingHelpMessageOnce()
+        UI.Run(Sub()
+                   Open()
+                   Dim shown As Integer = 0
+                   For i As Integer = 1 To 2
+                       UI.Answer(Nothing, Sub(f)
+                                              shown += 1
+                                              UI.Click(f, "OK")
+                                          End Sub)
+                   Next
+                   Dim keyUp As Message = Message.Create(Form.NameBox.Handle, &H101, New IntPtr(Keys.F1), IntPtr.Zero)
+                   GetType(Control).GetMethod("ProcessKeyMessage", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form.NameBox, {keyUp})
+                   Application.DoEvents()
+                   Assert.Equal(1, shown)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FontButtonAppliesTheChosenFontToTheLineAndItsRecord()
+        UI.Run(Sub()
+                   Open()
+                   UI.Answer(Nothing, Sub(f)
+                                          Dim boxes = f.Controls.OfType(Of TextBox)().ToList()
+                                          boxes.First(Function(b) b.Text = "Regular").Text = "Bold"
+                                          boxes.First(Function(b) IsNumeric(b.Text)).Text = "20"
+                                          UI.Click(f, "OK")
+                                      End Sub)
+                   Form.PhoneFontBut.PerformClick()
+                   Assert.True(Form.PhoneDisplayLabel.Font.Bold)
+                   Assert.Equal("1", HEAD0(4).boldtype0)
+                   Assert.Equal("20", Trim(HEAD0(4).sizenum0))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PaymentImageIsCopiedIntoTheCompanyAndACancelSetsNone()
+        UI.Run(Sub()
+                   Open()
+                   ChooseFile(Picture(Path.Combine(dir, "card.bmp"), 40, 20))
+                   Form.Pay1ImageBut.PerformClick()
+                   Assert.Equal("card.bmp", Trim(HEAD0(Letterhead.PAY1PIC).textdata0))
+                   Assert.True(IO.File.Exists(Path.Combine(dir, "company1", "card.bmp")))
+                   Assert.NotNull(Form.Pay1PicBox.BackgroundImage)
+                   ChooseFile(Nothing)
+                   Form.Pay2ImageBut.PerformClick()
+                   Assert.Equal("", Trim(HEAD0(Letterhead.PAY2PIC).textdata0))
+                   Assert.Null(Form.Pay2PicBox.BackgroundImage)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LogoIsDraggedResizedAndScaledToItsProportions()
+        UI.Run(Sub()
+                   Open()
+                   ChooseFile(Picture(Path.Combine(dir, "logo.bmp"), 200, 100))
+                   Form.LogoImageBut.PerformClick()
+                   Dim logo As Panel = Form.LogoImagePanel
+                   Dim down As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+                   Handler("NameDisplayLabel_MouseDown", logo, down)
+                   Handler("DisplayPanel_MouseMove", Form.DisplayPanel, New MouseEventArgs(MouseButtons.Left, 0, 105, 65, 0))
+                   Handler("DisplayPanel_MouseMove", Form.DisplayPanel, New MouseEventArgs(MouseButtons.None, 0, 300, 200, 0))
+                   Assert.Equal("100", HEAD0(Letterhead.LOGO).leftpos0.Trim())
+                   Assert.Equal("60", HEAD0(Letterhead.LOGO).toppos0.Trim())
+                   Handler("NameDisplayLabel_MouseDown", Form.logoResizeLabel, down)
+                   Handler("DisplayPanel_MouseMove", Form.DisplayPanel, New MouseEventArgs(MouseButtons.Left, 0, 200, 150, 0))
+                   Handler("DisplayPanel_MouseUp", Form.DisplayPanel, down)
+                   Assert.Equal(109, logo.Width)
+                   Assert.Equal(99, logo.Height)
+                   Form.LogoScaleBut.PerformClick()
+                   Assert.Equal(198, logo.Width)
+                   Assert.Equal(logo.Width.ToString(), HEAD0(Letterhead.LOGO).width0.Trim())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CopyLoadsAnotherSlotIntoTheOneBeingEdited()
+        UI.Run(Sub()
+                   WriteSlot(2, "Beta Bakery")
+                   Open()
+                   UI.Answer(Nothing, Sub(f)
+                                          f.Controls.OfType(Of TextBox)().First().Text = "2"
+                                          UI.Click(f, "OK")
+                                      End Sub)
+                   Form.copyBut.PerformClick()
+                   Assert.Equal("Beta Bakery", Form.NameBox.Text.Trim())
+                   Assert.Equal(1, headnum)
+               End Sub)
+    End Sub
 End Class

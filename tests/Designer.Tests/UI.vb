@@ -51,10 +51,10 @@ Friend Module UI
         Next
     End Sub
 
-    ''' <summary>Queues an action on the modal form of that Name when it comes up.</summary>
+    ''' <summary>Queues an action on the modal form of that Name (Nothing: any) when it comes up.</summary>
     Sub Answer(ByVal formName As String, ByVal act As Action(Of Form))
         answers.Enqueue(Function(f)
-                            If f.Name <> formName Then Return False
+                            If formName IsNot Nothing AndAlso f.Name <> formName Then Return False
                             act(f)
                             Return True
                         End Function)

@@ -41,7 +41,7 @@ Friend Module Data
     Sub Cust(file As String, n As Integer, name As String, Optional first As String = "", Optional add As String = "", Optional ph As String = "")
         ClearcustRecord()
         custrec0.custnum0 = Format(n, "00000") : custrec0.name0 = name : custrec0.first0 = first
-        custrec0.add0 = add : custrec0.city0 = "Sydney" : custrec0.post0 = "2000" : custrec0.ph0 = ph : custrec0.lastinv0 = "A1001"
+        custrec0.add0 = add : custrec0.city0 = "Sydney" : custrec0.post0 = "2000" : custrec0.ph0 = ph : custrec0.lastinv0 = "A1001" : custrec0.ActType0 = If(file.StartsWith("S"), "1", "0")
         saveone(file, 0, n, 10, custln)
     End Sub
 

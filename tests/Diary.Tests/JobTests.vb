@@ -42,4 +42,208 @@ Public Class JobTests
                    Assert.Equal({2, 1, 1, 1}, pages.ToArray())
                End Sub)
     End Sub
+
+    Private Shared Sub Invoke(target As Object, name As String, ParamArray args() As Object)
+        target.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(target, args)
+    End Sub
+
+    <Fact>
+    Public Sub AddSavesTheRecordInAFreeSlotAndItsFutureAlarmForAlarmExe()
+        UI.Run(Sub()
+                   Dim w As mainWindow = Data.Start()
+                   w.Calendar.SetDate(Today.AddDays(1)) : w.DayOpt.PerformClick()
+                   Pick(w.diarylist, Row("10:00"))
+                   w.addbut_Click(Nothing, Nothing)
+                   Dim a As addForm = MyProject.Forms.addForm
+                   Assert.Equal("10:00", a.TimeBox.Text)
+                   a.NameText.Text = "jones electrical" : a.DescriptionText.Text = "switchboard"
+                   a.alarmCK.Checked = True : a.alarmCombo.SelectedItem = "09:45"
+                   a.OkButton.PerformClick()
+                   Dim r As DiaryModule.diaryRec = OnDisk(5)
+                   Assert.Equal("Jones Electrical", Trim(r.name0))
+                   Assert.Equal("10:00", r.time0)
+                   Assert.Equal(1, CInt(Val(r.Alarmrec0)))
+                   ' alarmRec.Dy4 as Alarm.exe reads it, with its own structure
+                   Dim al As Alarm.alarmForm.alarmRec
+                   FileOpen(3, "alarmRec.Dy4", OpenMode.Random, OpenAccess.Read, OpenShare.Shared, 460)
+                   FileGet(3, al, 1) : FileClose(3)
+                   Assert.Equal(460L, New FileInfo("alarmRec.Dy4").Length)
+                   Assert.Equal(5, CInt(Val(al.diarynum0)))
+                   Assert.Equal(Format(Today.AddDays(1), "ddMMyyyy") & "09:45", al.day0 & al.month0 & al.year0 & al.alarmtime0)
+                   Assert.Equal("Jones Electrical", Trim(al.name0))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AddRefusesNoNameAndADurationPastTheDay()
+        UI.Run(Sub()
+                   Dim w As mainWindow = Data.Start()
+                   w.Calendar.SetDate(Today.AddDays(1)) : w.DayOpt.PerformClick()
+                   Pick(w.diarylist, Row("23:30"))
+                   w.addbut_Click(Nothing, Nothing)
+                   Dim a As addForm = MyProject.Forms.addForm
+                   UI.Answer("OK")
+                   a.OkButton.PerformClick()
+                   a.NameText.Text = "Late" : a.DurationText.Text = "60"
+                   UI.Answer("OK")
+                   a.OkButton.PerformClick()
+                   Assert.True(a.Visible)
+                   Assert.Equal(4L * dyln, New FileInfo("company1/DiaryRec1.Dy4").Length)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChangeBlanksTheSlotUntilExitAndDeleteUndeleteRestoreIt()
+        UI.Run(Sub()
+                   Dim w As mainWindow = Data.Start()
+                   Pick(w.diarylist, Row("14:00"))
+                   w.changebut.PerformClick()
+                   Assert.Equal("", Trim(OnDisk(3).name0))
+                   MyProject.Forms.addForm.exitbut.PerformClick()
+                   Assert.Equal("Brown Plumbing", Trim(OnDisk(3).name0))
+                   Pick(w.diarylist, Row("14:00"))
+                   w.copybut.PerformClick()
+                   Assert.Equal("Copy To New Appointment", MyProject.Forms.addForm.topLabel.Text)
+                   MyProject.Forms.addForm.exitbut.PerformClick()
+                   Pick(w.diarylist, Row("14:00"))
+                   w.deletebut.PerformClick()
+                   Assert.Equal("", Trim(OnDisk(3).name0))
+                   Assert.Equal("", Trim(listArray0(Row("14:00") + 1).name0))
+                   w.undelBut.PerformClick()
+                   Assert.Equal("Brown Plumbing", Trim(OnDisk(3).name0))
+                   Assert.Equal("Brown Plumbing", Trim(listArray0(Row("14:00") + 1).name0))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FindMarksMatchesAndColumnClickSortsByName()
+        UI.Run(Sub()
+                   Dim w As mainWindow = Data.Start()
+                   w.MonthOpt.PerformClick()
+                   UI.AnswerText("plumb")
+                   w.findbut.PerformClick()
+                   Dim i As Integer = Array.FindIndex(listArray0, 1, listEndi, Function(r) Trim(r.name0) = "Brown Plumbing") - 1
+                   Assert.Equal(Color.FromArgb(255, 96, 32), w.diarylist.Items(i).BackColor)
+                   Assert.NotEqual(Color.FromArgb(255, 96, 32), w.diarylist.Items(If(i = 0, 1, 0)).BackColor)
+                   Pick(w.diarylist, 0)
+                   Invoke(w, "diarylist_ColumnClick", w.diarylist, New ColumnClickEventArgs(3))
+                   Assert.Equal("*Name", Trim(w.diarylist.Columns(3).Text))
+                   Assert.Equal({"Acme Supplies", "Brown Plumbing", "Smith"}, {Trim(listArray0(1).name0), Trim(listArray0(2).name0), Trim(listArray0(3).name0)})
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ToDoListsFlaggedRecordsSortsAndRemovesOne()
+        UI.Run(Sub()
+                   Dim w As mainWindow = Data.Start()
+                   w.todobut.PerformClick()
+                   Dim t As todoForm = MyProject.Forms.todoForm
+                   Assert.Equal(2, DyFoundEndi)
+                   Invoke(t, "ToDoList_ColumnClick", t.ToDoList, New ColumnClickEventArgs(2))
+                   Assert.Equal("Priority", Trim(t.ToDoList.Columns(0).Text))      ' slip 3: the marker came off column 0
+                   Assert.Equal("*Name", Replace(t.ToDoList.Columns(2).Text, " ", ""))
+                   Assert.Equal("Acme Supplies", Trim(diaryfound0(1).name0))
+                   Pick(t.ToDoList, 0)
+                   t.removeTodoBut.PerformClick()
+                   Assert.Equal(1, DyFoundEndi)
+                   Assert.Equal("0", OnDisk(2).todo0)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ContactPickedFromThePhoneBookFillsANewAppointment()
+        UI.Run(Sub()
+                   Dim w As mainWindow = Data.Start()
+                   UI.Answer("custForm", Sub(f)
+                                             Dim c As custForm = CType(f, custForm)
+                                             For n As Integer = 0 To c.custlist.Items.Count - 1
+                                                 If c.custlist.Items(n).SubItems(1).Text.Contains("Acme") Then Pick(c.custlist, n)
+                                             Next
+                                             Invoke(c, "custlist_DoubleClick", c.custlist, EventArgs.Empty)
+                                         End Sub)
+                   UI.Answer("Yes")
+                   w.listContactsbut.PerformClick()
+                   Dim a As addForm = MyProject.Forms.addForm
+                   Assert.True(a.Visible)
+                   Assert.Equal("Acme Supplies", Trim(a.NameText.Text))
+                   Assert.Equal("1 Factory St", Trim(a.AddressText.Text))
+                   Assert.Equal(1, a.custtype)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ViewContactEditsTheCustomerAndCopiesItIntoTheAppointment()
+        UI.Run(Sub()
+                   Dim w As mainWindow = Data.Start()
+                   Pick(w.diarylist, Row("09:00"))
+                   UI.Answer("custInputForm", Sub(f)
+                                                  Assert.Equal("1", custrec0.locktag0)
+                                                  CType(f, custInputForm).Addressbox1.Text = "99 New Rd"
+                                                  UI.Click(f, "okbut")
+                                              End Sub)
+                   w.actBut.PerformClick()
+                   Dim r As DiaryModule.diaryRec = OnDisk(1)
+                   Assert.Equal("99 New Rd", Trim(r.address0))
+                   Assert.Equal("A1001", Trim(r.LastInvNo0))
+                   ClearcustRecord() : loadone("Anamedata.bw3", 0, 2, 10, custln)
+                   Assert.Equal("0", custrec0.locktag0)
+                   Assert.Equal("99 New Rd", Trim(custrec0.add0))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UsersRenameSaveTheDefaultAndSwitchTheDiaryFile()
+        UI.Run(Sub()
+                   Dim w As mainWindow = Data.Start()
+                   w.salesCombo.SelectedIndex = 1
+                   UI.AnswerText("robert") : UI.AnswerText("rob@biz.com.au")
+                   w.UserChangeBut.PerformClick()
+                   w.saveuserBut.PerformClick()
+                   LOADFile("company1/UserName6.fil", 0, 4, Userln)
+                   Assert.Equal("Robert", Trim(User0(2).username0))
+                   Assert.Equal("Rob@biz.com.au", Trim(User0(2).userEmail0))
+                   loadone("pinSetup1.fil", 0, 1, 26, pinsetupln)
+                   Assert.Equal("02", pinSetup0.user0)
+                   Assert.Equal(2, Usernum)
+                   Assert.Equal(0, DiaryEndi)
+                   Assert.Equal("", Trim(listArray0(Row("09:00") + 1).name0))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SetupSavesSlotsAndThePhoneDialingPort()
+        UI.Run(Sub()
+                   Dim w As mainWindow = Data.Start()
+                   Dim s As setupform = MyProject.Forms.setupform
+                   s.Show()
+                   s.durCombo.Text = "30" : s.delCombo.Text = "90"
+                   s.OkBut.PerformClick()
+                   Assert.Equal(30, interval)
+                   loadone("AllSetup.fil", 0, 1, 6, SUln)
+                   Assert.Equal("90", Trim(AllSetup0.deletedays0))
+                   w.DayOpt.PerformClick()
+                   Assert.Equal(48 + 1, listEndi)     ' 11:15 is off the half-hour grid: a row of its own
+                   Assert.Equal(48, MyProject.Forms.addForm.TimeBox.Items.Count)
+                   UI.Answer("setup", Sub(f)
+                                          CType(f, setup).portCombo.Text = "COM3" : CType(f, setup).baudCombo.Text = "9600"
+                                          UI.Click(f, "OkBut")
+                                      End Sub)
+                   Invoke(s, "Button2_Click", Nothing, EventArgs.Empty)
+                   loadone("pinSetup1.fil", 0, 1, 26, pinsetupln)
+                   Assert.Equal("COM39600", pinSetup0.PhComPort0 & Trim(pinSetup0.PhBaudRate0))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DialWritesTheATLinesToThePortOrRefusesWithoutASetup()
+        UI.Run(Sub()
+                   Data.Start()
+                   UI.Answer("OK")
+                   DialComPort("", "", "0299990000")
+                   Assert.False(File.Exists("COM1"))
+                   UI.Answer("OK")
+                   DialComPort("COM1", "9600", "0299990000")
+                   Assert.Equal("AT&C1&D2Dt 0299990000;" & vbCrLf & "ATH" & vbCrLf, File.ReadAllText("COM1"))
+               End Sub)
+    End Sub
 End Class

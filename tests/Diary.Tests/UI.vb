@@ -70,14 +70,12 @@ Friend Module UI
                         End Function)
     End Sub
 
-    ''' <summary>Queues OK on the print dialog with one copy, and No to Printing's A4 question
-    ''' (Mono reads the PDF queue's page size as Custom).</summary>
+    ''' <summary>Queues OK on the print dialog with one copy.</summary>
     Sub AnswerPrint()
         Answer("", Sub(f)
                        SetCopies(f)
                        Click(f, "OK")
                    End Sub)
-        Answer("No")
     End Sub
 
     Private Sub SetCopies(ByVal c As Control)
@@ -109,6 +107,10 @@ Friend Module UI
 
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
         Dim nextOne As Func(Of Form, Boolean) = Nothing
+        ' Printing's A4 question comes when Mono reads the PDF queue's page size as Custom: keep it.
+        For Each f As Form In Application.OpenForms
+            If f.Visible AndAlso f.Modal AndAlso f.Text = "Paper size set incorrectly" Then Click(f, "No") : Exit Sub
+        Next
         If Not answers.TryPeek(nextOne) Then Exit Sub
         For Each f As Form In Application.OpenForms
             If f.Visible AndAlso f.Modal AndAlso nextOne(f) Then

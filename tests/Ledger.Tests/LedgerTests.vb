@@ -49,6 +49,8 @@ Public Class LedgerTests
                 Dim names = {lf.Listall.Items(0).SubItems(3).Text, lf.Listall.Items(1).SubItems(3).Text}
                 Assert.Contains("Paper", names)
                 Assert.Contains("Cash sale", names)
+                Dim paper = If(names(0) = "Paper", 0, 1)
+                Assert.Equal(Format(12.5D, "currency"), lf.Listall.Items(paper).SubItems(9).Text)
             End Sub)
     End Sub
     ' ---- 2 add, 3 quick payee, 5 transfer ----
@@ -400,6 +402,110 @@ Public Class LedgerTests
                 Assert.Equal("30.00", Prog.Forms.abkform.stocktotBox.Text)
                 loadedyear = 0 : start0(41) = "" : TaxYearSet() : LOADFile(Trim(taxyear) & "START.LED", 41, 3, 15)
                 Assert.Equal("30.00", Trim(start0(41)))
+            End Sub)
+    End Sub
+
+    ' ---- 16 print list, 17 graph ----
+
+    <Fact> Sub Print_list_gives_pages_through_the_lists_print_document()
+        Run(Sub()
+                Trans(1, Today, 1, "Paper", 12.5D)
+                Start()
+                Fire(Prog.Forms.abkform, "allbut_Click")
+                Dim lf = Prog.Forms.listForm
+                Dim pc As New Drawing.Printing.PreviewPrintController
+                lf.PrintDocument1.PrintController = pc
+                Answer("Printbut")
+                Fire(lf, "printBut_Click")
+                Assert.True(pc.GetPreviewPageInfo().Length >= 1)
+            End Sub)
+    End Sub
+
+    <Fact> Sub Graph_of_the_list_gives_a_page_in_preview()
+        Run(Sub()
+                Trans(1, Today, 1, "Paper", 12.5D)
+                Trans(2, Today, 101, "Sale", 40D)
+                Start()
+                Fire(Prog.Forms.abkform, "allbut_Click")
+                Answer("No")
+                Fire(Prog.Forms.listForm, "graphbut_Click")
+                Assert.Equal(12, viewtype)
+                Assert.True(ReportPages() >= 1)
+            End Sub)
+    End Sub
+
+    ' ---- 19 reconcile lock ----
+
+    <Fact> Sub Lock_bank_toggles_the_lock_in_bank_fil()
+        Run(Sub()
+                Start()
+                Dim a = Prog.Forms.abkform
+                Fire(a, "setupbut_Click", a.setupbut)
+                a.banklist.Items(2).Focused = True
+                Fire(a, "lockbut_Click")
+                LOADFile("bank.fil", 40, 8, bkln)
+                Assert.Equal("1", bank0(3).reconlock0)
+                Assert.EndsWith("(locked) ", a.banklist.Items(2).Text)
+            End Sub)
+    End Sub
+
+    ' ---- 26 categories ----
+
+    <Fact> Sub Category_change_is_saved_in_catnames()
+        Run(Sub()
+                Start()
+                Answer("catform", Sub(f)
+                                      Dim cf = Prog.Forms.catform
+                                      cf.catlist.Items(1).Focused = True : cf.catlist.Items(1).Selected = True
+                                      catnum = 2
+                                      Fire(cf, "changebut_Click")
+                                      cf.catnamebox.Text = "office rent" : cf.perbox.Text = "10"
+                                      Fire(cf, "chokbut_Click")
+                                      Fire(cf, "exitBut_Click")
+                                  End Sub)
+                Fire(Prog.Forms.abkform, "catchbut_Click")
+                loadone("catnames.fil", 0, 2, 3, catln)
+                Assert.Equal("Office Rent", Trim(CATREC0.catnam0))
+                Assert.Equal("10", Trim(CATREC0.catper0))
+            End Sub)
+    End Sub
+
+    ' ---- 21 reconcile ----
+
+    <Fact> Sub Reconcile_marks_the_highlighted_with_the_statement_date()
+        Run(Sub()
+                Trans(1, Today, 1, "Cheque 100", 50D, 1)
+                Start()
+                Dim a = Prog.Forms.abkform
+                Answer("OK")
+                Fire(a, "bankbut_Click")
+                a.reconDatebox.Value = Today
+                Fire(a, "reconDatebox_CloseUp")
+                Fire(a, "allunrecbut_Click")
+                Dim lf = Prog.Forms.listForm
+                lf.Listall.Items(0).Selected = True : lf.Listall.Items(0).Focused = True
+                Answer("Yes")
+                Fire(lf, "reconcileBut_Click")
+                Dim r = Rec(Today, 1)
+                Assert.Equal("1", r.bkrec0)
+                Assert.Equal(Today.ToString("dd/MM/yyyy"), Trim(r.reconDate0))
+            End Sub)
+    End Sub
+
+    <Fact> Sub Reconcile_is_refused_while_the_bank_is_locked()
+        Run(Sub()
+                Trans(1, Today, 1, "Cheque 100", 50D, 1)
+                bank0(1).reconlock0 = "1" : saveone("bank.fil", 40, 1, 8, bkln)
+                Start()
+                Dim a = Prog.Forms.abkform
+                Answer("OK")
+                Fire(a, "bankbut_Click")
+                Fire(a, "allunrecbut_Click")
+                Dim lf = Prog.Forms.listForm
+                lf.Listall.Items(0).Selected = True : lf.Listall.Items(0).Focused = True
+                Answer("OK")
+                Fire(lf, "reconcileBut_Click")
+                Assert.Equal("0", Rec(Today, 1).bkrec0)
             End Sub)
     End Sub
 

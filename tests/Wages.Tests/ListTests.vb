@@ -35,14 +35,19 @@ Public Class ListTests
         Assert.True(l.BizSetupPanel.Visible)
         l.certCk.Checked = True
         FillPayer(l)
-        Dim t = Answer("OK", "No")
+        Dim closer As New System.Windows.Forms.Timer With {.Interval = 300}
+        AddHandler closer.Tick, Sub() If wages.My.MyProject.Forms.helpstpform.Visible Then wages.My.MyProject.Forms.helpstpform.texitbut.PerformClick()
+        closer.Start()
+        Dim t = Answer("OK", "Yes")   ' Yes: open the portal, show the lodgement help, record the run as sent
         l.updateSTPBut.PerformClick()
-        t.Stop()
+        t.Stop() : closer.Stop()
         Dim files = Directory.GetFiles(NetPath & "ATO-Wages/STP", "*.XML")
         Assert.Equal(1, files.Length)
         Dim xml As String = File.ReadAllText(files(0))
         Assert.Contains("53004085616", xml)
         Assert.Contains("188", xml)
+        loadone(dateyear0 & "payruns.fil", 0, 1, 28, stpln)
+        Assert.Equal("20261214", Trim(stpdates0.payruntag0))
         CloseAll()
     End Sub
 

@@ -114,6 +114,7 @@ Public Class PayRunTests
         Dim t = Answer("OK")
         f.exportToEmail()
         t.Stop()
+        Assert.Equal(0, t.Tag)   ' no "Error in document" box while the slip is drawn
         Assert.True(File.Exists(attachfile), attachfile)
         Assert.StartsWith("%PDF", File.ReadAllText(attachfile).Substring(0, 4))
         f.Close()

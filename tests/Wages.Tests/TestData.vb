@@ -16,8 +16,11 @@ Friend Module TestData
         Next
         Dim dir As String = Path.Combine(Path.GetTempPath(), "wagestest" & Guid.NewGuid().ToString("N").Substring(0, 8))
         Directory.CreateDirectory(Path.Combine(dir, "company1"))
-        For Each f In Directory.GetFiles("/work/main/data", "*", SearchOption.AllDirectories)
-            File.Copy(f, Path.Combine(dir, f.Substring("/work/main/data/".Length)), True)
+        ' The first-start data the build puts beside the program, less its wages PIN (the PIN tests set their own).
+        Dim data As String = AppDomain.CurrentDomain.BaseDirectory
+        File.Copy(Path.Combine(data, "Util.fil"), Path.Combine(dir, "Util.fil"))
+        For Each f In Directory.GetFiles(Path.Combine(data, "company1"))
+            If Path.GetFileName(f) <> "pinSetup1.fil" Then File.Copy(f, Path.Combine(dir, "company1", Path.GetFileName(f)), True)
         Next
         ChDir(dir)
         NetPath = dir & "/company1/"
@@ -38,6 +41,7 @@ Friend Module TestData
         pinSetup0 = New pinSetup
         tagCompany = 0
         Directory.CreateDirectory(NetPath & "documents/computer1")   ' as the start leaves it
+        Loadcust("Snamedata.bw3", custendi, custln)   ' as the start does
         loaddate()
         LOADHEAD()
         listyear = ""
@@ -157,7 +161,7 @@ Friend Module Dialogs
     ''' given button texts that the dialog has is clicked (e.g. "No", "OK").
     ''' </summary>
     Public Function Answer(ByVal ParamArray texts() As String) As System.Windows.Forms.Timer
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 200, .Tag = 0}
         AddHandler t.Tick, Sub()
                                For Each o As System.Windows.Forms.Form In System.Windows.Forms.Application.OpenForms
                                    If Not o.Modal Then Continue For
@@ -165,7 +169,7 @@ Friend Module Dialogs
                                        For Each c As System.Windows.Forms.Control In o.Controls
                                            If TypeOf c Is System.Windows.Forms.Button AndAlso c.Text.Replace("&", "") = want Then
                                                If Environment.GetEnvironmentVariable("WAGES_TEST_LOG") <> "" Then Console.WriteLine("[dialog] " & o.Text & ": " & String.Join(" | ", o.Controls.Cast(Of System.Windows.Forms.Control).Select(Function(x) x.Text)))
-                                               CType(c, System.Windows.Forms.Button).PerformClick() : Exit Sub
+                                               t.Tag += 1 : CType(c, System.Windows.Forms.Button).PerformClick() : Exit Sub
                                            End If
                                        Next
                                    Next

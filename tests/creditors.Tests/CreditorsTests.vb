@@ -603,6 +603,92 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
+    <Fact> Sub The_category_wizard_builds_the_BAS_codes_and_the_sort_flag_goes_to_both_settings_files()
+        Run(Sub()
+                Start()
+                Dim c = Prog.Forms.catform
+                CredNew = 1
+                Answer("catform", Sub(f)
+                                      c.catlist.Items(0).Focused = True : c.catlist.Items(0).Selected = True
+                                      Fire(c, "changebut_Click")
+                                      c.wizzck.Checked = True : Fire(c, "wizzck_Click")
+                                      Assert.True(c.wizPanel.Visible)
+                                      c.dot3.Checked = True : Fire(c, "dot3_Click")
+                                      c.basck5.Checked = True
+                                      Fire(c, "Buildbut_Click")
+                                      Fire(c, "chokbut_Click")
+                                      c.catsortCk.Checked = True : Fire(c, "catsortCk_Click")
+                                      Fire(c, "exitBut_Click")
+                                  End Sub)
+                c.ShowDialog()
+                loadone("catnames.fil", 150, 1, 3, catln)
+                Assert.Equal("3 G10 G14 G15", CATREC0.catgroup0 & " " & Trim(CATREC0.Field10) & " " & Trim(CATREC0.Field20) & " " & Trim(CATREC0.Field30))
+                For Each fn As String In {"pinSetup1.fil", "pinSetup.fil"}
+                    pinSetup0.catsort0 = ""
+                    loadone(fn, 0, 1, 26, pinsetupln)
+                    Assert.Equal("1", pinSetup0.catsort0)
+                Next
+            End Sub)
+    End Sub
+
+    <Fact> Sub The_find_panel_searches_the_ticked_fields_and_the_recent_combo_keeps_picked_suppliers()
+        Run(Sub()
+                Supplier(2, "Alpha") : Supplier(3, "Beta", email:="beta@example.com")
+                Start()
+                Dim cf = Prog.Forms.custForm
+                cf.Show()
+                Fire(cf, "findBut_Click")
+                cf.NameCk.Checked = False : cf.EmailCk.Checked = True
+                Fire(cf, "findsavebut_Click")
+                cf.findTextBox.Text = "beta@"
+                Fire(cf, "findOkBut_Click")
+                Assert.Equal("Beta", Trim(custtemparay0(1).name0))
+                Assert.Equal(1, custtempendi)
+                CompSetup0.findemail0 = "" : loadone("CrdSetup1.fil", 0, 1, 7, compsetupln)
+                Assert.Equal("1", CompSetup0.findemail0)
+                custrecnum = 3 : loadone("Snamedata.bw3", 0, 3, 10, custln)
+                cf.RecentListAadd()
+                custrecnum = 0
+                cf.recentList.SelectedIndex = 0
+                Assert.Equal(3, CInt(custrecnum))
+                Assert.Equal(0, CUSTfindList)
+                Assert.StartsWith("00003 - Beta", File.ReadAllText(Company("recentSupp1.bw1")))
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_staff_user_gets_a_new_PIN_a_new_name_and_email()
+        Run(Sub()
+                Start()
+                User0(1).userNum0 = "01" : User0(1).username0 = "Kim" : User0(1).userpin0 = "4321"
+                saveNoPath(memoPath & "UserName6.fil", 0, 1, 4, Userln)
+                Dim d = Prog.Forms.Dialog1
+                Dim pin = Sub(p As String) Answer("PasswordForm", Sub(f)
+                                                                      Prog.Forms.PasswordForm.PasswordBox.Text = p
+                                                                      Prog.Forms.PasswordForm.OK_Button.PerformClick()
+                                                                  End Sub)
+                Answer("Exit_Button")
+                Answer("Dialog1", Sub(f)
+                                      Fire(d, "chgStaffPinBut_Click")
+                                      d.userpinBox.Text = "5555"
+                                      Fire(d, "chgStaffPinBut_Click")
+                                      Fire(d, "UserChangeBut_Click")
+                                      Fire(d, "staffOKBut_Click")
+                                  End Sub)
+                pin("4321")
+                For Each typed As String In {"kimberly", "kim@example.com"}
+                    Answer("", Sub(f)
+                                               f.Controls.OfType(Of TextBox)().First().Text = typed
+                                               Click(f, "OK")
+                                           End Sub)
+                Next
+                pin("5555")
+                d.ShowDialog()
+                Assert.Equal(DialogResult.OK, d.DialogResult)
+                User0(1) = Nothing : loadNoPath(memoPath & "UserName6.fil", 0, 1, 4, Userln)
+                Assert.Equal("5555 Kimberly Kim@example.com", Trim(User0(1).userpin0) & " " & Trim(User0(1).username0) & " " & Trim(User0(1).userEmail0), ignoreCase:=True)
+            End Sub)
+    End Sub
+
     ' ---- rules ----
 
     <Fact> Sub A_ledger_record_keeps_320_bytes_with_accented_names()
@@ -629,6 +715,7 @@ Public Class CreditorsTests
                 Assert.Equal(EmailForm.EmailModError.AttachmentMissing, Prog.Forms.EmailForm.SendSMTPEmail("127.0.0.1:1", "b", "", "me@example.com", "x@example.com", "", "s", {"nofile.pdf"}))
                 Assert.True(mailSent)
                 Assert.Equal(EmailForm.EmailModError.SendFailed, Prog.Forms.EmailForm.SendSMTPEmail("127.0.0.1:1", "b", "", "me@example.com", "x@example.com", "", "s", Nothing))
+                Assert.StartsWith("email settings (127.0.0.1): ", Rub)
                 Assert.Equal(EmailForm.EmailModError.NoRecipient, Prog.Forms.EmailForm.SendSMTPEmail("127.0.0.1:1", "b", "", "me@example.com", "", "", "s", Nothing))
             End Sub)
     End Sub

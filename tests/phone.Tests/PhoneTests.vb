@@ -33,6 +33,7 @@ Public Class PhoneTests
         ' Message boxes are answered (closed) so that no test waits on one.
         AddHandler closer.Tick, Sub()
                                     For Each f As Form In Application.OpenForms
+                                        If f.GetType().Name.Contains("MessageBox") AndAlso f.AcceptButton IsNot Nothing AndAlso CType(f.AcceptButton, Button).Text = "OK" Then f.AcceptButton.PerformClick() : Exit Sub
                                         If f.GetType().Name.Contains("MessageBox") Then f.Close() : Exit Sub
                                         If f.Text = "Send Timer" Then f.Controls.OfType(Of TextBox)().First().Text = "1" : f.AcceptButton.PerformClick() : Exit Sub
                                         If TypeOf f Is custInputForm AndAlso f.Modal Then CType(f, custInputForm).okbut.PerformClick() : Exit Sub

@@ -14,6 +14,11 @@ Public Class PointTests
     Private answerYes As Boolean = False
     ' Fills and confirms the Payform dialog when it shows.
     Private payformFill As Action
+    ' The utilform button to press once (else Exit), and the message boxes seen.
+    Private utilPick As Button
+    Private boxes As Integer
+    ' E-mail dialogs sent (after 3 the next is cancelled: a failed send asks again).
+    Private mailTries As Integer
 
     Public Sub New()
         Directory.CreateDirectory(Path.Combine(dir, "company1"))
@@ -37,14 +42,15 @@ Public Class PointTests
         ' Dialogs are answered so that no test waits on one: message boxes closed (or OK/Yes when
         ' answerYes), the print dialog exited, PIN prompts given pinTry, Payform and the signature filled.
         AddHandler closer.Tick, Sub()
-                                    If Global.My.MyProject.Forms.utilform.Visible Then Global.My.MyProject.Forms.utilform.PExitbut.PerformClick() : Exit Sub
+                                    If Global.My.MyProject.Forms.utilform.Visible Then Call If(utilPick, Global.My.MyProject.Forms.utilform.PExitbut).PerformClick() : utilPick = Nothing : Exit Sub
                                     If payformFill IsNot Nothing AndAlso Global.My.MyProject.Forms.Payform.Visible Then payformFill() : payformFill = Nothing : Exit Sub
                                     If f IsNot Nothing AndAlso f.signPanel.Visible Then f.signOkBut.PerformClick() : Exit Sub
-                                    If Global.My.MyProject.Forms.EmailForm.Visible Then Global.My.MyProject.Forms.EmailForm.sendbut.PerformClick() : Exit Sub
+                                    If Global.My.MyProject.Forms.EmailForm.Visible Then mailTries += 1 : Call If(mailTries > 3, Global.My.MyProject.Forms.EmailForm.cancelbut, Global.My.MyProject.Forms.EmailForm.sendbut).PerformClick() : Exit Sub
                                     If PasswordForm.Visible Then PasswordForm.PasswordBox.Text = pinTry : PasswordForm.OK_Button.PerformClick() : Exit Sub
                                     For Each w As Form In Application.OpenForms
+                                        If w.GetType().Name.Contains("MessageBox") Then boxes += 1
                                         If w.GetType().Name.Contains("MessageBox") And answerYes Then w.Controls.OfType(Of Button)().First().PerformClick() : Exit For
-                                        If w.GetType().Name.Contains("MessageBox") Or TypeOf w Is PrintPreviewDialog Then w.Close() : Exit For
+                                        If w.GetType().Name.Contains("MessageBox") Or TypeOf w Is PrintPreviewDialog Or w.GetType() Is GetType(Form) Then w.Close() : Exit For ' Form: an InputBox
                                     Next
                                 End Sub
         closer.Start()
@@ -326,7 +332,11 @@ Public Class PointTests
         posCompSetup0.polePort0 = "COM2" : posCompSetup0.poleBaud0 = "9600" : posCompSetup0.poleType0 = "0"
         Setup.displaypole("Total = $5.55", "Thank you", True)
         Assert.Equal(Mid("Total = $5.55" & Space(20), 1, 20) & vbCr & Mid("Thank you" & Space(20), 1, 20) & vbCr, File.ReadAllText("COM2"))
-        DialComPort("COM3", "9600", "0299998888")
+        ' Dialled from the customer screen: a double click on the phone box.
+        pinSetup0.PhComPort0 = "COM3" : pinSetup0.PhBaudRate0 = "9600"
+        Dim c As custForm = Global.My.MyProject.Forms.custForm
+        c.PhBox.Text = "0299998888"
+        GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c.PhBox, {New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0)})
         Dim nl As String = Environment.NewLine
         Assert.Equal("AT&C1&D2Dt 0299998888;" & vbCrLf & nl & "ATH" & vbCrLf & nl, File.ReadAllText("COM3"))
     End Sub
@@ -527,6 +537,7 @@ Public Class PointTests
             pinSetup0.EmailSMTP0 = "127.0.0.1:" & port : pinSetup0.EmailAdd0 = "shop@example.com" : pinSetup0.useOutlook0 = "0"
             p.resetpos() : p.selectCustomer(3) : p.addEntry("HAM")
             Assert.True(p.paySale("account", 0D))
+            Sold(p, "cash", 22D)
             Directory.CreateDirectory("company1/documents/computer1")
             Threading.Thread.Sleep(1500)
             loadInvoice("A", 1) : doctype = 0
@@ -536,10 +547,53 @@ Public Class PointTests
             Assert.Equal("2", IvTopRec0.sentEmail0)
             Dim msg As String = File.ReadAllText(Directory.GetFiles(dir & "/mail/new")(0))
             Assert.Contains("brown@example.com", msg)
-            Assert.Contains(".PDF", msg)
+            Assert.Contains("Invoice-A1.PDF", msg)
+            Assert.Contains("JVBERi0", msg) ' %PDF-
             Assert.True(File.Exists(Directory.GetFiles("company1/documents/computer1", "*.PDF")(0)))
+            ' A report: the day's takings, e-mailed from end of day to the default address.
+            answerYes = False
+            Dim s As setupform = Setup
+            s.Show()
+            Application.DoEvents()
+            posCompSetup0.EmailDefault0 = "boss@example.com"
+            fileFillList(s.DayFileList1, NetPath, "DayTake*.til1", 0)
+            s.DayFileList1.SetSelected(0, True)
+            GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s.DayFileList1, {EventArgs.Empty})
+            utilPick = Global.My.MyProject.Forms.utilform.EmailBut
+            s.viewdaytakeBut.PerformClick()
+            s.Hide()
+            Dim report As String = File.ReadAllText(Directory.GetFiles(dir & "/mail/new").Single(Function(m) File.ReadAllText(m).Contains("boss@")))
+            Assert.Contains("DayTake-Till1-Co1-", report)
         Finally
             smtp.Kill()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub HelpLaunchFailsWithItsOwnMessageWhenThePageIsMissing()
+        Dim p As pointForm = Started()
+        boxes = 0
+        p.helpBut.PerformClick()
+        Assert.Equal(1, boxes)
+        Assert.Equal(CurDir() & "/help/posview.htm", Rub)
+    End Sub
+
+    <Fact>
+    Public Sub ConditionsAreSetUpAndTheBackPagePrints()
+        Started()
+        Dim s As setupform = Setup
+        s.Show()
+        s.invSetupBut.PerformClick()
+        s.CondishBut.PerformClick()
+        s.condBox.Text = "Conditions of Sale"
+        s.conditNoteBox.Text = "Goods stay ours until paid."
+        s.condexitBut.PerformClick()
+        Assert.Contains("Goods stay ours until paid.", File.ReadAllText("company1/poscondition.fil"))
+        Dim pc As New System.Drawing.Printing.PreviewPrintController
+        Global.My.MyProject.Forms.listForm.PrintDocument1.PrintController = pc
+        s.BackPrnBut.PerformClick()
+        s.mainbut.PerformClick()
+        s.Hide()
+        Assert.Equal(1, pc.GetPreviewPageInfo().Length)
     End Sub
 End Class

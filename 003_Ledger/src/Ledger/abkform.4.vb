@@ -138,12 +138,12 @@ nolednameinput:
         ' settings and jumps to datee. This is a second region check besides the name test below.
         gdate = CDate("30/12/2016")
         If RegionInfo.CurrentRegion.Name <> "AU" Then
-            If MsgBox("DANGER your country Setting are not set to 'Australia' please change in Windows 'Control Panel' under 'Region and language' settings before you use this program !! " + Chr(13) + " CONTINUE ?", MsgBoxStyle.Critical, "DANGER APPLICATION WILL NOT WORK RIGHT") = MsgBoxResult.No Then End
+            If MsgBox("DANGER your country Setting are not set to 'Australia' please change in Windows 'Control Panel' under 'Region and language' settings before you use this program !! " + Chr(13) + " CONTINUE ?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "DANGER APPLICATION WILL NOT WORK RIGHT") = MsgBoxResult.No Then End
         End If
         mainbut_Click(sender, e)
         Exit Sub
 datee:
-        If MsgBox("DANGER your country Setting are not set to 'Australia' please change in Windows 'Control Panel' under 'Region and language' settings before you use this program !! " + Chr(13) + " CONTINUE ?", MsgBoxStyle.Critical, "DANGER APPLICATION WILL NOT WORK RIGHT") = MsgBoxResult.No Then End
+        If MsgBox("DANGER your country Setting are not set to 'Australia' please change in Windows 'Control Panel' under 'Region and language' settings before you use this program !! " + Chr(13) + " CONTINUE ?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "DANGER APPLICATION WILL NOT WORK RIGHT") = MsgBoxResult.No Then End
         ' After the warning, execution continues at the statement after the failing CDate, so the
         ' region-name check still runs.
         Resume Next
