@@ -1489,7 +1489,7 @@ Partial Class custForm
         'custForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1013, 707)
         Me.ControlBox = False
         Me.Controls.Add(Me.openSBarBut)

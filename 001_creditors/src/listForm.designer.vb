@@ -1169,7 +1169,7 @@ Partial Class listForm
         'listForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1012, 699)
         Me.ControlBox = False
         Me.Controls.Add(Me.openSBarBut)

@@ -10,7 +10,7 @@ Public Class setup
     Friend WithEvents exitbut As New Button
 
     Public Sub New()
-        Text = "Phone Dialing Setup"
+        Name = "setup" : Text = "Phone Dialing Setup"
         FormBorderStyle = FormBorderStyle.FixedDialog
         StartPosition = FormStartPosition.CenterScreen
         ClientSize = New Size(280, 130)

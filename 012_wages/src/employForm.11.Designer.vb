@@ -8,6 +8,15 @@ Partial Class employForm
         Me.groupFormPanel.SuspendLayout()
         Me.layoutPanel.SuspendLayout()
         Me.scrollPanel.SuspendLayout()
+        ' DoPayPanel's run totals rows that have no property blocks: caption at x 47, value at x 200, above the super row.
+        Dim y As Integer = 57
+        For Each r In {New Object() {Label22, Labelhours, "Standard Hours"}, New Object() {Label19, Labelx1_5, "Overtime Hours"}, New Object() {Label24, Labelx2, "Total Hours"},
+                       New Object() {Label26, LabelBase, "Total Base Wages"}, New Object() {Label29, LabelLoad, "Total Holiday Loading"}, New Object() {Label36, LabelSuper, "Total Super Contribution"}}
+            r(0).SetBounds(47, If(r(1) Is LabelSuper, 195, y), 150, 22) : r(0).Text = r(2) : r(0).BackColor = System.Drawing.Color.Transparent
+            If r(1) IsNot LabelSuper Then r(1).SetBounds(200, y, 118, 22) : r(1).BackColor = System.Drawing.Color.Honeydew
+            y += 26
+        Next
+        Me.payExitBut.SetBounds(334, 273, 121, 57) : Me.payExitBut.Text = "Exit"
         '
         'sumeryPanel
         '

@@ -969,7 +969,7 @@ Partial Class employForm
         'employForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1008, 690)
         Me.ControlBox = False
         Me.Controls.Add(Me.notePanel)

@@ -23,6 +23,12 @@ Partial Public Class Form1
             BuzCombo.Items.Add(Trim(n))
             Form2.Companycombo.Items.Add(Trim(n))
         Next
+        ' BackForm's company ticks, as a company switch sets them: a blank name disables its tick.
+        Dim ticks() As CheckBox = {BackForm.CoCk1, BackForm.CoCk2, BackForm.CoCk3, BackForm.CoCk4, BackForm.CoCk5, BackForm.CoCk6, BackForm.CoCk7, BackForm.CoCk8, BackForm.CoCk9, BackForm.CoCk10}
+        For i As Integer = 0 To 9
+            ticks(i).Enabled = Trim(names(i)) <> ""
+            If ticks(i).Enabled Then ticks(i).Text = Trim(names(i))
+        Next
         If co >= 0 And co < 10 Then
             BuzCombo.SelectedIndex = co
             Form2.Companycombo.SelectedIndex = co

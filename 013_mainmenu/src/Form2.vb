@@ -38,7 +38,9 @@ Public Class Form2
     End Sub
 
     Private Sub BackBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BackBut.Click
-        Form1.Backup.PerformClick()
+        ' As Form1's Backup button; its PerformClick does nothing while Form1 is hidden.
+        If backstart = 0 Then Form1.mainTimer.Stop()
+        BackForm.Show()
     End Sub
 
     Private Sub MenuBut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuBut.Click

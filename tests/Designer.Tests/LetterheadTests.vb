@@ -271,9 +271,11 @@ Public Class LetterheadTests
         UI.Run(Sub()
                    Open()
                    UI.Answer(Nothing, Sub(f)
-                                          Dim boxes = f.Controls.OfType(Of TextBox)().ToList()
-                                          boxes.First(Function(b) b.Text = "Regular").Text = "Bold"
-                                          boxes.First(Function(b) IsNumeric(b.Text)).Text = "20"
+                                          For Each lb As ListBox In f.Controls.OfType(Of ListBox)()
+                                              For Each item As Object In lb.Items
+                                                  If item.ToString() = "Bold" OrElse item.ToString() = "20" Then lb.SelectedItem = item
+                                              Next
+                                          Next
                                           UI.Click(f, "OK")
                                       End Sub)
                    Form.PhoneFontBut.PerformClick()
@@ -326,8 +328,8 @@ Public Class LetterheadTests
     <Fact>
     Public Sub CopyLoadsAnotherSlotIntoTheOneBeingEdited()
         UI.Run(Sub()
-                   WriteSlot(2, "Beta Bakery")
                    Open()
+                   WriteSlot(2, "Beta Bakery")
                    UI.Answer(Nothing, Sub(f)
                                           f.Controls.OfType(Of TextBox)().First().Text = "2"
                                           UI.Click(f, "OK")

@@ -35,7 +35,7 @@ Friend Module Data
         Appt(2, Today, "11:15", "Acme Supplies", custNo:="2", custType:="1", todo:="1")
         Appt(3, Today, "14:00", "Brown Plumbing")
         Appt(4, Today.AddDays(40), "10:00", "Later Job")
-        alarmEndi = 0 : UnDeleteRec0 = Nothing : CNT = 0 : listmode = 0 : interval = 15 : password = 0
+        AllSetup0 = New PhModule.AllSetup : alarmEndi = 0 : UnDeleteRec0 = Nothing : CNT = 0 : listmode = 0 : interval = 15 : password = 0
     End Sub
 
     Sub Cust(file As String, n As Integer, name As String, Optional first As String = "", Optional add As String = "", Optional ph As String = "")
@@ -76,6 +76,7 @@ Friend Module Data
 
     ''' <summary>Puts the focus and selection on list row i (0-based), as a click does.</summary>
     Sub Pick(list As ListView, i As Integer)
+        dyListIndex = i + 1
         list.SelectedIndices.Clear()
         list.Items(i).Focused = True
         list.Items(i).Selected = True

@@ -109,7 +109,7 @@ Friend Module UI
         Dim nextOne As Func(Of Form, Boolean) = Nothing
         ' Printing's A4 question comes when Mono reads the PDF queue's page size as Custom: keep it.
         For Each f As Form In Application.OpenForms
-            If f.Visible AndAlso f.Modal AndAlso f.Text = "Paper size set incorrectly" Then Click(f, "No") : Exit Sub
+            If f.Visible AndAlso f.Text.StartsWith("Paper") Then Click(f, "No") : Exit Sub
         Next
         If Not answers.TryPeek(nextOne) Then Exit Sub
         For Each f As Form In Application.OpenForms

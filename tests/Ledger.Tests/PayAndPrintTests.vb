@@ -25,7 +25,7 @@ Public Class PayAndPrintTests
         invView.ivtoprec0 = New InvTop With {.Actnum0 = "00003", .recordnum0 = "5", .Stat0 = "P", .invTotal0 = "40.00", .PartPaid0 = "0", .locktag0 = "0", .Page2recnum0 = "0"}
         invView.saveInvoice("A", 5)
         Trans(1, Today, 101, "Buyer", 40D)
-        temprec0.inv0 = "A5" : temprec0.AcctSuppNum0 = "00003"
+        temprec0.inv0 = "A5" : temprec0.AcctSuppNum0 = "00003" : temprec0.bulkdep0 = " "
         saveone(Month0() & ".LG3", 0, 1, 1, RCln)
     End Sub
 
@@ -69,7 +69,7 @@ Public Class PayAndPrintTests
     <Fact> Sub Unpay_to_creditors_moves_the_bill_to_credrec()
         Run(Sub()
                 Trans(1, Today, 1, "Plumber", 80D)
-                temprec0.AcctSuppNum0 = "00004" : saveone(Month0() & ".LG3", 0, 1, 1, RCln)
+                temprec0.AcctSuppNum0 = "00004" : temprec0.bulkdep0 = " " : saveone(Month0() & ".LG3", 0, 1, 1, RCln)
                 Dim lf = ListAll(0)
                 Fire(lf, "RetCredBut_Click")
                 FileOpen(1, Company("credrec.led"), OpenMode.Random, , , credln) : FileGet(1, credrec0, 1) : FileClose(1)

@@ -117,6 +117,60 @@ Public Class PayRunTests
         Assert.Equal(0, t.Tag)   ' no "Error in document" box while the slip is drawn
         Assert.True(File.Exists(attachfile), attachfile)
         Assert.StartsWith("%PDF", File.ReadAllText(attachfile).Substring(0, 4))
+        ' Then mailed through the e-mail form (Send) to a one-message SMTP listener on this machine.
+        Dim server As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        server.Start()
+        Dim got As New Text.StringBuilder
+        Dim th As New Threading.Thread(Sub()
+                                           Using c = server.AcceptTcpClient(), r As New StreamReader(c.GetStream()), w As New StreamWriter(c.GetStream()) With {.AutoFlush = True, .NewLine = vbCrLf}
+                                               w.WriteLine("220 test")
+                                               Dim l As String = r.ReadLine()
+                                               While l IsNot Nothing AndAlso Not l.StartsWith("QUIT")
+                                                   got.AppendLine(l)
+                                                   If l = "DATA" Then w.WriteLine("354 go") : Do : l = r.ReadLine() : got.AppendLine(l) : Loop Until l = "."
+                                                   w.WriteLine("250 ok") : l = r.ReadLine()
+                                               End While
+                                               w.WriteLine("221 bye")
+                                           End Using
+                                       End Sub)
+        th.Start()
+        pinSetup0.EmailSMTP0 = "127.0.0.1:" & CType(server.LocalEndpoint, Net.IPEndPoint).Port
+        pinSetup0.EmailAdd0 = "pay@biz.example" : employrec0.email0 = "jo@home.example"
+        Dim guard As New System.Windows.Forms.Timer With {.Interval = 15000}
+        AddHandler guard.Tick, Sub() wages.My.MyProject.Forms.EmailForm.cancelbut.PerformClick()
+        guard.Start() : t = Answer("Send", "OK")
+        f.emailRemit()
+        t.Stop() : guard.Stop()
+        Assert.True(th.Join(5000))
+        Assert.Contains("RCPT TO:<jo@home.example>", got.ToString())
+        Assert.Contains(Path.GetFileName(attachfile), got.ToString())
+        server.Stop()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PaySlipExportsInEachFormatOfTheFormatPanel()
+        SaveEmployee(1, Employee())
+        Dim f = PayTab("38")
+        f.TagToPayBut.PerformClick()
+        f.TagSaveBut.PerformClick()
+        loadone("New.run", 0, 1, 12, payLn)
+        doctype = 5
+        Dim u = wages.My.MyProject.Forms.utilform
+        For Each fmt In {"pdfbut Page.PDF", "Htmlbut page.HTM", "DocBut page.DOC", "Jpegbut page.JPG", "EXCELbut page.XLS"}
+            Dim b = fmt.Split(" "c)
+            Dim pick As New System.Windows.Forms.Timer With {.Interval = 300}
+            AddHandler pick.Tick, Sub()
+                                      If Not u.Visible Then Exit Sub
+                                      CType(If(u.formatPanel.Visible, u.Controls.Find(b(0), True)(0), u.Exportbut), System.Windows.Forms.Button).PerformClick()
+                                  End Sub
+            pick.Start()
+            Dim t = Answer("No")   ' old export files are kept
+            f.printtype()
+            pick.Stop() : t.Stop()
+            Assert.True(Directory.GetFiles(NetPath & "documents/computer1", Path.GetFileNameWithoutExtension(b(1)) & "*" & Path.GetExtension(b(1))).Length > 0, b(1))
+        Next
+        Assert.StartsWith("%PDF", File.ReadAllText(NetPath & "documents/computer1/Page.PDF").Substring(0, 4))
         f.Close()
     End Sub
 End Class

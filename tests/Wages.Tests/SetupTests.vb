@@ -53,6 +53,21 @@ Public Class SetupTests
     End Sub
 
     <Fact>
+    Public Sub AMedicareCellEditedOnTheGridIsSavedToMedicareFil()
+        f.ageBut.PerformClick()
+        f.mediBut.PerformClick()
+        Assert.Equal("2", f.row1_3.Text)
+        ClickCell("row3_0_Click", f.row3_3)
+        f.EditBox.Text = "1"
+        ClickCell("row1_0_Click", f.row1_0)
+        f.savemedicareBut.PerformClick()
+        ReDim medicare0.taxline0(11)
+        loadNoPath("Medicare.fil", 0, 1, 22, scaleln)
+        Assert.Equal({"2", "1"}, {Trim(medicare0.taxline0(3).amount0), Trim(medicare0.taxline0(3).B0)})
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub ScaleFourKeepsThreeRatesInTheFirstRows()
         f.ageBut.PerformClick()
         f.Button4.PerformClick()

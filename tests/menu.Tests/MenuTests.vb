@@ -91,6 +91,7 @@ Public Class MenuTests
                 Assert.Equal(0, m.BuzCombo.SelectedIndex)
                 Assert.Equal("02 - Bob", m.salesCombo.Items(1))
                 Assert.Equal(co1, NetPath)
+                Assert.Equal("Second Co", MP.Forms.BackForm.CoCk2.Text)
                 m.Refresh() : Pump()
                 Assert.Equal("V27   30 days left", m.verLabel.Text)
                 Assert.True(m.mainTimer.Enabled)
@@ -139,6 +140,19 @@ Public Class MenuTests
                 Assert.False(m.Visible)
                 loadone("MuSetup1.fil", 0, 1, 7, compsetupln)
                 Assert.Equal("1", CompSetup0.ChangeToToolbar0)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheToolbarOpensTheBackupWindowWhileTheMenuIsHidden()
+        Run(Sub()
+                Dim m = Menu()
+                m.Hide()
+                MP.Forms.Form2.Show()
+                MP.Forms.Form2.BackBut.PerformClick()
+                Pump()
+                Assert.True(MP.Forms.BackForm.Visible)
+                Assert.False(m.mainTimer.Enabled)
             End Sub)
     End Sub
 
@@ -417,6 +431,26 @@ Public Class MenuTests
                 m.salesCombo.SelectedIndex = -1
                 Raise(m.salesCombo, "OnLeave")
                 Assert.Equal("03", Pins().user0)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RenamingAUserSavesTheNameAndEmail()
+        Run(Sub()
+                Dim m = Menu()
+                m.salesCombo.SelectedIndex = 1
+                Dim typeIn As Func(Of String, Action(Of Form)) = Function(t) Sub(f)
+                                                                            f.Controls.OfType(Of TextBox)().First().Text = t
+                                                                            f.AcceptButton.PerformClick()
+                                                                        End Sub
+                Answers.Enqueue(typeIn("robert smith"))
+                Answers.Enqueue(typeIn("bob@localhost"))
+                Handler(m, "UserChangeBut_Click")
+                Assert.Equal("02 - Robert Smith", Trim(m.salesCombo.Items(1)))
+                loadNoPath(co1 & "UserName6.fil", 0, 2, 4, Userln)
+                Assert.Equal("Robert Smith", Trim(User0(2).username0))
+                Assert.Equal("Bob@localhost", Trim(User0(2).userEmail0))
+                Assert.Equal("02", Pins().user0)
             End Sub)
     End Sub
 
