@@ -395,6 +395,36 @@ Partial Class listForm
         Return True
     End Function
 
+    ''' <summary>The pick list of catbut (catnames.fil, 64-byte records: number 3, name 25) or
+    ''' suppbut (Snamedata.bw3); a pick sets and ticks the filter that Matches uses.</summary>
+    Friend PickMenu As New ContextMenuStrip
+
+    Private Sub catbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles catbut.Click, suppbut.Click
+        PickMenu.Items.Clear() : PickMenu.Tag = sender
+        If sender Is catbut Then
+            Dim s As String = ""
+            If File.Exists(NetPath & "catnames.fil") Then s = File.ReadAllText(NetPath & "catnames.fil", System.Text.Encoding.GetEncoding(28591))
+            For k As Integer = 0 To Len(s) \ 64 - 1
+                Dim nam As String = Trim(Mid(s, k * 64 + 4, 25))
+                If nam <> "" And nam <> "XXX" Then PickMenu.Items.Add(Trim(Mid(s, k * 64 + 1, 3)) & "  " & nam, Nothing, AddressOf Pick_Click)
+            Next
+        Else
+            Loadcust("Snamedata.bw3", custendi, custln)
+            For k As Integer = 1 To custendi
+                If Trim(custaray0(k).name0) <> "" Then PickMenu.Items.Add(Val(custaray0(k).custnum0) & "  " & Trim(custaray0(k).name0) & " " & Trim(custaray0(k).first0), Nothing, AddressOf Pick_Click)
+            Next
+        End If
+        PickMenu.Show(CType(sender, Control), 0, CType(sender, Control).Height)
+    End Sub
+
+    Private Sub Pick_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If PickMenu.Tag Is catbut Then
+            catLabel.Text = Val(sender.Text) : catck.Checked = True
+        Else
+            suppLabel.Text = Val(sender.Text) : suppck.Checked = True
+        End If
+    End Sub
+
     Private Sub Findallbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Findallbut.Click, listFindbut.Click
         Dim text As String = UCase(Trim(findBox.Text))
         Dim found(partarayENDI + 500) As Partrec

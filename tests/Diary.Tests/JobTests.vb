@@ -246,4 +246,35 @@ Public Class JobTests
                    Assert.Equal("AT&C1&D2Dt 0299990000;" & vbCrLf & "ATH" & vbCrLf, File.ReadAllText("COM1"))
                End Sub)
     End Sub
+    <Fact>
+    Public Sub TypeAheadMovesTheSelectionToATimeOrANameStart()
+        UI.Run(Sub()
+                   Dim w As mainWindow = Data.Start()
+                   keysfind = ""
+                   For Each k As Char In "14:" : Invoke(w, "diarylist_KeyPress", w.diarylist, New KeyPressEventArgs(k)) : Next
+                   Assert.Equal(Row("14:00"), w.diarylist.SelectedIndices(0))
+                   Invoke(w, "diarylist_KeyPress", w.diarylist, New KeyPressEventArgs(ChrW(13)))
+                   For Each k As Char In "ac" : Invoke(w, "diarylist_KeyPress", w.diarylist, New KeyPressEventArgs(k)) : Next
+                   Assert.Equal("Acme Supplies", Trim(listArray0(w.diarylist.SelectedIndices(0) + 1).name0))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LaunchButtonsStartTheSuiteNamesAndMapsBuildsTheAddressUrl()
+        UI.Run(Sub()
+                   Dim w As mainWindow = Data.Start()
+                   Dim tried As New List(Of String)
+                   For Each b As Button In {w.ordbut, w.invbut, w.pricebut, w.pointbut, w.abkbut, w.credBut, w.phBut, w.MemoBut}
+                       UI.Answer("OK")
+                       b.PerformClick()
+                       tried.Add(Rub.Substring(CurDir().Length))
+                   Next
+                   Assert.Equal({"/Order.exe", "/Invoice.exe", "/Stock.exe", "/point.exe", "/Ledger.exe", "/creditors.exe", "/phone.exe", "/MemoMail.exe"}, tried.ToArray())
+                   Dim a As addForm = MyProject.Forms.addForm
+                   a.AddressText.Text = "12 High St" : a.CityText.Text = "Sydney" : a.PCText.Text = "2000"
+                   UI.Answer("OK")
+                   Invoke(a, "MapBut2_Click", Nothing, EventArgs.Empty)
+                   Assert.Equal("https://www.google.com/maps/place/12%20High%20St+Sydney+2000", Rub)
+               End Sub)
+    End Sub
 End Class

@@ -552,6 +552,21 @@ Public Class StockTests
     End Sub
 
     <Fact>
+    Public Sub CategoryPickListSetsTheFilterTheFindUses()
+        File.WriteAllText(C & "catnames.fil", "101Hand tools".PadRight(64) & "102Paint".PadRight(64), Text.Encoding.GetEncoding(28591))
+        Dim f = Started()
+        f.Selectbut.PerformClick()
+        Dim l = Global.pricebook.My.MyProject.Forms.listForm
+        l.findBut.PerformClick()
+        l.catbut.PerformClick()
+        Assert.Equal({"101  Hand tools", "102  Paint"}, l.PickMenu.Items.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToArray)
+        l.PickMenu.Items(1).PerformClick()
+        l.Findallbut.PerformClick()
+        Assert.Equal({"B200", "C300"}, {l.Listall.Items(0).Text, l.Listall.Items(1).Text})
+        Assert.Equal(2, l.Listall.VirtualListSize)
+    End Sub
+
+    <Fact>
     Public Sub FindTicksAreSavedForThisComputerAndComeBack()
         Dim f = Started()
         f.Selectbut.PerformClick()
