@@ -105,6 +105,8 @@ Partial Class listForm
     ''' </summary>
     Private Sub listForm_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Not Me.Visible Then Exit Sub
+        ' No wider than the screen, as Windows keeps it, so the Find bar's left end stays in view.
+        If Width > Screen.PrimaryScreen.WorkingArea.Width Then SetBounds(0, Top, Screen.PrimaryScreen.WorkingArea.Width, Height)
         FillFromPart0()
         Dim what() As String = {"Price List", "Buy Price Update 1 by 1 (" & PartUpPer.ToString & "%) - Enter on a part", "Add Received Stock - Enter on a part", "Stock Take - Enter on a part", "Copy 1 by 1 to " & TOFILENAME & " - Enter on a part"}
         toplabel.Text = FILENAME & "  " & what(Math.Min(Math.Max(selectOpt, 0), 4))

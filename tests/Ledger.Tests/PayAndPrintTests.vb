@@ -23,6 +23,7 @@ Public Class PayAndPrintTests
         custrec0 = New cust With {.pointYN0 = "0", .locktag0 = "0"}
         saveone("Anamedata.bw3", 0, 3, 9, custln)
         invView.ivtoprec0 = New InvTop With {.Actnum0 = "00003", .recordnum0 = "5", .Stat0 = "P", .invTotal0 = "40.00", .PartPaid0 = "0", .locktag0 = "0", .Page2recnum0 = "0"}
+        invView.ivlist0(1).partname0 = Format(40D, "c") & " Part Paid on " & Today.ToString("dd-MM-yyyy") & " by CASH"
         invView.saveInvoice("A", 5)
         Trans(1, Today, 101, "Buyer", 40D)
         temprec0.inv0 = "A5" : temprec0.AcctSuppNum0 = "00003" : temprec0.bulkdep0 = " "
@@ -64,6 +65,23 @@ Public Class PayAndPrintTests
             End Sub)
     End Sub
 
+    <Fact> Sub Collate_below_zero_offers_transfer_or_delete_and_delete_clears_the_bills()
+        Run(Sub()
+                Trans(1, Today, 1, "Bill A", 10D)
+                Trans(2, Today, 1, "Credit", -30D)
+                Dim lf = ListAll(0, 1)
+                Dim shown As Boolean
+                Answer("inputform", Sub(f)
+                                        shown = Prog.Forms.inputform.CollPanel.Visible And Not Prog.Forms.inputform.mainpanel.Enabled
+                                        Fire(f, "collDelBut_Click")
+                                    End Sub)
+                Fire(lf, "collateBut_Click")
+                Assert.True(shown)
+                Assert.Equal("", Trim(Rec(Today, 1).nam0))
+                Assert.Equal("", Trim(Rec(Today, 2).nam0))
+            End Sub)
+    End Sub
+
     ' ---- 12, 13 un-pay ----
 
     <Fact> Sub Unpay_to_creditors_moves_the_bill_to_credrec()
@@ -86,6 +104,7 @@ Public Class PayAndPrintTests
                 Fire(lf, "RetINVBut_Click")
                 invView.loadInvoice("A", 5)
                 Assert.Equal("N", invView.ivtoprec0.Stat0)
+                Assert.Equal("", Trim(invView.ivlist0(1).partname0))
                 Assert.Equal("", Trim(Rec(Today, 1).nam0))
             End Sub)
     End Sub

@@ -198,6 +198,7 @@ Public Class StockTests
         f.Selectbut.PerformClick()
         Dim l = Global.pricebook.My.MyProject.Forms.listForm
         Assert.True(l.Visible)
+        Assert.InRange(l.Width, 1, Screen.PrimaryScreen.WorkingArea.Width)
         Assert.False(f.Visible)
         Assert.Equal(3, l.Listall.VirtualListSize)
         Assert.Equal("A100", l.Listall.Items(0).Text)

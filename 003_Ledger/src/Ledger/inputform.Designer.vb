@@ -151,7 +151,7 @@ Partial Class inputform
         Me.Label1.Location = New System.Drawing.Point(13, 56)
         Me.Label1.Margin = New System.Windows.Forms.Padding(6)
         Me.Label1.Name = "Label1"
-        Me.Label1.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label1.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label1.Size = New System.Drawing.Size(115, 22)
         Me.Label1.TabIndex = 2
         Me.Label1.Tag = "Name or details of this transaction"
@@ -206,7 +206,7 @@ Partial Class inputform
         Me.Label7.Location = New System.Drawing.Point(13, 86)
         Me.Label7.Margin = New System.Windows.Forms.Padding(3)
         Me.Label7.Name = "Label7"
-        Me.Label7.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label7.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label7.Size = New System.Drawing.Size(115, 22)
         Me.Label7.TabIndex = 11
         Me.Label7.Tag = "Description of transaction"
@@ -233,7 +233,7 @@ Partial Class inputform
         Me.Label8.Location = New System.Drawing.Point(13, 146)
         Me.Label8.Margin = New System.Windows.Forms.Padding(3)
         Me.Label8.Name = "Label8"
-        Me.Label8.Padding = New System.Windows.Forms.Padding(4, 3, 0, 3)
+        Me.Label8.Padding = New System.Windows.Forms.Padding(4, 0, 0, 0)
         Me.Label8.Size = New System.Drawing.Size(115, 22)
         Me.Label8.TabIndex = 13
         Me.Label8.Tag = "Invoice number"
@@ -260,7 +260,7 @@ Partial Class inputform
         Me.Label9.Location = New System.Drawing.Point(13, 176)
         Me.Label9.Margin = New System.Windows.Forms.Padding(3)
         Me.Label9.Name = "Label9"
-        Me.Label9.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label9.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label9.Size = New System.Drawing.Size(115, 22)
         Me.Label9.TabIndex = 15
         Me.Label9.Tag = "Order number"
@@ -287,7 +287,7 @@ Partial Class inputform
         Me.Label10.Location = New System.Drawing.Point(13, 206)
         Me.Label10.Margin = New System.Windows.Forms.Padding(3)
         Me.Label10.Name = "Label10"
-        Me.Label10.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label10.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label10.Size = New System.Drawing.Size(115, 22)
         Me.Label10.TabIndex = 17
         Me.Label10.Tag = "Day of month"
@@ -315,7 +315,7 @@ Partial Class inputform
         Me.banklabel.Location = New System.Drawing.Point(13, 116)
         Me.banklabel.Margin = New System.Windows.Forms.Padding(3)
         Me.banklabel.Name = "banklabel"
-        Me.banklabel.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.banklabel.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.banklabel.Size = New System.Drawing.Size(115, 22)
         Me.banklabel.TabIndex = 19
         Me.banklabel.Tag = "Bank account number"
@@ -342,7 +342,7 @@ Partial Class inputform
         Me.Label12.Location = New System.Drawing.Point(13, 236)
         Me.Label12.Margin = New System.Windows.Forms.Padding(3)
         Me.Label12.Name = "Label12"
-        Me.Label12.Padding = New System.Windows.Forms.Padding(3, 3, 0, 3)
+        Me.Label12.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
         Me.Label12.Size = New System.Drawing.Size(115, 22)
         Me.Label12.TabIndex = 21
         Me.Label12.Tag = "Cheque number"
@@ -369,7 +369,7 @@ Partial Class inputform
         Me.Label13.Location = New System.Drawing.Point(13, 266)
         Me.Label13.Margin = New System.Windows.Forms.Padding(3)
         Me.Label13.Name = "Label13"
-        Me.Label13.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label13.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label13.Size = New System.Drawing.Size(115, 22)
         Me.Label13.TabIndex = 23
         Me.Label13.Tag = "Full amount"
@@ -396,7 +396,7 @@ Partial Class inputform
         Me.Label14.Location = New System.Drawing.Point(13, 296)
         Me.Label14.Margin = New System.Windows.Forms.Padding(3)
         Me.Label14.Name = "Label14"
-        Me.Label14.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label14.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label14.Size = New System.Drawing.Size(115, 22)
         Me.Label14.TabIndex = 25
         Me.Label14.Tag = "Tax Amount"
@@ -423,7 +423,7 @@ Partial Class inputform
         Me.Label15.Location = New System.Drawing.Point(13, 326)
         Me.Label15.Margin = New System.Windows.Forms.Padding(3)
         Me.Label15.Name = "Label15"
-        Me.Label15.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label15.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label15.Size = New System.Drawing.Size(115, 22)
         Me.Label15.TabIndex = 27
         Me.Label15.Tag = "Personal amount"
@@ -449,7 +449,7 @@ Partial Class inputform
         Me.Label16.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.Label16.Location = New System.Drawing.Point(13, 386)
         Me.Label16.Name = "Label16"
-        Me.Label16.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label16.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label16.Size = New System.Drawing.Size(474, 39)
         Me.Label16.TabIndex = 29
         Me.Label16.Tag = "Reconciled Transaction"
@@ -463,7 +463,7 @@ Partial Class inputform
         Me.Label17.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.Label17.Location = New System.Drawing.Point(13, 356)
         Me.Label17.Name = "Label17"
-        Me.Label17.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label17.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label17.Size = New System.Drawing.Size(180, 22)
         Me.Label17.TabIndex = 31
         Me.Label17.Tag = "Transaction creation date"
@@ -491,7 +491,7 @@ Partial Class inputform
         Me.Label18.Location = New System.Drawing.Point(13, 478)
         Me.Label18.Margin = New System.Windows.Forms.Padding(3)
         Me.Label18.Name = "Label18"
-        Me.Label18.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label18.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label18.Size = New System.Drawing.Size(115, 22)
         Me.Label18.TabIndex = 33
         Me.Label18.Tag = "Bank Name "
@@ -518,7 +518,7 @@ Partial Class inputform
         Me.Label19.Location = New System.Drawing.Point(13, 508)
         Me.Label19.Margin = New System.Windows.Forms.Padding(3)
         Me.Label19.Name = "Label19"
-        Me.Label19.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label19.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label19.Size = New System.Drawing.Size(115, 22)
         Me.Label19.TabIndex = 35
         Me.Label19.Text = "Bank Branch"
@@ -543,7 +543,7 @@ Partial Class inputform
         Me.Label20.Location = New System.Drawing.Point(13, 538)
         Me.Label20.Margin = New System.Windows.Forms.Padding(3)
         Me.Label20.Name = "Label20"
-        Me.Label20.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label20.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label20.Size = New System.Drawing.Size(115, 22)
         Me.Label20.TabIndex = 37
         Me.Label20.Text = "Account Name"
@@ -568,7 +568,7 @@ Partial Class inputform
         Me.DepRemitLabel.Location = New System.Drawing.Point(13, 425)
         Me.DepRemitLabel.Margin = New System.Windows.Forms.Padding(3)
         Me.DepRemitLabel.Name = "DepRemitLabel"
-        Me.DepRemitLabel.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.DepRemitLabel.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.DepRemitLabel.Size = New System.Drawing.Size(474, 47)
         Me.DepRemitLabel.TabIndex = 39
         Me.DepRemitLabel.Tag = "Include this transaction in the Deposit Slip"
@@ -632,7 +632,7 @@ Partial Class inputform
         Me.Label22.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.Label22.Location = New System.Drawing.Point(286, 356)
         Me.Label22.Name = "Label22"
-        Me.Label22.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label22.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label22.Size = New System.Drawing.Size(201, 22)
         Me.Label22.TabIndex = 45
         Me.Label22.Text = "Use  YYYY-MM  format only"
@@ -646,7 +646,7 @@ Partial Class inputform
         Me.personlabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.personlabel.Location = New System.Drawing.Point(228, 326)
         Me.personlabel.Name = "personlabel"
-        Me.personlabel.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.personlabel.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.personlabel.Size = New System.Drawing.Size(258, 23)
         Me.personlabel.TabIndex = 48
         Me.personlabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -659,7 +659,7 @@ Partial Class inputform
         Me.TaxLabel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.TaxLabel.Location = New System.Drawing.Point(228, 296)
         Me.TaxLabel.Name = "TaxLabel"
-        Me.TaxLabel.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.TaxLabel.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.TaxLabel.Size = New System.Drawing.Size(258, 23)
         Me.TaxLabel.TabIndex = 49
         Me.TaxLabel.Text = " "
@@ -1331,10 +1331,10 @@ Partial Class inputform
         Me.helpbox.Size = New System.Drawing.Size(242, 80)
         Me.TaxLabel.Size = New System.Drawing.Size(165, 23)
         Me.personlabel.Size = New System.Drawing.Size(165, 23)
-        Me.Label25.Location = New System.Drawing.Point(230, 146) : Me.Label25.Size = New System.Drawing.Size(56, 22) : Me.Label25.Text = "Account"
-        Me.AccountBox.Location = New System.Drawing.Point(288, 146) : Me.AccountBox.Size = New System.Drawing.Size(60, 22) : Me.AccountBox.Name = "AccountBox"
+        Me.Label25.Location = New System.Drawing.Point(230, 266) : Me.Label25.Size = New System.Drawing.Size(56, 22) : Me.Label25.Text = "Account"
+        Me.AccountBox.Location = New System.Drawing.Point(288, 266) : Me.AccountBox.Size = New System.Drawing.Size(60, 22) : Me.AccountBox.Name = "AccountBox"
         Me.AccountBox.Tag = "Customer or supplier account number (0 = none)"
-        Me.listcustBut.Location = New System.Drawing.Point(352, 144) : Me.listcustBut.Size = New System.Drawing.Size(134, 26) : Me.listcustBut.Text = "&Accounts list" : Me.listcustBut.Name = "listcustBut"
+        Me.listcustBut.Location = New System.Drawing.Point(352, 264) : Me.listcustBut.Size = New System.Drawing.Size(134, 26) : Me.listcustBut.Text = "&Accounts list" : Me.listcustBut.Name = "listcustBut"
         Me.saveDesBut.Location = New System.Drawing.Point(489, 84) : Me.saveDesBut.Size = New System.Drawing.Size(124, 26) : Me.saveDesBut.Text = "<  Save &description" : Me.saveDesBut.Name = "saveDesBut"
         Me.delBut.Location = New System.Drawing.Point(489, 22) : Me.delBut.Size = New System.Drawing.Size(124, 26) : Me.delBut.Text = "&Delete quick name" : Me.delBut.Name = "delBut"
         Me.printBut.Location = New System.Drawing.Point(503, 130) : Me.printBut.Size = New System.Drawing.Size(110, 55) : Me.printBut.Text = "&Print" : Me.printBut.Name = "printBut"
@@ -1362,7 +1362,7 @@ Partial Class inputform
         Me.CollPanel.Size = New System.Drawing.Size(299, 300) : Me.CollPanel.Visible = False : Me.CollPanel.Name = "CollPanel"
         Me.CollPanel.BackColor = System.Drawing.Color.FromArgb(244, 224, 161) : Me.CollPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Label28.Location = New System.Drawing.Point(15, 12) : Me.Label28.Size = New System.Drawing.Size(270, 27) : Me.Label28.Text = "Collated Transaction"
-        Me.Label29.Location = New System.Drawing.Point(15, 45) : Me.Label29.Size = New System.Drawing.Size(270, 40) : Me.Label29.Text = "This entry pays several collated bills."
+        Me.Label29.Location = New System.Drawing.Point(15, 45) : Me.Label29.Size = New System.Drawing.Size(270, 40) : Me.Label29.Text = "The collated total is below zero, so it cannot be paid as one bill."
         Me.Label30.Location = New System.Drawing.Point(15, 90) : Me.Label30.Size = New System.Drawing.Size(270, 40) : Me.Label30.Text = "Funds Transfer: move the total to the paying bank."
         Me.Label31.Location = New System.Drawing.Point(15, 135) : Me.Label31.Size = New System.Drawing.Size(270, 40) : Me.Label31.Text = "Delete: remove this collated entry."
         Me.Label33.Location = New System.Drawing.Point(15, 180) : Me.Label33.Size = New System.Drawing.Size(270, 20) : Me.Label33.Text = " "

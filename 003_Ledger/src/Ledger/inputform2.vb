@@ -22,6 +22,10 @@ Partial Public Class inputform
         ' This event also fires when the form is hidden, so the setup runs only when the form is
         ' shown.
         If Not Visible Then Exit Sub
+        ' A collation (newrec 5) that totals below zero cannot be paid as one bill: CollPanel offers
+        ' a funds transfer or deleting it.
+        CollPanel.Visible = newrec = 5 And Val(temprec0.RecTot0) < 0
+        mainpanel.Enabled = Not CollPanel.Visible
         ' OK is hidden for newrec 0 and 5.
         If newrec = 0 Or newrec = 5 Then
             okbut.Visible = False

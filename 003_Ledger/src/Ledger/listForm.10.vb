@@ -87,6 +87,7 @@ Partial Public Class listForm
                 invView.ivtoprec0.PartPaid0 = Trim(Format(Val(invView.ivtoprec0.PartPaid0) - Val(temp0(TransIndex + 1).RecTot0), "#00000000.00"))
             End If
 
+            filedate = temp0(TransIndex + 1).day0 & "-" & temp0(TransIndex + 1).mon0 & "-" & temp0(TransIndex + 1).year0
             names = Trim(Format(Val(temp0(TransIndex + 1).RecTot0), "c") & " Part Paid on " & filedate & " by " & Trim(temp0(TransIndex + 1).chk0)) 'build name from date
             I = 0
             For I = 1 To 80

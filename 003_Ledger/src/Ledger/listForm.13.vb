@@ -185,7 +185,7 @@ Partial Public Class listForm
         toppanel.Enabled = False
     End Sub
 
-    Private Sub exitMultiBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exitMultiBut.Click
+    Private Sub exitMultiBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exitMultiBut.Click, chokbut.Click, exitchbut.Click
         multiChangePanel.Visible = False
         listPanel.Enabled = True
         totalPanel.Enabled = True
