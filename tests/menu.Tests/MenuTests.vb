@@ -239,7 +239,7 @@ Public Class MenuTests
                 CompanyFiles()
                 Directory.CreateDirectory(dir & "/drive")
                 CompSetup0.BackDrive0 = dir & "/drive" : CompSetup0.BackAuto0 = "1" : CompSetup0.backcompany10 = "1" : CompSetup0.backcopys0 = "1"
-                CompSetup0.BackTime0 = Format(Now.AddSeconds(5), "HH:mm")
+                CompSetup0.BackTime0 = Format(Now, "HH:mm")
                 Handler(m, "Timer1_Tick")
                 Pump(1500)
                 Assert.True(File.Exists(dir & "/drive/BIZZBACK/" & Path.GetFileName(dir) & "/company1/Snamedata.bw3"))
