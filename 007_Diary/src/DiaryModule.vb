@@ -234,4 +234,33 @@ Module DiaryModule
             Next
         Next
     End Sub
+
+    ' The Phone's PhModule, linked, holds the shared globals; these are the diary's own.
+    Public doctype As Integer
+    Public keysfind As String
+    Public keyrept As Integer
+
+    ''' <summary>
+    ''' Sends keystr to the list, then keeps resending it while keyrept stays 1 (a scroll button
+    ''' held down); the button's MouseUp or MouseLeave clears keyrept.
+    ''' </summary>
+    Public Sub keyRepeat(ByVal keystr As String, ByRef list As ListView, ByRef timer1 As Timer)
+        If timer1 IsNot Nothing Then timer1.Enabled = False
+        keyrept = 1
+        list.Focus()
+        My.Computer.Keyboard.SendKeys(keystr, True)
+        Dim watch As New Stopwatch
+        watch.Start()
+        Do While watch.ElapsedMilliseconds < 500
+            Application.DoEvents()
+            If keyrept = 0 Then Exit Sub
+        Loop
+        Do While keyrept <> 0
+            My.Computer.Keyboard.SendKeys(keystr, True)
+            Threading.Thread.Sleep(50)
+            Application.DoEvents()
+            list.Focus()
+        Loop
+        If timer1 IsNot Nothing Then timer1.Enabled = True
+    End Sub
 End Module

@@ -19,12 +19,12 @@ Partial Public Class custForm
         If Not value AndAlso Modal AndAlso DialogResult = DialogResult.None Then DialogResult = DialogResult.Cancel
     End Sub
 
-    ' The Diary sets PhModule.doctype; custForm's own doctype is the Phone's.
+    ' The Diary sets DiaryModule.doctype; custForm's own doctype is the Phone's.
     Public Sub printtype()
         diaryRows.Clear()
         diaryHeads = Nothing
         Dim user As String = Trim(Mid(mainWindow.salesCombo.Text, 6))
-        Select Case PhModule.doctype
+        Select Case DiaryModule.doctype
             Case 4
                 Dim list As ListView = mainWindow.diarylist
                 diaryTitle = "Diary " & user & "   " & Format(mainWindow.Calendar.SelectionStart, "dd-MM-yyyy")

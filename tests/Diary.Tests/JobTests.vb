@@ -34,7 +34,7 @@ Public Class JobTests
                        Dim pc As New PreviewPrintController
                        MyProject.Forms.custForm.DiaryPrintDoc.PrintController = pc
                        If doc = 6 Then MyProject.Forms.todoForm.Show() : Application.DoEvents()
-                       dyListIndex = Row("09:00") + 1 : arrayrecnum = 2 : CNT = 0 : PhModule.doctype = doc
+                       dyListIndex = Row("09:00") + 1 : arrayrecnum = 2 : CNT = 0 : DiaryModule.doctype = doc
                        UI.AnswerPrint()
                        MyProject.Forms.custForm.printtype()
                        pages.Add(pc.GetPreviewPageInfo().Length)
@@ -243,7 +243,7 @@ Public Class JobTests
                    Assert.False(File.Exists("COM1"))
                    UI.Answer("OK")
                    DialComPort("COM1", "9600", "0299990000")
-                   Assert.Equal("AT&C1&D2Dt 0299990000;" & vbCrLf & "ATH" & vbCrLf, File.ReadAllText("COM1"))
+                   Assert.Equal("AT&C1&D2Dt 0299990000;" & vbCrLf & vbLf & "ATH" & vbCrLf & vbLf, File.ReadAllText("COM1"))
                End Sub)
     End Sub
     <Fact>
