@@ -159,6 +159,7 @@ Partial Public Class credform
             End If
         End If
         ' This runs after any PIN prompt, and only when a creditors or wages PIN is set.
+        Call loaddate()
         If Val(pinSetup0.pinCredit0) <> 0 Or Val(pinSetup0.pinwages0) <> 0 Then Dialog1.ShowDialog()
         Me.BringToFront()
         alinetopbox.Text = CompSetup0.TOPaline0

@@ -269,7 +269,7 @@ ERROR01:
 
 L01:    OpenFileDialog1.InitialDirectory = NetPath & "ABA/"
         OpenFileDialog1.FileName = ""
-        OpenFileDialog1.Filter = "(*.aba)|*.aba"
+        OpenFileDialog1.Filter = "(*.aba)|*.ABA"
 
         OpenFileDialog1.ShowDialog()
         Me.BringToFront()

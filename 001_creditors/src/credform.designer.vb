@@ -2116,7 +2116,7 @@ Partial Class credform
         Me.Label42.Location = New System.Drawing.Point(29, 197)
         Me.Label42.Margin = New System.Windows.Forms.Padding(3)
         Me.Label42.Name = "Label42"
-        Me.Label42.Padding = New System.Windows.Forms.Padding(0, 3, 0, 3)
+        Me.Label42.Padding = New System.Windows.Forms.Padding(0, 0, 0, 0)
         Me.Label42.Size = New System.Drawing.Size(63, 22)
         Me.Label42.TabIndex = 295
         Me.Label42.Tag = ""
@@ -2167,7 +2167,7 @@ Partial Class credform
         Me.Label39.Location = New System.Drawing.Point(29, 167)
         Me.Label39.Margin = New System.Windows.Forms.Padding(3)
         Me.Label39.Name = "Label39"
-        Me.Label39.Padding = New System.Windows.Forms.Padding(0, 3, 0, 3)
+        Me.Label39.Padding = New System.Windows.Forms.Padding(0, 0, 0, 0)
         Me.Label39.Size = New System.Drawing.Size(63, 22)
         Me.Label39.TabIndex = 289
         Me.Label39.Tag = ""
@@ -2195,7 +2195,7 @@ Partial Class credform
         Me.Label37.Location = New System.Drawing.Point(29, 138)
         Me.Label37.Margin = New System.Windows.Forms.Padding(3)
         Me.Label37.Name = "Label37"
-        Me.Label37.Padding = New System.Windows.Forms.Padding(0, 3, 0, 3)
+        Me.Label37.Padding = New System.Windows.Forms.Padding(0, 0, 0, 0)
         Me.Label37.Size = New System.Drawing.Size(63, 22)
         Me.Label37.TabIndex = 287
         Me.Label37.Tag = ""
@@ -2316,7 +2316,7 @@ Partial Class credform
         Me.banklabel.Location = New System.Drawing.Point(27, 61)
         Me.banklabel.Margin = New System.Windows.Forms.Padding(3)
         Me.banklabel.Name = "banklabel"
-        Me.banklabel.Padding = New System.Windows.Forms.Padding(0, 3, 0, 3)
+        Me.banklabel.Padding = New System.Windows.Forms.Padding(0, 0, 0, 0)
         Me.banklabel.Size = New System.Drawing.Size(281, 22)
         Me.banklabel.TabIndex = 281
         Me.banklabel.Tag = ""
@@ -2346,7 +2346,7 @@ Partial Class credform
         Me.Label58.Location = New System.Drawing.Point(378, 168)
         Me.Label58.Margin = New System.Windows.Forms.Padding(3)
         Me.Label58.Name = "Label58"
-        Me.Label58.Padding = New System.Windows.Forms.Padding(0, 3, 0, 3)
+        Me.Label58.Padding = New System.Windows.Forms.Padding(0, 0, 0, 0)
         Me.Label58.Size = New System.Drawing.Size(63, 22)
         Me.Label58.TabIndex = 292
         Me.Label58.Tag = ""
@@ -2361,7 +2361,7 @@ Partial Class credform
         Me.Label59.Location = New System.Drawing.Point(470, 169)
         Me.Label59.Margin = New System.Windows.Forms.Padding(3)
         Me.Label59.Name = "Label59"
-        Me.Label59.Padding = New System.Windows.Forms.Padding(0, 3, 0, 3)
+        Me.Label59.Padding = New System.Windows.Forms.Padding(0, 0, 0, 0)
         Me.Label59.Size = New System.Drawing.Size(63, 22)
         Me.Label59.TabIndex = 293
         Me.Label59.Tag = ""
@@ -2376,7 +2376,7 @@ Partial Class credform
         Me.Label60.Location = New System.Drawing.Point(371, 199)
         Me.Label60.Margin = New System.Windows.Forms.Padding(3)
         Me.Label60.Name = "Label60"
-        Me.Label60.Padding = New System.Windows.Forms.Padding(0, 3, 0, 3)
+        Me.Label60.Padding = New System.Windows.Forms.Padding(0, 0, 0, 0)
         Me.Label60.Size = New System.Drawing.Size(63, 22)
         Me.Label60.TabIndex = 297
         Me.Label60.Tag = ""
@@ -2550,7 +2550,7 @@ Partial Class credform
         'credform
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(914, 685)
         Me.ControlBox = False
         Me.Controls.Add(Me.amainpanel)

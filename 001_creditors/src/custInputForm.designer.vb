@@ -372,7 +372,7 @@ Partial Class custInputForm
         Me.AcctLabel.Location = New System.Drawing.Point(415, 470)
         Me.AcctLabel.Margin = New System.Windows.Forms.Padding(3)
         Me.AcctLabel.Name = "AcctLabel"
-        Me.AcctLabel.Padding = New System.Windows.Forms.Padding(3, 3, 0, 3)
+        Me.AcctLabel.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
         Me.AcctLabel.Size = New System.Drawing.Size(94, 22)
         Me.AcctLabel.TabIndex = 105
         Me.AcctLabel.Tag = "BSB number"
@@ -385,7 +385,7 @@ Partial Class custInputForm
         Me.bsbNoLabel.Location = New System.Drawing.Point(313, 470)
         Me.bsbNoLabel.Margin = New System.Windows.Forms.Padding(3)
         Me.bsbNoLabel.Name = "bsbNoLabel"
-        Me.bsbNoLabel.Padding = New System.Windows.Forms.Padding(3, 3, 0, 3)
+        Me.bsbNoLabel.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
         Me.bsbNoLabel.Size = New System.Drawing.Size(41, 22)
         Me.bsbNoLabel.TabIndex = 104
         Me.bsbNoLabel.Tag = "BSB number as ###-###"
@@ -398,7 +398,7 @@ Partial Class custInputForm
         Me.Label21.Location = New System.Drawing.Point(20, 474)
         Me.Label21.Margin = New System.Windows.Forms.Padding(3)
         Me.Label21.Name = "Label21"
-        Me.Label21.Padding = New System.Windows.Forms.Padding(3, 3, 0, 3)
+        Me.Label21.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
         Me.Label21.Size = New System.Drawing.Size(119, 16)
         Me.Label21.TabIndex = 101
         Me.Label21.Tag = "BSB number"
@@ -609,7 +609,7 @@ Partial Class custInputForm
         Me.Label4.Location = New System.Drawing.Point(14, 197)
         Me.Label4.Margin = New System.Windows.Forms.Padding(3)
         Me.Label4.Name = "Label4"
-        Me.Label4.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label4.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label4.Size = New System.Drawing.Size(115, 22)
         Me.Label4.TabIndex = 64
         Me.Label4.Tag = ""
@@ -729,7 +729,7 @@ Partial Class custInputForm
         Me.Label19.Location = New System.Drawing.Point(14, 386)
         Me.Label19.Margin = New System.Windows.Forms.Padding(3)
         Me.Label19.Name = "Label19"
-        Me.Label19.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label19.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label19.Size = New System.Drawing.Size(115, 22)
         Me.Label19.TabIndex = 35
         Me.Label19.Text = "Last Order Date"
@@ -825,7 +825,7 @@ Partial Class custInputForm
         Me.Label10.Location = New System.Drawing.Point(14, 116)
         Me.Label10.Margin = New System.Windows.Forms.Padding(3)
         Me.Label10.Name = "Label10"
-        Me.Label10.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label10.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label10.Size = New System.Drawing.Size(115, 22)
         Me.Label10.TabIndex = 17
         Me.Label10.Tag = ""
@@ -994,7 +994,7 @@ Partial Class custInputForm
         Me.Label29.Location = New System.Drawing.Point(163, 160)
         Me.Label29.Margin = New System.Windows.Forms.Padding(3)
         Me.Label29.Name = "Label29"
-        Me.Label29.Padding = New System.Windows.Forms.Padding(3, 3, 0, 3)
+        Me.Label29.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
         Me.Label29.Size = New System.Drawing.Size(219, 22)
         Me.Label29.TabIndex = 73
         Me.Label29.Tag = ""
@@ -1075,7 +1075,7 @@ Partial Class custInputForm
         Me.Label27.Location = New System.Drawing.Point(14, 278)
         Me.Label27.Margin = New System.Windows.Forms.Padding(3)
         Me.Label27.Name = "Label27"
-        Me.Label27.Padding = New System.Windows.Forms.Padding(5, 3, 1, 3)
+        Me.Label27.Padding = New System.Windows.Forms.Padding(5, 0, 1, 0)
         Me.Label27.Size = New System.Drawing.Size(115, 22)
         Me.Label27.TabIndex = 114
         Me.Label27.Tag = ""
@@ -1138,7 +1138,7 @@ Partial Class custInputForm
         Me.Label28.Location = New System.Drawing.Point(246, 310)
         Me.Label28.Margin = New System.Windows.Forms.Padding(3)
         Me.Label28.Name = "Label28"
-        Me.Label28.Padding = New System.Windows.Forms.Padding(3, 3, 0, 3)
+        Me.Label28.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
         Me.Label28.Size = New System.Drawing.Size(173, 22)
         Me.Label28.TabIndex = 72
         Me.Label28.Tag = ""
@@ -1164,7 +1164,7 @@ Partial Class custInputForm
         Me.Label20.Location = New System.Drawing.Point(328, 334)
         Me.Label20.Margin = New System.Windows.Forms.Padding(3)
         Me.Label20.Name = "Label20"
-        Me.Label20.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label20.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label20.Size = New System.Drawing.Size(90, 22)
         Me.Label20.TabIndex = 37
         Me.Label20.Text = "Account No."
@@ -1176,7 +1176,7 @@ Partial Class custInputForm
         Me.Label18.Location = New System.Drawing.Point(316, 385)
         Me.Label18.Margin = New System.Windows.Forms.Padding(3)
         Me.Label18.Name = "Label18"
-        Me.Label18.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label18.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label18.Size = New System.Drawing.Size(104, 22)
         Me.Label18.TabIndex = 33
         Me.Label18.Tag = ""
@@ -1253,7 +1253,7 @@ Partial Class custInputForm
         Me.Label16.Location = New System.Drawing.Point(189, 79)
         Me.Label16.Margin = New System.Windows.Forms.Padding(3)
         Me.Label16.Name = "Label16"
-        Me.Label16.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label16.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label16.Size = New System.Drawing.Size(183, 19)
         Me.Label16.TabIndex = 82
         Me.Label16.Tag = ""

@@ -128,7 +128,7 @@ Partial Class inputform
         Me.Label1.Location = New System.Drawing.Point(13, 55)
         Me.Label1.Margin = New System.Windows.Forms.Padding(6)
         Me.Label1.Name = "Label1"
-        Me.Label1.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label1.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label1.Size = New System.Drawing.Size(115, 22)
         Me.Label1.TabIndex = 2
         Me.Label1.Tag = "Name or details of this transaction"
@@ -183,7 +183,7 @@ Partial Class inputform
         Me.Label7.Location = New System.Drawing.Point(13, 83)
         Me.Label7.Margin = New System.Windows.Forms.Padding(3)
         Me.Label7.Name = "Label7"
-        Me.Label7.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label7.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label7.Size = New System.Drawing.Size(115, 22)
         Me.Label7.TabIndex = 11
         Me.Label7.Tag = "Description of transaction"
@@ -210,7 +210,7 @@ Partial Class inputform
         Me.Label8.Location = New System.Drawing.Point(13, 139)
         Me.Label8.Margin = New System.Windows.Forms.Padding(3)
         Me.Label8.Name = "Label8"
-        Me.Label8.Padding = New System.Windows.Forms.Padding(4, 3, 0, 3)
+        Me.Label8.Padding = New System.Windows.Forms.Padding(4, 0, 0, 0)
         Me.Label8.Size = New System.Drawing.Size(115, 22)
         Me.Label8.TabIndex = 13
         Me.Label8.Tag = "Invoice number"
@@ -237,7 +237,7 @@ Partial Class inputform
         Me.Label9.Location = New System.Drawing.Point(13, 167)
         Me.Label9.Margin = New System.Windows.Forms.Padding(3)
         Me.Label9.Name = "Label9"
-        Me.Label9.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label9.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label9.Size = New System.Drawing.Size(115, 22)
         Me.Label9.TabIndex = 15
         Me.Label9.Tag = "Order number"
@@ -291,7 +291,7 @@ Partial Class inputform
         Me.banklabel.Location = New System.Drawing.Point(13, 363)
         Me.banklabel.Margin = New System.Windows.Forms.Padding(3)
         Me.banklabel.Name = "banklabel"
-        Me.banklabel.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.banklabel.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.banklabel.Size = New System.Drawing.Size(115, 22)
         Me.banklabel.TabIndex = 19
         Me.banklabel.Tag = "Bank account number"
@@ -318,7 +318,7 @@ Partial Class inputform
         Me.Label12.Location = New System.Drawing.Point(13, 391)
         Me.Label12.Margin = New System.Windows.Forms.Padding(3)
         Me.Label12.Name = "Label12"
-        Me.Label12.Padding = New System.Windows.Forms.Padding(3, 3, 0, 3)
+        Me.Label12.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
         Me.Label12.Size = New System.Drawing.Size(115, 22)
         Me.Label12.TabIndex = 21
         Me.Label12.Tag = "Cheque number"
@@ -345,7 +345,7 @@ Partial Class inputform
         Me.Label13.Location = New System.Drawing.Point(13, 195)
         Me.Label13.Margin = New System.Windows.Forms.Padding(3)
         Me.Label13.Name = "Label13"
-        Me.Label13.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label13.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label13.Size = New System.Drawing.Size(115, 22)
         Me.Label13.TabIndex = 23
         Me.Label13.Tag = "Full amount"
@@ -372,7 +372,7 @@ Partial Class inputform
         Me.Label14.Location = New System.Drawing.Point(13, 223)
         Me.Label14.Margin = New System.Windows.Forms.Padding(3)
         Me.Label14.Name = "Label14"
-        Me.Label14.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label14.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label14.Size = New System.Drawing.Size(115, 22)
         Me.Label14.TabIndex = 25
         Me.Label14.Tag = "Tax Amount"
@@ -399,7 +399,7 @@ Partial Class inputform
         Me.Label15.Location = New System.Drawing.Point(13, 251)
         Me.Label15.Margin = New System.Windows.Forms.Padding(3)
         Me.Label15.Name = "Label15"
-        Me.Label15.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label15.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label15.Size = New System.Drawing.Size(115, 22)
         Me.Label15.TabIndex = 27
         Me.Label15.Tag = "Personal amount"
@@ -453,7 +453,7 @@ Partial Class inputform
         Me.Label18.Location = New System.Drawing.Point(13, 419)
         Me.Label18.Margin = New System.Windows.Forms.Padding(3)
         Me.Label18.Name = "Label18"
-        Me.Label18.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label18.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label18.Size = New System.Drawing.Size(115, 22)
         Me.Label18.TabIndex = 33
         Me.Label18.Tag = "Paid on Day"
@@ -480,7 +480,7 @@ Partial Class inputform
         Me.Label19.Location = New System.Drawing.Point(13, 447)
         Me.Label19.Margin = New System.Windows.Forms.Padding(3)
         Me.Label19.Name = "Label19"
-        Me.Label19.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label19.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label19.Size = New System.Drawing.Size(115, 22)
         Me.Label19.TabIndex = 35
         Me.Label19.Tag = "Paid in Month "
@@ -507,7 +507,7 @@ Partial Class inputform
         Me.Label20.Location = New System.Drawing.Point(13, 475)
         Me.Label20.Margin = New System.Windows.Forms.Padding(3)
         Me.Label20.Name = "Label20"
-        Me.Label20.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label20.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label20.Size = New System.Drawing.Size(115, 22)
         Me.Label20.TabIndex = 37
         Me.Label20.Tag = "Paid in Year YYYY"
@@ -1145,7 +1145,7 @@ Partial Class inputform
         Me.Label22.Location = New System.Drawing.Point(0, 78)
         Me.Label22.Margin = New System.Windows.Forms.Padding(3)
         Me.Label22.Name = "Label22"
-        Me.Label22.Padding = New System.Windows.Forms.Padding(3, 3, 0, 3)
+        Me.Label22.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
         Me.Label22.Size = New System.Drawing.Size(100, 18)
         Me.Label22.TabIndex = 80
         Me.Label22.Tag = "Reference Details eg. Invoice No. , Account No. or Payment from name."
@@ -1185,7 +1185,7 @@ Partial Class inputform
         Me.AcctLabel.Location = New System.Drawing.Point(106, 49)
         Me.AcctLabel.Margin = New System.Windows.Forms.Padding(3)
         Me.AcctLabel.Name = "AcctLabel"
-        Me.AcctLabel.Padding = New System.Windows.Forms.Padding(3, 3, 0, 3)
+        Me.AcctLabel.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
         Me.AcctLabel.Size = New System.Drawing.Size(94, 22)
         Me.AcctLabel.TabIndex = 78
         Me.AcctLabel.Tag = "BSB number"
@@ -1200,7 +1200,7 @@ Partial Class inputform
         Me.bsbNoLabel.Location = New System.Drawing.Point(4, 49)
         Me.bsbNoLabel.Margin = New System.Windows.Forms.Padding(3)
         Me.bsbNoLabel.Name = "bsbNoLabel"
-        Me.bsbNoLabel.Padding = New System.Windows.Forms.Padding(3, 3, 0, 3)
+        Me.bsbNoLabel.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
         Me.bsbNoLabel.Size = New System.Drawing.Size(41, 22)
         Me.bsbNoLabel.TabIndex = 76
         Me.bsbNoLabel.Tag = "BSB number as ###-###"

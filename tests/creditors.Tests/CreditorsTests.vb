@@ -63,14 +63,17 @@ Public Class CreditorsTests
 
     <Fact> Sub A_staff_logon_takes_the_users_PIN_and_writes_an_audit_line()
         Run(Sub()
-                Start()
+                pinSetup0.pinwages0 = "1234"
+                saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
                 User0(1).userNum0 = "01" : User0(1).username0 = "Kim" : User0(1).userpin0 = "4321"
-                saveNoPath(memoPath & "UserName6.fil", 0, 1, 4, Userln)
+                saveNoPath("company1/UserName6.fil", 0, 1, 4, Userln)
+                dateyear0 = ""
                 Answer("PasswordForm", Sub(f)
                                            Prog.Forms.PasswordForm.PasswordBox.Text = "4321"
                                            Prog.Forms.PasswordForm.OK_Button.PerformClick()
                                        End Sub)
-                Prog.Forms.Dialog1.ShowDialog()
+                ' The start itself asks for the staff logon.
+                Start()
                 Assert.Equal(DialogResult.OK, Prog.Forms.Dialog1.DialogResult)
                 Assert.Contains("Kim - logon", File.ReadAllText(Company(Today.Year & "C.aud")))
             End Sub)
@@ -240,8 +243,12 @@ Public Class CreditorsTests
         Run(Sub()
                 Start()
                 Directory.CreateDirectory(Company("ABA"))
+                File.WriteAllLines(Company("ABA/BANK1r1.ABA"), {"0".PadRight(120), "1".PadRight(120), "7".PadRight(120)})
+                ' The picker lists the .ABA files the payments write.
+                Answer("Cancel")
+                Fire(Prog.Forms.credform, "ABAfileBut_Click")
+                Assert.Single(Directory.GetFiles(Company("ABA"), Prog.Forms.credform.OpenFileDialog1.Filter.Split("|"c)(1)))
                 abafile = Company("ABA/BANK1r1.ABA")
-                File.WriteAllLines(abafile, {"0".PadRight(120), "1".PadRight(120), "7".PadRight(120)})
                 doctype = 7
                 Assert.Equal(1, PrintedPages(Sub() Prog.Forms.listForm.printtype()))
             End Sub)
@@ -434,6 +441,25 @@ Public Class CreditorsTests
     End Sub
 
     ' ---- 23-25, 27 bills: enter, change, pay, remittance ----
+
+    Private Shared Sub AssertLabelsDraw(ByVal parent As Control)
+        For Each c As Control In parent.Controls
+            ' Mono draws nothing in a label whose padding leaves no more than the font's height.
+            If TypeOf c Is Label AndAlso Trim(c.Text) <> "" Then Assert.True(c.Height - c.Padding.Vertical > c.Font.Height, parent.FindForm().Name & "." & c.Name & " draws no text")
+            AssertLabelsDraw(c)
+        Next
+    End Sub
+
+    <Fact> Sub The_entry_labels_draw_and_the_ageing_limit_column_is_on_the_form()
+        Run(Sub()
+                Start()
+                AssertLabelsDraw(Prog.Forms.inputform)
+                AssertLabelsDraw(Prog.Forms.custInputForm)
+                AssertLabelsDraw(Prog.Forms.credform)
+                Dim c = Prog.Forms.credform
+                Assert.True(c.agePanel.Left + c.Label41.Right <= c.ClientSize.Width, "the Credit Limit heading is off the form")
+            End Sub)
+    End Sub
 
     <Fact> Sub A_new_bill_is_saved_and_added_to_the_balance()
         Run(Sub()
