@@ -533,11 +533,15 @@ Partial Class listForm
             PrintDocument1.Print()
         ElseIf K = 4 Then
             Dim view As New PrintPreviewDialog
+            ' Mono's preview leaves its own controller on the document: a later preview shows no
+            ' page and a later Print goes nowhere, so the document gets its controller back.
+            Dim keep As PrintController = PrintDocument1.PrintController
             view.Document = PrintDocument1
             view.WindowState = FormWindowState.Maximized
             view.Size = Screen.PrimaryScreen.WorkingArea.Size
             view.ShowDialog()
             view.Dispose()
+            PrintDocument1.PrintController = keep
         End If
     End Sub
 

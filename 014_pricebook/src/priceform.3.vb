@@ -22,7 +22,7 @@ Partial Public Class priceform
 
         ' A single space stands for "no group". A given group name is trimmed and upper-cased
         ' before it is passed on.
-        If groupCk.Checked = False Then
+        If optGrpCk.Checked = False Then
             GroupNam = " "
         Else
             GroupNam = UCase$(Trim$(optGrpCombo.Text))

@@ -17,6 +17,8 @@ Public Class StockTests
     Private ReadOnly Answers As New Queue(Of String)
     Private InputText As String = ""
     Private Pin As String = ""
+    ''' <summary>The next print panel is answered Preview instead of Print.</summary>
+    Private Preview As Boolean
     Private ReadOnly Pages As New List(Of Image)
     Private ty As Integer
 
@@ -61,6 +63,7 @@ Public Class StockTests
             If TypeOf f Is PasswordForm Then
                 CType(f, PasswordForm).PasswordBox.Text = Pin : CType(f, PasswordForm).OK_Button.PerformClick() : Exit Sub
             ElseIf TypeOf f Is utilform Then
+                If Preview Then Preview = False : CType(f, utilform).viewBut.PerformClick() : Exit Sub
                 CType(f, utilform).printBut.PerformClick() : Exit Sub
             ElseIf TypeOf f Is priceform Or TypeOf f Is listForm Or TypeOf f Is barcodeForm Or TypeOf f Is Importform Then
                 Continue For
@@ -287,6 +290,16 @@ Public Class StockTests
         f.optimiseBut.PerformClick()
         Assert.Equal("15", Trim(Part("HARDWARE", 1).tax0))
         Assert.Equal(23D, CDec(Val(Part("HARDWARE", 1).Retail0)))
+    End Sub
+
+    <Fact>
+    Public Sub BulkChangeWithOnlyGroupTickedChangesThatGroupOnly()
+        Dim f = Started()
+        f.setupBut.PerformClick()
+        f.opt2.Checked = True : f.catfromBox.Text = "102" : f.catToBox.Text = "105"
+        f.optGrpCk.Checked = True : f.optGrpCombo.Text = "TOOLS"
+        f.optimiseBut.PerformClick()
+        Assert.Equal({"101", "105", "102"}, {1, 2, 3}.Select(Function(n) Trim(Part("HARDWARE", n).categoryNum0)))
     End Sub
 
     ''' <summary>Codes 1-3: only the parts with the take value (any for -1) in the group change.</summary>
@@ -624,6 +637,19 @@ Public Class StockTests
         l.GetType().GetMethod("ValueLabel_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(l, {l.retailLabel, EventArgs.Empty})
         Assert.Equal({"30", "30", "8.8"}, {1, 2, 3}.Select(Function(n) Trim(Part("HARDWARE", n).Retail0)))
         l.printBut.PerformClick()
+        l.printlistbut.PerformClick()
+        Assert.Single(Pages)
+    End Sub
+
+    <Fact>
+    Public Sub APrintAfterAPreviewStillPrints()
+        Dim f = Started()
+        f.Selectbut.PerformClick()
+        Dim l = Global.pricebook.My.MyProject.Forms.listForm
+        l.printBut.PerformClick()
+        Preview = True
+        l.printlistbut.PerformClick()
+        Pages.Clear()
         l.printlistbut.PerformClick()
         Assert.Single(Pages)
     End Sub
