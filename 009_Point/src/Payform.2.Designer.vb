@@ -337,7 +337,7 @@ Partial Class Payform
         Me.Label22.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.Label22.Location = New System.Drawing.Point(218, 288)
         Me.Label22.Name = "Label22"
-        Me.Label22.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label22.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label22.Size = New System.Drawing.Size(201, 22)
         Me.Label22.TabIndex = 45
         Me.Label22.Text = "Use  YYYY-MM  format only"
@@ -364,7 +364,7 @@ Partial Class Payform
         Me.Label15.Location = New System.Drawing.Point(9, 235)
         Me.Label15.Margin = New System.Windows.Forms.Padding(3)
         Me.Label15.Name = "Label15"
-        Me.Label15.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label15.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label15.Size = New System.Drawing.Size(115, 22)
         Me.Label15.TabIndex = 27
         Me.Label15.Tag = "Personal amount"
@@ -404,7 +404,7 @@ Partial Class Payform
         Me.Label14.Location = New System.Drawing.Point(9, 208)
         Me.Label14.Margin = New System.Windows.Forms.Padding(3)
         Me.Label14.Name = "Label14"
-        Me.Label14.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label14.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label14.Size = New System.Drawing.Size(115, 22)
         Me.Label14.TabIndex = 25
         Me.Label14.Tag = "Tax Amount"
@@ -432,7 +432,7 @@ Partial Class Payform
         Me.Label13.Location = New System.Drawing.Point(9, 177)
         Me.Label13.Margin = New System.Windows.Forms.Padding(3)
         Me.Label13.Name = "Label13"
-        Me.Label13.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label13.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label13.Size = New System.Drawing.Size(115, 22)
         Me.Label13.TabIndex = 23
         Me.Label13.Tag = "Full amount"
@@ -447,7 +447,7 @@ Partial Class Payform
         Me.Label12.Location = New System.Drawing.Point(9, 154)
         Me.Label12.Margin = New System.Windows.Forms.Padding(3)
         Me.Label12.Name = "Label12"
-        Me.Label12.Padding = New System.Windows.Forms.Padding(3, 3, 0, 3)
+        Me.Label12.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
         Me.Label12.Size = New System.Drawing.Size(115, 22)
         Me.Label12.TabIndex = 21
         Me.Label12.Tag = "Cheque number"
@@ -474,7 +474,7 @@ Partial Class Payform
         Me.banklabel.Location = New System.Drawing.Point(9, 100)
         Me.banklabel.Margin = New System.Windows.Forms.Padding(3)
         Me.banklabel.Name = "banklabel"
-        Me.banklabel.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.banklabel.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.banklabel.Size = New System.Drawing.Size(115, 22)
         Me.banklabel.TabIndex = 19
         Me.banklabel.Tag = "Bank account number"
@@ -501,7 +501,7 @@ Partial Class Payform
         Me.Label10.Location = New System.Drawing.Point(9, 127)
         Me.Label10.Margin = New System.Windows.Forms.Padding(3)
         Me.Label10.Name = "Label10"
-        Me.Label10.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label10.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label10.Size = New System.Drawing.Size(115, 22)
         Me.Label10.TabIndex = 17
         Me.Label10.Tag = "Day of month"
@@ -529,7 +529,7 @@ Partial Class Payform
         Me.Label7.Location = New System.Drawing.Point(9, 72)
         Me.Label7.Margin = New System.Windows.Forms.Padding(3)
         Me.Label7.Name = "Label7"
-        Me.Label7.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label7.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label7.Size = New System.Drawing.Size(115, 22)
         Me.Label7.TabIndex = 11
         Me.Label7.Tag = "Description of transaction"
@@ -606,7 +606,7 @@ Partial Class Payform
         Me.Label1.Location = New System.Drawing.Point(9, 42)
         Me.Label1.Margin = New System.Windows.Forms.Padding(6)
         Me.Label1.Name = "Label1"
-        Me.Label1.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label1.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label1.Size = New System.Drawing.Size(115, 22)
         Me.Label1.TabIndex = 2
         Me.Label1.Tag = "Name or details of this transaction"
@@ -662,7 +662,7 @@ Partial Class Payform
         Me.Label8.Location = New System.Drawing.Point(9, 262)
         Me.Label8.Margin = New System.Windows.Forms.Padding(3)
         Me.Label8.Name = "Label8"
-        Me.Label8.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label8.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label8.Size = New System.Drawing.Size(122, 22)
         Me.Label8.TabIndex = 58
         Me.Label8.Tag = "Cash Out Amount"
@@ -677,7 +677,7 @@ Partial Class Payform
         Me.Label3.Location = New System.Drawing.Point(156, 3)
         Me.Label3.Margin = New System.Windows.Forms.Padding(6)
         Me.Label3.Name = "Label3"
-        Me.Label3.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label3.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label3.Size = New System.Drawing.Size(298, 22)
         Me.Label3.TabIndex = 64
         Me.Label3.Tag = "Name or details of this transaction"
@@ -692,7 +692,7 @@ Partial Class Payform
         Me.Label2.Location = New System.Drawing.Point(18, 63)
         Me.Label2.Margin = New System.Windows.Forms.Padding(6)
         Me.Label2.Name = "Label2"
-        Me.Label2.Padding = New System.Windows.Forms.Padding(5, 3, 5, 3)
+        Me.Label2.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.Label2.Size = New System.Drawing.Size(115, 22)
         Me.Label2.TabIndex = 63
         Me.Label2.Tag = "Name or details of this transaction"
@@ -1091,7 +1091,7 @@ Partial Class Payform
         'Payform
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(222, Byte), Integer), CType(CType(183, Byte), Integer), CType(CType(92, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(629, 540)
         Me.ControlBox = False

@@ -411,7 +411,7 @@ Partial Class setupform
         Me.takSetBut.Size = New System.Drawing.Size(183, 45)
         Me.takSetBut.TabIndex = 4
         Me.takSetBut.Tag = "End of Day and Takings Setup."
-        Me.takSetBut.Text = vbCrLf & vbCrLf & "&Takings Setup"
+        Me.takSetBut.Text = vbCrLf & "&Takings Setup"
         Me.takSetBut.UseVisualStyleBackColor = False
         '
         'invSetupBut
@@ -432,7 +432,7 @@ Partial Class setupform
         Me.invSetupBut.TabIndex = 3
         Me.invSetupBut.Tag = "Setup Print Layouts and setings for full size A4 and some docket printer settings" & _
             "."
-        Me.invSetupBut.Text = vbCrLf & vbCrLf & "&A4 Print Layouts"
+        Me.invSetupBut.Text = vbCrLf & "&A4 Print Layouts"
         Me.invSetupBut.UseVisualStyleBackColor = False
         '
         'mainbut
@@ -452,7 +452,7 @@ Partial Class setupform
         Me.mainbut.Size = New System.Drawing.Size(183, 45)
         Me.mainbut.TabIndex = 0
         Me.mainbut.Tag = "End of Day and Takings Setup."
-        Me.mainbut.Text = vbCrLf & vbCrLf & "&Days  Takings"
+        Me.mainbut.Text = vbCrLf & "&Days  Takings"
         Me.mainbut.UseVisualStyleBackColor = False
         '
         'setupBut
@@ -472,7 +472,7 @@ Partial Class setupform
         Me.setupBut.Size = New System.Drawing.Size(183, 45)
         Me.setupBut.TabIndex = 2
         Me.setupBut.Tag = "Click to set up general settings and messages."
-        Me.setupBut.Text = vbCrLf & vbCrLf & "&General Setups"
+        Me.setupBut.Text = vbCrLf & "&General Setups"
         Me.setupBut.UseVisualStyleBackColor = False
         '
         'totalBut
@@ -492,7 +492,7 @@ Partial Class setupform
         Me.totalBut.Size = New System.Drawing.Size(183, 45)
         Me.totalBut.TabIndex = 1
         Me.totalBut.Tag = "Click to set up the docket printer , cash drawer and display pole."
-        Me.totalBut.Text = vbCrLf & vbCrLf & "Pos &Hardware"
+        Me.totalBut.Text = vbCrLf & "Pos &Hardware"
         Me.totalBut.UseVisualStyleBackColor = False
         '
         'PrintDialog1

@@ -37,7 +37,7 @@ Partial Public Class custInputForm
     Private Sub okbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles okbut.Click
         If Trim(namebox.Text) = "" Then namebox.Text = "* NO NAME *"
         custrec0.custnum0 = custrecnum.ToString
-        custrec0.name0 = namebox.Text : custrec0.first0 = Firstbox.Text : custrec0.contact0 = Contactbox.Text
+        custrec0.name0 = namebox.Text : custrec0.first0 = Firstbox.Text & " " : custrec0.contact0 = Contactbox.Text
         custrec0.add0 = Addressbox1.Text : custrec0.city0 = citybox1.Text : custrec0.post0 = Pcodebox1.Text
         custrec0.Dadd0 = AddressBox2.Text : custrec0.Dcity0 = cityBox2.Text : custrec0.Dpost0 = PcodeBox2.Text
         custrec0.ph0 = phbox.Text : custrec0.fax0 = Faxbox.Text : custrec0.MOB0 = mobBox.Text : custrec0.email0 = EmailBox.Text

@@ -563,7 +563,7 @@ Partial Public Class pointForm
         If Gtot = 0 And saleList.Items.Count = 0 Then Beep() : Exit Sub
         If PosTop0.loadedInv0 = "1" Then Gtot = Val(PosTop0.total0) - Val(PosTop0.partpaid0)
         tenderBox.Text = Format(round5(Gtot, True), "0.00")
-        cashOpt.Checked = True
+        If Not (sender Is accountBut Or sender Is laybyBut Or sender Is chequeBut) Then cashOpt.Checked = True
         payPanel.Visible = True
         payPanel.BringToFront()
         tenderBox.Select()

@@ -929,7 +929,7 @@ Partial Class salesForm
         'salesForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(960, 684)
         Me.ControlBox = False
         Me.Controls.Add(Me.openSBarBut)

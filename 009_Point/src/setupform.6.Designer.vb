@@ -859,7 +859,7 @@ Partial Class setupform
         'setupform
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(934, 685)
         Me.ControlBox = False
         Me.Controls.Add(Me.mainpanel)

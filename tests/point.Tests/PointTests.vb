@@ -188,6 +188,18 @@ Public Class PointTests
     <Fact>
     Public Sub AccountSaleGoesToThePosBookAndCountsAsDue()
         Dim p As pointForm = Started()
+        ' The Account button opens the pay panel with Account ticked.
+        Dim picked As Boolean = False
+        Dim look As New Timer With {.Interval = 200}
+        AddHandler look.Tick, Sub()
+                                  If p.payPanel.Visible Then picked = p.accountOpt.Checked : p.payCancelBut.PerformClick()
+                              End Sub
+        p.resetpos()
+        p.addEntry("HAM")
+        look.Start()
+        p.accountBut.PerformClick()
+        look.Stop()
+        Assert.True(picked)
         Assert.True(Sold(p, "account", 0D))
         loadone("Ainvtop.iv3", 0, 1, 20, IvTopLn)
         Assert.Equal("N", IvTopRec0.Stat0)
@@ -346,6 +358,10 @@ Public Class PointTests
         Started()
         Setup.Show()
         Application.DoEvents()
+        ' Save Return shows inside the form, and the tab buttons have room for their names.
+        Dim saveRect As Drawing.Rectangle = Setup.RectangleToClient(Setup.Button7.RectangleToScreen(Setup.Button7.ClientRectangle))
+        Assert.True(saveRect.Right <= Setup.ClientSize.Width And saveRect.Bottom <= Setup.ClientSize.Height)
+        Assert.True(TextRenderer.MeasureText(Setup.mainbut.Text, Setup.mainbut.Font).Height <= Setup.mainbut.Height)
         Setup.FiveCentCk.Checked = False
         Setup.savesetups()
         loadone("posSetup1.fil", 0, 1, 17, posCompSetupln)
@@ -382,11 +398,28 @@ Public Class PointTests
         c.Show()
         Application.DoEvents()
         Assert.Equal("Smith", c.namebox.Text)
+        ' A mouse press on the phone box opens the contacts dialog once and leaves the mouse free
+        ' (under Mono the press goes on after the box's Enter).
+        Dim opened As Integer = 0
+        Dim shut As New Timer With {.Interval = 200}
+        AddHandler shut.Tick, Sub()
+                                  If Global.My.MyProject.Forms.contactform.Visible Then opened += 1 : Global.My.MyProject.Forms.contactform.exitbut.PerformClick()
+                              End Sub
+        Dim mouse As Reflection.FieldInfo = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("MouseState", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
+        mouse.SetValue(Nothing, MouseButtons.Left)
+        shut.Start()
+        GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c.phbox, New Object() {Message.Create(c.phbox.Handle, &H201, New IntPtr(1), New IntPtr(&HA000A))})
+        shut.Stop()
+        mouse.SetValue(Nothing, MouseButtons.None)
+        Assert.Equal(1, opened)
+        Assert.False(c.phbox.Capture)
         c.namebox.Text = "Smithers"
         c.memoBox.Text = "rings on Mondays"
         c.okbut.PerformClick()
         loadone("Anamedata.bw3", 0, 2, 10, custln)
         Assert.Equal("Smithers", Trim(custrec0.name0))
+        ' No first name is kept blank (not NULs), so the invoice's "To:" line prints the name alone.
+        Assert.Equal("", Trim(custrec0.first0))
         Assert.Equal("0", custrec0.locktag0)
         loadone("ANameMemo.bw1", 0, 2, 11, 256)
         Assert.Equal("rings on Mondays", Trim(memo0.TextMemo0))
@@ -466,6 +499,11 @@ Public Class PointTests
                       End Sub
         l.PayBut.PerformClick()
         l.Hide()
+        ' Pay as One and Pay as Multiple show inside the form, and the field names have room to draw.
+        Dim pay As Payform = Global.My.MyProject.Forms.Payform
+        Dim multRect As Drawing.Rectangle = pay.RectangleToClient(pay.multbut.RectangleToScreen(pay.multbut.ClientRectangle))
+        Assert.True(multRect.Right <= pay.ClientSize.Width And multRect.Bottom <= pay.ClientSize.Height)
+        Assert.True(TextRenderer.MeasureText(pay.banklabel.Text, pay.banklabel.Font).Height <= pay.banklabel.Height - pay.banklabel.Padding.Vertical)
         For n As Integer = 1 To 2
             loadone("Ainvtop.iv3", 0, n, 20, IvTopLn)
             Assert.Equal("P", IvTopRec0.Stat0)
@@ -487,6 +525,8 @@ Public Class PointTests
         answerYes = False
         Dim h As salesForm = Global.My.MyProject.Forms.salesForm
         Assert.Equal(2, h.salesarch.VirtualListSize)
+        ' The profit shows inside the form.
+        Assert.True(h.RectangleToClient(h.profLabel.RectangleToScreen(h.profLabel.ClientRectangle)).Right <= h.ClientSize.Width)
         h.Hide() : a.Hide()
     End Sub
 
