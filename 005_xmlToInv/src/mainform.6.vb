@@ -373,6 +373,8 @@ Partial Public Class mainform
                 viewer.Document = PrintDoc1
                 viewer.WindowState = FormWindowState.Maximized
                 viewer.ShowDialog(Me)
+                ' Mono leaves the preview's controller on the document, so later prints and previews come out blank.
+                PrintDoc1.PrintController = New System.Drawing.Printing.StandardPrintController
             End Using
         Next
     End Sub

@@ -1180,6 +1180,7 @@ Partial Class mainWindow
         Me.Calendar.BackColor = System.Drawing.Color.PaleGoldenrod
         Me.Calendar.CalendarDimensions = New System.Drawing.Size(1, 3)
         Me.Calendar.FirstDayOfWeek = System.Windows.Forms.Day.Sunday
+        Me.Calendar.Font = New System.Drawing.Font("Arial", 8.25!)
         Me.Calendar.Location = New System.Drawing.Point(7, 28)
         Me.Calendar.MaxDate = New Date(2100, 12, 31, 0, 0, 0, 0)
         Me.Calendar.MaxSelectionCount = 370
@@ -1406,7 +1407,7 @@ Partial Class mainWindow
         'mainWindow
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1076, 672)
         Me.ControlBox = False
         Me.Controls.Add(Me.mainPanel)

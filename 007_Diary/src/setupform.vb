@@ -25,6 +25,12 @@ Public Class setupform
         Hide()
     End Sub
 
+    ' Under Mono a modal form that only hides itself leaves the other windows disabled; a
+    ' DialogResult ends it as Windows does.
+    Private Sub ModalHide_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Not Me.Visible AndAlso Me.Modal AndAlso Me.DialogResult = System.Windows.Forms.DialogResult.None Then Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+    End Sub
+
     Private Sub OkBut_Click(sender As Object, e As EventArgs) Handles OkBut.Click
         Dim fname As String
         Dim rec As Integer
@@ -45,6 +51,8 @@ Public Class setupform
         rwmod.saveone("AllSetup.fil", 0, 1, 6, SUln)
         ' Val reads only the leading number, so "30 " gives 30.
         DiaryModule.interval = Val(AllSetup0.interval0)
+        ' As at the start (mainWindow.2.vb:102): a blank duration would divide the day by zero.
+        If DiaryModule.interval < 10 Then DiaryModule.interval = 15
         DiaryModule.deleteDays = Val(AllSetup0.deletedays0)
         Hide()
     End Sub

@@ -953,7 +953,7 @@ Partial Class todoForm
         'todoForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6!, 13!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(1008, 684)
         Me.ControlBox = false
         Me.Controls.Add(Me.openSBarBut)

@@ -493,6 +493,8 @@ Partial Public Class custForm
         pageNum = 1
         PrintDocument1.DefaultPageSettings.Landscape = (doctype = 4 And landscapeCk.Checked)
         Dim pv As New PrintPreviewDialog
+        ' Mono keeps the last preview's controller on the document, so a second preview stays blank.
+        PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
         pv.Document = PrintDocument1
         pv.Size = New Size(900, 950)
         pv.WindowState = FormWindowState.Maximized

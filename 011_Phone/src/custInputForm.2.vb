@@ -172,6 +172,13 @@ Partial Public Class custInputForm
     Private Sub contactsBut_Click(sender As Object, e As EventArgs) Handles contactsBut.Click, Contactlabel.Click
         contactform.cindex = Math.Max(0, CInt(Val(contactNumbox.Text)) - 1)
         contactform.ShowDialog()
+        Dim c As Integer = contactform.cindex
+        Contactbox.Text = Trim(contactaray0.cLine0(c).contactname0)
+        contactNumbox.Text = (c + 1).ToString
+        phbox.Text = Trim(contactaray0.cLine0(c).cph0)
+        Faxbox.Text = Trim(contactaray0.cLine0(c).cfax0)
+        mobBox.Text = Trim(contactaray0.cLine0(c).cMOB0)
+        EmailBox.Text = Trim(contactaray0.cLine0(c).cemail0)
     End Sub
 
     Private Sub spellnoteBut_Click(sender As Object, e As EventArgs) Handles spellnoteBut.Click

@@ -17,6 +17,10 @@ Public Class JobTests
                    Assert.Equal(listEndi, w.diarylist.VirtualListSize)
                    Assert.Equal("09:30", Trim(w.diarylist.Items(Row("09:00")).SubItems(1).Text))
                    Assert.DoesNotContain("&", w.WeekOpt.Text)
+                   ' The calendar draws its day numbers (in Mono's default font it leaves them blank).
+                   Dim cal As New Bitmap(w.Calendar.Width, w.Calendar.Height)
+                   w.Calendar.DrawToBitmap(cal, New Rectangle(0, 0, cal.Width, cal.Height))
+                   Assert.True(Enumerable.Range(45, 70).Any(Function(y) Enumerable.Range(0, cal.Width).Any(Function(x) cal.GetPixel(x, y).GetBrightness() < 0.3)))
                    w.YearOpt.PerformClick()
                    If Today.Month = Today.AddDays(40).Month Or Today.Year = Today.AddDays(40).Year Then Assert.True(listEndi >= 3)
                    w.MonthOpt.PerformClick()
@@ -138,6 +142,8 @@ Public Class JobTests
                    Dim w As mainWindow = Data.Start()
                    w.todobut.PerformClick()
                    Dim t As todoForm = MyProject.Forms.todoForm
+                   ' Its contacts button lies inside the window (Mono's font scaling pushed it past the right edge).
+                   Assert.True(t.PointToClient(t.contactListBut.PointToScreen(New System.Drawing.Point(t.contactListBut.Width, 0))).X <= t.ClientSize.Width)
                    Assert.Equal(2, DyFoundEndi)
                    Invoke(t, "ToDoList_ColumnClick", t.ToDoList, New ColumnClickEventArgs(2))
                    Assert.Equal("Priority", Trim(t.ToDoList.Columns(0).Text))      ' slip 3: the marker came off column 0
@@ -214,7 +220,16 @@ Public Class JobTests
     Public Sub SetupSavesSlotsAndThePhoneDialingPort()
         UI.Run(Sub()
                    Dim w As mainWindow = Data.Start()
+                   ' The Setup button lies inside the window (Mono's font scaling pushed it past the right edge).
+                   Assert.True(w.PointToClient(w.setupbut.PointToScreen(New System.Drawing.Point(w.setupbut.Width, 0))).X <= w.ClientSize.Width)
+                   ' OK on the Setup dialog gives the window back.
+                   UI.Answer("setupform", Sub(f) UI.Click(f, "OkBut"))
+                   w.setupbut.PerformClick()
+                   Assert.True(w.Enabled)
                    Dim s As setupform = MyProject.Forms.setupform
+                   ' A blank duration (as on the first-start data) keeps the start's 15 minutes.
+                   s.Show() : s.durCombo.Text = "" : s.OkBut.PerformClick()
+                   Assert.Equal(15, interval)
                    s.Show()
                    s.durCombo.Text = "30" : s.delCombo.Text = "90"
                    s.OkBut.PerformClick()

@@ -39,6 +39,7 @@ Public Class PhoneTests
                                         If TypeOf f Is custInputForm AndAlso f.Modal Then CType(f, custInputForm).okbut.PerformClick() : Exit Sub
                                         If TypeOf f Is EmailForm AndAlso f.Visible Then CType(f, EmailForm).sendbut.PerformClick() : Exit Sub
                                         If TypeOf f Is docmanform AndAlso f.Visible Then f.Hide() : Exit Sub
+                                        If TypeOf f Is contactform AndAlso f.Visible Then CType(f, contactform).phBox.Text = "0299998888" : CType(f, contactform).okbut.PerformClick() : Exit Sub
                                     Next
                                     For Each f As Form In Application.OpenForms
                                         If TypeOf f Is PrintPreviewDialog Then f.Close() : Exit Sub
@@ -90,6 +91,8 @@ Public Class PhoneTests
     Public Sub FindModesFilterByTextLettersTypeAndEmail()
         Dim f As custForm = Shown()
         f.findBut.PerformClick()
+        ' The text box sits above the label that frames it, so it can be clicked.
+        Assert.True(f.findPanel.Controls.GetChildIndex(f.findTextBox) < f.findPanel.Controls.GetChildIndex(f.Label2))
         f.finduntickBut.PerformClick() : f.NameCk.Checked = True
         f.findTextBox.Text = "plumb" : f.findOkBut.PerformClick()
         Assert.Equal(2, CUSTfindList) : Assert.Equal("Brown Plumbing;", Listed())
@@ -117,9 +120,13 @@ Public Class PhoneTests
         Assert.Equal("NEW NAME", Trim(custrec0.name0))
         Dim inp As New custInputForm
         inp.Show() : Application.DoEvents()
-        inp.namebox.Text = "Zed Electrics" : inp.memoBox.Text = "call after 3" : inp.okbut.PerformClick()
+        inp.namebox.Text = "Zed Electrics" : inp.memoBox.Text = "call after 3"
+        ' The read-only phone box takes the contact typed in the Contacts List dialog.
+        inp.contactsBut.PerformClick()
+        inp.okbut.PerformClick()
         loadone("Anamedata.bw3", 0, 5, 10, custln)
         Assert.Equal("Zed Electrics", Trim(custrec0.name0))
+        Assert.Equal("0299998888", Trim(custrec0.ph0))
         Assert.Equal("0", custrec0.locktag0)
         loadone("ANameMemo.bw1", 0, 5, 11, 256)
         Assert.Equal("call after 3", Trim(memo0.TextMemo0))
@@ -165,6 +172,30 @@ Public Class PhoneTests
         f.saveBut.PerformClick()
         loadone("PhSetup1.fil", 0, 1, 7, compsetupln)
         Assert.Equal("Dear", Trim(CompSetup0.greetWord0)) : Assert.Equal("1", CompSetup0.showPoints0)
+    End Sub
+
+    <Fact>
+    Public Sub ASecondPreviewShowsItsPagesToo()
+        Dim f As custForm = Shown()
+        f.selectAllBut.PerformClick()
+        closer.Stop()
+        Dim seen As New List(Of Integer)
+        Dim look As New Timer With {.Interval = 300}
+        AddHandler look.Tick, Sub()
+                                  For Each pv As PrintPreviewDialog In Application.OpenForms.OfType(Of PrintPreviewDialog)().ToList()
+                                      Dim c As PrintPreviewControl = pv.Controls.OfType(Of PrintPreviewControl)().First()
+                                      c.Refresh()
+                                      ' StartPage cannot pass the pages the preview holds.
+                                      c.StartPage = 3 : seen.Add(c.StartPage)
+                                      pv.Close()
+                                  Next
+                              End Sub
+        look.Start()
+        f.doctype = 4 : f.printdoc()
+        f.doctype = 4 : f.printdoc()
+        look.Stop()
+        ' Three letters: both previews hold pages past the first (a blank one stays at page 1).
+        Assert.Equal(2, seen.Count) : Assert.True(seen(0) > 1) : Assert.Equal(seen(0), seen(1))
     End Sub
 
     <Fact>

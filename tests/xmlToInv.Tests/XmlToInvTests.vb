@@ -17,6 +17,7 @@ Public Class XmlToInvTests
     ''' <summary>A file typed into the next file dialog.</summary>
     Private Browse As String = ""
     Private Previewed As Integer
+    Private ReadOnly PreviewStart As New List(Of Integer)
     Private ReadOnly Pages As New List(Of Image)
 
     Public Sub New()
@@ -70,7 +71,12 @@ Public Class XmlToInvTests
         ' The newest dialog first: a file dialog may show a message box of its own.
         For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse()
             If TypeOf f Is mainform Then Continue For
-            If TypeOf f Is PrintPreviewDialog Then Previewed += 1
+            If TypeOf f Is PrintPreviewDialog Then
+                Previewed += 1
+                ' StartPage cannot pass the pages the preview holds.
+                Dim c As PrintPreviewControl = f.Controls.OfType(Of PrintPreviewControl)().First()
+                c.Rows = 0 : c.Refresh() : c.StartPage = 9 : PreviewStart.Add(c.StartPage)
+            End If
             If Browse <> "" AndAlso f.GetType().Name = "DialogForm" Then
                 For Each box As ComboBox In Boxes(f)
                     If box.DropDownStyle = ComboBoxStyle.DropDown Then box.Text = Browse : Browse = "" : Exit For
@@ -280,6 +286,14 @@ Public Class XmlToInvTests
         SelectOrder(f, "PO_1.xml")
         f.viewBut.PerformClick()
         Assert.True(Previewed > 0)
+        ' A two-page order viewed twice shows its second page both times.
+        File.WriteAllText(C & "XML-In/PO_2.xml", Order("A13", "4001", 50))
+        f.refreshBut.PerformClick()
+        PreviewStart.Clear()
+        SelectOrder(f, "PO_2.xml")
+        f.viewBut.PerformClick()
+        f.viewBut.PerformClick()
+        Assert.Equal(2, PreviewStart.Count) : Assert.True(PreviewStart(0) > 1) : Assert.Equal(PreviewStart(0), PreviewStart(1))
     End Sub
 
     <Fact>
