@@ -192,6 +192,8 @@ Partial Public Class listForm
             pv.Document = PrintDocument1
             pv.WindowState = FormWindowState.Maximized
             pv.ShowDialog()
+            ' Mono leaves the preview's controller on the document, so a later print went nowhere.
+            PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
         End If
         If K = 3 Then
             I = 0

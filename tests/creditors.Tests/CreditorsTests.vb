@@ -141,6 +141,21 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
+    <Fact> Sub A_print_after_a_preview_still_goes_to_the_printer()
+        Run(Sub()
+                Supplier(2, "Alpha") : Bill(1, 2, 10, 1)
+                Start()
+                Fire(Prog.Forms.credform, "listallbut_Click")
+                Answer("ViewBut")
+                Answer("", Sub(f)
+                               f.Controls.OfType(Of PrintPreviewControl)().First().Refresh()
+                               f.Close()
+                           End Sub)
+                Fire(Prog.Forms.listForm, "spreadbut_Click")
+                Assert.IsType(Of Drawing.Printing.StandardPrintController)(Prog.Forms.listForm.PrintDocument1.PrintController)
+            End Sub)
+    End Sub
+
     <Fact> Sub The_spread_sheet_prints_every_bill_sorted_on_name()
         Run(Sub()
                 Supplier(2, "Alpha") : Supplier(3, "Beta")
