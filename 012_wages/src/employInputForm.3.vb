@@ -14,6 +14,7 @@ Partial Public Class employInputForm
         DOBBox.CustomFormat = "dd/MM/yyyy"
         StartDatebox.CustomFormat = "dd/MM/yyyy"
         PaidToDate.CustomFormat = "dd/MM/yyyy"
+        StopDate.CustomFormat = "dd-MM-yyyy"
         ' The combos are filled only when they are nearly empty, so a second load does not add the
         ' 40 banks again. Each name is padded or cut to exactly 20 characters.
         If BankCombo.Items.Count < 5 Then

@@ -335,7 +335,7 @@ Partial Public Class listForm
 
         Dim linenum As Integer
 
-        linenum = payLn
+        linenum = 12
         Dim recnumPay As Integer
         recnumPay = recnum
 

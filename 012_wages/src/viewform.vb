@@ -11,11 +11,17 @@ Public Class viewform
         Me.Text = CurDir() & "/ Wages - " & bizName
     End Sub
 
+    ' Mono's preview leaves its own controller on the document, so a Print afterwards goes nowhere:
+    ' the document's controller is kept here and given back for printing and on closing.
+    Private keep As System.Drawing.Printing.PrintController
+
     Private Sub viewform_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.VisibleChanged
         If Not Me.Visible Then
+            If PrintPreviewControl1.Document IsNot Nothing Then PrintPreviewControl1.Document.PrintController = keep
             PrintPreviewControl1.Document = Nothing
             Exit Sub
         End If
+        keep = reportDocument().PrintController
         PrintPreviewControl1.Document = reportDocument()
         PrintPreviewControl1.InvalidatePreview()
         PrintPreviewControl1.Rows = 1
@@ -34,7 +40,10 @@ Public Class viewform
 
     Private Sub printbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles printbut.Click
         J = 0 : I = 0 : pageNum = 1 : temptot = 0 : tot = 0 : subtot = 0 : Gtot = 0
+        Dim shown As System.Drawing.Printing.PrintController = reportDocument().PrintController
+        reportDocument().PrintController = keep
         reportDocument().Print()
+        reportDocument().PrintController = shown
     End Sub
 
     Private Sub exportbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exportbut.Click

@@ -39,4 +39,39 @@ Public Class EmployeeTests
         Assert.Equal(1, PrintedPages(f.PrintDocument1))
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub AddAnAdjustmentOpensItsEditPanelWithTodayAsStopDate()
+        SaveEmployee(1, Employee())
+        employrecnum = 1 : employNEW = 0
+        loadone("employdata7.bw1", 0, 1, 10, employln)
+        Dim f As New employInputForm()
+        f.Show()
+        f.Button1.PerformClick()
+        Dim t = Answer("OK")
+        f.addAdjustBut.PerformClick()
+        t.Stop()
+        Assert.True(f.adjeditpanel.Visible)
+        Assert.Equal(Date.Today, f.StopDate.Value.Date)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AfterThePreviewTheReportPrintsToThePrinterAgain()
+        SaveEmployee(1, Employee())
+        get_Leave_accural_tot()
+        doctype = 10 : J = 0 : pageNum = 1
+        Dim doc = wages.My.MyProject.Forms.employForm.PrintDocument1
+        Dim keep = doc.PrintController
+        Dim ticks As Integer = 0
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               ticks += 1
+                               If ticks = 1 Then wages.My.MyProject.Forms.viewform.PrintPreviewControl1.Refresh() Else wages.My.MyProject.Forms.viewform.Close()
+                           End Sub
+        t.Start()
+        wages.My.MyProject.Forms.viewform.ShowDialog()
+        t.Stop()
+        Assert.Same(keep, doc.PrintController)
+    End Sub
 End Class

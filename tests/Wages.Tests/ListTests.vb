@@ -94,4 +94,23 @@ Public Class ListTests
         Assert.Contains("131.1", File.ReadAllText(files(0)))
         CloseAll()
     End Sub
+
+    <Fact>
+    Public Sub PaySlipFromTheYearListLoadsTheSelectedPay()
+        CommitOnePay(Employee())
+        Dim l = wages.My.MyProject.Forms.listForm
+        Dim t = Answer("OK", "Yes")
+        FillPayer(l)
+        l.stpexitbut.PerformClick()
+        paydataRec0 = New paydata   ' as after a restart: nothing loaded yet
+        l.Listall.SelectedIndices.Add(0)
+        l.Listall.FocusedItem = l.Listall.Items(0)
+        Dim u As New System.Windows.Forms.Timer With {.Interval = 300}   ' the print menu: leave it unprinted
+        AddHandler u.Tick, Sub() If wages.My.MyProject.Forms.utilform.Visible Then wages.My.MyProject.Forms.utilform.PExitbut.PerformClick()
+        u.Start()
+        l.printslipBut.PerformClick()
+        u.Stop() : t.Stop()
+        Assert.Equal(188D, CDec(Val(paydataRec0.Tax0)))
+        CloseAll()
+    End Sub
 End Class
