@@ -527,7 +527,15 @@ Public Class PointTests
         Assert.Equal(2, h.salesarch.VirtualListSize)
         ' The profit shows inside the form.
         Assert.True(h.RectangleToClient(h.profLabel.RectangleToScreen(h.profLabel.ClientRectangle)).Right <= h.ClientSize.Width)
-        h.Hide() : a.Hide()
+        ' A print from the preview goes to the document's own controller, not the preview's.
+        Dim v As viewform = Global.My.MyProject.Forms.viewform
+        Dim pc As New System.Drawing.Printing.PreviewPrintController
+        v.totalreport.PrintController = pc
+        doctype = 21 : viewtype = 21 : copys = 1
+        v.Show() : Application.DoEvents() : v.PrintPreviewControl1.Refresh()
+        v.printreportbut.PerformClick()
+        Assert.NotEmpty(pc.GetPreviewPageInfo())
+        v.Hide() : h.Hide() : a.Hide()
     End Sub
 
     <Fact>
