@@ -48,7 +48,16 @@ Module Printing
     drawFont = New Font(PFontName, PFontSize, fStyle)
     drawBrush = New SolidBrush(PForeColor)
 
-    If leftalign Then
+    If TypeOf PrintArgs Is Drawing.Printing.PrintPageEventArgs AndAlso PrintArgs.Graphics.DpiX <> 96 Then
+      ' On a printer's page (the preview is 96 dpi) Mono takes DrawString's x and y as points, in a
+      ' font scaled to match, so text moves and falls off the page; as a path it keeps the page units.
+      Dim textPath As New Drawing2D.GraphicsPath
+      ' A text never set (Nothing) adds nothing, as DrawString draws nothing for it.
+      textPath.AddString(rub & "", drawFont.FontFamily, drawFont.Style, drawFont.SizeInPoints * 100 / 72, New PointF(x + alinex, y + aliney), StringFormat.GenericDefault)
+      ' Right alignment treats x as the right edge.
+      If Not leftalign Then textPath.Transform(New Drawing2D.Matrix(1, 0, 0, 1, -textPath.GetBounds().Width, 0))
+      PrintArgs.Graphics.FillPath(drawBrush, textPath)
+    ElseIf leftalign Then
       PrintArgs.Graphics.DrawString(rub, drawFont, drawBrush, x + alinex, y + aliney)
     Else
       ' Right alignment treats x as the right edge: x=500, width 120 and alinex 10 draw from 390.

@@ -96,6 +96,31 @@ Public Class PrintingTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub PrintTextOnAPagePutsTheTextWhereThePageUnitsSay()
+        UI.Run(Sub()
+                   ' A page whose units are not its dots, as on Mono's printer surface (points under 1/100 inch).
+                   Using page As New Bitmap(600, 850)
+                       page.SetResolution(72, 72)
+                       Using g As Graphics = Graphics.FromImage(page)
+                           g.Clear(Color.White)
+                           g.PageUnit = GraphicsUnit.Document
+                           Dim args As Object = New PrintPageEventArgs(g, Rectangle.Empty, Rectangle.Empty, Nothing)
+                           Printing.PrintText(args, Nothing, 10, 10)
+                           Printing.PrintText(args, "Direct deposit", 500, 600)
+                       End Using
+                       ' 500, 600 three-hundredths of an inch is dot 120, 144.
+                       Dim inked As Boolean = False
+                       For x As Integer = 120 To 160
+                           For y As Integer = 144 To 150
+                               If page.GetPixel(x, y).GetBrightness() < 0.5 Then inked = True
+                           Next
+                       Next
+                       Assert.True(inked)
+                   End Using
+               End Sub)
+    End Sub
+
     Private Shared Sub SetCopies(ByVal c As Control, ByVal n As Integer)
         For Each k As Control In c.Controls
             If TypeOf k Is NumericUpDown Then CType(k, NumericUpDown).Value = n
