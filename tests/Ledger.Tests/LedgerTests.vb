@@ -134,6 +134,9 @@ Public Class LedgerTests
                 Start()
                 Fire(Prog.Forms.abkform, "allbut_Click")
                 Dim lf = Prog.Forms.listForm
+                PickCategory(1)
+                Fire(lf, "findBut_Click")
+                Assert.True(lf.Enabled)
                 lf.NameCk.Checked = True : lf.allOpt.Checked = True
                 lf.findTextBox.Text = "ink"
                 Fire(lf, "findOkBut_Click")
