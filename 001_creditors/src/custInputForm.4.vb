@@ -180,6 +180,9 @@ Partial Public Class custInputForm
     ''' </summary>
     Private Sub Contactlabel_Click(sender As Object, e As EventArgs) Handles contactsBut.Click, Contactbox.Enter, Faxbox.Enter, mobBox.Enter, EmailBox.Enter, phbox.Enter, Contactlabel.Click, contactNumbox.Enter
         Dim c As Integer
+        ' Under Mono the mouse press that enters a box goes on after this returns, entering the box
+        ' again and keeping the mouse on it: the box's MouseDown opens the dialog instead.
+        If TypeOf sender Is TextBox And Not TypeOf e Is MouseEventArgs And MouseButtons = System.Windows.Forms.MouseButtons.Left Then Exit Sub
         contactform.okbut.Visible = False
         contactform.exitbut.Visible = True
         helpbox.Text = sender.tag
@@ -224,6 +227,12 @@ Partial Public Class custInputForm
         ' dialog.
         taxbox.Focus()
         taxbox.SelectAll()
+    End Sub
+
+    Private Sub Contactbox_MouseDown(sender As System.Object, e As System.Windows.Forms.MouseEventArgs) Handles phbox.MouseDown, mobBox.MouseDown, EmailBox.MouseDown, Faxbox.MouseDown, Contactbox.MouseDown, contactNumbox.MouseDown
+        If e.Button <> System.Windows.Forms.MouseButtons.Left Then Exit Sub
+        sender.Capture = False
+        Contactlabel_Click(sender, e)
     End Sub
 
 #Region "Std v Rep Contractor"

@@ -325,11 +325,26 @@ Public Class CreditorsTests
                 Supplier(2, "Alpha")
                 Start()
                 Prog.Forms.custForm.Show()
+                Dim opened As Integer = 0
                 Answer("custInputForm", Sub(f)
-                                            Prog.Forms.custInputForm.namebox.Text = "Gamma"
-                                            Prog.Forms.custInputForm.okbut.PerformClick()
+                                            ' A mouse press on the phone box opens the contacts once and leaves the mouse
+                                            ' free (under Mono the press goes on after the box's Enter).
+                                            Dim ci = Prog.Forms.custInputForm
+                                            Dim shut As New Timer With {.Interval = 200}
+                                            AddHandler shut.Tick, Sub()
+                                                                      If Prog.Forms.contactform.Visible Then opened += 1 : Prog.Forms.contactform.exitbut.PerformClick()
+                                                                  End Sub
+                                            Dim mouse As FieldInfo = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("MouseState", BindingFlags.Static Or BindingFlags.NonPublic)
+                                            mouse.SetValue(Nothing, MouseButtons.Left)
+                                            shut.Start()
+                                            GetType(TextBox).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(ci.phbox, New Object() {Message.Create(ci.phbox.Handle, &H201, New IntPtr(1), New IntPtr(&HA000A))})
+                                            shut.Stop()
+                                            mouse.SetValue(Nothing, MouseButtons.None)
+                                            ci.namebox.Text = "Gamma"
+                                            ci.okbut.PerformClick()
                                         End Sub)
                 Fire(Prog.Forms.custForm, "addbut_Click")
+                Assert.Equal(1, opened)
                 loadone("Snamedata.bw3", 0, 3, 10, custln)
                 Assert.Equal("Gamma", Trim(custrec0.name0))
             End Sub)
