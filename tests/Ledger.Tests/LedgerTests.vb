@@ -275,6 +275,10 @@ Public Class LedgerTests
                 Start()
                 Fire(Prog.Forms.abkform, "categorybut_Click")
                 Assert.True(Prog.Forms.viewform.Visible)
+                ' Print after the preview goes to the printer, not back into the preview.
+                Prog.Forms.viewform.PrintPreviewControl1.Refresh()
+                Fire(Prog.Forms.viewform, "PrintReportBut_Click")
+                Assert.IsType(Of Drawing.Printing.StandardPrintController)(Prog.Forms.viewform.totalreport.PrintController)
                 Assert.True(ReportPages() >= 1)
             End Sub)
     End Sub

@@ -309,7 +309,8 @@ Partial Public Class viewform
         Gtot = 0
 
         ' This document is totalreport, set in Show and Load, so the same PrintPage handler draws
-        ' the printed pages.
+        ' the printed pages. Mono leaves the preview's controller on it, so it gets a printer's.
+        PrintPreviewControl1.Document.PrintController = New StandardPrintController
         PrintPreviewControl1.Document.Print()
         My.Application.DoEvents()
         Me.Activate()
