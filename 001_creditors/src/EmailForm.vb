@@ -137,6 +137,8 @@ Public Class EmailForm
                     view.LinkedResources.Add(r)
                 Next
                 mail.AlternateViews.Add(view)
+                ' Mono sends a lone HTML view without its pictures; a plain part beside it keeps them.
+                If pics.Count > 0 Then mail.Body = message
             End If
             Dim port As Integer = CInt(Val(pinSetup0.port0))
             If port = 0 Then port = 25

@@ -422,6 +422,7 @@ Public Class CreditorsTests
                     Supplier(2, "Alpha", , "alpha@example.com")
                     Start()
                     pinSetup0.EmailSMTP0 = "127.0.0.1:" & smtp.Port : pinSetup0.EmailAdd0 = "me@example.com"
+                    File.WriteAllBytes(Company("lheadpic-1.jpg"), {255, 216, 255, 217})
                     Prog.Forms.custForm.Show()
                     SelectSupplier(0)
                     Answer("EmailForm", Sub(f)
@@ -432,6 +433,7 @@ Public Class CreditorsTests
                     Dim got As String = smtp.Received()
                     Assert.Contains("RCPT alpha@example.com" & vbLf, got)
                     Assert.Contains("Hello Alpha", got)
+                    Assert.Contains("Content-ID: <pic1>", got, StringComparison.OrdinalIgnoreCase)
                 End Using
             End Sub)
     End Sub
