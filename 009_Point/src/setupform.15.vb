@@ -7,6 +7,8 @@ Partial Public Class setupform
     ''' </summary>
     Sub savesetups()
         On Error Resume Next
+        ' A box with no book in it (a first start's setups have none) saves book A, as InvBookBox_Leave does.
+        If Trim(InvBookBox.Text) = "" Or InStr("ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789", UCase(InvBookBox.Text)) = 0 Then InvBookBox.Text = "A"
         posCompSetup0.ivprefix0 = InvBookBox.Text
         If AutoTaxRateCk.Checked Then posCompSetup0.autotax0 = "1" Else posCompSetup0.autotax0 = "0"
         If FiveCentCk.Checked Then posCompSetup0.round0 = "1" Else posCompSetup0.round0 = "0"

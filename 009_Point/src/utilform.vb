@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Point's print dialog: Print (K 1), Printer setup (2), View (4), Conditions page (5), E-mail (6),
-''' Exit (0). Handlers only hide the form, so the ticks carry over to the next showing.
+''' Exit (0). Handlers end the dialog (a modal close keeps the form), so the ticks carry over to the next showing.
 ''' </summary>
 Namespace Point
 Public Class utilform
@@ -19,6 +19,7 @@ Public Class utilform
     Friend WithEvents ShowCk As CheckBox
     Friend WithEvents folderCk As CheckBox
     Friend WithEvents hidearowLabel As Label
+    Private picked As Boolean
 
     Public Sub New()
         PrintPanel = New Panel With {.Dock = DockStyle.Fill, .BackColor = Color.Beige}
@@ -54,16 +55,16 @@ Public Class utilform
         If sender Is condPrintbut Then K = 5
         If sender Is EmailBut Then K = 6
         If sender Is PExitbut Then K = 0
-        Hide()
+        ' Ends the dialog as a close: under Mono a modal form that is only hidden leaves the forms
+        ' behind it disabled.
+        picked = True
+        DialogResult = DialogResult.OK
     End Sub
 
     Private Sub utilform_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing the window is Exit. Mono also raises this when a button has hidden the dialog:
-        ' that keeps its K, and is not cancelled, or the forms behind stay disabled.
-        If Not Visible Then Exit Sub
-        K = 0
-        e.Cancel = True
-        Hide()
+        ' Closing the window is Exit; a button's close keeps its K.
+        If Not picked Then K = 0
+        picked = False
     End Sub
 End Class
 End Namespace

@@ -296,5 +296,13 @@ Public Class viewform
         PrintPreviewControl1.Document = Nothing
         Me.Hide()
     End Sub
+
+    ''' <summary>
+    ''' Under Mono a modal form that only hides itself leaves ShowDialog half-ended and the other
+    ''' windows disabled; a DialogResult ends it as Windows does.
+    ''' </summary>
+    Private Sub ModalHide_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Not Me.Visible AndAlso Me.Modal AndAlso Me.DialogResult = System.Windows.Forms.DialogResult.None Then Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+    End Sub
 End Class
 End Namespace

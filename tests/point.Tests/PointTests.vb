@@ -370,6 +370,10 @@ Public Class PointTests
         Setup.savesetups()
         loadone("posSetup1.fil", 0, 1, 17, posCompSetupln)
         Assert.Equal("1", posCompSetup0.round0)
+        ' A first start's setups name no book: the save keeps the sales on account going to book A.
+        Setup.InvBookBox.Text = Chr(0)
+        Setup.savesetups()
+        Assert.Equal("A", posCompSetup0.ivprefix0)
         Setup.Hide()
     End Sub
 
@@ -615,6 +619,26 @@ Public Class PointTests
         Finally
             smtp.Kill()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub PrintDialogGivesTheScreenBehindItBack()
+        Dim p As pointForm = Started()
+        utilPick = Global.My.MyProject.Forms.utilform.Printbut
+        Global.My.MyProject.Forms.utilform.ShowDialog()
+        Assert.Equal(1, K)
+        Assert.True(p.Enabled)
+        Global.My.MyProject.Forms.utilform.ShowDialog()
+        Assert.Equal(0, K)
+        Assert.True(p.Enabled)
+        ' So does the preview's exit.
+        Dim v As viewform = Global.My.MyProject.Forms.viewform
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub() If v.Visible Then t.Stop() : v.texitbut.PerformClick()
+        t.Start()
+        doctype = 21 : viewtype = 21 : copys = 1
+        v.ShowDialog()
+        Assert.True(p.Enabled)
     End Sub
 
     <Fact>
