@@ -48,6 +48,11 @@ Partial Class custInputForm
         SFSFck.Checked = custrec0.SMSF0 = "1"
         WebBox.Text = Trim(custrec0.SupWAdd0)
         USIbox.Text = Trim(custrec0.spare20)
+        ' The super fund details (SMSF, web address, USI) show for a super creditor ("S").
+        SFSFck.Visible = UCase(custrec0.employtag0) = "S"
+        WebBox.Visible = SFSFck.Visible
+        webLable.Visible = SFSFck.Visible
+        USIbox.Visible = SFSFck.Visible
         memoBox.Text = Trim(Mid(cmemo0.TextMemo0 & " ", 2))
         MemoCk.Checked = Mid(cmemo0.TextMemo0 & " ", 1, 1) = "*"
         notesbox.Text = Trim(notes0.TextNotes0)

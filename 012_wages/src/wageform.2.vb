@@ -234,9 +234,10 @@ Partial Public Class wageform
 
         End If
         Me.Show()
-        ' In "A" mode the load stops here, after the settings are read, so there is no PIN dialog,
-        ' no file upgrade, no employee loading and no region check.
-        If Trim(Command()) = "A" Then Return
+        ' In "A" mode the load stops here, once the settings, the employees and the current pay run
+        ' are read (the employee forms need them), so there is no PIN dialog, no file upgrade and
+        ' no region check.
+        If Trim(Command()) = "A" Then LoadEmployAray("employdata7.bw1", employendi, employln) : LoadPayRun("New.run", 0, payLn) : Return
         PasswordForm.namLabel.Text = ""
 
         ' When both the wages and ledger PINs are zero this exits the load here, so Dialog1, the

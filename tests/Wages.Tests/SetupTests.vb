@@ -98,4 +98,21 @@ Public Class SetupTests
         c.Close()
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub SuperCreditorTakesItsUsi()
+        custnum = 3
+        custrec0 = New cust With {.name0 = "Super Fund", .employtag0 = "S", .locktag0 = "1", .contactNum0 = "1"}
+        ReDim contactaray0.cLine0(4)
+        Dim c As New custInputForm()
+        c.Show()
+        Assert.True(c.USIbox.Visible)
+        c.USIbox.Text = "STA0100AU"
+        c.okbut.PerformClick()
+        custrec0 = Nothing
+        loadone("Snamedata.bw3", 0, 3, 9, custln)
+        Assert.Equal("STA0100AU", Trim(custrec0.spare20))
+        c.Close()
+        f.Close()
+    End Sub
 End Class

@@ -52,4 +52,22 @@ Public Class StartTests
         Assert.Equal(19, password)
         p.Close()
     End Sub
+
+    <Fact>
+    Public Sub TheLedgersWageEntryModeOpensTheEmployees()
+        ' Wages.exe A: the working folder is the company, and the serial holds an "E" after its 4th character.
+        NetPath = dir & "/"
+        AllSetup0 = New AllSetup With {.TaxCredAct0 = "2", .LeaveLoadingThreshold0 = "320"}
+        saveone("AllSetup.fil", 0, 1, 6, SUln)
+        saveone("wageSetup1.fil", 0, 1, 7, compsetupln)
+        Dim util As String = File.ReadAllText(Path.Combine(dir, "Util.fil"))
+        File.WriteAllText(Path.Combine(dir, "Util.fil"), util.Substring(0, 1) & "ABCDE1234".PadRight(15) & util.Substring(16))
+        Dim p As New RunningProgram(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Wages.exe"), dir, "A")
+        Assert.NotEqual("", p.WaitWindow("Wages - My Business"))
+        p.Key("alt+e")
+        Threading.Thread.Sleep(3000)
+        Assert.False(p.Proc.HasExited, "Employees ended the program")
+        Assert.NotEqual("", p.WaitWindow("Wages - My Business"))
+        p.Ended(1)
+    End Sub
 End Class
