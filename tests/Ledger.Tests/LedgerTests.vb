@@ -293,6 +293,17 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
+    <Fact> Sub BAS_setup_panel_stays_usable_while_the_rest_is_locked()
+        Run(Sub()
+                Start()
+                AllSetup0.taxdefault0 = "10"
+                Answer("OK")
+                Fire(Prog.Forms.abkform, "basGSTBut_Click")
+                Assert.False(Prog.Forms.abkform.aReportPanel.Enabled)
+                Assert.True(Prog.Forms.abkform.okbasbut.Enabled)
+            End Sub)
+    End Sub
+
     ' ---- 28 launch, help ----
 
     <Fact> Sub A_program_outside_the_suite_fails_with_the_programs_message()

@@ -65,6 +65,24 @@ Public Class PayAndPrintTests
             End Sub)
     End Sub
 
+    <Fact> Sub Collate_after_a_change_opens_the_input_form_enabled()
+        Run(Sub()
+                Trans(1, Today, 1, "Bill A", 10D)
+                Trans(2, Today, 1, "Bill B", 20.5D)
+                Dim lf = ListAll(0)
+                Fire(lf, "changebut_Click")
+                Fire(Prog.Forms.inputform, "exitinbut_Click")
+                lf.Listall.Items(0).Selected = True : lf.Listall.Items(1).Selected = True : lf.Listall.Items(0).Focused = True
+                Dim enabled As Boolean
+                Answer("inputform", Sub(f)
+                                        enabled = f.Enabled
+                                        Fire(f, "okdoneBut_Click")
+                                    End Sub)
+                Fire(lf, "collateBut_Click")
+                Assert.True(enabled)
+            End Sub)
+    End Sub
+
     <Fact> Sub Collate_below_zero_offers_transfer_or_delete_and_delete_clears_the_bills()
         Run(Sub()
                 Trans(1, Today, 1, "Bill A", 10D)

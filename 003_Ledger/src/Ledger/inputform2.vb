@@ -22,6 +22,8 @@ Partial Public Class inputform
         ' This event also fires when the form is hidden, so the setup runs only when the form is
         ' shown.
         If Not Visible Then Exit Sub
+        ' Under Mono, ShowDialog of a form that was shown before (add/change) disables the form itself.
+        Me.Enabled = True
         ' A collation (newrec 5) that totals below zero cannot be paid as one bill: CollPanel offers
         ' a funds transfer or deleting it.
         CollPanel.Visible = newrec = 5 And Val(temprec0.RecTot0) < 0
