@@ -477,6 +477,8 @@ Public Class LedgerTests
                                       cf.catlist.Items(1).Focused = True : cf.catlist.Items(1).Selected = True
                                       catnum = 2
                                       Fire(cf, "changebut_Click")
+                                      ' The change panel's OK is inside the window.
+                                      Assert.True(cf.RectangleToClient(cf.chokbut.RectangleToScreen(cf.chokbut.ClientRectangle)).Bottom <= cf.ClientSize.Height)
                                       cf.catnamebox.Text = "office rent" : cf.perbox.Text = "10"
                                       Fire(cf, "chokbut_Click")
                                       Fire(cf, "exitBut_Click")

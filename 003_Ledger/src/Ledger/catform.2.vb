@@ -11,6 +11,9 @@ Partial Public Class catform
         Me.Enabled = True
         Me.Height = 585
         Me.Width = 425
+        ' Windows keeps a form within its MinimumSize (480 x 650); Mono does not, and the change
+        ' panel's OK and Exit would fall outside the window.
+        Me.Size = New Size(Math.Max(Width, MinimumSize.Width), Math.Max(Height, MinimumSize.Height))
         If Utilfile0.windowsXP0 = "1" Then
             catlist.GridLines = False
         Else
