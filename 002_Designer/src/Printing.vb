@@ -269,7 +269,12 @@ AttemptOnPaperSizeFailure:
     If PFontItalic Then fStyle = fStyle Or FontStyle.Italic
     If PFontUnderline Then fStyle = fStyle Or FontStyle.Underline
     Dim drawFont As New Font(PFontName, PFontSize, fStyle)
-    If TypeOf PrintArgs Is Drawing.Printing.PrintPageEventArgs Then
+    If TypeOf PrintArgs Is Drawing.Printing.PrintPageEventArgs AndAlso PrintArgs.Graphics.DpiX <> 96 Then
+      ' PrintText draws a path there, wider than MeasureString says: measure the path.
+      Dim textPath As New Drawing2D.GraphicsPath
+      textPath.AddString(rub & "", drawFont.FontFamily, drawFont.Style, drawFont.SizeInPoints * 100 / 72, New PointF(0, 0), StringFormat.GenericDefault)
+      Return textPath.GetBounds().Right
+    ElseIf TypeOf PrintArgs Is Drawing.Printing.PrintPageEventArgs Then
       Return PrintArgs.Graphics.MeasureString(rub, drawFont).Width
     Else
       If measureGraphics Is Nothing Then measureGraphics = New Control().CreateGraphics

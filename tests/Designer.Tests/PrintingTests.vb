@@ -121,6 +121,31 @@ Public Class PrintingTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub TextLongprintOnAPrinterPageKeepsTheLinesInsideTheWidth()
+        UI.Run(Sub()
+                   ' A 300 dpi page as Mono's printer gives: PrintText draws a path wider than MeasureString.
+                   Using page As New Bitmap(500, 400)
+                       page.SetResolution(300, 300)
+                       Using g As Graphics = Graphics.FromImage(page)
+                           g.Clear(Color.White)
+                           Printing.PFontName = "Arial" : Printing.PFontSize = 10 : Printing.PFontBold = False
+                           Printing.PForeColor = Color.Black : Printing.alinex = 0 : Printing.aliney = 0
+                           Dim args As Object = New PrintPageEventArgs(g, Rectangle.Empty, Rectangle.Empty, Nothing)
+                           Dim y As Integer = 10
+                           Printing.TextLongprint(args, String.Join(" ", Enumerable.Repeat("ab", 60)), 300, 20, y, 20, 20)
+                       End Using
+                       Dim right As Integer = 0
+                       For x As Integer = 0 To 499
+                           For y As Integer = 0 To 399
+                               If page.GetPixel(x, y).GetBrightness() < 0.5 Then right = x
+                           Next
+                       Next
+                       Assert.InRange(right, 280, 321)
+                   End Using
+               End Sub)
+    End Sub
+
     Private Shared Sub SetCopies(ByVal c As Control, ByVal n As Integer)
         For Each k As Control In c.Controls
             If TypeOf k Is NumericUpDown Then CType(k, NumericUpDown).Value = n
