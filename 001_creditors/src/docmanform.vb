@@ -86,7 +86,8 @@ Public Class docmanform
             FileClose(fn)
         End If
         If Trim(des) = "" Then des = name
-        Docrec0.owner0 = Owner
+        ' A blank owner (the menu's documents) is written as spaces: Mono writes "" as NULs.
+        Docrec0.owner0 = Owner & " "
         Docrec0.file0 = name
         Docrec0.des0 = des
         Docrec0.date0 = Format(Now, "dd/MM/yyyy")

@@ -457,6 +457,10 @@ Public Class CreditorsTests
                 Assert.Equal(1, d.docList.Items.Count)
                 Assert.False(File.Exists(Company("docman/quote.txt")))
                 Assert.Equal(1, d.AddDocument(Path.Combine(Dir, "quote.txt"), "again"))
+                ' The menu's documents have no owner.
+                d.listNameLabel.Text = ""
+                d.AddDocument(Path.Combine(Dir, "quote.txt"), "menu doc")
+                Assert.Equal(1, d.docList.Items.Count)
             End Sub)
     End Sub
 
