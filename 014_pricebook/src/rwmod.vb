@@ -572,6 +572,7 @@ errline:
                         If typ = 1 Then
                             p.buy20 = p.buy0 : p.cost20 = p.cost0 : p.wholeSale20 = p.wholeSale0
                             p.bulk20 = p.Bulk0 : p.Trade20 = p.Trade0 : p.Retail20 = p.Retail0
+                            If rollBack = "" Then rollBack = Trim(Str((Month(Now) * 31) + DateAndTime.Day(Now)))
                             p.RollBackCode0 = rollBack
                         End If
                         Dim newprice As String = RoundPrice(GetSellF(Val(p.cost0), give, tax, tb), dec)

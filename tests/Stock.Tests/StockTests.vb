@@ -354,6 +354,19 @@ Public Class StockTests
         Assert.Equal("22", Trim(Part("HARDWARE", 1).Retail0))
     End Sub
 
+    <Fact>
+    Public Sub AMarkupKeptForRollBackRollsBackWithTheDefaultNumber()
+        rollBack = ""
+        Dim f = Started()
+        f.setupBut.PerformClick()
+        f.EditMarkupBUT.PerformClick()
+        f.fromMBox.Text = "#" : f.addMBox.Text = "50" : f.RmPriceCk.Checked = True
+        f.RmarkBut.PerformClick()
+        Assert.Equal("16.50", Trim(Part("HARDWARE", 1).Retail0))
+        f.rollBkBut.PerformClick()
+        Assert.Equal("22", Trim(Part("HARDWARE", 1).Retail0))
+    End Sub
+
     ''' <summary>Code 8 sets the tax type, code 9 zeroes stock keeping it as old stock only on Yes (6).</summary>
     <Fact>
     Public Sub OptimiseTaxTypeAndStockReset()
