@@ -62,7 +62,6 @@ Public Class todoForm
             ' The buttons stay disabled while diaryfound0 is being rebuilt, because their handlers
             ' index into it.
             butPanel.Enabled = False
-            listEndi = 0
             ' Sized to DiaryEndi + 10 because at most DiaryEndi records can pass the filter. Index
             ' 0 is unused, and ReDim without Preserve drops the earlier contents.
             ReDim diaryfound0(DiaryEndi + 10)

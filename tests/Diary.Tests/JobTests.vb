@@ -153,6 +153,8 @@ Public Class JobTests
                    t.removeTodoBut.PerformClick()
                    Assert.Equal(1, DyFoundEndi)
                    Assert.Equal("0", OnDisk(2).todo0)
+                   t.ExitBut.PerformClick()
+                   Assert.Equal(w.diarylist.VirtualListSize, listEndi)    ' the diary's own day list still counts its rows (print, sort)
                End Sub)
     End Sub
 
