@@ -51,9 +51,7 @@ Module Printing
     If TypeOf PrintArgs Is Drawing.Printing.PrintPageEventArgs AndAlso PrintArgs.Graphics.DpiX <> 96 Then
       ' On a printer's page (the preview is 96 dpi) Mono takes DrawString's x and y as points, in a
       ' font scaled to match, so text moves and falls off the page; as a path it keeps the page units.
-      Dim textPath As New Drawing2D.GraphicsPath
-      ' A text never set (Nothing) adds nothing, as DrawString draws nothing for it.
-      textPath.AddString(rub & "", drawFont.FontFamily, drawFont.Style, drawFont.SizeInPoints * 100 / 72, New PointF(x + alinex, y + aliney), StringFormat.GenericDefault)
+      Dim textPath As Drawing2D.GraphicsPath = PrintedPath(rub, drawFont, x + alinex, y + aliney)
       ' Right alignment treats x as the right edge.
       If Not leftalign Then textPath.Transform(New Drawing2D.Matrix(1, 0, 0, 1, -textPath.GetBounds().Width, 0))
       PrintArgs.Graphics.FillPath(drawBrush, textPath)
@@ -262,6 +260,13 @@ AttemptOnPaperSizeFailure:
 
   Private measureGraphics As Graphics
 
+  ' The outline of text at x, y in page units (1/100 inch); a text never set (Nothing) adds nothing,
+  ' as DrawString draws nothing for it.
+  Private Function PrintedPath(ByVal rub As String, ByVal drawFont As Font, ByVal x As Single, ByVal y As Single) As Drawing2D.GraphicsPath
+    PrintedPath = New Drawing2D.GraphicsPath
+    PrintedPath.AddString(rub & "", drawFont.FontFamily, drawFont.Style, drawFont.SizeInPoints * 100 / 72, New PointF(x, y), StringFormat.GenericDefault)
+  End Function
+
   ' The width of text in the font PrintText draws with (off a print page: on a screen surface).
   Private Function PrintedWidth(ByRef PrintArgs As Object, ByVal rub As String) As Single
     Dim fStyle As FontStyle
@@ -271,9 +276,7 @@ AttemptOnPaperSizeFailure:
     Dim drawFont As New Font(PFontName, PFontSize, fStyle)
     If TypeOf PrintArgs Is Drawing.Printing.PrintPageEventArgs AndAlso PrintArgs.Graphics.DpiX <> 96 Then
       ' PrintText draws a path there, wider than MeasureString says: measure the path.
-      Dim textPath As New Drawing2D.GraphicsPath
-      textPath.AddString(rub & "", drawFont.FontFamily, drawFont.Style, drawFont.SizeInPoints * 100 / 72, New PointF(0, 0), StringFormat.GenericDefault)
-      Return textPath.GetBounds().Right
+      Return PrintedPath(rub, drawFont, 0, 0).GetBounds().Right
     ElseIf TypeOf PrintArgs Is Drawing.Printing.PrintPageEventArgs Then
       Return PrintArgs.Graphics.MeasureString(rub, drawFont).Width
     Else
