@@ -29,10 +29,10 @@ Public Class RunningProgram
         Return ""
     End Function
 
-    ''' <summary>Clicks the point x, y of the form's designer layout, scaled as Mono draws the form
-    ''' (font 7x15 against the designer's 6x13) below Mono's own title bar.</summary>
+    ''' <summary>Clicks the point x, y of the form's designer layout (the form keeps its design scale)
+    ''' below Mono's own title bar.</summary>
     Public Sub Click(ByVal x As Integer, ByVal y As Integer)
-        Xdo("mousemove --window " & Window & " " & CInt(x * 7 / 6) & " " & CInt(y * 15 / 13 + 18) & " click 1")
+        Xdo("mousemove --window " & Window & " " & x & " " & (y + 18) & " click 1")
         Threading.Thread.Sleep(700)
     End Sub
 

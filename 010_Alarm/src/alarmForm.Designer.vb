@@ -429,9 +429,8 @@ Partial Class alarmForm
         'alarmForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.Gold
-        Me.ClientSize = New System.Drawing.Size(361, 256)
         Me.ControlBox = False
         Me.Controls.Add(Me.resetBut)
         Me.Controls.Add(Me.resetPanel)
@@ -464,6 +463,7 @@ Partial Class alarmForm
         Me.Location = New System.Drawing.Point(100, 100)
         Me.Name = "alarmForm"
         Me.Text = "alarmForm"
+        Me.ClientSize = New System.Drawing.Size(361, 256)
         Me.TopMost = True
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.resetPanel.ResumeLayout(False)

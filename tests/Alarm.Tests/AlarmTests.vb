@@ -26,7 +26,7 @@ Public Class AlarmTests
         Assert.NotEqual("", run.WaitWindow("Alarm - My Business"))
         Assert.Equal("0         ", Record(2).Substring(10, 10))
         Assert.Equal("7         ", Record(1).Substring(10, 10))
-        run.Click(319, 210)
+        run.Click(319, 244)
         Assert.True(run.Ended())
         Dim r As String = Record(2)
         Assert.Equal("0         ", r.Substring(10, 10))
