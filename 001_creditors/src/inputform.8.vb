@@ -58,7 +58,7 @@ Partial Public Class inputform
         LEDrec0.locktag0 = "0" '                 For 5 year lock on june 30th. rec relocked whenever altered. 
         LEDrec0.araynum0 = " "
         LEDrec0.reconDate0 = "          "
-        LEDrec0.AcctSuppNum0 = Format(Val(rec0(RCNUM).supplier0), "00000")
+        LEDrec0.AcctSuppNum0 = Format(IIf(bsbstr = "Auto Deducted", Val(rec0(RCNUM).supplier0), custrecnum), "00000")
         LEDrec0.ivDaydate0 = Trim(Format(Val(rec0(RCNUM).day0), "00"))
         ' The amount is the amount box as it stands now; autopay, which has no box, posts the bill's
         ' own total.

@@ -542,6 +542,31 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
+    <Fact> Sub Bills_of_a_linked_account_paid_together_post_the_paying_account()
+        Run(Sub()
+                Supplier(2, "Alpha") : Supplier(3, "Beta")
+                custrec0.LINK0 = "2" : custrec0.ActToPay0 = "1"
+                saveone("Snamedata.bw3", 0, 3, 10, custln)
+                Bill(1, 2, 40, -2)
+                Bill(2, 3, 30, -2)
+                temprec0.supplink0 = "2" : temprec0.SupPay0 = "1"
+                saveone("credrec.led", 0, 2, 1, RCln)
+                Start()
+                custrecnum = 2 : listtype = 2
+                Prog.Forms.listForm.Show()
+                For i As Integer = 0 To 1
+                    Prog.Forms.listForm.Listall.Items(i).Selected = True
+                    Prog.Forms.listForm.Listall.Items(i).Focused = (Val(temp0(i + 1).supplier0) = 2)
+                Next
+                Answer("inputform", Sub(f) Prog.Forms.inputform.Paybut.PerformClick())
+                Fire(Prog.Forms.listForm, "PayBut_Click")
+                Dim lg As String = File.ReadAllText(Ledger(Today))
+                Assert.Equal(640, lg.Length)
+                Assert.Equal("00002", lg.Substring(266, 5))
+                Assert.Equal("00002", lg.Substring(320 + 266, 5))
+            End Sub)
+    End Sub
+
     <Fact> Sub A_remittance_prints_on_payment()
         Run(Sub()
                 Supplier(2, "Alpha")
