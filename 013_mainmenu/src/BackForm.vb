@@ -218,8 +218,9 @@ L0:
             If CoCk10.Checked And Trim(Utilfile0.Bname100) <> "" Then
                 backFrom = Trim(Utilfile0.Bpath100) : autoBackup()
             End If
-            ' The form closes once every ticked company has been through the scheduled run.
-            backFrom = "" : Close()
+            ' The form hides, as its exit does, once every ticked company has been through the
+            ' scheduled run: a closed form is disposed and loses the company names Form1 gave its ticks.
+            backFrom = "" : Hide()
         End If
     End Sub
 

@@ -235,6 +235,7 @@ Public Class MenuTests
     <Fact>
     Public Sub TheTimerStartsTheScheduledBackupOfTickedCompanies()
         Run(Sub()
+                Utilfile0.Bname30 = Space(25) : saveNoPath("Util.fil", 0, 1, 2, utln)
                 Dim m = Menu()
                 CompanyFiles()
                 Directory.CreateDirectory(dir & "/drive")
@@ -244,6 +245,10 @@ Public Class MenuTests
                 Pump(1500)
                 Assert.True(File.Exists(dir & "/drive/BIZZBACK/" & Path.GetFileName(dir) & "/company1/Snamedata.bw3"))
                 Assert.False(MP.Forms.BackForm.Visible)
+                ' Opened again, the window still names the companies and leaves the unused ticks off.
+                Handler(m, "Backup_Click")
+                Assert.Equal("Second Co", MP.Forms.BackForm.CoCk2.Text)
+                Assert.False(MP.Forms.BackForm.CoCk3.Enabled)
             End Sub)
     End Sub
 
