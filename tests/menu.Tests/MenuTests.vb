@@ -258,6 +258,8 @@ Public Class MenuTests
                 Dim m = Menu()
                 CompanyFiles()
                 File.WriteAllText("0-Accountant-How-To.txt", "how")
+                ' The working folder holds the help/ folder of the installed program folder (the suite's bin/).
+                My.Computer.FileSystem.CopyDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../bin/help"), dir & "/help")
                 Directory.CreateDirectory(dir & "/drive")
                 CompSetup0.BackDrive0 = dir & "/drive"
                 MP.Forms.BackForm.Show() : Pump()
@@ -267,6 +269,7 @@ Public Class MenuTests
                 Assert.True(File.Exists(acct & "0-Accountant-How-To.txt"))
                 Assert.True(File.Exists(acct & Path.GetFileName(dir) & "/company1/Util.fil"))
                 Assert.True(File.Exists(acct & Path.GetFileName(dir) & "/company1/Anamedata.bw3"))
+                Assert.Empty(Messages)
             End Sub)
     End Sub
 
