@@ -235,6 +235,7 @@ Public Class MenuTests
     <Fact>
     Public Sub TheTimerStartsTheScheduledBackupOfTickedCompanies()
         Run(Sub()
+                Utilfile0.Bname30 = Space(25) : saveNoPath("Util.fil", 0, 1, 2, utln)
                 Dim m = Menu()
                 CompanyFiles()
                 Directory.CreateDirectory(dir & "/drive")
@@ -244,6 +245,10 @@ Public Class MenuTests
                 Pump(1500)
                 Assert.True(File.Exists(dir & "/drive/BIZZBACK/" & Path.GetFileName(dir) & "/company1/Snamedata.bw3"))
                 Assert.False(MP.Forms.BackForm.Visible)
+                ' Opened again, the window still names the companies and leaves the unused ticks off.
+                Handler(m, "Backup_Click")
+                Assert.Equal("Second Co", MP.Forms.BackForm.CoCk2.Text)
+                Assert.False(MP.Forms.BackForm.CoCk3.Enabled)
             End Sub)
     End Sub
 
@@ -253,6 +258,8 @@ Public Class MenuTests
                 Dim m = Menu()
                 CompanyFiles()
                 File.WriteAllText("0-Accountant-How-To.txt", "how")
+                ' The working folder holds the help/ folder of the installed program folder (the suite's bin/).
+                My.Computer.FileSystem.CopyDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../bin/help"), dir & "/help")
                 Directory.CreateDirectory(dir & "/drive")
                 CompSetup0.BackDrive0 = dir & "/drive"
                 MP.Forms.BackForm.Show() : Pump()
@@ -262,6 +269,7 @@ Public Class MenuTests
                 Assert.True(File.Exists(acct & "0-Accountant-How-To.txt"))
                 Assert.True(File.Exists(acct & Path.GetFileName(dir) & "/company1/Util.fil"))
                 Assert.True(File.Exists(acct & Path.GetFileName(dir) & "/company1/Anamedata.bw3"))
+                Assert.Empty(Messages)
             End Sub)
     End Sub
 
