@@ -232,6 +232,7 @@ Partial Public Class priceform
 
         ' Code 12 here. The other three markup handlers differ only in 13, 14 and 15, so a change
         ' to the shared steps belongs in all four.
+        rollBack = rollBkBox.Text.Trim
         OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 12, 448, fromM, markup, ver, round, optgrp)
         Me.Cursor = Cursors.Default
 
@@ -273,6 +274,7 @@ Partial Public Class priceform
             optgrp = UCase(Trim(groupComboBox.Text))
         End If
 
+        rollBack = rollBkBox.Text.Trim
         OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 13, 448, fromM, markup, ver, round, optgrp)
         Me.Cursor = Cursors.Default
 
@@ -314,6 +316,7 @@ Partial Public Class priceform
             optgrp = UCase(Trim(groupComboBox.Text))
         End If
 
+        rollBack = rollBkBox.Text.Trim
         OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 14, 448, fromM, markup, ver, round, optgrp)
         Me.Cursor = Cursors.Default
 
@@ -354,6 +357,7 @@ Partial Public Class priceform
             optgrp = UCase(Trim(groupComboBox.Text))
         End If
 
+        rollBack = rollBkBox.Text.Trim
         OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 15, 448, fromM, markup, ver, round, optgrp)
         Me.Cursor = Cursors.Default
     End Sub
