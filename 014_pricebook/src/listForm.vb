@@ -653,7 +653,8 @@ Partial Class listForm
 
     ''' <summary>
     ''' doctype 15: barcode0(1..stickercount) as labels on the sticker geometry, NumColumns across,
-    ''' from row startrow; the bars come from barcodeForm.bcodeBox.
+    ''' from row startrow; the bars come from barcodeForm.bcodeBox. stkPageTop/Left have the setup's
+    ''' alinex/aliney taken off, which PrintText adds back, so the bars and boxes add them too.
     ''' </summary>
     Private Sub LabelsPage(ByVal e As PrintPageEventArgs)
         Dim g As Graphics = e.Graphics
@@ -670,10 +671,11 @@ Partial Class listForm
             PFontSize = 8 : PFontBold = False
             If CompSetup0.ShowBusName0 = "1" Then PrintText(e, Trim(HEAD0(1).textdata0), x, y + BusNameTop)
             barcodeForm.bcodeBox.TextToEncode = barcode0(n).Bpartnum0
-            If barcodeForm.bcodeBox.Picture IsNot Nothing Then g.DrawImage(barcodeForm.bcodeBox.Picture, x, y + BarcodeTop, stkWidth - LeftMargin - rightMargin, CInt(stkHeight / 2))
+            If barcodeForm.bcodeBox.Picture IsNot Nothing Then g.DrawImage(barcodeForm.bcodeBox.Picture, x + alinex, y + BarcodeTop + aliney, stkWidth - LeftMargin - rightMargin, CInt(stkHeight / 2))
             If CompSetup0.showDescription0 <> "0" Then PrintText(e, barcode0(n).Bpartname0, x, y + DescriptionTop)
             If CompSetup0.showPrice0 <> "0" Then PrintText(e, Format(Val(barcode0(n).BRetail0), "C"), x + PriceLeft, y + PriceTop)
             If Trim(barcode0(n).Bnote0) <> "" Then PrintText(e, barcode0(n).Bnote0, x, y + notetop)
+            If barcodeForm.showboxCk.Checked Then g.DrawRectangle(Pens.Black, x - LeftMargin + alinex, y + aliney, stkWidth, stkHeight)
             slot += 1
         Next
         pageRow = n
@@ -758,6 +760,8 @@ Partial Class listForm
         For Each kv As KeyValuePair(Of String, Decimal()) In sums
             rows.Add({kv.Key, Format(kv.Value(0), "0.00"), Format(kv.Value(1), "0.00"), Format(kv.Value(1) - kv.Value(0), "0.00")})
         Next
+        ' Total Value: only the totals of the Value and Retail Value columns of the listed parts.
+        If report = 5 Then rows = New List(Of String()) From {New String() {"Totals", "", "", "", Format(rows.Sum(Function(r) CDec(Val(r(4)))), "0.00"), Format(rows.Sum(Function(r) CDec(Val(r(5)))), "0.00")}}
         Dim y As Integer
         Header(e, titles(report) & " - " & FILENAME, y)
         Dim x0 As Integer = e.MarginBounds.Left

@@ -355,7 +355,7 @@ Public Class StockTests
     End Sub
 
     <Fact>
-    Public Sub AMarkupKeptForRollBackRollsBackWithTheDefaultNumber()
+    Public Sub AMarkupKeptForRollBackRollsBackWithTheDefaultOrTypedNumber()
         rollBack = ""
         Dim f = Started()
         f.setupBut.PerformClick()
@@ -363,6 +363,12 @@ Public Class StockTests
         f.fromMBox.Text = "#" : f.addMBox.Text = "50" : f.RmPriceCk.Checked = True
         f.RmarkBut.PerformClick()
         Assert.Equal("16.50", Trim(Part("HARDWARE", 1).Retail0))
+        f.rollBkBut.PerformClick()
+        Assert.Equal("22", Trim(Part("HARDWARE", 1).Retail0))
+        ' A typed number: entering the box fills the default, 55 is typed over it.
+        Invoke(f, "rollBkBox_Enter") : f.rollBkBox.Text = "55"
+        f.RmarkBut.PerformClick()
+        Assert.Equal("55", Trim(Part("HARDWARE", 1).RollBackCode0))
         f.rollBkBut.PerformClick()
         Assert.Equal("22", Trim(Part("HARDWARE", 1).Retail0))
     End Sub
@@ -638,6 +644,46 @@ Public Class StockTests
         Assert.Equal("C300", barcode0(3).Bpartnum0)
         b.PrintBut.PerformClick()
         Assert.Single(Pages)
+        ' File Setup offsets leave the labels where they were (bars with their text); Draw boxes boxes them.
+        CompSetup0.TOPaline0 = "5" : CompSetup0.LEFTaline0 = "3" : b.showboxCk.Checked = True
+        b.setsetings()
+        b.PrintBut.PerformClick()
+        Dim plain As Bitmap = Pages(0), boxed As Bitmap = Pages(1)
+        Assert.All(Enumerable.Range(0, 2 * stkHeight), Sub(y) Assert.True(Enumerable.Range(0, 2 * stkWidth).All(Function(x) Not Inked(plain, x, y) Or Inked(boxed, x, y))))
+        Assert.All({0, stkHeight, 2 * stkHeight}, Sub(y) Assert.True(Enumerable.Range(0, 2 * stkWidth).All(Function(x) Inked(boxed, x, y))))
+    End Sub
+
+    Private Shared Function Inked(ByVal page As Bitmap, ByVal x As Integer, ByVal y As Integer) As Boolean
+        Return page.GetPixel(x, y).GetBrightness() < 0.5
+    End Function
+
+    ''' <summary>The rows of a page that hold ink, as bands of (first, last) row.</summary>
+    Private Shared Function Bands(ByVal page As Bitmap) As List(Of Integer())
+        Dim found As New List(Of Integer())
+        For y As Integer = 0 To page.Height - 1
+            Dim row As Integer = y
+            If Not Enumerable.Range(0, page.Width).Any(Function(x) Inked(page, x, row)) Then Continue For
+            If found.Count > 0 AndAlso found.Last()(1) = y - 1 Then found.Last()(1) = y Else found.Add({y, y})
+        Next
+        Return found
+    End Function
+
+    <Fact>
+    Public Sub TotalValuePrintsOnlyTheValueTotalsOfTheListedParts()
+        Parts("ONE", New Partrec With {.partnum0 = "P", .cost0 = "98", .Retail0 = "215.6", .Stock0 = "1"})
+        Dim f = Started()
+        For Each file As String In {"HARDWARE.Pbr", "ONE.Pbr"}
+            f.fileListBx1.ClearSelected() : f.fileListBx1.SelectedItem = file
+            f.Selectbut.PerformClick()
+            Dim l = Global.pricebook.My.MyProject.Forms.listForm
+            l.printBut.PerformClick()
+            l.totvalueBut.PerformClick()
+            l.listexitBut.PerformClick()
+        Next
+        ' Title, headings, one line of totals; under the title the same as for one part worth 98.00 / 215.60.
+        Dim hardware As Bitmap = Pages(0), one As Bitmap = Pages(1), lines = Bands(hardware)
+        Assert.Equal(3, lines.Count)
+        Assert.All(Enumerable.Range(lines(1)(0), one.Height - lines(1)(0)), Sub(y) Assert.True(Enumerable.Range(0, one.Width).All(Function(x) hardware.GetPixel(x, y) = one.GetPixel(x, y))))
     End Sub
 
     <Fact>
