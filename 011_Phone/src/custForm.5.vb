@@ -491,16 +491,32 @@ Partial Public Class custForm
     Sub printdoc()
         J = 0
         pageNum = 1
-        PrintDocument1.DefaultPageSettings.Landscape = (doctype = 4 And landscapeCk.Checked)
+        ' Mono's preview ignores Landscape (its page is the paper's width by height), so a landscape
+        ' letter turns the paper itself, for the preview and the printer alike.
+        Dim paper As System.Drawing.Printing.PaperSize = PrintDocument1.PrinterSettings.DefaultPageSettings.PaperSize
+        PrintDocument1.DefaultPageSettings.PaperSize = If(doctype = 4 And landscapeCk.Checked, New System.Drawing.Printing.PaperSize(paper.PaperName, paper.Height, paper.Width), paper)
         Dim pv As New PrintPreviewDialog
         ' Mono keeps the last preview's controller on the document, so a second preview stays blank.
         PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
+        ' Mono's preview Print button prints nothing: its tool bar's first button prints here.
+        For Each bar As ToolBar In pv.Controls.OfType(Of ToolBar)()
+            AddHandler bar.ButtonClick, AddressOf previewPrint
+        Next
         pv.Document = PrintDocument1
         pv.Size = New Size(900, 950)
         pv.WindowState = FormWindowState.Maximized
         pv.ShowDialog()
         pv.Dispose()
         Activate()
+    End Sub
+
+    Private Sub previewPrint(sender As Object, e As ToolBarButtonClickEventArgs)
+        If CType(sender, ToolBar).Buttons.IndexOf(e.Button) <> 0 Then Exit Sub
+        ' The preview left its own controller on the document and the page count at the end.
+        J = 0
+        pageNum = 1
+        PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
+        PrintDocument1.Print()
     End Sub
 
     Private Sub printBut_Click(sender As Object, e As EventArgs) Handles printBut.Click

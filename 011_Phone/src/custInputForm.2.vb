@@ -87,6 +87,7 @@ Partial Public Class custInputForm
 
     ''' <summary>
     ''' Saves the boxes into the record and its memo, notes and contacts, unlocked (locktag0 "0").
+    ''' Each box gets a space on: an empty fixed-length field would be written as NULs.
     ''' </summary>
     Private Sub okbut_Click(sender As Object, e As EventArgs) Handles okbut.Click
         If Trim(namebox.Text) = "" Then
@@ -96,38 +97,39 @@ Partial Public Class custInputForm
         End If
         With custrec0
             .name0 = namebox.Text
-            .first0 = Firstbox.Text
-            .contact0 = Contactbox.Text
-            .add0 = Addressbox1.Text
-            .city0 = citybox1.Text
-            .post0 = Pcodebox1.Text
-            .Dadd0 = AddressBox2.Text
-            .Dcity0 = cityBox2.Text
-            .Dpost0 = PcodeBox2.Text
-            .ph0 = phbox.Text
-            .fax0 = Faxbox.Text
-            .MOB0 = mobBox.Text
-            .email0 = Trim(EmailBox.Text)
-            .term0 = Termsbox.Text
-            .md0 = MDBox.Text
-            .rate0 = RateBox.Text
-            .taxnum0 = taxbox.Text
-            .credact0 = acctbox.Text
-            .lastinv0 = LastINVbox.Text
-            .lastdate0 = LastDatebox.Text
-            .serday0 = ServDaysBox.Text
-            .code0 = CodeBox.Text
-            .spare10 = SpareBox.Text
-            .pointBAL0 = PointBALBox.Text
-            .pointYN0 = KpointsBox.Text
-            .LINK0 = LinkBox.Text
-            .contactNum0 = contactNumbox.Text
+            .first0 = Firstbox.Text & " "
+            .contact0 = Contactbox.Text & " "
+            .add0 = Addressbox1.Text & " "
+            .city0 = citybox1.Text & " "
+            .post0 = Pcodebox1.Text & " "
+            .Dadd0 = AddressBox2.Text & " "
+            .Dcity0 = cityBox2.Text & " "
+            .Dpost0 = PcodeBox2.Text & " "
+            .ph0 = phbox.Text & " "
+            .fax0 = Faxbox.Text & " "
+            .MOB0 = mobBox.Text & " "
+            .email0 = Trim(EmailBox.Text) & " "
+            .term0 = Termsbox.Text & " "
+            .md0 = MDBox.Text & " "
+            .rate0 = RateBox.Text & " "
+            .taxnum0 = taxbox.Text & " "
+            .credact0 = acctbox.Text & " "
+            .lastinv0 = LastINVbox.Text & " "
+            .lastdate0 = LastDatebox.Text & " "
+            .serday0 = ServDaysBox.Text & " "
+            .code0 = CodeBox.Text & " "
+            .spare10 = SpareBox.Text & " "
+            .pointBAL0 = PointBALBox.Text & " "
+            .pointYN0 = KpointsBox.Text & " "
+            .LINK0 = LinkBox.Text & " "
+            .contactNum0 = contactNumbox.Text & " "
             If mailOpt2.Checked Then .add2Tag0 = "1" Else .add2Tag0 = "0"
             If payActCk.Checked Then .ActToPay0 = "1" Else .ActToPay0 = "0"
+            If docCk.Checked Then .doc0 = "1" Else .doc0 = "0"
             .locktag0 = "0"
         End With
-        memo0.TextMemo0 = memoBox.Text
-        notes0.TextNotes0 = notesbox.Text
+        memo0.TextMemo0 = memoBox.Text & " "
+        notes0.TextNotes0 = notesbox.Text & " "
         saveone(filepre() & "namedata.bw3", 0, custrecnum, 10, custln)
         saveone(filepre() & "NameMemo.bw1", 0, custrecnum, 11, 256)
         saveone(filepre() & "NameNote.bw1", 0, custrecnum, 12, 2000)
@@ -158,7 +160,8 @@ Partial Public Class custInputForm
         DocManType = Val(custrec0.ActType0)
         docmanform.returnform = 0
         docmanform.ShowDialog()
-        docCk.Checked = Val(custrec0.doc0) <> 0
+        ' The tick shows whether the contact has documents now, and the save keeps it.
+        docCk.Checked = docmanform.docList.Items.Count > 0
     End Sub
 
     ''' <summary>

@@ -38,7 +38,7 @@ Public Class PhoneTests
                                         If f.Text = "Send Timer" Then f.Controls.OfType(Of TextBox)().First().Text = "1" : f.AcceptButton.PerformClick() : Exit Sub
                                         If TypeOf f Is custInputForm AndAlso f.Modal Then CType(f, custInputForm).okbut.PerformClick() : Exit Sub
                                         If TypeOf f Is EmailForm AndAlso f.Visible Then CType(f, EmailForm).sendbut.PerformClick() : Exit Sub
-                                        If TypeOf f Is docmanform AndAlso f.Visible Then f.Hide() : Exit Sub
+                                        If TypeOf f Is docmanform AndAlso f.Visible Then CType(f, docmanform).exitbut.PerformClick() : Exit Sub
                                         If TypeOf f Is contactform AndAlso f.Visible Then CType(f, contactform).phBox.Text = "0299998888" : CType(f, contactform).okbut.PerformClick() : Exit Sub
                                     Next
                                     For Each f As Form In Application.OpenForms
@@ -196,6 +196,55 @@ Public Class PhoneTests
         look.Stop()
         ' Three letters: both previews hold pages past the first (a blank one stays at page 1).
         Assert.Equal(2, seen.Count) : Assert.True(seen(0) > 1) : Assert.Equal(seen(0), seen(1))
+    End Sub
+
+    <Fact>
+    Public Sub PrintInTheLetterPreviewPrintsTheLettersOnLandscapePages()
+        Dim f As custForm = Shown()
+        f.selectAllBut.PerformClick()
+        f.letterbut.PerformClick() : f.landscapeCk.Checked = True
+        closer.Stop()
+        Dim pages As New List(Of Drawing.Rectangle), printed As Integer
+        AddHandler f.PrintDocument1.PrintPage, Sub(s, e)
+                                                   pages.Add(e.PageBounds)
+                                                   If TypeOf f.PrintDocument1.PrintController Is StandardPrintController Then printed += 1
+                                               End Sub
+        Dim look As New Timer With {.Interval = 300}
+        AddHandler look.Tick, Sub()
+                                  For Each pv As PrintPreviewDialog In Application.OpenForms.OfType(Of PrintPreviewDialog)().ToList()
+                                      ' The preview's own Print button (under Mono the first of its tool bar).
+                                      Dim tb As ToolBar = pv.Controls.OfType(Of ToolBar)().First()
+                                      GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tb, {New ToolBarButtonClickEventArgs(tb.Buttons(0))})
+                                      pv.Close()
+                                  Next
+                              End Sub
+        look.Start()
+        f.letterPrnBut.PerformClick()
+        look.Stop()
+        ' The three letters reach the printer, and they and the preview's are landscape pages.
+        Assert.Equal(3, printed)
+        Assert.DoesNotContain(pages, Function(b) b.Width <= b.Height)
+    End Sub
+
+    <Fact>
+    Public Sub ASavedContactHasSpacesForBlanksAndItsDocumentsFlag()
+        Dim f As custForm = Shown()
+        File.WriteAllText("quote.txt", "quote")
+        Phone.My.MyProject.Forms.docmanform.listNameLabel.Text = "For Smith"
+        Phone.My.MyProject.Forms.docmanform.AddDocument("quote.txt", "Quote")
+        loadone("Anamedata.bw3", 0, 2, 10, custln)
+        Dim inp As New custInputForm
+        inp.Show() : Application.DoEvents()
+        ' Smith has no contact, fax, mobile, code, spare or memo; a document is added for him.
+        inp.Docbut.PerformClick()
+        inp.okbut.PerformClick()
+        ' Record 2's fields (its last byte, past the 575 the fields take, is never written).
+        Dim rec() As Byte = File.ReadAllBytes("company1/Anamedata.bw3").Skip(custln).Take(custln - 1).ToArray()
+        Assert.DoesNotContain(CByte(0), rec)
+        Assert.DoesNotContain(CByte(0), File.ReadAllBytes("company1/ANameMemo.bw1").Skip(256))
+        loadone("Anamedata.bw3", 0, 2, 10, custln)
+        Assert.Equal("1", custrec0.doc0)
+        inp.Dispose()
     End Sub
 
     <Fact>
