@@ -211,7 +211,8 @@ openerror:
             listtofill.Items.Add(Mid(fileitem, i))
         Next
         listtofill.Refresh()
-        Application.DoEvents()
+        ' No DoEvents here: the setup's drawer-count boxes refill the day list as they are left, which
+        ' happens inside a button's mouse press, and under Mono the release taken then loses the click.
         Exit Sub
 filllisterror:
         If MsgBox(" Error in file list load " & Chr(13) & Trim(searchstr) & Chr(13) & Err.Description & Chr(13) & "Cancel will end program !", vbCritical + vbQuestion + vbOKCancel) = MsgBoxResult.Cancel Then

@@ -37,21 +37,21 @@ Partial Public Class custInputForm
     Private Sub okbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles okbut.Click
         If Trim(namebox.Text) = "" Then namebox.Text = "* NO NAME *"
         custrec0.custnum0 = custrecnum.ToString
-        custrec0.name0 = namebox.Text : custrec0.first0 = Firstbox.Text & " " : custrec0.contact0 = Contactbox.Text
-        custrec0.add0 = Addressbox1.Text : custrec0.city0 = citybox1.Text : custrec0.post0 = Pcodebox1.Text
-        custrec0.Dadd0 = AddressBox2.Text : custrec0.Dcity0 = cityBox2.Text : custrec0.Dpost0 = PcodeBox2.Text
-        custrec0.ph0 = phbox.Text : custrec0.fax0 = Faxbox.Text : custrec0.MOB0 = mobBox.Text : custrec0.email0 = EmailBox.Text
-        custrec0.term0 = Termsbox.Text : custrec0.md0 = MDBox.Text : custrec0.rate0 = RateBox.Text
-        custrec0.code0 = CodeBox.Text : custrec0.spare10 = SpareBox.Text : custrec0.taxnum0 = taxbox.Text
-        custrec0.pointYN0 = KpointsBox.Text : custrec0.pointBAL0 = PointBALBox.Text
-        custrec0.lastinv0 = LastINVbox.Text : custrec0.lastdate0 = LastDatebox.Text : custrec0.credact0 = acctbox.Text
-        custrec0.serday0 = ServDaysBox.Text : custrec0.LINK0 = LinkBox.Text : custrec0.contactNum0 = contactNumbox.Text
+        custrec0.name0 = namebox.Text : custrec0.first0 = Firstbox.Text & " " : custrec0.contact0 = Contactbox.Text & " "
+        custrec0.add0 = Addressbox1.Text & " " : custrec0.city0 = citybox1.Text & " " : custrec0.post0 = Pcodebox1.Text & " "
+        custrec0.Dadd0 = AddressBox2.Text & " " : custrec0.Dcity0 = cityBox2.Text & " " : custrec0.Dpost0 = PcodeBox2.Text & " "
+        custrec0.ph0 = phbox.Text & " " : custrec0.fax0 = Faxbox.Text & " " : custrec0.MOB0 = mobBox.Text & " " : custrec0.email0 = EmailBox.Text & " "
+        custrec0.term0 = Termsbox.Text & " " : custrec0.md0 = MDBox.Text : custrec0.rate0 = RateBox.Text
+        custrec0.code0 = CodeBox.Text & " " : custrec0.spare10 = SpareBox.Text & " " : custrec0.taxnum0 = taxbox.Text & " "
+        custrec0.pointYN0 = KpointsBox.Text : custrec0.pointBAL0 = PointBALBox.Text & " "
+        custrec0.lastinv0 = LastINVbox.Text & " " : custrec0.lastdate0 = LastDatebox.Text & " " : custrec0.credact0 = acctbox.Text & " "
+        custrec0.serday0 = ServDaysBox.Text & " " : custrec0.LINK0 = LinkBox.Text & " " : custrec0.contactNum0 = contactNumbox.Text & " "
         custrec0.CredLimit0 = Val(CreditBox.Text).ToString
         If DeactivateCK.Checked Then custrec0.deActive0 = "1" Else custrec0.deActive0 = "0"
         If mailOpt2.Checked Then custrec0.add2Tag0 = "1" Else custrec0.add2Tag0 = "0"
         custrec0.locktag0 = "0"
-        memo0.TextMemo0 = memoBox.Text
-        notes0.TextNotes0 = notesbox.Text
+        memo0.TextMemo0 = memoBox.Text & " "
+        notes0.TextNotes0 = notesbox.Text & " "
         saveone("Anamedata.bw3", 0, custrecnum, 10, custln)
         saveone("ANameMemo.bw1", 0, custrecnum, 11, 256)
         saveone("ANameNote.bw1", 0, custrecnum, 12, 2000)

@@ -76,7 +76,6 @@ Partial Public Class pointForm
         ReDim Due(0)
         ReDim overDue(0)
         ReDim contactaray0.cLine0(4)
-        If Trim(posCompSetup0.PartFileName0) = "" Or Asc(posCompSetup0.PartFileName0 & " ") = 0 Then posCompSetup0.PartFileName0 = "Parts"
         LOADpartFile(Trim(posCompSetup0.PartFileName0) & ".Pbr", partarayENDI, partln)
         Loadhotkeys(Trim(posCompSetup0.PartFileName0) & ".Pbh", 0, hotln)
 
@@ -124,6 +123,7 @@ Partial Public Class pointForm
         PosTop0.Stat0 = "P"
         PosTop0.loadedInv0 = "0"
         PosTop0.Tillnum0 = computer
+        PosTop0.day0 = dateday0 : PosTop0.month0 = datemonth0 : PosTop0.year0 = dateyear0
         If salesCombo.SelectedIndex >= 0 Then PosTop0.Staff0 = (salesCombo.SelectedIndex + 1).ToString
         PosTop0.taxempt0 = "0"
         custrecnum = 1
@@ -461,7 +461,7 @@ Partial Public Class pointForm
     ' custrec0 into the sale.
     Sub fillCustomer()
         PosTop0.actnum0 = custrecnum.ToString
-        PosTop0.Name0 = Trim(custrec0.name0) & " " & Trim(custrec0.first0)
+        PosTop0.Name0 = custrec0.name0
         PosTop0.add0 = custrec0.add0
         PosTop0.city0 = custrec0.city0
         PosTop0.post0 = custrec0.post0

@@ -77,6 +77,7 @@ Partial Public Class setupform
         posCompSetup0.poleBaud0 = PoleRateCombo.Text
         If PoleItemCk.Checked Then posCompSetup0.itemsOnPole0 = "1" Else posCompSetup0.itemsOnPole0 = "0"
         posCompSetup0.poleMess0 = PoleMessBox.Text
+        If poleCD5520Ck.Checked Then posCompSetup0.poleType0 = "1" Else posCompSetup0.poleType0 = "0"
         If DaysTakeCk.Checked Then posCompSetup0.KeepDaysTakings0 = "1" Else posCompSetup0.KeepDaysTakings0 = "0"
         posCompSetup0.EmailDefault0 = EmailDefault.Text
         If StarCk.Checked Then posCompSetup0.IDocketBrand0 = "1" Else If CitizenCk.Checked Then posCompSetup0.IDocketBrand0 = "2" Else posCompSetup0.IDocketBrand0 = "0"

@@ -33,6 +33,8 @@ Partial Public Class setupform
         ' symbols, A to Z). Otherwise the invoice setup's prefix is used.
         If Asc(UCase(posCompSetup0.ivprefix0)) < 48 Or Asc(UCase(posCompSetup0.ivprefix0)) > 90 Then posCompSetup0.ivprefix0 = ivCompSetup0.ivprefix0
         InvBookBox.Text = Trim(posCompSetup0.ivprefix0)
+        ' No stock file name means Parts; it is saved with the repaired values below.
+        If Trim(posCompSetup0.PartFileName0) = "" Or Asc(posCompSetup0.PartFileName0 & " ") = 0 Then posCompSetup0.PartFileName0 = "Parts"
 
         If Val(posCompSetup0.autotax0) = 1 Then AutoTaxRateCk.Checked = True Else AutoTaxRateCk.Checked = False
         If Val(posCompSetup0.round0) = 1 Then FiveCentCk.Checked = True Else FiveCentCk.Checked = False

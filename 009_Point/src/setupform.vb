@@ -10,26 +10,6 @@ Partial Public Class setupform
         Label47.Text = "Computer " & computer
         loadsetups()
 
-        ' A zero AllDaytake0 lists only this till's files, and anything else lists the files
-        ' ending in .til0 for all tills. Val gives 0 for empty or non-numeric text, so such values
-        ' also list only this till's files.
-        If Val(AllSetup0.AllDaytake0) = 0 Then
-            ' The computer name goes on the end of the extension, so computer "3" matches
-            ' "DayTake*.til3".
-            fileFillList(DayFileList1, NetPath, "DayTake*.til" & computer, 0)
-        Else
-            fileFillList(DayFileList1, NetPath, "DayTake*.til0", 0)
-        End If
-
-        DayFileList1.Refresh()
-        ' SetSelected(0) throws on an empty list, so the first file is opened only when one
-        ' exists.
-        If DayFileList1.Items.Count > 0 Then
-            DayFileList1.SetSelected(0, True)
-            ' The click handler is called with no sender, so it must not depend on sender.
-            DayFileList1_Click(Nothing, e)
-        End If
-
         Cursor = Cursors.Default
         mainpanel.Visible = True
         TotalPanel.Visible = False
@@ -56,9 +36,29 @@ Partial Public Class setupform
 
     Private Sub setupform_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         ' This event also fires when the form is hidden, and setups are reloaded only when it is
-        ' shown.
+        ' shown, with the day files and the first one's totals (a sale since the last show has
+        ' made or changed one).
         If Me.Visible Then
             loadsetups()
+            ' A zero AllDaytake0 lists only this till's files, and anything else lists the files
+            ' ending in .til0 for all tills. Val gives 0 for empty or non-numeric text, so such values
+            ' also list only this till's files.
+            If Val(AllSetup0.AllDaytake0) = 0 Then
+                ' The computer name goes on the end of the extension, so computer "3" matches
+                ' "DayTake*.til3".
+                fileFillList(DayFileList1, NetPath, "DayTake*.til" & computer, 0)
+            Else
+                fileFillList(DayFileList1, NetPath, "DayTake*.til0", 0)
+            End If
+
+            DayFileList1.Refresh()
+            ' SetSelected(0) throws on an empty list, so the first file is opened only when one
+            ' exists.
+            If DayFileList1.Items.Count > 0 Then
+                DayFileList1.SetSelected(0, True)
+                ' The click handler is called with no sender, so it must not depend on sender.
+                DayFileList1_Click(Nothing, e)
+            End If
         End If
     End Sub
 

@@ -77,6 +77,14 @@ Public Class PointTests
         Return f
     End Function
 
+    ' A mouse click as Mono gets it: the press, with its release already waiting in the queue.
+    Private Sub MouseClick(b As Control)
+        Dim msg As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.Msg")
+        GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI").GetMethod("PostMessage", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(IntPtr), msg, GetType(IntPtr), GetType(IntPtr)}, Nothing).Invoke(Nothing, {b.Handle, [Enum].ToObject(msg, &H202), IntPtr.Zero, New IntPtr(&HA000A)})
+        GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(b, {Message.Create(b.Handle, &H201, New IntPtr(1), New IntPtr(&HA000A))})
+        Application.DoEvents()
+    End Sub
+
     Private ReadOnly Property PasswordForm As PasswordForm
         Get
             Return Global.My.MyProject.Forms.PasswordForm
@@ -137,7 +145,10 @@ Public Class PointTests
 
     <Fact>
     Public Sub CashPayNumbersArchivesLogsAndMovesStock()
+        ' A first start's setups name no stock file: Parts stays the name after Setup is shown (and is saved).
+        posCompSetup0.PartFileName0 = "" : saveone("posSetup1.fil", 0, 1, 17, posCompSetupln)
         Dim p As pointForm = Started()
+        Setup.Show() : Application.DoEvents() : Setup.Hide()
         p.resetpos()
         p.addEntry("NAIL")
         Assert.True(p.paySale("cash", 10D))
@@ -153,6 +164,8 @@ Public Class PointTests
         loadone("Parts.Pbr", 0, 2, 1, partln)
         Assert.Equal(9D, CDec(Val(partrec0.Stock0)))
         Assert.True(File.Exists("company1/Parts" & taxYearF(takdate.Month, takdate.Year) & ".Pbs"))
+        loadone("posSetup1.fil", 0, 1, 17, posCompSetupln)
+        Assert.Equal("Parts", Trim(posCompSetup0.PartFileName0))
         ' The drawer opened on COM1: "UUUUUU" then ESC p 0 25 150.
         Assert.Equal(New Byte() {85, 85, 85, 85, 85, 85, 27, 112, 0, 25, 150}, File.ReadAllBytes("COM1"))
     End Sub
@@ -177,6 +190,8 @@ Public Class PointTests
         Application.DoEvents()
         Dim held As String() = Directory.GetFiles("company1", "*.H01")
         Assert.Single(held)
+        ' Named by time, today's day-month and customer.
+        Assert.Contains("   " & Format(Today, "dd-MM") & "   Cash Sale", held(0))
         Assert.True(File.Exists(held(0).Replace(".H01", ".B01")))
         Assert.Equal(0, p.saleList.Items.Count)
         h.fileListBox2.SetSelected(0, True)
@@ -341,7 +356,9 @@ Public Class PointTests
     Public Sub PoleReceiptAndModemBytesReachThePortFiles()
         Started()
         Setup.poleOnCk.Checked = True
-        posCompSetup0.polePort0 = "COM2" : posCompSetup0.poleBaud0 = "9600" : posCompSetup0.poleType0 = "0"
+        ' The Epson tick (the default) is saved with the port, as the Test Display Pole button does.
+        Setup.PolePortCombo.Text = "COM2" : Setup.PoleRateCombo.Text = "9600"
+        Setup.savesetups()
         Setup.displaypole("Total = $5.55", "Thank you", True)
         Assert.Equal(Mid("Total = $5.55" & Space(20), 1, 20) & vbCr & Mid("Thank you" & Space(20), 1, 20) & vbCr, File.ReadAllText("COM2"))
         ' Dialled from the customer screen: a double click on the phone box.
@@ -351,6 +368,9 @@ Public Class PointTests
         GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c.PhBox, {New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0)})
         Dim nl As String = Environment.NewLine
         Assert.Equal("AT&C1&D2Dt 0299998888;" & vbCrLf & nl & "ATH" & vbCrLf & nl, File.ReadAllText("COM3"))
+        Setup.poleCD5520Ck.Checked = True
+        Setup.savesetups()
+        Assert.Equal("1", posCompSetup0.poleType0)
     End Sub
 
     <Fact>
@@ -422,8 +442,9 @@ Public Class PointTests
         c.okbut.PerformClick()
         loadone("Anamedata.bw3", 0, 2, 10, custln)
         Assert.Equal("Smithers", Trim(custrec0.name0))
-        ' No first name is kept blank (not NULs), so the invoice's "To:" line prints the name alone.
+        ' Boxes left empty are kept blank (not NULs), so the invoice's "To:" line prints the name alone.
         Assert.Equal("", Trim(custrec0.first0))
+        Assert.DoesNotContain(vbNullChar, custrec0.fax0 & custrec0.MOB0 & custrec0.spare10 & custrec0.email0 & custrec0.contact0)
         Assert.Equal("0", custrec0.locktag0)
         loadone("ANameMemo.bw1", 0, 2, 11, 256)
         Assert.Equal("rings on Mondays", Trim(memo0.TextMemo0))
@@ -434,10 +455,17 @@ Public Class PointTests
         Dim p As pointForm = Started()
         posCompSetup0.IDockPrint0 = "1" : posCompSetup0.IDocketPort0 = "COM4" : posCompSetup0.IDocketBaud0 = "9600"
         posCompSetup0.Alwaysprint0 = "1" : posCompSetup0.AllToInvoicing0 = "1"
-        Sold(p, "cash", 22D)
-        Assert.Contains("Claw hammer", File.ReadAllText("COM4"))
+        ' A customer's first name is printed once, before the name.
+        loadone("Anamedata.bw3", 0, 2, 10, custln) : custrec0.first0 = "John" : saveone("Anamedata.bw3", 0, 2, 10, custln)
+        p.resetpos() : p.selectCustomer(2) : p.addEntry("HAM")
+        Assert.True(p.paySale("cash", 22D))
+        Dim docket As String = File.ReadAllText("COM4")
+        Assert.Contains("Claw hammer", docket)
+        Assert.Contains("John  Smith", docket)
+        Assert.DoesNotContain("Smith John", docket)
         loadone("Ainvtop.iv3", 0, 1, 20, IvTopLn)
         Assert.Equal("1", IvTopRec0.printStat0)
+        Assert.Equal("Smith", Trim(IvTopRec0.name0))
     End Sub
 
     <Fact>
@@ -459,18 +487,19 @@ Public Class PointTests
     <Fact>
     Public Sub EndOfDayPostsEachPayTypeToTheLedgerAndClearsTheDay()
         Dim p As pointForm = Started()
-        Sold(p, "cash", 22D)
-        Sold(p, "eftpos", 22D)
         Dim s As setupform = Setup
         s.PrintDocument1.PrintController = New System.Drawing.Printing.PreviewPrintController
+        ' Setup shown again after the day's sales shows their totals.
+        s.Show() : Application.DoEvents() : s.Hide()
+        Sold(p, "cash", 22D)
+        Sold(p, "eftpos", 22D)
         s.Show()
         Application.DoEvents()
-        fileFillList(s.DayFileList1, NetPath, "DayTake*.til1", 0)
-        s.DayFileList1.SetSelected(0, True)
-        ' The user clicks the day file in the list.
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(s.DayFileList1, {EventArgs.Empty})
+        Assert.Equal("44.00", s.daytotalBox.Text)
+        ' A mouse click on Log Day Takings as a drawer count box is left (which saves the count) logs the day.
+        s.TextBox1.Select()
         answerYes = True
-        s.LogDaybut.PerformClick()
+        MouseClick(s.LogDaybut)
         answerYes = False
         s.Hide()
         Dim led As String = "company1/" & datemonth0 & "-" & dateyear0 & ".LG3"
