@@ -76,6 +76,34 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
+    <Fact> Sub Delete_quick_name_is_in_view_and_clears_the_name()
+        Run(Sub()
+                nameXinput0.name0 = "Office Works" : saveone("LedName.bw1", 0, 1, 14, xnLN)
+                Start()
+                PickCategory(1)
+                Fire(Prog.Forms.abkform, "addbut_Click")
+                Dim f = Prog.Forms.inputform
+                Assert.Empty(f.mainpanel.Controls.Cast(Of Control).Where(Function(c) c IsNot f.delBut AndAlso c.Visible AndAlso c.Bounds.IntersectsWith(f.delBut.Bounds)))
+                Answer("Yes")
+                f.delBut.PerformClick()
+                loadone("LedName.bw1", 0, 1, 14, xnLN)
+                Assert.Equal("", Trim(nameXinput0.name0))
+            End Sub)
+    End Sub
+
+    <Fact> Sub Bulk_deposit_box_is_blue_only_while_in_it()
+        Run(Sub()
+                Start()
+                PickCategory(1)
+                Fire(Prog.Forms.abkform, "addbut_Click")
+                Dim f = Prog.Forms.inputform
+                f.ActiveControl = f.bulkDepBox
+                Assert.Equal(Drawing.Color.DodgerBlue, f.bulkDepBox.BackColor)
+                f.ActiveControl = f.amtbox
+                Assert.Equal(Drawing.Color.White, f.bulkDepBox.BackColor)
+            End Sub)
+    End Sub
+
     <Fact> Sub Ok_without_an_amount_saves_nothing()
         Run(Sub()
                 Start()
@@ -200,19 +228,28 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    <Fact> Sub Tax_rate_and_invoice_books_are_saved_in_the_setup_files()
+    <Fact> Sub Tax_rate_tax_year_offsets_and_invoice_books_are_saved_by_the_Save_on_their_row()
         Run(Sub()
                 Start()
                 Dim a = Prog.Forms.abkform
+                Fire(a, "setupbut_Click", a.setupbut)
+                Dim saveOnRow = Sub(field As Control) a.aSetuppanel.Controls.OfType(Of Button).Single(Function(b) b.Text = "Save" AndAlso b.Top = field.Top).PerformClick()
                 a.taxbox.Text = "10" : a.Accrualck.Checked = True
-                Fire(a, "savetaxbut_Click")
+                saveOnRow(a.taxbox)
+                a.monthUpDown.Value = 8
+                saveOnRow(a.monthUpDown)
+                a.TalineBox.Text = "5" : a.LalineBox.Text = "3"
+                saveOnRow(a.TalineBox)
                 a.prefixBox.Text = "A B"
-                Fire(a, "saveprefixbut_Click")
+                saveOnRow(a.prefixBox)
                 loadone("AllSetup.fil", 0, 1, 6, SUln)
                 Assert.Equal("10", Trim(AllSetup0.taxdefault0))
                 Assert.Equal("1", AllSetup0.gstaccrual0)
+                Assert.Equal("8", Trim(AllSetup0.startmonth0))
                 loadone("invSetup1.fil", 0, 1, 7, compsetupln)
                 Assert.Equal("A B", Trim(CompSetup0.ivprelist0))
+                Assert.Equal("5", Trim(CompSetup0.TOPaline0))
+                Assert.Equal("3", Trim(CompSetup0.LEFTaline0))
             End Sub)
     End Sub
 
@@ -223,10 +260,20 @@ Public Class LedgerTests
                 Answer("OK")
                 Fire(a, "bankbut_Click")
                 banknum = 2
+                ' A day picked in Mono's calendar sets the picker's Value; no CloseUp comes.
                 a.reconDatebox.Value = New Date(2026, 3, 31)
-                Fire(a, "reconDatebox_CloseUp")
                 loadone("AllSetup.fil", 0, 1, 6, SUln)
                 Assert.Equal("31/03/2026", Mid(AllSetup0.bankdate0, 11, 10))
+                Assert.Equal("31/03/2026", a.StatementDateBox.Text)
+                ' A bank list button taking the focus sets the list's picker to it, and keeps it.
+                Fire(a, "allunrecbut_Enter")
+                loadone("AllSetup.fil", 0, 1, 6, SUln)
+                Assert.Equal("31/03/2026", Mid(AllSetup0.bankdate0, 11, 10))
+                Fire(a, "allunrecbut_Click")
+                Prog.Forms.listForm.listDatePicker.Value = New Date(2026, 4, 30)
+                loadone("AllSetup.fil", 0, 1, 6, SUln)
+                Assert.Equal("30/04/2026", Mid(AllSetup0.bankdate0, 11, 10))
+                Assert.Equal("30/04/2026", Prog.Forms.listForm.StatementDateBox2.Text)
             End Sub)
     End Sub
 
@@ -312,6 +359,21 @@ Public Class LedgerTests
                 Answer("OK")
                 loadprogram("calc.exe")
                 Assert.Equal(CurDir() & "/calc.exe", Rub)
+            End Sub)
+    End Sub
+
+    <Fact> Sub Wage_entry_starts_Wages_exe_of_the_working_folder()
+        Run(Sub()
+                Start()
+                Dim wages = Path.Combine(Dir, "Wages.exe")
+                File.WriteAllText(wages, "#!/bin/sh" & vbLf & "echo ""$@"" > s && mv s started" & vbLf)
+                Diagnostics.Process.Start("chmod", "+x " & wages).WaitForExit()
+                Fire(Prog.Forms.abkform, "wageBut_Click")
+                For i = 1 To 50
+                    If File.Exists(Path.Combine(Dir, "started")) Then Exit For
+                    Threading.Thread.Sleep(100)
+                Next
+                Assert.Equal("A", File.ReadAllText(Path.Combine(Dir, "started")).Trim())
             End Sub)
     End Sub
 
@@ -509,6 +571,22 @@ Public Class LedgerTests
                 Dim r = Rec(Today, 1)
                 Assert.Equal("1", r.bkrec0)
                 Assert.Equal(Today.ToString("dd/MM/yyyy"), Trim(r.reconDate0))
+            End Sub)
+    End Sub
+
+    <Fact> Sub Reconcile_on_the_first_start_setup_asks_for_the_statement_date()
+        Run(Sub()
+                File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "company1", "AllSetup.fil"), Company("AllSetup.fil"), True)
+                Trans(1, Today, 1, "Cheque 100", 50D, 1)
+                Start()
+                Answer("OK")
+                Fire(Prog.Forms.abkform, "bankbut_Click")
+                Fire(Prog.Forms.abkform, "allunrecbut_Click")
+                Dim lf = Prog.Forms.listForm
+                lf.Listall.Items(0).Selected = True : lf.Listall.Items(0).Focused = True
+                Answer("OK")
+                Fire(lf, "reconcileBut_Click")
+                Assert.Equal("0", Rec(Today, 1).bkrec0)
             End Sub)
     End Sub
 

@@ -519,7 +519,8 @@ pl1:
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub reconDatebox_CloseUp(sender As Object, e As EventArgs) Handles reconDatebox.CloseUp
+    ' Mono's picker raises ValueChanged, not CloseUp, when a day is picked.
+    Private Sub reconDatebox_CloseUp(sender As Object, e As EventArgs) Handles reconDatebox.CloseUp, reconDatebox.ValueChanged
         ' Adds a leading zero to a 9-character date so that every stored date is exactly 10
         ' characters; a 10-character date is unchanged.
         statementDateAray(banknum) = Microsoft.VisualBasic.Right("0" & reconDatebox.Text, 10)

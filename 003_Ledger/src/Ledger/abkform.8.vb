@@ -52,7 +52,7 @@ Partial Public Class abkform
 
     Private Sub wageBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles wageBut.Click
         ' The path comes from the current directory, so Wages.exe must be found there.
-        Rub = CurDir() & "/Wages.exe "
+        Rub = CurDir() & "/Wages.exe"
         On Error GoTo err2 : Dim pc As New System.Diagnostics.Process
             pc.StartInfo.FileName = Rub
             pc.StartInfo.WindowStyle = ProcessWindowStyle.Normal

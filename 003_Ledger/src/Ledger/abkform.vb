@@ -1308,14 +1308,14 @@ Partial Public Class abkform
         Me.savetaxbut.UseVisualStyleBackColor = False
         'savestartbut
         Me.savestartbut.Name = "savestartbut"
-        Me.savestartbut.Location = New System.Drawing.Point(545, 266)
+        Me.savestartbut.Location = New System.Drawing.Point(545, 292)
         Me.savestartbut.Size = New System.Drawing.Size(70, 22)
         Me.savestartbut.Text = "Save"
         Me.savestartbut.Tag = "Save the tax year start"
         Me.savestartbut.UseVisualStyleBackColor = False
         'savealinebut
         Me.savealinebut.Name = "savealinebut"
-        Me.savealinebut.Location = New System.Drawing.Point(545, 292)
+        Me.savealinebut.Location = New System.Drawing.Point(545, 318)
         Me.savealinebut.Size = New System.Drawing.Size(70, 22)
         Me.savealinebut.Text = "Save"
         Me.savealinebut.Tag = "Save the print offsets"

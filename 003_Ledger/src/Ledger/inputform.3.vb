@@ -448,7 +448,7 @@ Partial Public Class inputform
         sender.backColor = Color.DodgerBlue
         helpbox.Text = sender.tag
     End Sub
-    Private Sub recyesbut_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles depyesbut.Leave, depNObut.Leave, recyesbut.Leave, AccountBox.Leave
+    Private Sub recyesbut_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles depyesbut.Leave, depNObut.Leave, recyesbut.Leave, AccountBox.Leave, bulkDepBox.Leave
         sender.backColor = Color.White
 
     End Sub

@@ -152,9 +152,11 @@ Partial Public Class listForm
         If Not CreateDateCk.Checked Then createCombo.Text = "" : monCombo.Text = ""
     End Sub
 
-    ' Sets the bank's statement date as the main window's picker does, then lists again.
-    Private Sub listDatePicker_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles listDatePicker.CloseUp
-        statementDateAray(banknum) = Microsoft.VisualBasic.Right("0" & listDatePicker.Text, 10)
+    ' Sets the bank's statement date as the main window's picker does, then lists again (Mono raises
+    ' ValueChanged, not CloseUp, when a day is picked, and also when the main window sets the picker
+    ' before the list is shown, while Mono gives its Text as "": so the date is taken from Value).
+    Private Sub listDatePicker_CloseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles listDatePicker.CloseUp, listDatePicker.ValueChanged
+        statementDateAray(banknum) = Format(listDatePicker.Value, "dd/MM/yyyy")
         StatementDateBox2.Text = statementDateAray(banknum).Trim
         abkform.StatementDateBox.Text = statementDateAray(banknum).Trim
         AllSetup0.bankdate0 = ""
