@@ -286,7 +286,7 @@ Partial Public Class employForm
             doctype = 12
             printtype()
             Me.Cursor = Cursors.Default : Me.Refresh() : Activate()
-            Me.BringToFront() : exitGroupBut_Click(Nothing, Nothing)
+            Me.BringToFront() : exitGroupBut_Click(Nothing, Nothing) : notePanel.Visible = False
             Exit Sub
         End If
 

@@ -78,9 +78,9 @@ Partial Public Class employForm
         Dim G As Integer
 ASLFRS:
         K = 0 : P = 0
-        ' Doctypes below 7 get the e-mail controls. The button turns green when the employee's
-        ' e-mail contains "@".
-        If doctype < 7 Then
+        ' Doctypes below 7, the statement (12) and the group totals on form (22) get the e-mail
+        ' controls. The button turns green when the employee's e-mail contains "@".
+        If doctype < 7 Or doctype = 12 Or doctype = 22 Then
             utilform.emailbut.Visible = True
             If InStr(employrec0.email0, "@") > 0 Then
                 utilform.emailbut.BackColor = Color.LawnGreen
@@ -278,6 +278,7 @@ ASLFRS:
                 If doctype = 8 Then printEmploylist(pg_gps)
                 If doctype = 9 Then printPayrunTotals(pg_gps)
                 If doctype = 10 Then printAccualholidays(pg_gps)
+                If doctype = 12 Then printStatement(pg_gps)
                 If pageNum > 0 Then gdl.EndPage() : gdl.BeginPage()
 
             Loop

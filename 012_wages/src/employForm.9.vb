@@ -266,7 +266,7 @@ err_PrintTopBox:  ' Error handling routine
             document.PDFProperties.Save.FileName = NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_rec" & ".PDF"
             attachfile = NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_rec" & ".PDF"
         End If
-        If doctype = 2 Then
+        If doctype = 2 Or doctype = 22 Then
             Kill(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_grp" & ".PDF")
             A = "1"
             document.PDFProperties.Save.FileName = NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_grp" & ".PDF"
@@ -330,7 +330,7 @@ err_PrintTopBox:  ' Error handling routine
             If doctype = 1 Then
                 Printemploy(printdoc)
             End If
-            If doctype = 2 Then
+            If doctype = 2 Or doctype = 22 Then
                 printGroupTotals(printdoc)
             End If
             If doctype = 4 Then
@@ -350,6 +350,9 @@ err_PrintTopBox:  ' Error handling routine
             End If
             If doctype = 10 Then
                 printAccualholidays(printdoc)
+            End If
+            If doctype = 12 Then
+                printStatement(printdoc)
             End If
             If pageNum > 0 Then
 
@@ -407,7 +410,7 @@ exporterror:
         ' These paths must stay identical to the ones exportToEmail saves for each doctype.
         If doctype = 1 Then EmailForm.Attachlst.Items.Add(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_rec" & ".PDF")
         If doctype = 4 Then EmailForm.Attachlst.Items.Add(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_sup" & ".PDF")
-        If doctype = 2 Then EmailForm.Attachlst.Items.Add(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_grp" & ".PDF")
+        If doctype = 2 Or doctype = 22 Then EmailForm.Attachlst.Items.Add(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_grp" & ".PDF")
         If doctype = 12 Then EmailForm.Attachlst.Items.Add(NetPath & "documents/computer" & computer & "/" & Trim("Statement") & "_wages" & ".PDF")
         If doctype = 6 Then EmailForm.Attachlst.Items.Add(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & "_Adj" & ".PDF")
         If doctype = 5 Then EmailForm.Attachlst.Items.Add(NetPath & "documents/computer" & computer & "/" & xmlclean1(Trim(employrec0.name0)) & Val(paydataRec0.employnum0).ToString & "_" & Mid(paydataRec0.Paydate0, 1, 2) & "-" & Mid(paydataRec0.Paydate0, 4, 2) & ".PDF")

@@ -262,6 +262,7 @@ Partial Public Class wageform
             End If
         End If
 
+        Call loaddate()
         Dialog1.ShowDialog()
         BringToFront()
 

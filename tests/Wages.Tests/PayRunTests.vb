@@ -84,6 +84,41 @@ Public Class PayRunTests
     End Sub
 
     <Fact>
+    Public Sub TheStatementExportsAndTheStatementAndGroupTotalsOnFormEmail()
+        Dim f = CommitOnePay(Employee())
+        f.Show()
+        Dim u = wages.My.MyProject.Forms.utilform, m = wages.My.MyProject.Forms.EmailForm
+        Dim t = Answer("OK", "Yes", "Cancel")   ' the selected employee only; the mail form is cancelled
+        For Each c In {"statmentBut PrintOnBlankBut Exportbut page.DOC", "statmentBut PrintOnBlankBut emailbut Statement_wages.PDF",
+                       "GroupPrintbut PrintOnFromBut emailbut Smith_grp.PDF"}
+            Dim b = c.Split(" "c)
+            Dim pick As New System.Windows.Forms.Timer With {.Interval = 300}
+            AddHandler pick.Tick, Sub()
+                                      If Not u.Visible Then Exit Sub
+                                      Dim k As Control = If(u.formatPanel.Visible, u.DocBut, u.Controls.Find(b(2), True)(0))
+                                      CType(If(k.Visible, k, u.PExitbut), Button).PerformClick()
+                                  End Sub
+            ' A document whose page routine an export loop lacks never ends it: this stops the loop.
+            Dim hung As Boolean = False
+            Dim guard As New Threading.Timer(Sub()
+                                                 hung = True : pageNum = 0
+                                             End Sub, Nothing, 20000, Threading.Timeout.Infinite)
+            m.Attachlst.Items.Clear()
+            f.endYearBut.PerformClick()
+            CType(f.Controls.Find(b(0), True)(0), Button).PerformClick()
+            pick.Start()
+            CType(f.Controls.Find(b(1), True)(0), Button).PerformClick()
+            pick.Stop() : guard.Dispose()
+            Assert.False(hung, c)
+            Assert.True(File.Exists(NetPath & "documents/computer1/" & b(3)), c)
+            If b(2) = "emailbut" Then Assert.EndsWith(b(3), m.Attachlst.Items(0).ToString)
+            Assert.False(f.notePanel.Visible, c)   ' "Email Working" is taken down
+        Next
+        t.Stop()
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub DeletingTheCurrentRunClearsTheTaggedSlotsAndTheRunDate()
         SaveEmployee(1, Employee())
         Dim f = PayTab("38")

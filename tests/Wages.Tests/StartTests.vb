@@ -54,6 +54,27 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub TheLoginLineGoesToTheYearsAuditFile()
+        pinSetup0 = New pinSetup With {.pinwages0 = "1234"}
+        saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
+        dateyear0 = ""   ' as before the start has read the date
+        ' The wages PIN, then user Fred's PIN (first-start data).
+        Dim pins As New Timer With {.Interval = 200}
+        AddHandler pins.Tick, Sub()
+                                  Dim p = wages.My.MyProject.Forms.PasswordForm
+                                  If Not p.Visible Then Exit Sub
+                                  p.PasswordBox.Text = If(p.Label2.Text = "Wages Pin", "1234", "1111")
+                                  p.OK_Button.PerformClick()
+                              End Sub
+        pins.Start()
+        Dim f As New wageform()
+        f.Show()
+        pins.Stop()
+        Assert.Contains("Fred - login", File.ReadAllText(NetPath & Today.Year & "w.aud"))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub TheLedgersWageEntryModeOpensTheEmployees()
         ' Wages.exe A: the working folder is the company, and the serial holds an "E" after its 4th character.
         NetPath = dir & "/"
