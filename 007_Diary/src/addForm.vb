@@ -221,6 +221,8 @@ Public Class addForm
                 diaryRec0.Alarmrec0 = ""
                 saveone("DiaryRec" & Usernum.ToString & ".Dy4", 0, CInt(Val(diaryRec0.Recnum0)), 2, dyln)
             End If
+            ' The in-memory row takes the record as saved, with its alarm link, so Delete and Change find the alarm.
+            diaryArray0(CInt(Val(diaryRec0.Recnum0))) = diaryRec0
             listmode = 0
             ' addReturn 2 returns to the to-do list, and any other value returns to the main
             ' window.

@@ -462,11 +462,12 @@ label1:
         If listEndi > 0 Then
             diarylist.Items(dyListIndex - 1).Focused = True
             diarylist.Items(dyListIndex - 1).Selected = True
-            diarylist.EnsureVisible(dyListIndex - 1)
         End If
         diarylist.MultiSelect = True
 
         diarylist.EndUpdate()
+        ' Mono ignores EnsureVisible between BeginUpdate and EndUpdate, so the row is brought into view here.
+        If listEndi > 0 Then diarylist.EnsureVisible(dyListIndex - 1)
         diarylist.Select()
         Timer1.Enabled = True
 

@@ -502,14 +502,17 @@ entry:
 
     Private Sub PTopBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PTopBut.Click
         diarylist.Focus()
-        ' The list is focused first so the key goes to diarylist. True waits until the key has
-        ' been processed.
-        My.Computer.Keyboard.SendKeys("{HOME}", True)
+        ' The list is focused first so the key goes to diarylist (under Mono the row is moved on
+        ' the list itself).
+        SendListKey("{HOME}", diarylist)
+        ' Timer1 refreshes the contact bar, as the key's KeyUp does.
+        Timer1.Enabled = True
     End Sub
 
     Private Sub PBotBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBotBut.Click
         diarylist.Focus()
-        My.Computer.Keyboard.SendKeys("{END}", True)
+        SendListKey("{END}", diarylist)
+        Timer1.Enabled = True
     End Sub
 
     Private Sub upBut_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles upBut.MouseDown

@@ -734,18 +734,16 @@ ERRORfileload:
         End If
         'load user file
         If typ = 4 Then
-            ' An empty user file gets 50 blank users. endi stays 0, so nothing is read back. Any
-            ' other user file is read as exactly 50 records.
-            If endi = 0 Then
-                For I = 1 To 50
+            ' An empty or short user file gets blank numbered users up to 50, then is read as
+            ' exactly 50 records.
+            If endi < 50 Then
+                For I = endi + 1 To 50
                     User0(I).userNum0 = Format(I, "00") : User0(I).username0 = Space(14) : User0(I).userEmail0 = Space(50)
                     User0(I).userpin0 = Space(4)
                     FilePut(1, User0(I), I)
                 Next
-            Else
-                endi = 50
-
             End If
+            endi = 50
         End If
 
         For I = 1 To endi

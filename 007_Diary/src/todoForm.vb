@@ -118,11 +118,12 @@ Public Class todoForm
         If DyFoundEndi > 0 Then
             ToDoList.Items(todoListIndex - 1).Focused = True
             ToDoList.Items(todoListIndex - 1).Selected = True
-            ToDoList.EnsureVisible(todoListIndex - 1)
 
         End If
         ToDoList.MultiSelect = True
         ToDoList.EndUpdate()
+        ' Mono ignores EnsureVisible between BeginUpdate and EndUpdate, so the row is brought into view here.
+        If DyFoundEndi > 0 Then ToDoList.EnsureVisible(todoListIndex - 1)
         ToDoList.Select()
         Timer1.Enabled = True
     End Sub
@@ -828,13 +829,17 @@ Lerror:
 
     Private Sub PTopBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PTopBut.Click
         ToDoList.Focus()
-        ' Focus goes to the list first because SendKeys targets the focused control.
-        My.Computer.Keyboard.SendKeys("{HOME}", True)
+        ' Focus goes to the list first because SendKeys targets the focused control (under Mono
+        ' the row is moved on the list itself).
+        SendListKey("{HOME}", ToDoList)
+        ' Timer1 refreshes the contact bar, as the key's KeyUp does.
+        Timer1.Enabled = True
     End Sub
 
     Private Sub PBotBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PBotBut.Click
         ToDoList.Focus()
-        My.Computer.Keyboard.SendKeys("{END}", True)
+        SendListKey("{END}", ToDoList)
+        Timer1.Enabled = True
     End Sub
     Private Sub upBut_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles upBut.MouseDown
 

@@ -75,6 +75,17 @@ Public Class JobTests
                    Assert.Equal(5, CInt(Val(al.diarynum0)))
                    Assert.Equal(Format(Today.AddDays(1), "ddMMyyyy") & "09:45", al.day0 & al.month0 & al.year0 & al.alarmtime0)
                    Assert.Equal("Jones Electrical", Trim(al.name0))
+                   Assert.InRange(w.diarylist.GetItemRect(Row("10:00")).Top, 0, w.diarylist.ClientSize.Height)   ' the list shows the new row
+                   ' Change and Delete in the same session find the new appointment's alarm.
+                   Pick(w.diarylist, Row("10:00"))
+                   w.changebut.PerformClick()
+                   a.OkButton.PerformClick()
+                   Assert.Equal(460L, New FileInfo("alarmRec.Dy4").Length)
+                   Pick(w.diarylist, Row("10:00"))
+                   w.deletebut.PerformClick()
+                   FileOpen(3, "alarmRec.Dy4", OpenMode.Random, OpenAccess.Read, OpenShare.Shared, 460)
+                   FileGet(3, al, 1) : FileClose(3)
+                   Assert.Equal({0.0, 0.0}, {Val(al.diarynum0), Val(al.day0)})
                End Sub)
     End Sub
 
@@ -116,6 +127,51 @@ Public Class JobTests
                    w.undelBut.PerformClick()
                    Assert.Equal("Brown Plumbing", Trim(OnDisk(3).name0))
                    Assert.Equal("Brown Plumbing", Trim(listArray0(Row("14:00") + 1).name0))
+               End Sub)
+    End Sub
+
+    ''' <summary>A click on a scroll button that repeats while held: MouseDown, MouseUp at once.</summary>
+    Private Shared Sub Press(f As Form, button As String)
+        Dim up As New Timer With {.Interval = 10}
+        AddHandler up.Tick, Sub()
+                                up.Stop()
+                                Invoke(f, "upBut_MouseUp", Nothing, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                            End Sub
+        up.Start()
+        Invoke(f, button & "_MouseDown", Nothing, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+    End Sub
+
+    <Fact>
+    Public Sub ScrollButtonsMoveTheRowAndEachListShowsItsRow()
+        UI.Run(Sub()
+                   For n As Integer = 5 To 40 : Data.Appt(n, Today.AddYears(-1), "08:00", "Job " & n, todo:="3") : Next
+                   Dim w As mainWindow = Data.Start()
+                   Dim l As ListView = w.diarylist
+                   Dim rows As New List(Of Integer)
+                   w.openSBarBut.PerformClick()
+                   w.PBotBut.PerformClick() : rows.Add(l.SelectedIndices(0))
+                   For Each b As String In {"upBut", "PUpBut", "PDnBut", "DnBut"}
+                       Press(w, b) : rows.Add(l.SelectedIndices(0))
+                   Next
+                   Dim page As Integer = l.ClientSize.Height \ l.GetItemRect(0).Height - 1
+                   Assert.Equal({95, 94, 94 - page, 94, 95}, rows.ToArray())
+                   Assert.InRange(l.GetItemRect(95).Top, 0, l.ClientSize.Height)
+                   Pick(l, Row("09:15")) : Press(w, "upBut")
+                   Dim until As Date = Now.AddSeconds(3)
+                   Do While Now < until And Trim(w.actLabel.Text) <> "2" : Application.DoEvents() : Loop
+                   Assert.Equal("2", Trim(w.actLabel.Text))        ' the contact bar follows the row, as after the key
+                   ' The month list after the day list was scrolled down shows its rows from the top.
+                   w.MonthOpt.PerformClick()
+                   Assert.InRange(l.GetItemRect(0).Top, 0, l.ClientSize.Height)
+                   w.PTopBut.PerformClick()
+                   Assert.Equal(0, l.SelectedIndices(0))
+                   ' The to-do list opens with the chosen record's row in view.
+                   arrayrecnum = 40 : w.todobut.PerformClick()
+                   Dim t As ListView = MyProject.Forms.todoForm.ToDoList
+                   Assert.InRange(t.GetItemRect(t.SelectedIndices(0)).Bottom, 0, t.ClientSize.Height)
+                   MyProject.Forms.todoForm.openSBarBut.PerformClick()
+                   MyProject.Forms.todoForm.PTopBut.PerformClick()
+                   Assert.Equal(0, t.SelectedIndices(0))
                End Sub)
     End Sub
 
@@ -202,17 +258,19 @@ Public Class JobTests
     <Fact>
     Public Sub UsersRenameSaveTheDefaultAndSwitchTheDiaryFile()
         UI.Run(Sub()
+                   ' A short user file, as the first-start data's: the users past its end carry their numbers too.
+                   Using f As New FileStream("company1/UserName6.fil", FileMode.Open) : f.SetLength(2 * Userln) : End Using
                    Dim w As mainWindow = Data.Start()
-                   w.salesCombo.SelectedIndex = 1
+                   w.salesCombo.SelectedIndex = 2
                    UI.AnswerText("robert") : UI.AnswerText("rob@biz.com.au")
                    w.UserChangeBut.PerformClick()
                    w.saveuserBut.PerformClick()
                    LOADFile("company1/UserName6.fil", 0, 4, Userln)
-                   Assert.Equal("Robert", Trim(User0(2).username0))
-                   Assert.Equal("Rob@biz.Com.Au", Trim(User0(2).userEmail0))
+                   Assert.Equal("03 Robert", User0(3).userNum0 & " " & Trim(User0(3).username0))
+                   Assert.Equal("Rob@biz.Com.Au", Trim(User0(3).userEmail0))
                    loadone("pinSetup1.fil", 0, 1, 26, pinsetupln)
-                   Assert.Equal("02", pinSetup0.user0)
-                   Assert.Equal(2, Usernum)
+                   Assert.Equal("03", pinSetup0.user0)
+                   Assert.Equal(3, Usernum)
                    Assert.Equal(0, DiaryEndi)
                    Assert.Equal("", Trim(listArray0(Row("09:00") + 1).name0))
                End Sub)
