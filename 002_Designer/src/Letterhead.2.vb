@@ -69,7 +69,7 @@ Partial Public Class Letterhead
         If Screen.PrimaryScreen.WorkingArea.Size.Width < 1000 Then
             MsgBox("Screen Size is set too Small For Bizz Wizz!  Minimum size is 1024 x 768 Pixels", MsgBoxStyle.Information)
         End If
-        loadone("ivSetup" & computer & ".fil", 0, 1, 7, compsetupln)
+        loadone("invSetup" & computer & ".fil", 0, 1, 7, compsetupln)
         loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
         headnum = CInt(Val(pinSetup0.letterheadnum0))
         ' A layout number outside 1 to 4, including a non-numeric value read as 0, is reset to 1.
@@ -92,6 +92,8 @@ Partial Public Class Letterhead
         If headnum = 4 Then
             headopt4.Checked = True
         End If
+        ' The tax invoice box's designer place is its default, kept before loadpage first moves it.
+        If TaxInvoiceDefaultPos.IsEmpty Then TaxInvoiceDefaultPos = TaxInvoiceDisplayLabel.Location
         loadpage()
     End Sub
 

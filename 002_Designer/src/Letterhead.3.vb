@@ -467,8 +467,8 @@ Partial Public Class Letterhead
             Dim ii As Integer
             'Set Printer Paper Details
             Dim intval As Integer
-            ' The value PrinterSetup returns sets how many times the document is printed; 0 stops
-            ' here and restores the cursor.
+            ' PrinterSetup gives PrintDocument1 the dialog's copies, so the document is printed once;
+            ' 0 stops here and restores the cursor.
             intval = PrinterSetup(PrintDocument1, True, False, PaperKind.A4, 1)
             If intval = False Then 'check that the printer is installed
                 Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -478,12 +478,10 @@ Partial Public Class Letterhead
             alinex = (Val(CompSetup0.LEFTaline0)) * 3.935
             aliney = (Val(CompSetup0.TOPaline0)) * 3.935
 
-            For ii = 1 To intval
-                j = 0
-                i = 0
-                pageNum = 1
-                PrintDocument1.Print()
-            Next
+            j = 0
+            i = 0
+            pageNum = 1
+            PrintDocument1.Print()
             intval = Nothing
             ii = Nothing
 

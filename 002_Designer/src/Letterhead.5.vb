@@ -53,14 +53,17 @@ Partial Public Class Letterhead
         LogoImagePanel.BackColor = System.Drawing.Color.White
         logoResizeLabel.Visible = False
         TaxInvoiceDisplayLabel.Visible = False
-        ' Repaints now so the screen copy below picks up the white colours rather than the editing
-        ' ones.
         DisplayPanel.Refresh()
         With Me.DisplayPanel
-            ' The bitmap matches the panel's client size; the panel's pixels are copied from the screen.
+            ' The bitmap matches the panel's client size; the panel and its labels and pictures draw
+            ' themselves into it, so a window over the panel is not copied.
             mygraphic = New System.Drawing.Bitmap(.ClientSize.Width, .ClientSize.Height)
             On Error Resume Next
-            System.Drawing.Graphics.FromImage(mygraphic).CopyFromScreen(.PointToScreen(New System.Drawing.Point(0, 0)), New System.Drawing.Point(0, 0), .ClientSize)
+            .DrawToBitmap(mygraphic, New System.Drawing.Rectangle(0, 0, .ClientSize.Width, .ClientSize.Height))
+            ' Mono draws the panel alone, so its labels and logo are drawn onto it, the back one first.
+            For n As Integer = .Controls.Count - 1 To 0 Step -1
+                If .Controls(n).Visible Then .Controls(n).DrawToBitmap(mygraphic, .Controls(n).Bounds)
+            Next
         End With
         DisplayPanel.Refresh()
         If saveans = 6 Then mygraphic.Save(NetPath + "lheadpic-" + computer + ".bmp")

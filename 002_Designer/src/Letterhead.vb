@@ -109,7 +109,7 @@ Partial Class Letterhead
     Private offset_x As Integer
     Private offset_y As Integer
     ''' <summary>
-    ''' Point is a value type, so this field reads as (0, 0) until it is set, never Nothing.
+    ''' The tax invoice box's designer position, set when the form is first shown.
     ''' </summary>
     Private TaxInvoiceDefaultPos As System.Drawing.Point
     Private LogoImage As System.Drawing.Bitmap

@@ -46,13 +46,16 @@ Namespace C1.Win.C1Spell
         ''' <summary>True when the user pressed Cancel in the last check.</summary>
         Public Property CancelSpelling As Boolean
 
-        ''' <summary>Checks the box's text each time the user leaves it.</summary>
+        ''' <summary>Checks the box's text each time the user leaves it, once the focus change (and
+        ''' the click that made it) is done, so the dialog takes no click from the form.</summary>
         Public Sub CheckTyping(box As Control)
             If box Is Nothing OrElse Not Watched.Add(box) Then Exit Sub
             AddHandler box.Leave, Sub(s, e)
                                       If Busy Then Exit Sub
-                                      Dim t = CheckString(box.Text, BadWordDialogEnum.Suggestions)
-                                      If t <> box.Text Then box.Text = t
+                                      box.BeginInvoke(New MethodInvoker(Sub()
+                                                                            Dim t = CheckString(box.Text, BadWordDialogEnum.Suggestions)
+                                                                            If t <> box.Text Then box.Text = t
+                                                                        End Sub))
                                   End Sub
         End Sub
 

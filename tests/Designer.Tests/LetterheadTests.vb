@@ -54,6 +54,15 @@ Public Class LetterheadTests
         Return False
     End Function
 
+    Private Shared Function Has(ByVal bmp As Bitmap, ByVal colour As Func(Of Color, Boolean)) As Boolean
+        For x As Integer = 0 To bmp.Width - 1
+            For y As Integer = 0 To bmp.Height - 1
+                If colour(bmp.GetPixel(x, y)) Then Return True
+            Next
+        Next
+        Return False
+    End Function
+
     Private Shared Sub SavePins(ByVal master As String)
         pinSetup0 = New pinSetup With {.pinMaster0 = master, .letterheadnum0 = "1"}
         saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
@@ -106,10 +115,15 @@ Public Class LetterheadTests
     Public Sub AlignmentAndUnderlineFlagsGoToTheLogoRecord()
         UI.Run(Sub()
                    Open()
+                   ' A blank slot puts the tax invoice box at its default place, where Lock puts it back.
+                   Dim home As Drawing.Point = Form.TaxInvoiceDisplayLabel.Location
+                   Assert.NotEqual(Drawing.Point.Empty, home)
+                   Form.TaxInvoiceDisplayLabel.Location = New Drawing.Point(5, 5)
                    Form.PrintAlignCheck.Checked = False
                    Form.PrintAlignCheck.Checked = True
                    Assert.Equal("1", HEAD0(17).boldtype0)
-                   Assert.Equal(CStr(Form.TaxInvoiceDisplayLabel.Left), Trim(HEAD0(1).width0))
+                   Assert.Equal(home, Form.TaxInvoiceDisplayLabel.Location)
+                   Assert.Equal(CStr(home.X), Trim(HEAD0(1).width0))
                    Form.UnderlineCheck.Checked = False
                    Form.UnderlineCheck.Checked = True
                    Assert.Equal("1", HEAD0(17).underline0)
@@ -139,13 +153,23 @@ Public Class LetterheadTests
                    Open()
                    Form.NameBox.Text = "Saved Name Pty Ltd"
                    Handler("NameBox_KeyUp", Form.NameBox, New KeyEventArgs(Keys.D))
+                   ChooseFile(Picture(Path.Combine(dir, "logo.bmp"), 40, 20))
+                   Form.LogoImageBut.PerformClick()
+                   ' Another window over the panel is not in the pictures; the labels and logo are.
+                   Dim over As New Form With {.FormBorderStyle = FormBorderStyle.None, .BackColor = Color.Red, .StartPosition = FormStartPosition.Manual,
+                       .Bounds = Form.DisplayPanel.RectangleToScreen(Form.DisplayPanel.ClientRectangle), .ShowInTaskbar = False}
+                   over.Show()
+                   Application.DoEvents()
                    UI.Answer("Yes")
                    Handler("SaveAll", 1)
+                   over.Close()
                    Assert.StartsWith("Saved Name Pty Ltd", Saved("lhead1.fil"))
                    Assert.StartsWith("Saved Name Pty Ltd", Saved("lhead-1.fil"))
                    For Each pic As String In {"lheadpic1.jpg", "lheadpic-1.jpg", "lheadpic.jpg", "lheadpic1.bmp", "lheadpic-1.bmp", "lheadpic.bmp"}
                        Using b As New Bitmap(Path.Combine(dir, "company1", pic))
                            Assert.True(NotBlank(b), pic)
+                           Assert.False(Has(b, Function(c) c.R > 200 AndAlso c.G < 80 AndAlso c.B < 80), pic)
+                           Assert.True(Has(b, Function(c) c.B > 200 AndAlso c.R < 80 AndAlso c.G < 80), pic)
                        End Using
                    Next
                    Using b As New Bitmap(Path.Combine(dir, "company1", "lheadpic1.jpg"))
@@ -157,6 +181,11 @@ Public Class LetterheadTests
     <Fact>
     Public Sub PrintSendsTheLetterheadPageToThePrinter()
         UI.Run(Sub()
+                   ' The print offsets are this computer's, in invSetup1.fil as every part keeps them.
+                   ChDir(dir) : NetPath = "company1/"
+                   CompSetup0 = New CompSetup With {.TOPaline0 = "  2", .LEFTaline0 = " 10"}
+                   saveone("invSetup1.fil", 0, 1, 7, compsetupln)
+                   CompSetup0 = New CompSetup
                    Open("Printed Pty Ltd")
                    Dim preview As New PreviewPrintController
                    Form.PrintDocument1.PrintController = preview
@@ -165,6 +194,30 @@ Public Class LetterheadTests
                    Dim pages = preview.GetPreviewPageInfo()
                    Assert.Single(pages)
                    Assert.True(NotBlank(New Bitmap(pages(0).Image)))
+                   Assert.Equal({39, 8}, {Printing.alinex, Printing.aliney})
+                   Printing.alinex = 0 : Printing.aliney = 0
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintToWithTwoCopiesPrintsTheDocumentOnceForTheDialogsCopies()
+        UI.Run(Sub()
+                   Open()
+                   Form.PrintDocument1.PrintController = New PreviewPrintController
+                   Dim jobs As Integer = 0
+                   Dim count As PrintEventHandler = Sub(s, e) jobs += 1
+                   AddHandler Form.PrintDocument1.BeginPrint, count
+                   UI.Answer("No", "Printtobut")
+                   UI.Answer("", Sub(f)
+                                     PrintingTests.SetCopies(f, 2)
+                                     UI.Click(f, "OK")
+                                 End Sub)
+                   UI.Answer("No") ' keeps the paper size, should an earlier test have left the dialog's printer off A4
+                   Form.PrintBut.PerformClick()
+                   RemoveHandler Form.PrintDocument1.BeginPrint, count
+                   Assert.Equal(1, jobs)
+                   Assert.Equal(2, Form.PrintDocument1.PrinterSettings.Copies)
+                   Form.PrintDocument1.PrinterSettings.Copies = 1
                End Sub)
     End Sub
 
@@ -218,7 +271,8 @@ Public Class LetterheadTests
     End Sub
 
     Private Shared Function Picture(ByVal file As String, ByVal w As Integer, ByVal h As Integer) As String
-        Using b As New Bitmap(w, h)
+        Using b As New Bitmap(w, h), g As Graphics = Graphics.FromImage(b)
+            g.Clear(Color.Blue)
             b.Save(file)
         End Using
         Return file
@@ -244,7 +298,38 @@ Public Class LetterheadTests
                    Form.CityBox.Text = "Plumbng"
                    UI.Answer("changeButton")
                    GetType(Control).GetMethod("OnLeave", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form.CityBox, {EventArgs.Empty})
+                   Application.DoEvents()
                    Assert.Equal("Plumbing", Form.CityBox.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AClickAfterTheSpellingQuestionOfALeftBoxIsNotLost()
+        UI.Run(Sub()
+                   Open()
+                   Form.CityBox.Focus()
+                   Handler("NameBox_Enter", Form.CityBox, EventArgs.Empty)
+                   Form.CityBox.Text = "Plumbng"
+                   Dim asked As Integer = 0
+                   For n As Integer = 1 To 2
+                       UI.Answer(Nothing, Sub(f)
+                                              asked += 1
+                                              UI.Click(f, "cancelButton")
+                                          End Sub)
+                   Next
+                   ' A click into another box asks about City's word (Cancel keeps it); one click on
+                   ' Spell Check then asks again. The pointer goes back where it was for the tests after.
+                   Dim was As Drawing.Point = Cursor.Position
+                   For Each target As Control In {Form.PhoneBox, Form.Button1}
+                       Dim p As Drawing.Point = target.PointToScreen(New Drawing.Point(target.Width \ 2, target.Height \ 2))
+                       RunningProgram.Xdo("mousemove " & p.X & " " & p.Y & " click 1")
+                       For t As Integer = 1 To 20
+                           Application.DoEvents()
+                           Threading.Thread.Sleep(50)
+                       Next
+                   Next
+                   Cursor.Position = was
+                   Assert.Equal(2, asked)
                End Sub)
     End Sub
 

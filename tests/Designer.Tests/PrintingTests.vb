@@ -146,7 +146,7 @@ Public Class PrintingTests
                End Sub)
     End Sub
 
-    Private Shared Sub SetCopies(ByVal c As Control, ByVal n As Integer)
+    Friend Shared Sub SetCopies(ByVal c As Control, ByVal n As Integer)
         For Each k As Control In c.Controls
             If TypeOf k Is NumericUpDown Then CType(k, NumericUpDown).Value = n
             SetCopies(k, n)
@@ -158,6 +158,7 @@ Public Class PrintingTests
         UI.Run(Sub()
                    Dim installed As String = PrinterSettings.InstalledPrinters(0)
                    Dim doc As New PrintDocument
+                   Printing.paperbin = Nothing
                    UI.Answer("Cancel")
                    Assert.Equal(0, Printing.PrinterSetup(doc, True, False, PaperKind.A4, 3))
                    Assert.Null(Printing.paperbin)
