@@ -74,4 +74,26 @@ Public Class RunningProgram
         File.WriteAllText(Path.Combine(dir, "company1", "catnames.fil"), "")
         Return dir
     End Function
+
+    ''' <summary>True when the picker's drop-down calendar (a MonthCalendar in its CalendarFont) draws its day
+    ''' grid: dark day numbers between the month title and the Today line.</summary>
+    Public Shared Function CalendarShowsDays(ByVal picker As System.Windows.Forms.DateTimePicker) As Boolean
+        Using host As New System.Windows.Forms.Form(), cal As New System.Windows.Forms.MonthCalendar()
+            cal.Font = picker.CalendarFont
+            host.Controls.Add(cal)
+            host.Show()
+            System.Windows.Forms.Application.DoEvents()
+            Using bmp As New System.Drawing.Bitmap(cal.Width, cal.Height)
+                cal.DrawToBitmap(bmp, New System.Drawing.Rectangle(0, 0, cal.Width, cal.Height))
+                Dim ink As Integer = 0
+                For y As Integer = CInt(bmp.Height * 0.35) To CInt(bmp.Height * 0.8)
+                    For x As Integer = 0 To bmp.Width - 1
+                        Dim c As System.Drawing.Color = bmp.GetPixel(x, y)
+                        If c.R < 90 AndAlso c.G < 90 AndAlso c.B < 90 Then ink += 1
+                    Next
+                Next
+                Return ink > 100
+            End Using
+        End Using
+    End Function
 End Class
