@@ -277,6 +277,16 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
+    <Fact> Sub Date_pickers_drop_down_calendars_show_the_days()
+        Run(Sub()
+                Start()
+                Dim lf = Prog.Forms.listForm
+                For Each picker As DateTimePicker In {Prog.Forms.abkform.reconDatebox, Prog.Forms.inputform.reconDatebox, lf.PayDatebox, lf.MultiDatePicker, lf.listDatePicker, Prog.Forms.bankinform.listDatePicker}
+                    Assert.True(RunningProgram.CalendarShowsDays(picker), picker.FindForm().Name & "." & picker.Name & " calendar has no day grid")
+                Next
+            End Sub)
+    End Sub
+
     ' ---- 20 bank listings, 21 reconcile ----
 
     <Fact> Sub Bank_unreconciled_lists_only_that_bank()

@@ -891,6 +891,7 @@ Partial Public Class abkform
         Me.reconDatebox.Location = New System.Drawing.Point(380, 380)
         Me.reconDatebox.Size = New System.Drawing.Size(20, 22)
         Me.reconDatebox.Tag = "Pick the statement date"
+        Me.reconDatebox.CalendarFont = New System.Drawing.Font("Arial", 8.25!)
         'Picturebank
         Me.Picturebank.Name = "Picturebank"
         Me.Picturebank.Location = New System.Drawing.Point(280, 420)

@@ -443,6 +443,7 @@ Partial Class bankinform
         'listDatePicker
         '
         Me.listDatePicker.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.listDatePicker.CalendarFont = New System.Drawing.Font("Arial", 8.25!)
         Me.listDatePicker.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.listDatePicker.Location = New System.Drawing.Point(80, 15)
         Me.listDatePicker.Name = "listDatePicker"

@@ -1350,6 +1350,7 @@ Partial Class inputform
         Me.recdateBox.Tag = "Statement date this entry was reconciled with (dd/mm/yyyy)"
         Me.reconDatebox.Location = New System.Drawing.Point(416, 236) : Me.reconDatebox.Size = New System.Drawing.Size(18, 22) : Me.reconDatebox.Name = "reconDatebox"
         Me.reconDatebox.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.reconDatebox.CalendarFont = New System.Drawing.Font("Arial", 8.25!)
         Me.cleardatebut.Location = New System.Drawing.Point(436, 236) : Me.cleardatebut.Size = New System.Drawing.Size(50, 22) : Me.cleardatebut.Text = "Clear" : Me.cleardatebut.Name = "cleardatebut"
         Me.tCalcBut.Location = New System.Drawing.Point(396, 296) : Me.tCalcBut.Size = New System.Drawing.Size(44, 22) : Me.tCalcBut.Text = "Calc" : Me.tCalcBut.Tag = "Work out the tax from the full amount"
         Me.tZeroBut.Location = New System.Drawing.Point(442, 296) : Me.tZeroBut.Size = New System.Drawing.Size(44, 22) : Me.tZeroBut.Text = "0" : Me.tZeroBut.Tag = "No tax"

@@ -398,9 +398,9 @@ Partial Class listForm
         '
         'PayDatebox
         '
-        Me.PayDatebox.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.PayDatebox.Enabled = False
         Me.PayDatebox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PayDatebox.CalendarFont = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.PayDatebox.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.PayDatebox.Location = New System.Drawing.Point(187, 88)
         Me.PayDatebox.Name = "PayDatebox"
@@ -1015,8 +1015,8 @@ Partial Class listForm
         '
         'MultiDatePicker
         '
-        Me.MultiDatePicker.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MultiDatePicker.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.MultiDatePicker.CalendarFont = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.MultiDatePicker.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.MultiDatePicker.Location = New System.Drawing.Point(118, 68)
         Me.MultiDatePicker.Name = "MultiDatePicker"
@@ -1961,6 +1961,7 @@ Partial Class listForm
         'listDatePicker
         '
         Me.listDatePicker.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.listDatePicker.CalendarFont = New System.Drawing.Font("Arial", 8.25!)
         Me.listDatePicker.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.listDatePicker.Location = New System.Drawing.Point(80, 15)
         Me.listDatePicker.Name = "listDatePicker"
