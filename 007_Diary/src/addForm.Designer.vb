@@ -313,6 +313,7 @@ Partial Class addForm
         'DatePicker
         '
         Me.DatePicker.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DatePicker.CalendarFont = New System.Drawing.Font("Arial", 8.25!)
         Me.DatePicker.Location = New System.Drawing.Point(98, 52)
         Me.DatePicker.MinDate = New Date(2000, 1, 1, 0, 0, 0, 0)
         Me.DatePicker.Name = "DatePicker"
@@ -474,6 +475,7 @@ Partial Class addForm
         'DatePickerToDo
         '
         Me.DatePickerToDo.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DatePickerToDo.CalendarFont = New System.Drawing.Font("Arial", 8.25!)
         Me.DatePickerToDo.Location = New System.Drawing.Point(315, 432)
         Me.DatePickerToDo.MinDate = New Date(2000, 1, 1, 0, 0, 0, 0)
         Me.DatePickerToDo.Name = "DatePickerToDo"

@@ -89,6 +89,16 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub AddFormPickersDropDownsShowTheirDays()
+        UI.Run(Sub()
+                   Data.Start().addbut_Click(Nothing, Nothing)
+                   Dim a As addForm = MyProject.Forms.addForm
+                   Assert.True(RunningProgram.CalendarShowsDays(a.DatePicker), "DatePicker")
+                   Assert.True(RunningProgram.CalendarShowsDays(a.DatePickerToDo), "DatePickerToDo")
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AWrongPinEndsTheDiaryBeforeItsWindow()
         pinSetup0.pinDiary0 = "1234"
         saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
