@@ -552,4 +552,9 @@ Public Class MenuTests
             End Sub)
         Assert.Equal({2048L, 500L, 1536L, 1120L, 70L, 1274L}, {"MuSetup1.fil", "pinSetup1.fil", "AllSetup.fil", "memo.fil", "user.fil", "Util.fil"}.Select(Function(n) New FileInfo(Path.Combine(dir, n)).Length))
     End Sub
+
+    <Fact>
+    Public Sub BackupTimePickerCalendarShowsDays()
+        Run(Sub() Assert.True(RunningProgram.CalendarShowsDays(MP.Forms.BackForm.DateTimePicker1)))
+    End Sub
 End Class
