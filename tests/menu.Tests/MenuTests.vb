@@ -257,7 +257,9 @@ Public Class MenuTests
         Run(Sub()
                 Dim m = Menu()
                 CompanyFiles()
-                File.WriteAllText("0-Accountant-How-To.txt", "how")
+                ' The working folder holds the built how-to text and, as the program folder does, Ledger.exe and Wages.exe.
+                File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "0-Accountant-How-To.txt"), "0-Accountant-How-To.txt")
+                File.WriteAllText("Ledger.exe", "") : File.WriteAllText("Wages.exe", "")
                 ' The working folder holds the help/ folder of the installed program folder (the suite's bin/).
                 My.Computer.FileSystem.CopyDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../bin/help"), dir & "/help")
                 Directory.CreateDirectory(dir & "/drive")
@@ -269,6 +271,10 @@ Public Class MenuTests
                 Assert.True(File.Exists(acct & "0-Accountant-How-To.txt"))
                 Assert.True(File.Exists(acct & Path.GetFileName(dir) & "/company1/Util.fil"))
                 Assert.True(File.Exists(acct & Path.GetFileName(dir) & "/company1/Anamedata.bw3"))
+                ' The how-to names only programs that the copy holds.
+                For Each exe As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(File.ReadAllText(acct & "0-Accountant-How-To.txt"), "\w+\.exe")
+                    Assert.True(File.Exists(acct & Path.GetFileName(dir) & "/company1/" & exe.Value), exe.Value)
+                Next
                 Assert.Empty(Messages)
             End Sub)
     End Sub
