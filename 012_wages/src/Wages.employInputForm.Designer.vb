@@ -621,6 +621,7 @@ Partial Class employInputForm
         'DOBBox
         '
         Me.DOBBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.DOBBox.CalendarFont = New System.Drawing.Font("Arial", 8.25!)
         Me.DOBBox.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DOBBox.Location = New System.Drawing.Point(378, 63)
         Me.DOBBox.Name = "DOBBox"
@@ -630,6 +631,7 @@ Partial Class employInputForm
         'StartDatebox
         '
         Me.StartDatebox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.StartDatebox.CalendarFont = New System.Drawing.Font("Arial", 8.25!)
         Me.StartDatebox.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.StartDatebox.Location = New System.Drawing.Point(265, 142)
         Me.StartDatebox.Name = "StartDatebox"

@@ -397,6 +397,7 @@ Partial Class employForm
         'PaidToDateBox
         '
         Me.PaidToDateBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PaidToDateBox.CalendarFont = New System.Drawing.Font("Arial", 8.25!)
         Me.PaidToDateBox.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.PaidToDateBox.Location = New System.Drawing.Point(885, 76)
         Me.PaidToDateBox.Name = "PaidToDateBox"

@@ -401,9 +401,9 @@ Partial Class employForm
         '
         'PayDatebox
         '
-        Me.PayDatebox.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.PayDatebox.Enabled = False
         Me.PayDatebox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PayDatebox.CalendarFont = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.PayDatebox.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.PayDatebox.Location = New System.Drawing.Point(131, 93)
         Me.PayDatebox.Name = "PayDatebox"

@@ -476,6 +476,7 @@ Partial Class employInputForm
         'LastPayDatebox
         '
         Me.LastPayDatebox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LastPayDatebox.CalendarFont = New System.Drawing.Font("Arial", 8.25!)
         Me.LastPayDatebox.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.LastPayDatebox.Location = New System.Drawing.Point(164, 76)
         Me.LastPayDatebox.Name = "LastPayDatebox"
@@ -579,6 +580,7 @@ Partial Class employInputForm
         'PaidToDate
         '
         Me.PaidToDate.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PaidToDate.CalendarFont = New System.Drawing.Font("Arial", 8.25!)
         Me.PaidToDate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.PaidToDate.Location = New System.Drawing.Point(498, 76)
         Me.PaidToDate.Name = "PaidToDate"

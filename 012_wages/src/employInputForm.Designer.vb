@@ -588,6 +588,7 @@ Partial Class employInputForm
         '
         Me.StopDate.Enabled = False
         Me.StopDate.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.StopDate.CalendarFont = New System.Drawing.Font("Arial", 8.25!)
         Me.StopDate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.StopDate.Location = New System.Drawing.Point(497, 10)
         Me.StopDate.Name = "StopDate"

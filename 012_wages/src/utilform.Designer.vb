@@ -91,8 +91,8 @@ Partial Class utilform
         '
         'PaidOnDrop
         '
-        Me.PaidOnDrop.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.PaidOnDrop.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PaidOnDrop.CalendarFont = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.PaidOnDrop.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.PaidOnDrop.Location = New System.Drawing.Point(23, 155)
         Me.PaidOnDrop.Name = "PaidOnDrop"
@@ -102,8 +102,8 @@ Partial Class utilform
         '
         'PayDatebox
         '
-        Me.PayDatebox.CalendarFont = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.PayDatebox.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.PayDatebox.CalendarFont = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.PayDatebox.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.PayDatebox.Location = New System.Drawing.Point(22, 93)
         Me.PayDatebox.Name = "PayDatebox"

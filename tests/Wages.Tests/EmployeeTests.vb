@@ -41,6 +41,16 @@ Public Class EmployeeTests
     End Sub
 
     <Fact>
+    Public Sub EveryDatePickersDropDownCalendarShowsItsDays()
+        SaveEmployee(1, Employee())
+        Dim e As New employForm(), i As New employInputForm(), u As New utilform()
+        Dim pickers As DateTimePicker() = {e.PayDatebox, e.PaidToDateBox, i.StopDate, i.DOBBox, i.StartDatebox, i.LastPayDatebox, i.PaidToDate, u.PaidOnDrop, u.PayDatebox}
+        Dim blank As String = String.Join(" ", pickers.Where(Function(d) Not RunningProgram.CalendarShowsDays(d)).Select(Function(d) d.Name))
+        Assert.True(blank = "", "no day grid: " & blank)
+        e.Close() : i.Close() : u.Close()
+    End Sub
+
+    <Fact>
     Public Sub AddAnAdjustmentOpensItsEditPanelWithTodayAsStopDate()
         SaveEmployee(1, Employee())
         employrecnum = 1 : employNEW = 0
