@@ -588,14 +588,7 @@ Public Class LedgerTests
         Run(Sub()
                 File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "company1", "AllSetup.fil"), Company("AllSetup.fil"), True)
                 Trans(1, Today, 1, "Cheque 100", 50D, 1)
-                Start()
-                Answer("OK")
-                Fire(Prog.Forms.abkform, "bankbut_Click")
-                Fire(Prog.Forms.abkform, "allunrecbut_Click")
-                Dim lf = Prog.Forms.listForm
-                lf.Listall.Items(0).Selected = True : lf.Listall.Items(0).Focused = True
-                Answer("OK")
-                Fire(lf, "reconcileBut_Click")
+                ReconcileFirstUnreconciled()
                 Assert.Equal("0", Rec(Today, 1).bkrec0)
             End Sub)
     End Sub
@@ -604,17 +597,22 @@ Public Class LedgerTests
         Run(Sub()
                 Trans(1, Today, 1, "Cheque 100", 50D, 1)
                 bank0(1).reconlock0 = "1" : saveone("bank.fil", 40, 1, 8, bkln)
-                Start()
-                Dim a = Prog.Forms.abkform
-                Answer("OK")
-                Fire(a, "bankbut_Click")
-                Fire(a, "allunrecbut_Click")
-                Dim lf = Prog.Forms.listForm
-                lf.Listall.Items(0).Selected = True : lf.Listall.Items(0).Focused = True
-                Answer("OK")
-                Fire(lf, "reconcileBut_Click")
+                ReconcileFirstUnreconciled()
                 Assert.Equal("0", Rec(Today, 1).bkrec0)
             End Sub)
+    End Sub
+
+    ''' <summary>Starts the program, lists the bank's unreconciled entries and presses Reconcile on the
+    ''' first, answering each message with OK.</summary>
+    Sub ReconcileFirstUnreconciled()
+        Start()
+        Answer("OK")
+        Fire(Prog.Forms.abkform, "bankbut_Click")
+        Fire(Prog.Forms.abkform, "allunrecbut_Click")
+        Dim lf = Prog.Forms.listForm
+        lf.Listall.Items(0).Selected = True : lf.Listall.Items(0).Focused = True
+        Answer("OK")
+        Fire(lf, "reconcileBut_Click")
     End Sub
 
 End Class
