@@ -214,8 +214,8 @@ namespace xmlToInv
 
         public void PrintSTDformData(object e)
         {
-            // Temp is still " " when the box routine is called. InvoiceStatus fills it afterwards,
-            // so the box routine never receives "Statement" from here.
+            // InvoiceStatus fills Temp before the box routine is called, so the box routine gets
+            // the document's name.
             string Temp = " ";
             string dummy;
             int dummylen;
@@ -224,6 +224,7 @@ namespace xmlToInv
             //printletterhead
             if (Conversion.Val(invModule.CompSetup0.printLhead0) == 1d | invModule.exportboxs == 1)
                 PrintLetterhead(e);
+            InvoiceStatus(ref Temp); //this strval is file name for Rub eg Invoice or Statement
             if (Conversion.Val(invModule.CompSetup0.printBox0) == 1d | invModule.exportboxs == 1)
                 PrintSTDformBoxs(e, Convert.ToString(Temp)); //create boxs
             else if (Conversion.Val(invModule.CompSetup0.TwoAddress0) == 1d)
@@ -246,7 +247,6 @@ namespace xmlToInv
             Printing.PForeColor = ColorTranslator.FromOle(0x0); //black
 
             //printing the invoice rub
-            InvoiceStatus(ref Temp); //this strval is file name for Rub eg Invoice or Statement
             dummylen = (int)Math.Round((double)Printing.TextWidth(ref e, ref invModule.Rub));
             // The title is centred in a 250-wide band starting at the box's left edge: with width0
             // = 100 and a text width of 90, x = 100 + (250 - 90) / 2 = 180. The box itself is 255
@@ -463,6 +463,7 @@ namespace xmlToInv
             //printletterhead
             if (Conversion.Val(invModule.CompSetup0.printLhead0) == 1d | invModule.exportboxs == 1)
                 PrintLetterhead(e);
+            InvoiceStatus(ref Temp); //this strval is file name for Rub eg Invoice or Statement
             if (Conversion.Val(invModule.CompSetup0.printBox0) == 1d | invModule.exportboxs == 1)
                 PrintcutformBoxs(e, Convert.ToString(Temp)); //create boxs
             else if (Conversion.Val(invModule.CompSetup0.TwoAddress0) == 1d)
@@ -483,7 +484,6 @@ namespace xmlToInv
             Printing.PForeColor = ColorTranslator.FromOle(0x0); //black
 
             //printing the invoice rub
-            InvoiceStatus(ref Temp); //this strval is file name for Rub eg Invoice or Statement
             dummylen = (int)Math.Round((double)Printing.TextWidth(ref e, ref invModule.Rub));
             // This is the same centring as on the full form: x = width0 + (250 - text width) / 2,
             // and y is 5 below the box top.
@@ -539,6 +539,7 @@ namespace xmlToInv
                 }
                 Printing.PFontBold = false;
                 Printing.PFontItalic = false;
+                invModule.pageNum = 0;
                 return;
             }
             // This is reached only when the body returned Q = 0.

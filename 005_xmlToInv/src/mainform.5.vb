@@ -184,8 +184,8 @@ Partial Public Class mainform
     End Sub
 
     Public Sub PrintSTDformData(ByVal e As Object)
-        ' Temp is still " " when the box routine is called. InvoiceStatus fills it afterwards,
-        ' so the box routine never receives "Statement" from here.
+        ' InvoiceStatus fills Temp before the box routine is called, so the box routine gets
+        ' the document's name.
         Dim Temp As String = " "
         Dim dummy As String
         Dim dummylen As Integer
@@ -193,6 +193,7 @@ Partial Public Class mainform
 
         'printletterhead
         If Val(invModule.CompSetup0.printLhead0) = 1 Or invModule.exportboxs = 1 Then PrintLetterhead(e)
+        InvoiceStatus(Temp) 'this strval is file name for Rub eg Invoice or Statement
         If Val(invModule.CompSetup0.printBox0) = 1 Or invModule.exportboxs = 1 Then
             PrintSTDformBoxs(e, Convert.ToString(Temp)) 'create boxs
         ElseIf Val(invModule.CompSetup0.TwoAddress0) = 1 Then
@@ -213,7 +214,6 @@ Partial Public Class mainform
         Printing.PForeColor = ColorTranslator.FromOle(&H0) 'black
 
         'printing the invoice rub
-        InvoiceStatus(Temp) 'this strval is file name for Rub eg Invoice or Statement
         dummylen = CInt(Math.Round(CDbl(Printing.TextWidth(e, invModule.Rub))))
         ' The title is centred in a 250-wide band starting at the box's left edge: with width0
         ' = 100 and a text width of 90, x = 100 + (250 - 90) / 2 = 180. The box itself is 255
@@ -406,6 +406,7 @@ Partial Public Class mainform
 
         'printletterhead
         If Val(invModule.CompSetup0.printLhead0) = 1 Or invModule.exportboxs = 1 Then PrintLetterhead(e)
+        InvoiceStatus(Temp) 'this strval is file name for Rub eg Invoice or Statement
         If Val(invModule.CompSetup0.printBox0) = 1 Or invModule.exportboxs = 1 Then
             PrintcutformBoxs(e, Convert.ToString(Temp)) 'create boxs
         ElseIf Val(invModule.CompSetup0.TwoAddress0) = 1 Then
@@ -424,7 +425,6 @@ Partial Public Class mainform
         Printing.PForeColor = ColorTranslator.FromOle(&H0) 'black
 
         'printing the invoice rub
-        InvoiceStatus(Temp) 'this strval is file name for Rub eg Invoice or Statement
         dummylen = CInt(Math.Round(CDbl(Printing.TextWidth(e, invModule.Rub))))
         ' This is the same centring as on the full form: x = width0 + (250 - text width) / 2,
         ' and y is 5 below the box top.

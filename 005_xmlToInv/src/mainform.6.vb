@@ -183,6 +183,7 @@ Partial Public Class mainform
         Dim dummy As String
         Dim space As Integer
         If Val(CompSetup0.printLhead0) = 1 Or exportboxs = 1 Then PrintLetterhead(e)
+        InvoiceStatus(Temp)
         If Val(CompSetup0.printBox0) = 1 Or exportboxs = 1 Then
             PrintsmallformBoxs(e, Temp)
         ElseIf Val(CompSetup0.TwoAddress0) = 1 Then
@@ -193,7 +194,6 @@ Partial Public Class mainform
         End If
         Printing.PFontName = "Times New Roman" : Printing.PFontSize = 16 : Printing.PFontBold = True
         Printing.PFontItalic = False : Printing.PFontUnderline = False : Printing.PForeColor = Color.Black
-        InvoiceStatus(Temp)
         Printing.PrintText(e, Rub, CInt(Val(HEAD0(1).width0) + (250 - Printing.TextWidth(e, Rub)) / 2), CInt(Val(HEAD0(1).height0)) + 5, True)
         ' 670 keeps the body above the lines box bottom at 700.
         Q = 670
