@@ -194,6 +194,13 @@ Partial Public Class mainform
                 Return
             End If
         End While
+        If invModule.viewtype <> 2 AndAlso printCond = 1 AndAlso num > bottom - 148 AndAlso invModule.J >= CInt(Math.Round(Val(invModule.IvTopRec0.PageLen0))) Then
+            Printing.PFontSize = 10
+            Str = "Page" + Conversion.Str(invModule.pageNum)
+            Printing.PrintText(e, Str, 765, 185, False)
+            bottom = 0
+            Return
+        End If
         ' The page number is printed only from page 2 onward.
         If invModule.pageNum > 1 Then
             Printing.PFontSize = 10

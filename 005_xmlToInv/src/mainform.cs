@@ -242,6 +242,14 @@ namespace xmlToInv
 					return;
 				}
 			}
+			if (invModule.viewtype != 2 && printCond == 1 && num > checked(bottom - 148) && invModule.J >= checked((int)Math.Round(Conversion.Val(invModule.IvTopRec0.PageLen0))))
+			{
+				Printing.PFontSize = 10;
+				Str = "Page" + Conversion.Str(invModule.pageNum);
+				Printing.PrintText(ref e, ref Str, 765, 185, Reprint: false);
+				bottom = 0;
+				return;
+			}
 			// The page number is printed only from page 2 onward.
 			if (invModule.pageNum > 1)
 			{

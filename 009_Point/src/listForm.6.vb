@@ -342,6 +342,12 @@ Partial Public Class listForm
             End If
 
         Loop
+        If printCond = 1 And doctype <> 2 And V > bottom - 148 And J >= CInt(Val(IvTopRec0.PageLen0)) Then
+            Out = "Page" & Str(pageNum)
+            Printing.PrintText(e, Out, 15, 205)
+            bottom = 0
+            Exit Sub
+        End If
         ' Page numbers appear only once a second page exists.
         If pageNum > 1 Then
             Printing.PFontSize = 11

@@ -485,6 +485,26 @@ Public Class PointTests
     End Sub
 
     <Fact>
+    Public Sub ConditionsGoOnANewPageWhenTheLastShownLineIsLowAndHiddenLinesFollow()
+        Dim p As pointForm = Started()
+        Sold(p, "account", 0D)
+        File.WriteAllText("company1/condition.fil", "Goods stay ours until paid.")
+        Dim pc As New System.Drawing.Printing.PreviewPrintController
+        Global.My.MyProject.Forms.listForm.PrintDocument1.PrintController = pc
+        posCompSetup0.IDockPrint0 = "0" : posCompSetup0.InvLayout0 = "0" : posCompSetup0.printBox0 = "1" : posCompSetup0.condPrn0 = "1"
+        Pre = "A" : InvNumber = 1
+        loadInvoice("A", 1)
+        ' 20 shown lines end low on the page, and the two "|" lines after them are not printed.
+        For i As Integer = 2 To 22
+            ivlist0(i) = ivlist0(1)
+        Next
+        ivlist0(21).partname0 = "|" & ivlist0(1).partname0 : ivlist0(22).partname0 = ivlist0(21).partname0
+        IvTopRec0.PageLen0 = "22"
+        p.PrintInvType()
+        Assert.Equal(2, pc.GetPreviewPageInfo().Length)
+    End Sub
+
+    <Fact>
     Public Sub EndOfDayPostsEachPayTypeToTheLedgerAndClearsTheDay()
         Dim p As pointForm = Started()
         Dim s As setupform = Setup

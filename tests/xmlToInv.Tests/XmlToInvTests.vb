@@ -279,6 +279,19 @@ Public Class XmlToInvTests
     End Sub
 
     <Fact>
+    Public Sub TermsBoxGoesOnANewPageWhenTheLastShownLineIsLowAndHiddenLinesFollow()
+        Put("invSetup1.fil", New ivCompSetup With {.printBox0 = "1", .InvLayout0 = "0", .useXML20 = "1", .condPrn0 = "1", .condition0 = "Terms"}, compsetupln)
+        File.WriteAllText(C & "condition.fil", "Pay in 30 days")
+        Settings("1", "0", "0", "0", "0", "1")
+        ' 22 shown lines end low on the page, and the two "|" lines after them are not printed.
+        File.WriteAllText(C & "XML-In/PO_3.xml", Order("A14", "4001", 24).Replace(">Line 23<", ">|Line 23<").Replace(">Line 24<", ">|Line 24<"))
+        Dim f = Started()
+        SelectOrder(f, "PO_3.xml")
+        f.makeBut.PerformClick()
+        Assert.Equal(2, Pages.Count)
+    End Sub
+
+    <Fact>
     Public Sub ViewOrderShowsThePreviewAndAsksForASelection()
         Dim f = Started()
         f.viewBut.PerformClick()
