@@ -247,7 +247,7 @@ namespace xmlToInv
             Printing.PForeColor = ColorTranslator.FromOle(0x0); //black
 
             //printing the invoice rub
-            dummylen = (int)Math.Round((double)Printing.TextWidth(ref e, ref invModule.Rub));
+            dummylen = (int)Math.Round(Printing.TextWidth(ref e, ref invModule.Rub));
             // The title is centred in a 250-wide band starting at the box's left edge: with width0
             // = 100 and a text width of 90, x = 100 + (250 - 90) / 2 = 180. The box itself is 255
             // wide, so the title sits slightly left of the box's true centre.
@@ -275,13 +275,13 @@ namespace xmlToInv
                     // This centres the spare name in a 140-wide column starting at x 15. A text
                     // width of 60 gives (140 - 60) / 2 = 40, so x = 55. Text wider than 140 gives
                     // a negative offset and starts left of 15.
-                    dummylen = (int)Math.Round((double)((spFloat2 - (float)Printing.TextWidth(ref e, ref dummy)) / 2f));
+                    dummylen = (int)Math.Round((spFloat2 - Printing.TextWidth(ref e, ref dummy)) / 2);
                     dummy = Strings.Trim(invModule.AllSetup0.InvSpareName0);
                     Printing.PrintText(ref e, ref dummy, 15 + dummylen, space, true);
 
                     float spFloat = 140f;
                     dummy = Strings.Trim(invModule.IvTopRec0.spare10);
-                    dummylen = (int)Math.Round((double)((spFloat - (float)Printing.TextWidth(ref e, ref dummy)) / 2f));
+                    dummylen = (int)Math.Round((spFloat - Printing.TextWidth(ref e, ref dummy)) / 2);
                     dummy = Strings.Trim(invModule.IvTopRec0.spare10);
                     Printing.PrintText(ref e, ref dummy, 15 + dummylen, space + 16, true);
                 }
@@ -314,13 +314,13 @@ namespace xmlToInv
                     dummy = Strings.Trim(invModule.AllSetup0.InvCodeName0);
                     // This is the same 140-wide centring as the spare field, but the column starts
                     // at x 160.
-                    dummylen = (int)Math.Round((double)((spFloat4 - (float)Printing.TextWidth(ref e, ref dummy)) / 2f));
+                    dummylen = (int)Math.Round((spFloat4 - Printing.TextWidth(ref e, ref dummy)) / 2);
                     dummy = Strings.Trim(invModule.AllSetup0.InvCodeName0);
                     Printing.PrintText(ref e, ref dummy, 160 + dummylen, space, true);
 
                     float spFloat3 = 140f;
                     dummy = Strings.Trim(invModule.IvTopRec0.code0);
-                    dummylen = (int)Math.Round((double)((spFloat3 - (float)Printing.TextWidth(ref e, ref dummy)) / 2f));
+                    dummylen = (int)Math.Round((spFloat3 - Printing.TextWidth(ref e, ref dummy)) / 2);
                     dummy = Strings.Trim(invModule.IvTopRec0.code0);
                     Printing.PrintText(ref e, ref dummy, 160 + dummylen, space + 16, true);
                 }
@@ -484,7 +484,7 @@ namespace xmlToInv
             Printing.PForeColor = ColorTranslator.FromOle(0x0); //black
 
             //printing the invoice rub
-            dummylen = (int)Math.Round((double)Printing.TextWidth(ref e, ref invModule.Rub));
+            dummylen = (int)Math.Round(Printing.TextWidth(ref e, ref invModule.Rub));
             // This is the same centring as on the full form: x = width0 + (250 - text width) / 2,
             // and y is 5 below the box top.
             Printing.PrintText(ref e, ref invModule.Rub, (int)Math.Round(Conversion.Val(invModule.HEAD0[1].width0) + (250 - dummylen) / 2d), (int)Math.Round(Conversion.Val(invModule.HEAD0[1].height0)) + 5, true);

@@ -24,7 +24,7 @@ Partial Public Class mainform
         End If
         ' The record is saved before anything is drawn, so the date and print status set above
         ' are stored even if printing later stops partway.
-        rwmod.saveInvoice(invModule.IvTopRec0.IPre0, CInt(Math.Round(Val(invModule.IvTopRec0.recordnum0))))
+        rwmod.saveInvoice(invModule.IvTopRec0.IPre0, CInt(Val(invModule.IvTopRec0.recordnum0)))
         If Val(invModule.CompSetup0.TwoAddress0) = 1.0 Then
             print2address(e, num, l)
         Else
@@ -89,7 +89,7 @@ Partial Public Class mainform
             l = 485
         End If
         ' The loop runs until J equals PageLen0, so J must be 0 before each document.
-        While invModule.J <> CInt(Math.Round(Val(invModule.IvTopRec0.PageLen0)))
+        While invModule.J <> CInt(Val(invModule.IvTopRec0.PageLen0))
             invModule.J = invModule.J + 1
             ' When hidden lines are on and P is not 2, lines with a nonzero Sell0 are skipped
             ' unless the part number starts with "-". Lines starting with "-" are heading and
@@ -115,7 +115,7 @@ Partial Public Class mainform
             ' number. Otherwise the part number stays.
             If invModule.CompSetup0.PrtCatNum0 = "1" AndAlso (Trim(invModule.ivlist0(invModule.J).FileName0) <> "" OrElse Mid(invModule.ivlist0(invModule.J).partnum0, 1, 1) = ">") Then
                 Dim partFile As String = Trim(invModule.ivlist0(invModule.J).FileName0) + ".Pbr"
-                Dim recordNumber As Integer = CInt(Math.Round(Val(invModule.ivlist0(invModule.J).recordNum0)))
+                Dim recordNumber As Integer = CInt(Val(invModule.ivlist0(invModule.J).recordNum0))
                 rwmod.loadone(partFile, invModule.partarayENDI, recordNumber, 1, 448)
                 If UCase(Trim(invModule.partrec0.partnum0)) = UCase(Trim(invModule.ivlist0(invModule.J).partnum0)) AndAlso Trim(invModule.partrec0.catalogNum0) <> "" Then
                     text = Trim(invModule.partrec0.catalogNum0)
@@ -177,7 +177,7 @@ Partial Public Class mainform
             ' Once the last line has been printed, the page is also broken when the terms box
             ' would not fit. It needs about 148 units above bottom.
             If invModule.viewtype <> 2 Then
-                If printCond = 1 AndAlso num > bottom - 148 AndAlso invModule.J >= CInt(Math.Round(Val(invModule.IvTopRec0.PageLen0))) Then
+                If printCond = 1 AndAlso num > bottom - 148 AndAlso invModule.J >= CInt(Val(invModule.IvTopRec0.PageLen0)) Then
                     Dim Str2 As String = "Page" + Conversion.Str(invModule.pageNum)
                     Printing.PrintText(e, Str2, 765, 185, False)
                     bottom = 0
@@ -186,7 +186,7 @@ Partial Public Class mainform
             End If
             ' A page break happens only when lines are still left. If the last line runs past
             ' bottom, the page ends normally.
-            If num > bottom AndAlso invModule.J < CInt(Math.Round(Val(invModule.IvTopRec0.PageLen0))) Then
+            If num > bottom AndAlso invModule.J < CInt(Val(invModule.IvTopRec0.PageLen0)) Then
                 Printing.PFontSize = 10
                 Str = "Page" + Conversion.Str(invModule.pageNum)
                 Printing.PrintText(e, Str, 765, 185, False)
@@ -194,7 +194,7 @@ Partial Public Class mainform
                 Return
             End If
         End While
-        If invModule.viewtype <> 2 AndAlso printCond = 1 AndAlso num > bottom - 148 AndAlso invModule.J >= CInt(Math.Round(Val(invModule.IvTopRec0.PageLen0))) Then
+        If invModule.viewtype <> 2 AndAlso printCond = 1 AndAlso num > bottom - 148 AndAlso invModule.J >= CInt(Val(invModule.IvTopRec0.PageLen0)) Then
             Printing.PFontSize = 10
             Str = "Page" + Conversion.Str(invModule.pageNum)
             Printing.PrintText(e, Str, 765, 185, False)
@@ -208,7 +208,7 @@ Partial Public Class mainform
             Printing.PrintText(e, Str, 765, 185, False)
         End If
         If Not (printCond <> 1 OrElse (invModule.viewtype = 2)) Then
-            If invModule.J >= CInt(Math.Round(Val(invModule.IvTopRec0.PageLen0))) Then
+            If invModule.J >= CInt(Val(invModule.IvTopRec0.PageLen0)) Then
                 ' Only the last of these three assignments has any effect. The box top is
                 ' bottom - 150, so with bottom 1000 the 180-high box is drawn from 850.
                 num = num + 5
@@ -230,9 +230,9 @@ Partial Public Class mainform
                 Str = Trim(invModule.CompSetup0.condition0) + "  "
                 ' The width is measured with two trailing spaces added, and the title is
                 ' centred on x 390 with half of that width, e.g. width 120 gives x 330.
-                l = CInt(Math.Round(Printing.TextWidth(e, Str)))
+                l = CInt(Printing.TextWidth(e, Str))
                 Str = Trim(invModule.CompSetup0.condition0)
-                Printing.PrintText(e, Str, CInt(Math.Round(390.0 - l / 2.0)), num, True)
+                Printing.PrintText(e, Str, CInt(390 - l / 2), num, True)
                 Printing.PFontSize = 8
                 Printing.PFontBold = False
                 num = num + 24
@@ -266,7 +266,7 @@ Partial Public Class mainform
         If Val(invModule.IvTopRec0.LinkedActnum0) > 1.0 Then
             Dim customerFile As String = "Anamedata.bw3"
             Dim defaultIstart As Integer = 0
-            Dim ifinish As Integer = CInt(Math.Round(Val(invModule.IvTopRec0.LinkedActnum0)))
+            Dim ifinish As Integer = CInt(Val(invModule.IvTopRec0.LinkedActnum0))
             rwmod.loadone(customerFile, defaultIstart, ifinish, 9, invModule.custln)
             Printing.PFontSize = 12
             If Trim(invModule.CHECKcust0.first0) = "" Then

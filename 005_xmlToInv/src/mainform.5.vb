@@ -108,7 +108,7 @@ Partial Public Class mainform
         Printing.PDrawWidth = 0.8F
         ' The title box position comes from HEAD0(1). Its left edge and top are the reference
         ' points for centring the title in the data routine.
-        Printing.PrintRectangle(e, CInt(Math.Round(Val(invModule.HEAD0(1).width0))), CInt(Math.Round(Val(invModule.HEAD0(1).height0))), 255, 34, 0, 5) 'Invoice
+        Printing.PrintRectangle(e, CInt(Val(invModule.HEAD0(1).width0)), CInt(Val(invModule.HEAD0(1).height0)), 255, 34, 0, 5) 'Invoice
         ' A Statement always gets the single address box, even when two addresses are set up.
         If Val(invModule.CompSetup0.TwoAddress0) = 1 And ivname <> "Statement" Then
             Printing.PrintRectangle(e, 15, 184, 460, 74, 0, 5) 'Address box 1
@@ -214,11 +214,11 @@ Partial Public Class mainform
         Printing.PForeColor = ColorTranslator.FromOle(&H0) 'black
 
         'printing the invoice rub
-        dummylen = CInt(Math.Round(CDbl(Printing.TextWidth(e, invModule.Rub))))
+        dummylen = CInt(Printing.TextWidth(e, invModule.Rub))
         ' The title is centred in a 250-wide band starting at the box's left edge: with width0
         ' = 100 and a text width of 90, x = 100 + (250 - 90) / 2 = 180. The box itself is 255
         ' wide, so the title sits slightly left of the box's true centre.
-        Printing.PrintText(e, invModule.Rub, CInt(Math.Round(Val(invModule.HEAD0(1).width0) + (250 - dummylen) / 2.0)), CInt(Math.Round(Val(invModule.HEAD0(1).height0))) + 5, True)
+        Printing.PrintText(e, invModule.Rub, CInt(Val(invModule.HEAD0(1).width0) + (250 - dummylen) / 2), CInt(Val(invModule.HEAD0(1).height0)) + 5, True)
         ' 815 is the lowest body position handed to printinvoicebody. It sits just above the
         ' lines box bottom at 845 (367 + 478).
         invModule.Q = 815 'check if space available
@@ -238,13 +238,13 @@ Partial Public Class mainform
                 ' This centres the spare name in a 140-wide column starting at x 15. A text
                 ' width of 60 gives (140 - 60) / 2 = 40, so x = 55. Text wider than 140 gives
                 ' a negative offset and starts left of 15.
-                dummylen = CInt(Math.Round(CDbl((spFloat2 - Printing.TextWidth(e, dummy)) / 2.0F)))
+                dummylen = CInt((spFloat2 - Printing.TextWidth(e, dummy)) / 2)
                 dummy = Trim(invModule.AllSetup0.InvSpareName0)
                 Printing.PrintText(e, dummy, 15 + dummylen, space, True)
 
                 Dim spFloat As Single = 140.0F
                 dummy = Trim(invModule.IvTopRec0.spare10)
-                dummylen = CInt(Math.Round(CDbl((spFloat - Printing.TextWidth(e, dummy)) / 2.0F)))
+                dummylen = CInt((spFloat - Printing.TextWidth(e, dummy)) / 2)
                 dummy = Trim(invModule.IvTopRec0.spare10)
                 Printing.PrintText(e, dummy, 15 + dummylen, space + 16, True)
             End If
@@ -272,13 +272,13 @@ Partial Public Class mainform
                 dummy = Trim(invModule.AllSetup0.InvCodeName0)
                 ' This is the same 140-wide centring as the spare field, but the column starts
                 ' at x 160.
-                dummylen = CInt(Math.Round(CDbl((spFloat4 - Printing.TextWidth(e, dummy)) / 2.0F)))
+                dummylen = CInt((spFloat4 - Printing.TextWidth(e, dummy)) / 2)
                 dummy = Trim(invModule.AllSetup0.InvCodeName0)
                 Printing.PrintText(e, dummy, 160 + dummylen, space, True)
 
                 Dim spFloat3 As Single = 140.0F
                 dummy = Trim(invModule.IvTopRec0.code0)
-                dummylen = CInt(Math.Round(CDbl((spFloat3 - Printing.TextWidth(e, dummy)) / 2.0F)))
+                dummylen = CInt((spFloat3 - Printing.TextWidth(e, dummy)) / 2)
                 dummy = Trim(invModule.IvTopRec0.code0)
                 Printing.PrintText(e, dummy, 160 + dummylen, space + 16, True)
             End If
@@ -317,7 +317,7 @@ Partial Public Class mainform
         'box lines
         If Val(invModule.CompSetup0.blueBox0) = 1 Then Printing.PForeColor = Color.RoyalBlue
         Printing.PDrawWidth = 0.8F
-        Printing.PrintRectangle(e, CInt(Math.Round(Val(invModule.HEAD0(1).width0))), CInt(Math.Round(Val(invModule.HEAD0(1).height0))), 255, 34, 0, 5) 'Invoice
+        Printing.PrintRectangle(e, CInt(Val(invModule.HEAD0(1).width0)), CInt(Val(invModule.HEAD0(1).height0)), 255, 34, 0, 5) 'Invoice
         If Val(invModule.CompSetup0.TwoAddress0) = 1 And ivname <> "Statement" Then
             Printing.PrintRectangle(e, 15, 184, 460, 74, 0, 5) 'Address box 1
             Printing.PrintRectangle(e, 15, 260, 460, 74, 0, 5) 'Address box 2
@@ -425,10 +425,10 @@ Partial Public Class mainform
         Printing.PForeColor = ColorTranslator.FromOle(&H0) 'black
 
         'printing the invoice rub
-        dummylen = CInt(Math.Round(CDbl(Printing.TextWidth(e, invModule.Rub))))
+        dummylen = CInt(Printing.TextWidth(e, invModule.Rub))
         ' This is the same centring as on the full form: x = width0 + (250 - text width) / 2,
         ' and y is 5 below the box top.
-        Printing.PrintText(e, invModule.Rub, CInt(Math.Round(Val(invModule.HEAD0(1).width0) + (250 - dummylen) / 2.0)), CInt(Math.Round(Val(invModule.HEAD0(1).height0))) + 5, True)
+        Printing.PrintText(e, invModule.Rub, CInt(Val(invModule.HEAD0(1).width0) + (250 - dummylen) / 2), CInt(Val(invModule.HEAD0(1).height0)) + 5, True)
         ' 690 is the body limit for the tear-off form. It sits just above the lines box bottom
         ' at 720 (367 + 353).
         invModule.Q = 690 'check if space available
@@ -491,7 +491,7 @@ Partial Public Class mainform
         'box lines
         If Val(invModule.CompSetup0.blueBox0) = 1 Then Printing.PForeColor = Color.RoyalBlue
         Printing.PDrawWidth = 0.8F
-        Printing.PrintRectangle(e, CInt(Math.Round(Val(invModule.HEAD0(1).width0))), CInt(Math.Round(Val(invModule.HEAD0(1).height0))), 255, 34, 0, 5) 'Invoice
+        Printing.PrintRectangle(e, CInt(Val(invModule.HEAD0(1).width0)), CInt(Val(invModule.HEAD0(1).height0)), 255, 34, 0, 5) 'Invoice
         If Val(invModule.CompSetup0.TwoAddress0) = 1 And ivname <> "Statement" Then
             Printing.PrintRectangle(e, 15, 184, 460, 74, 0, 5) 'Address box 1
             Printing.PrintRectangle(e, 15, 260, 460, 74, 0, 5) 'Address box 2
