@@ -226,7 +226,7 @@ namespace xmlToInv
                 PrintLetterhead(e);
             InvoiceStatus(ref Temp); //this strval is file name for Rub eg Invoice or Statement
             if (Conversion.Val(invModule.CompSetup0.printBox0) == 1d | invModule.exportboxs == 1)
-                PrintSTDformBoxs(e, Convert.ToString(Temp)); //create boxs
+                PrintSTDformBoxs(e, Temp); //create boxs
             else if (Conversion.Val(invModule.CompSetup0.TwoAddress0) == 1d)
                 {
                 Printing.PDrawWidth = 0.8f;
@@ -255,7 +255,7 @@ namespace xmlToInv
             // 815 is the lowest body position handed to printinvoicebody. It sits just above the
             // lines box bottom at 845 (367 + 478).
             invModule.Q = 815; //check if space available
-            printinvoicebody(e, Convert.ToString(Temp), ref invModule.Q); //print body
+            printinvoicebody(e, Temp, ref invModule.Q); //print body
             if (invModule.Q == 0)
             {//just one page print
                 invModule.pageNum = invModule.pageNum + 1;
@@ -465,7 +465,7 @@ namespace xmlToInv
                 PrintLetterhead(e);
             InvoiceStatus(ref Temp); //this strval is file name for Rub eg Invoice or Statement
             if (Conversion.Val(invModule.CompSetup0.printBox0) == 1d | invModule.exportboxs == 1)
-                PrintcutformBoxs(e, Convert.ToString(Temp)); //create boxs
+                PrintcutformBoxs(e, Temp); //create boxs
             else if (Conversion.Val(invModule.CompSetup0.TwoAddress0) == 1d)
                 {
                 Printing.PDrawWidth = 0.8f;
@@ -491,7 +491,7 @@ namespace xmlToInv
             // 690 is the body limit for the tear-off form. It sits just above the lines box bottom
             // at 720 (367 + 353).
             invModule.Q = 690; //check if space available
-            printinvoicebody(e, Convert.ToString(Temp), ref invModule.Q); //print body
+            printinvoicebody(e, Temp, ref invModule.Q); //print body
             if (invModule.Q == 0)
             {//just one page print
                 invModule.pageNum = invModule.pageNum + 1;

@@ -195,7 +195,7 @@ Partial Public Class mainform
         If Val(invModule.CompSetup0.printLhead0) = 1 Or invModule.exportboxs = 1 Then PrintLetterhead(e)
         InvoiceStatus(Temp) 'this strval is file name for Rub eg Invoice or Statement
         If Val(invModule.CompSetup0.printBox0) = 1 Or invModule.exportboxs = 1 Then
-            PrintSTDformBoxs(e, Convert.ToString(Temp)) 'create boxs
+            PrintSTDformBoxs(e, Temp) 'create boxs
         ElseIf Val(invModule.CompSetup0.TwoAddress0) = 1 Then
             Printing.PDrawWidth = 0.8F
             If Val(invModule.CompSetup0.blueBox0) = 1 Then Printing.PForeColor = Color.RoyalBlue
@@ -222,7 +222,7 @@ Partial Public Class mainform
         ' 815 is the lowest body position handed to printinvoicebody. It sits just above the
         ' lines box bottom at 845 (367 + 478).
         invModule.Q = 815 'check if space available
-        printinvoicebody(e, Convert.ToString(Temp), invModule.Q) 'print body
+        printinvoicebody(e, Temp, invModule.Q) 'print body
         If invModule.Q = 0 Then 'just one page print
             invModule.pageNum = invModule.pageNum + 1
         Else
@@ -408,7 +408,7 @@ Partial Public Class mainform
         If Val(invModule.CompSetup0.printLhead0) = 1 Or invModule.exportboxs = 1 Then PrintLetterhead(e)
         InvoiceStatus(Temp) 'this strval is file name for Rub eg Invoice or Statement
         If Val(invModule.CompSetup0.printBox0) = 1 Or invModule.exportboxs = 1 Then
-            PrintcutformBoxs(e, Convert.ToString(Temp)) 'create boxs
+            PrintcutformBoxs(e, Temp) 'create boxs
         ElseIf Val(invModule.CompSetup0.TwoAddress0) = 1 Then
             Printing.PDrawWidth = 0.8F
             If Val(invModule.CompSetup0.blueBox0) = 1 Then Printing.PForeColor = Color.RoyalBlue
@@ -432,7 +432,7 @@ Partial Public Class mainform
         ' 690 is the body limit for the tear-off form. It sits just above the lines box bottom
         ' at 720 (367 + 353).
         invModule.Q = 690 'check if space available
-        printinvoicebody(e, Convert.ToString(Temp), invModule.Q) 'print body
+        printinvoicebody(e, Temp, invModule.Q) 'print body
         If invModule.Q = 0 Then 'just one page print
             invModule.pageNum = invModule.pageNum + 1
         Else
