@@ -9,8 +9,8 @@ Partial Public Class mainform
     ''' is left unchanged once every line and the terms box have been drawn.
     ''' </summary>
     Private Sub printinvoicebody(ByVal e As Object, ByVal ivname As String, ByRef bottom As Integer)
-        Dim l As Integer = 0
-        Dim num As Integer = 0
+        Dim Interleave As Integer = 0
+        Dim topdown As Integer = 0
         ' The document date is set to today's date only while the record has never been
         ' printed or emailed, so a reprint keeps the date it was first issued with.
         If (Val(invModule.IvTopRec0.printStat0) = 0.0) And (Val(invModule.IvTopRec0.sentEmail0) = 0.0) Then
@@ -26,9 +26,9 @@ Partial Public Class mainform
         ' are stored even if printing later stops partway.
         rwmod.saveInvoice(invModule.IvTopRec0.IPre0, CInt(Val(invModule.IvTopRec0.recordnum0)))
         If Val(invModule.CompSetup0.TwoAddress0) = 1.0 Then
-            print2address(e, num, l)
+            print2address(e, topdown, Interleave)
         Else
-            print1address(e, num, l)
+            print1address(e, topdown, Interleave)
         End If
         ' The barcode text joins an order reference and the document number, each after its
         ' bracketed label, e.g. order "A12", prefix "INV" and record "57" give
@@ -45,10 +45,10 @@ Partial Public Class mainform
             ' The barcode text is always set, but the image is only drawn on pick slips and
             ' delivery dockets. The comparison is case-sensitive.
             If invModule.Rub = "Pick Slip" OrElse invModule.Rub = "Delivery Docket" Then
-                num = 130
-                l = 485
+                topdown = 130
+                Interleave = 485
                 Dim image As Image = C1BarCode1.GetImage(System.Drawing.Imaging.ImageFormat.Bmp)
-                PrintImage(e, image, l, num, 280, 60)
+                PrintImage(e, image, Interleave, topdown, 280, 60)
             End If
         End If
         Dim Str As String = "Purchase Order"
@@ -79,14 +79,14 @@ Partial Public Class mainform
             Printing.PrintText(e, Str, 674, 360, True)
         End If
         Printing.PFontSize = 10
-        num = 395
+        topdown = 395
         ' The description column is narrowed to 385 when retail or bin details are printed or
         ' P is 2, and is 485 otherwise. This width is passed to every wrapped description
         ' below.
         If (invModule.IvTopRec0.rate0 <> "R" And (invModule.CompSetup0.Printretail0 = "1")) OrElse invModule.CompSetup0.PrintBin0 = "1" OrElse invModule.P = 2 Then
-            l = 385
+            Interleave = 385
         Else
-            l = 485
+            Interleave = 485
         End If
         ' The loop runs until J equals PageLen0, so J must be 0 before each document.
         While invModule.J <> CInt(Val(invModule.IvTopRec0.PageLen0))
@@ -106,8 +106,8 @@ Partial Public Class mainform
             End If
             If invModule.CompSetup0.noPrintQty0 <> "1" Then
                 ' The same quantity is printed in both the ordered and the delivered column.
-                Printing.PrintText(e, invModule.ivlist0(invModule.J).Qty0, 620, num, False)
-                Printing.PrintText(e, invModule.ivlist0(invModule.J).Qty0, 750, num, False)
+                Printing.PrintText(e, invModule.ivlist0(invModule.J).Qty0, 620, topdown, False)
+                Printing.PrintText(e, invModule.ivlist0(invModule.J).Qty0, 750, topdown, False)
             End If
             Dim text As String = Trim(invModule.ivlist0(invModule.J).partnum0)
             ' The catalogue number replaces the part number only when the part file record
@@ -127,15 +127,15 @@ Partial Public Class mainform
             If UCase(Mid(invModule.ivlist0(invModule.J).partnum0, 1, 9)) = "- TOTAL -" OrElse UCase(Mid(invModule.ivlist0(invModule.J).partnum0, 1, 13)) = "- SUB-TOTAL -" Then
                 Printing.PFontBold = True
             End If
-            ' TextLongprint wraps the text within width l and moves num down past every line
-            ' it prints.
+            ' TextLongprint wraps the text within width Interleave and moves topdown down past
+            ' every line it prints.
             If invModule.CompSetup0.printNoPart0 = "1" Then
                 If Trim(invModule.ivlist0(invModule.J).FileName0) <> "" OrElse Mid(invModule.ivlist0(invModule.J).partnum0, 1, 1) = ">" Then
                     invModule.Rub = RTrim(invModule.ivlist0(invModule.J).partname0)
-                    Printing.TextLongprint(e, invModule.Rub, l, 80, num, 2, 11, 0)
+                    Printing.TextLongprint(e, invModule.Rub, Interleave, 80, topdown, 2, 11, 0)
                 Else
                     invModule.Rub = RTrim(invModule.ivlist0(invModule.J).partnum0 + invModule.ivlist0(invModule.J).partname0)
-                    Printing.TextLongprint(e, invModule.Rub, l, 80, num, 2, 11, 0)
+                    Printing.TextLongprint(e, invModule.Rub, Interleave, 80, topdown, 2, 11, 0)
                 End If
             ElseIf Trim(invModule.ivlist0(invModule.J).FileName0) <> "" OrElse Mid(invModule.ivlist0(invModule.J).partnum0, 1, 1) = ">" Then
                 Dim columnPart As Boolean = invModule.CompSetup0.ColumnPart0 = "1"
@@ -144,18 +144,18 @@ Partial Public Class mainform
                 ' at 180 with a width reduced by 100, so the right edge of the text stays in
                 ' the same place.
                 If columnPart And Printing.TextWidth(e, Str) < 100.0F Then
-                    Printing.PrintText(e, text, 80, num, True)
-                    Printing.TextLongprint(e, RTrim(invModule.ivlist0(invModule.J).partname0), l - 100, 180, num, 2, 11, 0)
+                    Printing.PrintText(e, text, 80, topdown, True)
+                    Printing.TextLongprint(e, RTrim(invModule.ivlist0(invModule.J).partname0), Interleave - 100, 180, topdown, 2, 11, 0)
                 Else
                     invModule.Rub = RTrim(text + "  " + invModule.ivlist0(invModule.J).partname0)
-                    Printing.TextLongprint(e, invModule.Rub, l, 80, num, 2, 11, 180)
+                    Printing.TextLongprint(e, invModule.Rub, Interleave, 80, topdown, 2, 11, 180)
                 End If
             Else
                 invModule.Rub = RTrim(invModule.ivlist0(invModule.J).partnum0 + invModule.ivlist0(invModule.J).partname0)
-                Printing.TextLongprint(e, invModule.Rub, l, 80, num, 2, 11, 0)
+                Printing.TextLongprint(e, invModule.Rub, Interleave, 80, topdown, 2, 11, 0)
             End If
             Printing.PFontBold = False
-            num = num + 3
+            topdown = topdown + 3
             ' printCond is worked out again for every line. Terms are printed when condPrn0 is
             ' on, or on view type 2 when conditionsF20 is on, but never on paid ("P") records
             ' when condPaid0 is on.
@@ -177,7 +177,7 @@ Partial Public Class mainform
             ' Once the last line has been printed, the page is also broken when the terms box
             ' would not fit. It needs about 148 units above bottom.
             If invModule.viewtype <> 2 Then
-                If printCond = 1 AndAlso num > bottom - 148 AndAlso invModule.J >= CInt(Val(invModule.IvTopRec0.PageLen0)) Then
+                If printCond = 1 AndAlso topdown > bottom - 148 AndAlso invModule.J >= CInt(Val(invModule.IvTopRec0.PageLen0)) Then
                     Dim Str2 As String = "Page" + Conversion.Str(invModule.pageNum)
                     Printing.PrintText(e, Str2, 765, 185, False)
                     bottom = 0
@@ -186,7 +186,7 @@ Partial Public Class mainform
             End If
             ' A page break happens only when lines are still left. If the last line runs past
             ' bottom, the page ends normally.
-            If num > bottom AndAlso invModule.J < CInt(Val(invModule.IvTopRec0.PageLen0)) Then
+            If topdown > bottom AndAlso invModule.J < CInt(Val(invModule.IvTopRec0.PageLen0)) Then
                 Printing.PFontSize = 10
                 Str = "Page" + Conversion.Str(invModule.pageNum)
                 Printing.PrintText(e, Str, 765, 185, False)
@@ -194,7 +194,7 @@ Partial Public Class mainform
                 Return
             End If
         End While
-        If invModule.viewtype <> 2 AndAlso printCond = 1 AndAlso num > bottom - 148 AndAlso invModule.J >= CInt(Val(invModule.IvTopRec0.PageLen0)) Then
+        If invModule.viewtype <> 2 AndAlso printCond = 1 AndAlso topdown > bottom - 148 AndAlso invModule.J >= CInt(Val(invModule.IvTopRec0.PageLen0)) Then
             Printing.PFontSize = 10
             Str = "Page" + Conversion.Str(invModule.pageNum)
             Printing.PrintText(e, Str, 765, 185, False)
@@ -211,15 +211,15 @@ Partial Public Class mainform
             If invModule.J >= CInt(Val(invModule.IvTopRec0.PageLen0)) Then
                 ' Only the last of these three assignments has any effect. The box top is
                 ' bottom - 150, so with bottom 1000 the 180-high box is drawn from 850.
-                num = num + 5
-                num = bottom + 30
-                num = num - 180
+                topdown = topdown + 5
+                topdown = bottom + 30
+                topdown = topdown - 180
                 If (Val(invModule.CompSetup0.printBox0) = 1.0) Or (invModule.exportboxs = 1) Then
                     If Val(invModule.CompSetup0.blueBox0) = 1.0 Then
                         Printing.PForeColor = Color.RoyalBlue
                     End If
                     Printing.PDrawWidth = 0.8F
-                    Printing.PrintRectangle(e, 15, num, 755, 180, 0, 0)
+                    Printing.PrintRectangle(e, 15, topdown, 755, 180, 0, 0)
                 End If
                 Printing.PFontName = "times new roman"
                 Printing.PFontUnderline = False
@@ -230,15 +230,15 @@ Partial Public Class mainform
                 Str = Trim(invModule.CompSetup0.condition0) + "  "
                 ' The width is measured with two trailing spaces added, and the title is
                 ' centred on x 390 with half of that width, e.g. width 120 gives x 330.
-                l = CInt(Printing.TextWidth(e, Str))
+                Interleave = CInt(Printing.TextWidth(e, Str))
                 Str = Trim(invModule.CompSetup0.condition0)
-                Printing.PrintText(e, Str, CInt(390 - l / 2), num, True)
+                Printing.PrintText(e, Str, CInt(390 - Interleave / 2), topdown, True)
                 Printing.PFontSize = 8
                 Printing.PFontBold = False
-                num = num + 24
+                topdown = topdown + 24
                 rwmod.loadfiletext("condition.fil", invModule.Rub, 0)
                 Printing.PFontName = "Courier New"
-                Dim textTop As Integer = num - 5
+                Dim textTop As Integer = topdown - 5
                 Printing.TextLongprint(e, invModule.Rub, 735, 30, textTop, 12, 12, 0)
                 Printing.PFontName = "Times New Roman"
             End If

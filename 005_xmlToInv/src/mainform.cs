@@ -18,8 +18,8 @@ namespace xmlToInv
 		/// </summary>
 		private void printinvoicebody(object e, string ivname, ref int bottom)
 		{
-			int l = 0;
-			int num = 0;
+			int Interleave = 0;
+			int topdown = 0;
 			// The document date is set to today's date only while the record has never been
 			// printed or emailed, so a reprint keeps the date it was first issued with.
 			if ((Conversion.Val(invModule.IvTopRec0.printStat0) == 0.0) & (Conversion.Val(invModule.IvTopRec0.sentEmail0) == 0.0))
@@ -38,11 +38,11 @@ namespace xmlToInv
 			rwmod.saveInvoice(invModule.IvTopRec0.IPre0, checked((int)Math.Round(Conversion.Val(invModule.IvTopRec0.recordnum0))));
 			if (Conversion.Val(invModule.CompSetup0.TwoAddress0) == 1.0)
 			{
-				print2address(RuntimeHelpers.GetObjectValue(e), ref num, ref l);
+				print2address(RuntimeHelpers.GetObjectValue(e), ref topdown, ref Interleave);
 			}
 			else
 			{
-				print1address(RuntimeHelpers.GetObjectValue(e), ref num, ref l);
+				print1address(RuntimeHelpers.GetObjectValue(e), ref topdown, ref Interleave);
 			}
 			// The barcode text joins an order reference and the document number, each after its
 			// bracketed label, e.g. order "A12", prefix "INV" and record "57" give
@@ -61,10 +61,10 @@ namespace xmlToInv
 				// delivery dockets. The comparison is case-sensitive.
 				if (Operators.CompareString(invModule.Rub, "Pick Slip", TextCompare: false) == 0 || Operators.CompareString(invModule.Rub, "Delivery Docket", TextCompare: false) == 0)
 				{
-					num = 130;
-					l = 485;
+					topdown = 130;
+					Interleave = 485;
 					Image image = C1BarCode1.GetImage(ImageFormat.Bmp);
-					PrintImage(ref e, ref image, l, num, 280, 60);
+					PrintImage(ref e, ref image, Interleave, topdown, 280, 60);
 				}
 			}
 			string Str = "Purchase Order";
@@ -96,17 +96,17 @@ namespace xmlToInv
 				Printing.PrintText(ref e, ref Str, 674, 360, Reprint: true);
 			}
 			Printing.PFontSize = 10;
-			num = 395;
+			topdown = 395;
 			// The description column is narrowed to 385 when retail or bin details are printed or
 			// P is 2, and is 485 otherwise. This width is passed to every wrapped description
 			// below.
 			if ((Operators.CompareString(invModule.IvTopRec0.rate0, "R", TextCompare: false) != 0 & (Operators.CompareString(invModule.CompSetup0.Printretail0, "1", TextCompare: false) == 0)) || Operators.CompareString(invModule.CompSetup0.PrintBin0, "1", TextCompare: false) == 0 || invModule.P == 2)
 			{
-				l = 385;
+				Interleave = 385;
 			}
 			else
 			{
-				l = 485;
+				Interleave = 485;
 			}
 			// The loop runs until J equals PageLen0. If J already starts past PageLen0, the test
 			// never becomes true and the loop keeps going past the end of ivlist0.
@@ -132,8 +132,8 @@ namespace xmlToInv
 				if (Operators.CompareString(invModule.CompSetup0.noPrintQty0, "1", TextCompare: false) != 0)
 				{
 					// The same quantity is printed in both the ordered and the delivered column.
-					Printing.PrintText(ref e, ref invModule.ivlist0[invModule.J].Qty0, 620, num, Reprint: false);
-					Printing.PrintText(ref e, ref invModule.ivlist0[invModule.J].Qty0, 750, num, Reprint: false);
+					Printing.PrintText(ref e, ref invModule.ivlist0[invModule.J].Qty0, 620, topdown, Reprint: false);
+					Printing.PrintText(ref e, ref invModule.ivlist0[invModule.J].Qty0, 750, topdown, Reprint: false);
 				}
 				string text = Strings.Trim(invModule.ivlist0[invModule.J].partnum0);
 				// The catalogue number replaces the part number only when the part file record
@@ -156,19 +156,19 @@ namespace xmlToInv
 				{
 					Printing.PFontBold = true;
 				}
-				// TextLongprint wraps the text within width l and moves num down past every line
-				// it prints.
+				// TextLongprint wraps the text within width Interleave and moves topdown down past
+				// every line it prints.
 				if (Operators.CompareString(invModule.CompSetup0.printNoPart0, "1", TextCompare: false) == 0)
 				{
 					if (Operators.CompareString(Strings.Trim(invModule.ivlist0[invModule.J].FileName0), "", TextCompare: false) != 0 || Operators.CompareString(Strings.Mid(invModule.ivlist0[invModule.J].partnum0, 1, 1), ">", TextCompare: false) == 0)
 					{
 						invModule.Rub = Strings.RTrim(invModule.ivlist0[invModule.J].partname0);
-						Printing.TextLongprint(ref e, invModule.Rub, l, 80, ref num, 2, 11, 0);
+						Printing.TextLongprint(ref e, invModule.Rub, Interleave, 80, ref topdown, 2, 11, 0);
 					}
 					else
 					{
 						invModule.Rub = Strings.RTrim(invModule.ivlist0[invModule.J].partnum0 + invModule.ivlist0[invModule.J].partname0);
-						Printing.TextLongprint(ref e, invModule.Rub, l, 80, ref num, 2, 11, 0);
+						Printing.TextLongprint(ref e, invModule.Rub, Interleave, 80, ref topdown, 2, 11, 0);
 					}
 				}
 				else if (Operators.CompareString(Strings.Trim(invModule.ivlist0[invModule.J].FileName0), "", TextCompare: false) != 0 || Operators.CompareString(Strings.Mid(invModule.ivlist0[invModule.J].partnum0, 1, 1), ">", TextCompare: false) == 0)
@@ -180,22 +180,22 @@ namespace xmlToInv
 					// the same place.
 					if (columnPart & Printing.TextWidth(ref e, ref Str) < 100f)
 					{
-						Printing.PrintText(ref e, ref text, 80, num, Reprint: true);
-						Printing.TextLongprint(ref e, Strings.RTrim(invModule.ivlist0[invModule.J].partname0), checked(l - 100), 180, ref num, 2, 11, 0);
+						Printing.PrintText(ref e, ref text, 80, topdown, Reprint: true);
+						Printing.TextLongprint(ref e, Strings.RTrim(invModule.ivlist0[invModule.J].partname0), checked(Interleave - 100), 180, ref topdown, 2, 11, 0);
 					}
 					else
 					{
 						invModule.Rub = Strings.RTrim(text + "  " + invModule.ivlist0[invModule.J].partname0);
-						Printing.TextLongprint(ref e, invModule.Rub, l, 80, ref num, 2, 11, 180);
+						Printing.TextLongprint(ref e, invModule.Rub, Interleave, 80, ref topdown, 2, 11, 180);
 					}
 				}
 				else
 				{
 					invModule.Rub = Strings.RTrim(invModule.ivlist0[invModule.J].partnum0 + invModule.ivlist0[invModule.J].partname0);
-					Printing.TextLongprint(ref e, invModule.Rub, l, 80, ref num, 2, 11, 0);
+					Printing.TextLongprint(ref e, invModule.Rub, Interleave, 80, ref topdown, 2, 11, 0);
 				}
 				Printing.PFontBold = false;
-				num = checked(num + 3);
+				topdown = checked(topdown + 3);
 				// printCond is worked out again for every line. Terms are printed when condPrn0 is
 				// on, or on view type 2 when conditionsF20 is on, but never on paid ("P") records
 				// when condPaid0 is on.
@@ -223,7 +223,7 @@ namespace xmlToInv
 				// would not fit. It needs about 148 units above bottom.
 				if (invModule.viewtype != 2)
 				{
-					if (checked(printCond == 1 && num > bottom - 148 && invModule.J >= (int)Math.Round(Conversion.Val(invModule.IvTopRec0.PageLen0))))
+					if (checked(printCond == 1 && topdown > bottom - 148 && invModule.J >= (int)Math.Round(Conversion.Val(invModule.IvTopRec0.PageLen0))))
 					{
 						string Str2 = "Page" + Conversion.Str(invModule.pageNum);
 						Printing.PrintText(ref e, ref Str2, 765, 185, Reprint: false);
@@ -233,7 +233,7 @@ namespace xmlToInv
 				}
 				// A page break happens only when lines are still left. If the last line runs past
 				// bottom, the page ends normally.
-				if (num > bottom && invModule.J < checked((int)Math.Round(Conversion.Val(invModule.IvTopRec0.PageLen0))))
+				if (topdown > bottom && invModule.J < checked((int)Math.Round(Conversion.Val(invModule.IvTopRec0.PageLen0))))
 				{
 					Printing.PFontSize = 10;
 					Str = "Page" + Conversion.Str(invModule.pageNum);
@@ -242,7 +242,7 @@ namespace xmlToInv
 					return;
 				}
 			}
-			if (invModule.viewtype != 2 && printCond == 1 && num > checked(bottom - 148) && invModule.J >= checked((int)Math.Round(Conversion.Val(invModule.IvTopRec0.PageLen0))))
+			if (invModule.viewtype != 2 && printCond == 1 && topdown > checked(bottom - 148) && invModule.J >= checked((int)Math.Round(Conversion.Val(invModule.IvTopRec0.PageLen0))))
 			{
 				Printing.PFontSize = 10;
 				Str = "Page" + Conversion.Str(invModule.pageNum);
@@ -263,9 +263,9 @@ namespace xmlToInv
 				{
 					// Only the last of these three assignments has any effect. The box top is
 					// bottom - 150, so with bottom 1000 the 180-high box is drawn from 850.
-					num = checked(num + 5);
-					num = checked(bottom + 30);
-					num = checked(num - 180);
+					topdown = checked(topdown + 5);
+					topdown = checked(bottom + 30);
+					topdown = checked(topdown - 180);
 					if ((Conversion.Val(invModule.CompSetup0.printBox0) == 1.0) | (invModule.exportboxs == 1))
 					{
 						if (Conversion.Val(invModule.CompSetup0.blueBox0) == 1.0)
@@ -273,7 +273,7 @@ namespace xmlToInv
 							Printing.PForeColor = Color.RoyalBlue;
 						}
 						Printing.PDrawWidth = 0.8f;
-						Printing.PrintRectangle(ref e, 15, num, 755, 180, 0, 0);
+						Printing.PrintRectangle(ref e, 15, topdown, 755, 180, 0, 0);
 					}
 					Printing.PFontName = "times new roman";
 					Printing.PFontUnderline = false;
@@ -284,15 +284,15 @@ namespace xmlToInv
 					Str = Strings.Trim(invModule.CompSetup0.condition0) + "  ";
 					// The width is measured with two trailing spaces added, and the title is
 					// centred on x 390 with half of that width, e.g. width 120 gives x 330.
-					l = checked((int)Math.Round(Printing.TextWidth(ref e, ref Str)));
+					Interleave = checked((int)Math.Round(Printing.TextWidth(ref e, ref Str)));
 					Str = Strings.Trim(invModule.CompSetup0.condition0);
-					Printing.PrintText(ref e, ref Str, checked((int)Math.Round(390.0 - l / 2.0)), num, Reprint: true);
+					Printing.PrintText(ref e, ref Str, checked((int)Math.Round(390.0 - Interleave / 2.0)), topdown, Reprint: true);
 					Printing.PFontSize = 8;
 					Printing.PFontBold = false;
-					num = checked(num + 24);
+					topdown = checked(topdown + 24);
 					rwmod.loadfiletext("condition.fil", ref invModule.Rub, 0);
 					Printing.PFontName = "Courier New";
-					int textTop = checked(num - 5);
+					int textTop = checked(topdown - 5);
 					Printing.TextLongprint(ref e, invModule.Rub, 735, 30, ref textTop, 12, 12, 0);
 					Printing.PFontName = "Times New Roman";
 				}
