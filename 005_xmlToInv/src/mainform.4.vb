@@ -109,7 +109,7 @@ Partial Public Class mainform
                 Printing.PrintText(e, invModule.ivlist0(invModule.J).Qty0, 620, topdown, False)
                 Printing.PrintText(e, invModule.ivlist0(invModule.J).Qty0, 750, topdown, False)
             End If
-            Dim text As String = Trim(invModule.ivlist0(invModule.J).partnum0)
+            Dim partnum As String = Trim(invModule.ivlist0(invModule.J).partnum0)
             ' The catalogue number replaces the part number only when the part file record
             ' read back has the same part number, ignoring case, and a non-blank catalogue
             ' number. Otherwise the part number stays.
@@ -118,7 +118,7 @@ Partial Public Class mainform
                 Dim recordNumber As Integer = CInt(Val(invModule.ivlist0(invModule.J).recordNum0))
                 rwmod.loadone(partFile, invModule.partarayENDI, recordNumber, 1, 448)
                 If UCase(Trim(invModule.partrec0.partnum0)) = UCase(Trim(invModule.ivlist0(invModule.J).partnum0)) AndAlso Trim(invModule.partrec0.catalogNum0) <> "" Then
-                    text = Trim(invModule.partrec0.catalogNum0)
+                    partnum = Trim(invModule.partrec0.catalogNum0)
                 End If
             End If
             Printing.PFontSize = 10
@@ -139,15 +139,15 @@ Partial Public Class mainform
                 End If
             ElseIf Trim(invModule.ivlist0(invModule.J).FileName0) <> "" OrElse Mid(invModule.ivlist0(invModule.J).partnum0, 1, 1) = ">" Then
                 Dim columnPart As Boolean = invModule.CompSetup0.ColumnPart0 = "1"
-                Str = RTrim(text)
+                Str = RTrim(partnum)
                 ' A short part number gets its own column at x 80, and the description starts
                 ' at 180 with a width reduced by 100, so the right edge of the text stays in
                 ' the same place.
                 If columnPart And Printing.TextWidth(e, Str) < 100.0F Then
-                    Printing.PrintText(e, text, 80, topdown, True)
+                    Printing.PrintText(e, partnum, 80, topdown, True)
                     Printing.TextLongprint(e, RTrim(invModule.ivlist0(invModule.J).partname0), Interleave - 100, 180, topdown, 2, 11, 0)
                 Else
-                    invModule.Rub = RTrim(text + "  " + invModule.ivlist0(invModule.J).partname0)
+                    invModule.Rub = RTrim(partnum + "  " + invModule.ivlist0(invModule.J).partname0)
                     Printing.TextLongprint(e, invModule.Rub, Interleave, 80, topdown, 2, 11, 180)
                 End If
             Else

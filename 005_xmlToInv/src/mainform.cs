@@ -135,7 +135,7 @@ namespace xmlToInv
 					Printing.PrintText(ref e, ref invModule.ivlist0[invModule.J].Qty0, 620, topdown, Reprint: false);
 					Printing.PrintText(ref e, ref invModule.ivlist0[invModule.J].Qty0, 750, topdown, Reprint: false);
 				}
-				string text = Strings.Trim(invModule.ivlist0[invModule.J].partnum0);
+				string partnum = Strings.Trim(invModule.ivlist0[invModule.J].partnum0);
 				// The catalogue number replaces the part number only when the part file record
 				// read back has the same part number, ignoring case, and a non-blank catalogue
 				// number. Otherwise the part number stays.
@@ -146,7 +146,7 @@ namespace xmlToInv
 					rwmod.loadone(partFile, ref invModule.partarayENDI, ref recordNumber, 1, 448);
 					if (Operators.CompareString(Strings.UCase(Strings.Trim(invModule.partrec0.partnum0)), Strings.UCase(Strings.Trim(invModule.ivlist0[invModule.J].partnum0)), TextCompare: false) == 0 && Operators.CompareString(Strings.Trim(invModule.partrec0.catalogNum0), "", TextCompare: false) != 0)
 					{
-						text = Strings.Trim(invModule.partrec0.catalogNum0);
+						partnum = Strings.Trim(invModule.partrec0.catalogNum0);
 					}
 				}
 				Printing.PFontSize = 10;
@@ -174,18 +174,18 @@ namespace xmlToInv
 				else if (Operators.CompareString(Strings.Trim(invModule.ivlist0[invModule.J].FileName0), "", TextCompare: false) != 0 || Operators.CompareString(Strings.Mid(invModule.ivlist0[invModule.J].partnum0, 1, 1), ">", TextCompare: false) == 0)
 				{
 					bool columnPart = Operators.CompareString(invModule.CompSetup0.ColumnPart0, "1", TextCompare: false) == 0;
-					Str = Strings.RTrim(text);
+					Str = Strings.RTrim(partnum);
 					// A short part number gets its own column at x 80, and the description starts
 					// at 180 with a width reduced by 100, so the right edge of the text stays in
 					// the same place.
 					if (columnPart & Printing.TextWidth(ref e, ref Str) < 100f)
 					{
-						Printing.PrintText(ref e, ref text, 80, topdown, Reprint: true);
+						Printing.PrintText(ref e, ref partnum, 80, topdown, Reprint: true);
 						Printing.TextLongprint(ref e, Strings.RTrim(invModule.ivlist0[invModule.J].partname0), checked(Interleave - 100), 180, ref topdown, 2, 11, 0);
 					}
 					else
 					{
-						invModule.Rub = Strings.RTrim(text + "  " + invModule.ivlist0[invModule.J].partname0);
+						invModule.Rub = Strings.RTrim(partnum + "  " + invModule.ivlist0[invModule.J].partname0);
 						Printing.TextLongprint(ref e, invModule.Rub, Interleave, 80, ref topdown, 2, 11, 180);
 					}
 				}
