@@ -178,8 +178,8 @@ Partial Public Class mainform
             ' would not fit. It needs about 148 units above bottom.
             If invModule.viewtype <> 2 Then
                 If printCond = 1 AndAlso topdown > bottom - 148 AndAlso invModule.J >= CInt(Val(invModule.IvTopRec0.PageLen0)) Then
-                    Dim Str2 As String = "Page" + Conversion.Str(invModule.pageNum)
-                    Printing.PrintText(e, Str2, 765, 185, False)
+                    Str = "Page" + Conversion.Str(invModule.pageNum)
+                    Printing.PrintText(e, Str, 765, 185, False)
                     bottom = 0
                     Return
                 End If
@@ -373,54 +373,54 @@ Partial Public Class mainform
         Printing.PFontBold = False
         Printing.PFontItalic = False
         T += 11
-        Dim Str2 As String = " Deliver TO: "
-        Printing.PrintText(e, Str2, 15, T, True)
+        Str = " Deliver TO: "
+        Printing.PrintText(e, Str, 15, T, True)
         T -= 1
         Printing.PFontSize = 12
         If Trim(invModule.IvTopRec0.first0) = "" Then
-            Str2 = Trim(invModule.IvTopRec0.name0)
-            Printing.PrintText(e, Str2, 100, T, True)
+            Str = Trim(invModule.IvTopRec0.name0)
+            Printing.PrintText(e, Str, 100, T, True)
         Else
-            Str2 = Trim(invModule.IvTopRec0.first0) + "  " + Trim(invModule.IvTopRec0.name0)
-            Printing.PrintText(e, Str2, 100, T, True)
+            Str = Trim(invModule.IvTopRec0.first0) + "  " + Trim(invModule.IvTopRec0.name0)
+            Printing.PrintText(e, Str, 100, T, True)
         End If
         If Trim(invModule.IvTopRec0.contact0) <> "" Then
             T += 14
-            Str2 = Trim(invModule.IvTopRec0.contact0)
-            Printing.PrintText(e, Str2, 100, T, True)
+            Str = Trim(invModule.IvTopRec0.contact0)
+            Printing.PrintText(e, Str, 100, T, True)
         End If
         T += 14
         ' The fields are the reverse of the billing block: when add2tag0 is 0 the delivery
         ' (D) fields are printed, and otherwise the main address is used.
         If Val(invModule.IvTopRec0.add2tag0) = 0.0 Then
-            Str2 = Trim(invModule.IvTopRec0.Dadd0)
-            Printing.PrintText(e, Str2, 100, T, True)
+            Str = Trim(invModule.IvTopRec0.Dadd0)
+            Printing.PrintText(e, Str, 100, T, True)
             T += 14
-            Str2 = Trim(invModule.IvTopRec0.Dcity0)
-            If Printing.TextWidth(e, Str2) > 300.0F Then
-                Str2 = Trim(invModule.IvTopRec0.Dcity0)
-                Printing.PrintText(e, Str2, 100, T, True)
+            Str = Trim(invModule.IvTopRec0.Dcity0)
+            If Printing.TextWidth(e, Str) > 300.0F Then
+                Str = Trim(invModule.IvTopRec0.Dcity0)
+                Printing.PrintText(e, Str, 100, T, True)
                 T += 14
-                Str2 = Trim(invModule.IvTopRec0.Dpost0)
-                Printing.PrintText(e, Str2, 350, T, True)
+                Str = Trim(invModule.IvTopRec0.Dpost0)
+                Printing.PrintText(e, Str, 350, T, True)
             Else
-                Str2 = Trim(invModule.IvTopRec0.Dcity0) + "  " + Trim(invModule.IvTopRec0.Dpost0)
-                Printing.PrintText(e, Str2, 100, T, True)
+                Str = Trim(invModule.IvTopRec0.Dcity0) + "  " + Trim(invModule.IvTopRec0.Dpost0)
+                Printing.PrintText(e, Str, 100, T, True)
             End If
         Else
-            Str2 = Trim(invModule.IvTopRec0.add0)
-            Printing.PrintText(e, Str2, 100, T, True)
+            Str = Trim(invModule.IvTopRec0.add0)
+            Printing.PrintText(e, Str, 100, T, True)
             T += 14
-            Str2 = Trim(invModule.IvTopRec0.city0)
-            If Printing.TextWidth(e, Str2) > 300.0F Then
-                Str2 = Trim(invModule.IvTopRec0.city0)
-                Printing.PrintText(e, Str2, 100, T, True)
+            Str = Trim(invModule.IvTopRec0.city0)
+            If Printing.TextWidth(e, Str) > 300.0F Then
+                Str = Trim(invModule.IvTopRec0.city0)
+                Printing.PrintText(e, Str, 100, T, True)
                 T += 14
-                Str2 = Trim(invModule.IvTopRec0.post0)
-                Printing.PrintText(e, Str2, 350, T, True)
+                Str = Trim(invModule.IvTopRec0.post0)
+                Printing.PrintText(e, Str, 350, T, True)
             Else
-                Str2 = Trim(invModule.IvTopRec0.city0) + "  " + Trim(invModule.IvTopRec0.post0)
-                Printing.PrintText(e, Str2, 100, T, True)
+                Str = Trim(invModule.IvTopRec0.city0) + "  " + Trim(invModule.IvTopRec0.post0)
+                Printing.PrintText(e, Str, 100, T, True)
             End If
         End If
         T = 342

@@ -225,8 +225,8 @@ namespace xmlToInv
 				{
 					if (checked(printCond == 1 && topdown > bottom - 148 && invModule.J >= (int)Math.Round(Conversion.Val(invModule.IvTopRec0.PageLen0))))
 					{
-						string Str2 = "Page" + Conversion.Str(invModule.pageNum);
-						Printing.PrintText(ref e, ref Str2, 765, 185, Reprint: false);
+						Str = "Page" + Conversion.Str(invModule.pageNum);
+						Printing.PrintText(ref e, ref Str, 765, 185, Reprint: false);
 						bottom = 0;
 						return;
 					}
@@ -459,67 +459,67 @@ namespace xmlToInv
 				Printing.PFontBold = false;
 				Printing.PFontItalic = false;
 				T += 11;
-				string Str2 = " Deliver TO: ";
-				Printing.PrintText(ref e, ref Str2, 15, T, Reprint: true);
+				Str = " Deliver TO: ";
+				Printing.PrintText(ref e, ref Str, 15, T, Reprint: true);
 				T -= 1;
 				Printing.PFontSize = 12;
 				if (Operators.CompareString(Strings.Trim(invModule.IvTopRec0.first0), "", TextCompare: false) == 0)
 				{
-					Str2 = Strings.Trim(invModule.IvTopRec0.name0);
-					Printing.PrintText(ref e, ref Str2, 100, T, Reprint: true);
+					Str = Strings.Trim(invModule.IvTopRec0.name0);
+					Printing.PrintText(ref e, ref Str, 100, T, Reprint: true);
 				}
 				else
 				{
-					Str2 = Strings.Trim(invModule.IvTopRec0.first0) + "  " + Strings.Trim(invModule.IvTopRec0.name0);
-					Printing.PrintText(ref e, ref Str2, 100, T, Reprint: true);
+					Str = Strings.Trim(invModule.IvTopRec0.first0) + "  " + Strings.Trim(invModule.IvTopRec0.name0);
+					Printing.PrintText(ref e, ref Str, 100, T, Reprint: true);
 				}
 				if (Operators.CompareString(Strings.Trim(invModule.IvTopRec0.contact0), "", TextCompare: false) != 0)
 				{
 					T += 14;
-					Str2 = Strings.Trim(invModule.IvTopRec0.contact0);
-					Printing.PrintText(ref e, ref Str2, 100, T, Reprint: true);
+					Str = Strings.Trim(invModule.IvTopRec0.contact0);
+					Printing.PrintText(ref e, ref Str, 100, T, Reprint: true);
 				}
 				T += 14;
 				// The fields are the reverse of the billing block: when add2tag0 is 0 the delivery
 				// (D) fields are printed, and otherwise the main address is used.
 				if (Conversion.Val(invModule.IvTopRec0.add2tag0) == 0.0)
 				{
-					Str2 = Strings.Trim(invModule.IvTopRec0.Dadd0);
-					Printing.PrintText(ref e, ref Str2, 100, T, Reprint: true);
+					Str = Strings.Trim(invModule.IvTopRec0.Dadd0);
+					Printing.PrintText(ref e, ref Str, 100, T, Reprint: true);
 					T += 14;
-					Str2 = Strings.Trim(invModule.IvTopRec0.Dcity0);
-					if (Printing.TextWidth(ref e, ref Str2) > 300f)
+					Str = Strings.Trim(invModule.IvTopRec0.Dcity0);
+					if (Printing.TextWidth(ref e, ref Str) > 300f)
 					{
-						Str2 = Strings.Trim(invModule.IvTopRec0.Dcity0);
-						Printing.PrintText(ref e, ref Str2, 100, T, Reprint: true);
+						Str = Strings.Trim(invModule.IvTopRec0.Dcity0);
+						Printing.PrintText(ref e, ref Str, 100, T, Reprint: true);
 						T += 14;
-						Str2 = Strings.Trim(invModule.IvTopRec0.Dpost0);
-						Printing.PrintText(ref e, ref Str2, 350, T, Reprint: true);
+						Str = Strings.Trim(invModule.IvTopRec0.Dpost0);
+						Printing.PrintText(ref e, ref Str, 350, T, Reprint: true);
 					}
 					else
 					{
-						Str2 = Strings.Trim(invModule.IvTopRec0.Dcity0) + "  " + Strings.Trim(invModule.IvTopRec0.Dpost0);
-						Printing.PrintText(ref e, ref Str2, 100, T, Reprint: true);
+						Str = Strings.Trim(invModule.IvTopRec0.Dcity0) + "  " + Strings.Trim(invModule.IvTopRec0.Dpost0);
+						Printing.PrintText(ref e, ref Str, 100, T, Reprint: true);
 					}
 				}
 				else
 				{
-					Str2 = Strings.Trim(invModule.IvTopRec0.add0);
-					Printing.PrintText(ref e, ref Str2, 100, T, Reprint: true);
+					Str = Strings.Trim(invModule.IvTopRec0.add0);
+					Printing.PrintText(ref e, ref Str, 100, T, Reprint: true);
 					T += 14;
-					Str2 = Strings.Trim(invModule.IvTopRec0.city0);
-					if (Printing.TextWidth(ref e, ref Str2) > 300f)
+					Str = Strings.Trim(invModule.IvTopRec0.city0);
+					if (Printing.TextWidth(ref e, ref Str) > 300f)
 					{
-						Str2 = Strings.Trim(invModule.IvTopRec0.city0);
-						Printing.PrintText(ref e, ref Str2, 100, T, Reprint: true);
+						Str = Strings.Trim(invModule.IvTopRec0.city0);
+						Printing.PrintText(ref e, ref Str, 100, T, Reprint: true);
 						T += 14;
-						Str2 = Strings.Trim(invModule.IvTopRec0.post0);
-						Printing.PrintText(ref e, ref Str2, 350, T, Reprint: true);
+						Str = Strings.Trim(invModule.IvTopRec0.post0);
+						Printing.PrintText(ref e, ref Str, 350, T, Reprint: true);
 					}
 					else
 					{
-						Str2 = Strings.Trim(invModule.IvTopRec0.city0) + "  " + Strings.Trim(invModule.IvTopRec0.post0);
-						Printing.PrintText(ref e, ref Str2, 100, T, Reprint: true);
+						Str = Strings.Trim(invModule.IvTopRec0.city0) + "  " + Strings.Trim(invModule.IvTopRec0.post0);
+						Printing.PrintText(ref e, ref Str, 100, T, Reprint: true);
 					}
 				}
 				T = 342;
