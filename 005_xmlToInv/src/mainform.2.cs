@@ -270,18 +270,18 @@ namespace xmlToInv
                 space = 860;
                 if (Operators.CompareString(invModule.CompSetup0.PrintSpare0, "1", false) == 0 & Operators.CompareString(Strings.Trim(invModule.IvTopRec0.spare10), "", false) != 0)
                 {
-                    float spFloat2 = 140f;
+                    float TextCenter = 140f;
                     dummy = Strings.Trim(invModule.AllSetup0.InvSpareName0);
                     // This centres the spare name in a 140-wide column starting at x 15. A text
                     // width of 60 gives (140 - 60) / 2 = 40, so x = 55. Text wider than 140 gives
                     // a negative offset and starts left of 15.
-                    dummylen = (int)Math.Round((spFloat2 - Printing.TextWidth(ref e, ref dummy)) / 2);
+                    dummylen = (int)Math.Round((TextCenter - Printing.TextWidth(ref e, ref dummy)) / 2);
                     dummy = Strings.Trim(invModule.AllSetup0.InvSpareName0);
                     Printing.PrintText(ref e, ref dummy, 15 + dummylen, space, true);
 
-                    float spFloat = 140f;
+                    float TextCenter2 = 140f;
                     dummy = Strings.Trim(invModule.IvTopRec0.spare10);
-                    dummylen = (int)Math.Round((spFloat - Printing.TextWidth(ref e, ref dummy)) / 2);
+                    dummylen = (int)Math.Round((TextCenter2 - Printing.TextWidth(ref e, ref dummy)) / 2);
                     dummy = Strings.Trim(invModule.IvTopRec0.spare10);
                     Printing.PrintText(ref e, ref dummy, 15 + dummylen, space + 16, true);
                 }
@@ -310,17 +310,17 @@ namespace xmlToInv
                 //print code word
                 if (Operators.CompareString(invModule.CompSetup0.PrintCode0, "1", false) == 0 & Operators.CompareString(Strings.Trim(invModule.IvTopRec0.code0), "", false) != 0)
                 {
-                    float spFloat4 = 140f;
+                    float TextCenter = 140f;
                     dummy = Strings.Trim(invModule.AllSetup0.InvCodeName0);
                     // This is the same 140-wide centring as the spare field, but the column starts
                     // at x 160.
-                    dummylen = (int)Math.Round((spFloat4 - Printing.TextWidth(ref e, ref dummy)) / 2);
+                    dummylen = (int)Math.Round((TextCenter - Printing.TextWidth(ref e, ref dummy)) / 2);
                     dummy = Strings.Trim(invModule.AllSetup0.InvCodeName0);
                     Printing.PrintText(ref e, ref dummy, 160 + dummylen, space, true);
 
-                    float spFloat3 = 140f;
+                    float TextCenter2 = 140f;
                     dummy = Strings.Trim(invModule.IvTopRec0.code0);
-                    dummylen = (int)Math.Round((spFloat3 - Printing.TextWidth(ref e, ref dummy)) / 2);
+                    dummylen = (int)Math.Round((TextCenter2 - Printing.TextWidth(ref e, ref dummy)) / 2);
                     dummy = Strings.Trim(invModule.IvTopRec0.code0);
                     Printing.PrintText(ref e, ref dummy, 160 + dummylen, space + 16, true);
                 }

@@ -233,18 +233,18 @@ Partial Public Class mainform
 
             space = 860
             If invModule.CompSetup0.PrintSpare0 = "1" And Trim(invModule.IvTopRec0.spare10) <> "" Then
-                Dim spFloat2 As Single = 140.0F
+                Dim TextCenter As Single = 140
                 dummy = Trim(invModule.AllSetup0.InvSpareName0)
                 ' This centres the spare name in a 140-wide column starting at x 15. A text
                 ' width of 60 gives (140 - 60) / 2 = 40, so x = 55. Text wider than 140 gives
                 ' a negative offset and starts left of 15.
-                dummylen = CInt((spFloat2 - Printing.TextWidth(e, dummy)) / 2)
+                dummylen = CInt((TextCenter - Printing.TextWidth(e, dummy)) / 2)
                 dummy = Trim(invModule.AllSetup0.InvSpareName0)
                 Printing.PrintText(e, dummy, 15 + dummylen, space, True)
 
-                Dim spFloat As Single = 140.0F
+                Dim TextCenter2 As Single = 140
                 dummy = Trim(invModule.IvTopRec0.spare10)
-                dummylen = CInt((spFloat - Printing.TextWidth(e, dummy)) / 2)
+                dummylen = CInt((TextCenter2 - Printing.TextWidth(e, dummy)) / 2)
                 dummy = Trim(invModule.IvTopRec0.spare10)
                 Printing.PrintText(e, dummy, 15 + dummylen, space + 16, True)
             End If
@@ -268,17 +268,17 @@ Partial Public Class mainform
             End If
             'print code word
             If invModule.CompSetup0.PrintCode0 = "1" And Trim(invModule.IvTopRec0.code0) <> "" Then
-                Dim spFloat4 As Single = 140.0F
+                Dim TextCenter As Single = 140
                 dummy = Trim(invModule.AllSetup0.InvCodeName0)
                 ' This is the same 140-wide centring as the spare field, but the column starts
                 ' at x 160.
-                dummylen = CInt((spFloat4 - Printing.TextWidth(e, dummy)) / 2)
+                dummylen = CInt((TextCenter - Printing.TextWidth(e, dummy)) / 2)
                 dummy = Trim(invModule.AllSetup0.InvCodeName0)
                 Printing.PrintText(e, dummy, 160 + dummylen, space, True)
 
-                Dim spFloat3 As Single = 140.0F
+                Dim TextCenter2 As Single = 140
                 dummy = Trim(invModule.IvTopRec0.code0)
-                dummylen = CInt((spFloat3 - Printing.TextWidth(e, dummy)) / 2)
+                dummylen = CInt((TextCenter2 - Printing.TextWidth(e, dummy)) / 2)
                 dummy = Trim(invModule.IvTopRec0.code0)
                 Printing.PrintText(e, dummy, 160 + dummylen, space + 16, True)
             End If
