@@ -34,14 +34,7 @@ Partial Public Class mainform
         ' bracketed label, e.g. order "A12", prefix "INV" and record "57" give
         ' "(400)A12(90)INV57".
         If Val(invModule.CompSetup0.useXML20) = 1.0 Then
-            Dim obj As C1.Win.C1BarCode.C1BarCode = C1BarCode1
-            Dim barParts(4) As String
-            barParts(0) = "(400)"
-            barParts(1) = Trim(invModule.IvTopRec0.order0)
-            barParts(2) = "(90)"
-            barParts(3) = invModule.IvTopRec0.IPre0
-            barParts(4) = Trim(invModule.IvTopRec0.recordnum0)
-            obj.Text = String.Concat(barParts)
+            C1BarCode1.Text = "(400)" + Trim(invModule.IvTopRec0.order0) + "(90)" + invModule.IvTopRec0.IPre0 + Trim(invModule.IvTopRec0.recordnum0)
             ' The barcode text is always set, but the image is only drawn on pick slips and
             ' delivery dockets. The comparison is case-sensitive.
             If invModule.Rub = "Pick Slip" OrElse invModule.Rub = "Delivery Docket" Then
@@ -61,13 +54,7 @@ Partial Public Class mainform
         Printing.PrintText(e, Str, 645, 254, True)
         Str = "Delivery Date"
         Printing.PrintText(e, Str, 500, 304, True)
-        Dim dateParts(4) As String
-        dateParts(0) = invModule.IvTopRec0.IDay0
-        dateParts(1) = invModule.datedash0
-        dateParts(2) = invModule.IvTopRec0.IMonth0
-        dateParts(3) = invModule.datedash0
-        dateParts(4) = invModule.IvTopRec0.IYear0
-        Str = String.Concat(dateParts)
+        Str = invModule.IvTopRec0.IDay0 + invModule.datedash0 + invModule.IvTopRec0.IMonth0 + invModule.datedash0 + invModule.IvTopRec0.IYear0
         Printing.PrintText(e, Str, 645, 304, True)
         Printing.PFontSize = 10
         Str = "Description"

@@ -49,14 +49,7 @@ namespace xmlToInv
 			// "(400)A12(90)INV57".
 			if (Conversion.Val(invModule.CompSetup0.useXML20) == 1.0)
 			{
-				C1.Win.C1BarCode.C1BarCode obj = C1BarCode1;
-				string[] barParts = new string[5];
-				barParts[0] = "(400)";
-				barParts[1] = Strings.Trim(invModule.IvTopRec0.order0);
-				barParts[2] = "(90)";
-				barParts[3] = invModule.IvTopRec0.IPre0;
-				barParts[4] = Strings.Trim(invModule.IvTopRec0.recordnum0);
-				obj.Text = string.Concat(barParts);
+				C1BarCode1.Text = "(400)" + Strings.Trim(invModule.IvTopRec0.order0) + "(90)" + invModule.IvTopRec0.IPre0 + Strings.Trim(invModule.IvTopRec0.recordnum0);
 				// The barcode text is always set, but the image is only drawn on pick slips and
 				// delivery dockets. The comparison is case-sensitive.
 				if (Operators.CompareString(invModule.Rub, "Pick Slip", TextCompare: false) == 0 || Operators.CompareString(invModule.Rub, "Delivery Docket", TextCompare: false) == 0)
@@ -77,13 +70,7 @@ namespace xmlToInv
 			Printing.PrintText(ref e, ref Str, 645, 254, Reprint: true);
 			Str = "Delivery Date";
 			Printing.PrintText(ref e, ref Str, 500, 304, Reprint: true);
-			string[] dateParts = new string[5];
-			dateParts[0] = invModule.IvTopRec0.IDay0;
-			dateParts[1] = invModule.datedash0;
-			dateParts[2] = invModule.IvTopRec0.IMonth0;
-			dateParts[3] = invModule.datedash0;
-			dateParts[4] = invModule.IvTopRec0.IYear0;
-			Str = string.Concat(dateParts);
+			Str = invModule.IvTopRec0.IDay0 + invModule.datedash0 + invModule.IvTopRec0.IMonth0 + invModule.datedash0 + invModule.IvTopRec0.IYear0;
 			Printing.PrintText(ref e, ref Str, 645, 304, Reprint: true);
 			Printing.PFontSize = 10;
 			Str = "Description";
