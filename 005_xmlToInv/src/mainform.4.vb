@@ -40,8 +40,7 @@ Partial Public Class mainform
             If invModule.Rub = "Pick Slip" OrElse invModule.Rub = "Delivery Docket" Then
                 topdown = 130
                 Interleave = 485
-                Dim image As Image = C1BarCode1.GetImage(System.Drawing.Imaging.ImageFormat.Bmp)
-                PrintImage(e, image, Interleave, topdown, 280, 60)
+                PrintImage(e, C1BarCode1.GetImage(System.Drawing.Imaging.ImageFormat.Bmp), Interleave, topdown, 280, 60)
             End If
         End If
         Dim Str As String = "Purchase Order"
@@ -101,9 +100,7 @@ Partial Public Class mainform
             ' read back has the same part number, ignoring case, and a non-blank catalogue
             ' number. Otherwise the part number stays.
             If invModule.CompSetup0.PrtCatNum0 = "1" AndAlso (Trim(invModule.ivlist0(invModule.J).FileName0) <> "" OrElse Mid(invModule.ivlist0(invModule.J).partnum0, 1, 1) = ">") Then
-                Dim partFile As String = Trim(invModule.ivlist0(invModule.J).FileName0) + ".Pbr"
-                Dim recordNumber As Integer = CInt(Val(invModule.ivlist0(invModule.J).recordNum0))
-                rwmod.loadone(partFile, invModule.partarayENDI, recordNumber, 1, 448)
+                rwmod.loadone(Trim(invModule.ivlist0(invModule.J).FileName0) + ".Pbr", invModule.partarayENDI, CInt(Val(invModule.ivlist0(invModule.J).recordNum0)), 1, 448)
                 If UCase(Trim(invModule.partrec0.partnum0)) = UCase(Trim(invModule.ivlist0(invModule.J).partnum0)) AndAlso Trim(invModule.partrec0.catalogNum0) <> "" Then
                     partnum = Trim(invModule.partrec0.catalogNum0)
                 End If
@@ -125,12 +122,10 @@ Partial Public Class mainform
                     Printing.TextLongprint(e, invModule.Rub, Interleave, 80, topdown, 2, 11, 0)
                 End If
             ElseIf Trim(invModule.ivlist0(invModule.J).FileName0) <> "" OrElse Mid(invModule.ivlist0(invModule.J).partnum0, 1, 1) = ">" Then
-                Dim columnPart As Boolean = invModule.CompSetup0.ColumnPart0 = "1"
-                Str = RTrim(partnum)
                 ' A short part number gets its own column at x 80, and the description starts
                 ' at 180 with a width reduced by 100, so the right edge of the text stays in
                 ' the same place.
-                If columnPart And Printing.TextWidth(e, Str) < 100.0F Then
+                If invModule.CompSetup0.ColumnPart0 = "1" And Printing.TextWidth(e, RTrim(partnum)) < 100.0F Then
                     Printing.PrintText(e, partnum, 80, topdown, True)
                     Printing.TextLongprint(e, RTrim(invModule.ivlist0(invModule.J).partname0), Interleave - 100, 180, topdown, 2, 11, 0)
                 Else
@@ -225,8 +220,7 @@ Partial Public Class mainform
                 topdown = topdown + 24
                 rwmod.loadfiletext("condition.fil", invModule.Rub, 0)
                 Printing.PFontName = "Courier New"
-                Dim textTop As Integer = topdown - 5
-                Printing.TextLongprint(e, invModule.Rub, 735, 30, textTop, 12, 12, 0)
+                Printing.TextLongprint(e, invModule.Rub, 735, 30, topdown - 5, 12, 12, 0)
                 Printing.PFontName = "Times New Roman"
             End If
         End If
@@ -251,10 +245,7 @@ Partial Public Class mainform
         ' A linked account is read from the customer file into CHECKcust0. Values of 1 or
         ' less use the fields stored on the document.
         If Val(invModule.IvTopRec0.LinkedActnum0) > 1.0 Then
-            Dim customerFile As String = "Anamedata.bw3"
-            Dim defaultIstart As Integer = 0
-            Dim ifinish As Integer = CInt(Val(invModule.IvTopRec0.LinkedActnum0))
-            rwmod.loadone(customerFile, defaultIstart, ifinish, 9, invModule.custln)
+            rwmod.loadone("Anamedata.bw3", 0, CInt(Val(invModule.IvTopRec0.LinkedActnum0)), 9, invModule.custln)
             Printing.PFontSize = 12
             If Trim(invModule.CHECKcust0.first0) = "" Then
                 Str = Trim(invModule.CHECKcust0.name0)
