@@ -345,7 +345,6 @@ namespace xmlToInv
 
                     // space is set to 945 but not read again in this branch.
                     space = 945;
-                    Printing.PFontSize = 10;
 
                     Printing.PFontSize = 10;
                     Printing.PFontName = "Times New Roman";
@@ -503,9 +502,7 @@ namespace xmlToInv
                 if (invModule.P == 2) { Printing.PFontSize = 10; Printing.PFontName = "Times New Roman"; Printing.PFontBold = false; Printing.PFontItalic = false; invModule.pageNum = 0; return; } //user choose to cancel the invoice
                 Printing.PFontSize = 10;
 
-                // Both values of space are set, but only 813 is read before space moves to 846.
-                space = 775;
-                                              //print invoice no. company name
+                //print invoice no. company name
                 space = 813;
 
                 Printing.PFontSize = 10;

@@ -191,9 +191,8 @@ Partial Public Class mainform
         End If
         If Not (printCond <> 1 OrElse (invModule.viewtype = 2)) Then
             If invModule.J >= CInt(Val(invModule.IvTopRec0.PageLen0)) Then
-                ' Only the last of these three assignments has any effect. The box top is
-                ' bottom - 150, so with bottom 1000 the 180-high box is drawn from 850.
-                topdown = topdown + 5
+                ' The box top is bottom - 150, so with bottom 1000 the 180-high box is drawn
+                ' from 850.
                 topdown = bottom + 30
                 topdown = topdown - 180
                 If (Val(invModule.CompSetup0.printBox0) = 1.0) Or (invModule.exportboxs = 1) Then

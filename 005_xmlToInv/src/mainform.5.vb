@@ -300,7 +300,6 @@ Partial Public Class mainform
 
                 ' space is set to 945 but not read again in this branch.
                 space = 945
-                Printing.PFontSize = 10
 
                 Printing.PFontSize = 10
                 Printing.PFontName = "Times New Roman"
@@ -441,8 +440,6 @@ Partial Public Class mainform
             If invModule.P = 2 Then Printing.PFontSize = 10 : Printing.PFontName = "Times New Roman" : Printing.PFontBold = False : Printing.PFontItalic = False : invModule.pageNum = 0 : Return 'user choose to cancel the invoice
             Printing.PFontSize = 10
 
-            ' Both values of space are set, but only 813 is read before space moves to 846.
-            space = 775
             'print invoice no. company name
             space = 813
 

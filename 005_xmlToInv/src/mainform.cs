@@ -248,9 +248,8 @@ namespace xmlToInv
 			{
 				if (invModule.J >= checked((int)Math.Round(Conversion.Val(invModule.IvTopRec0.PageLen0))))
 				{
-					// Only the last of these three assignments has any effect. The box top is
-					// bottom - 150, so with bottom 1000 the 180-high box is drawn from 850.
-					topdown = checked(topdown + 5);
+					// The box top is bottom - 150, so with bottom 1000 the 180-high box is drawn
+					// from 850.
 					topdown = checked(bottom + 30);
 					topdown = checked(topdown - 180);
 					if ((Conversion.Val(invModule.CompSetup0.printBox0) == 1.0) | (invModule.exportboxs == 1))
