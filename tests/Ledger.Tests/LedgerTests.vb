@@ -483,7 +483,7 @@ Public Class LedgerTests
 
     <Fact> Sub Stock_value_sums_the_price_books_into_START_LED()
         Run(Sub()
-                Dim part As String = Space(448)
+                Dim part As String = Space(partln)
                 Mid(part, 21, 15) = "Widget" : Mid(part, 145, 10) = "10.00" : Mid(part, 281, 8) = "3" : Mid(part, 305, 1) = "Y"
                 File.WriteAllText(Company("A.Pbr"), part)
                 Start()

@@ -128,7 +128,7 @@ Partial Public Class abkform
             ' Drops the last four characters (the dot and extension) and loads the same name with
             ' .Pbr, so "A.dat" becomes "A.Pbr". Each item must be at least four characters long.
             filenam = Mid(FILENAME, 1, Len(FILENAME) - 4)
-            LoadFileStock(filenam & ".Pbr", I, 448)
+            LoadFileStock(filenam & ".Pbr", I, partln)
         Next
         Me.Cursor = Cursors.Default
         stocktotBox.Text = Trim(Format(totstock, "0.00"))

@@ -347,7 +347,7 @@ Err_kanew1:
 
                 ' The last four characters of the file name are dropped and ".Pbr" is added.
                 filenam = Mid(FILENAME, 1, Len(FILENAME) - 4)
-                LoadFileStock(filenam & ".Pbr", I, 448)
+                LoadFileStock(filenam & ".Pbr", I, partln)
             Next
             Cursor = Cursors.Default
         End If
