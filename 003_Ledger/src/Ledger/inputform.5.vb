@@ -5,9 +5,7 @@ Partial Public Class inputform
     Private Sub loadbanklist()
         Dim listitem As ListViewItem
         banklist.Items.Clear()
-        Dim YFnum As String = "bank.fil"
-        Dim BKnum% = 40
-        LOADFile(YFnum, BKnum, 8, bkln)
+        LOADFile("bank.fil", 40, 8, bkln)
         For I = 1 To 40
             If Val(bank0(I).reconlock0) = 0 Then
                 With banklist
