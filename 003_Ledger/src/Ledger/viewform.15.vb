@@ -19,8 +19,6 @@ Partial Public Class viewform
     ''' reference. A call through a Form reference skips it and shows stale data.
     ''' </summary>
     Public Shadows Sub Show()
-        Dim temProws As Array
-
         ' Forces the preview to render again. Rows starts at 1 and PrintPage raises it as pages
         ' are produced.
         PrintPreviewControl1.InvalidatePreview()
@@ -78,27 +76,17 @@ Partial Public Class viewform
             ' is nothing to sort.
             If viewtype = 4 Then
                 If temp2ENDI > 1 Then
-                    temProws = CType(temp20, Array)
-                    ArraySort(temProws, 17, 1, temp2ENDI)
-                    ' ArraySort works on a plain Array, so the result is cast back to reccord()
-                    ' before use.
-                    temp20 = CType(temProws, reccord())
+                    ArraySort(temp20, 17, 1, temp2ENDI)
                 End If
                 If tempENDI > 1 Then
-                    temProws = CType(temp0, Array)
-                    ArraySort(temProws, 17, 1, tempENDI)
-                    temp0 = CType(temProws, reccord())
+                    ArraySort(temp0, 17, 1, tempENDI)
                 End If
             Else
                 If temp2ENDI > 1 Then
-                    temProws = CType(temp20, Array)
-                    ArraySort(temProws, 1, 1, temp2ENDI)
-                    temp20 = CType(temProws, reccord())
+                    ArraySort(temp20, 1, 1, temp2ENDI)
                 End If
                 If tempENDI > 1 Then
-                    temProws = CType(temp0, Array)
-                    ArraySort(temProws, 1, 1, tempENDI)
-                    temp0 = CType(temProws, reccord())
+                    ArraySort(temp0, 1, 1, tempENDI)
                 End If
             End If
             PrintPreviewControl1.Document = totalreport
@@ -176,25 +164,17 @@ Partial Public Class viewform
             ' creditor list.
             If C = "G1" Or C = "G3" Or C = "G4" Then
                 If temp2ENDI > 1 Then
-                    temProws = CType(temp20, Array)
-                    ArraySort(temProws, 17, 1, temp2ENDI)
-                    temp20 = CType(temProws, reccord())
+                    ArraySort(temp20, 17, 1, temp2ENDI)
                 End If
                 If tempENDI > 1 Then
-                    temProws = CType(temp0, Array)
-                    ArraySort(temProws, 17, 1, tempENDI)
-                    temp0 = CType(temProws, reccord())
+                    ArraySort(temp0, 17, 1, tempENDI)
                 End If
             Else
                 If temp2ENDI > 1 Then
-                    temProws = CType(temp20, Array)
-                    ArraySort(temProws, 1, 1, temp2ENDI)
-                    temp20 = CType(temProws, reccord())
+                    ArraySort(temp20, 1, 1, temp2ENDI)
                 End If
                 If tempENDI > 1 Then
-                    temProws = CType(temp0, Array)
-                    ArraySort(temProws, 1, 1, tempENDI)
-                    temp0 = CType(temProws, reccord())
+                    ArraySort(temp0, 1, 1, tempENDI)
                 End If
             End If
             PrintPreviewControl1.Document = totalreport
