@@ -222,9 +222,9 @@ Partial Public Class listForm
     End Sub
 
     Private Sub multiBankChangeBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles multiBankChangeBut.Click
-        Dim nb = Val(InputBox("New bank number (1 to 40) for all highlighted transactions", "MULTI-CHANGE TRANSACTION"))
-        If nb < 1 Or nb > 40 Then Exit Sub
-        multiRewrite(0, nb)
+        Dim newbank = Val(InputBox("New bank number (1 to 40) for all highlighted transactions", "MULTI-CHANGE TRANSACTION"))
+        If newbank < 1 Or newbank > 40 Then Exit Sub
+        multiRewrite(0, newbank)
     End Sub
 
     ' Both open the move panel; moveokbut moves the highlighted transactions.
