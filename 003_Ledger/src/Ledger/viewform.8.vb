@@ -46,7 +46,7 @@ Partial Public Class viewform
         Printing.PrintText(e, hold, 515, g, True)
         g = g + 15
         ' Val returns 0 for non-numeric start text instead of raising an error.
-        hold = Format(CDbl(Val(start0(banknum))), "currency")
+        hold = Format(Val(start0(banknum)), "currency")
         Printing.PrintText(e, hold, 755, g, False)
         g = g + 20
         Printing.PrintLine(e, 0, g, 765, g)
