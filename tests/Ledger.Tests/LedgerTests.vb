@@ -22,7 +22,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 1 working month ----
+    ' ---- working month ----
 
     <Fact> Sub Month_buttons_load_the_month_file()
         Run(Sub()
@@ -36,7 +36,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 7 lists ----
+    ' ---- lists ----
 
     <Fact> Sub All_lists_the_month_with_its_total()
         Run(Sub()
@@ -53,7 +53,7 @@ Public Class LedgerTests
                 Assert.Equal(Format(12.5D, "currency"), lf.Listall.Items(paper).SubItems(9).Text)
             End Sub)
     End Sub
-    ' ---- 2 add, 3 quick payee, 5 transfer ----
+    ' ---- add, quick payee, transfer ----
 
     <Fact> Sub Add_saves_a_transaction_into_the_month_file()
         Run(Sub()
@@ -138,7 +138,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 8 change / delete ----
+    ' ---- change / delete ----
 
     <Fact> Sub Delete_clears_the_record()
         Run(Sub()
@@ -153,7 +153,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 9 find ----
+    ' ---- find ----
 
     <Fact> Sub Find_lists_only_matches_in_the_ticked_fields()
         Run(Sub()
@@ -179,7 +179,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 10 multi-change ----
+    ' ---- multi-change ----
 
     <Fact> Sub Multi_change_moves_the_highlighted_to_another_bank()
         Run(Sub()
@@ -212,7 +212,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 18 bank setup, 19 statement date, 27 setup values ----
+    ' ---- bank setup, statement date, setup values ----
 
     <Fact> Sub Bank_setup_saves_the_bank_details()
         Run(Sub()
@@ -287,7 +287,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 20 bank listings, 21 reconcile ----
+    ' ---- bank listings, reconcile ----
 
     <Fact> Sub Bank_unreconciled_lists_only_that_bank()
         Run(Sub()
@@ -305,7 +305,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 23 QIF import ----
+    ' ---- QIF import ----
 
     <Fact> Sub A_qif_statement_is_imported_into_bankin_file()
         Run(Sub()
@@ -323,7 +323,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 24 reports ----
+    ' ---- reports ----
 
     <Fact> Sub Category_totals_report_gives_a_page_in_preview()
         Run(Sub()
@@ -361,7 +361,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 28 launch, help ----
+    ' ---- launch, help ----
 
     <Fact> Sub A_program_outside_the_suite_fails_with_the_programs_message()
         Run(Sub()
@@ -387,7 +387,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 29 PIN ----
+    ' ---- PIN ----
 
     <Fact> Sub A_wrong_ledger_PIN_ends_the_program()
         Run(Sub()
@@ -440,7 +440,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 4 account picker ----
+    ' ---- account picker ----
 
     <Fact> Sub Accounts_list_fills_the_name_from_the_chosen_supplier()
         Run(Sub()
@@ -461,7 +461,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 22 deposit slips ----
+    ' ---- deposit slips ----
 
     <Fact> Sub Deposit_list_shows_the_income_on_the_current_slip()
         Run(Sub()
@@ -479,7 +479,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 25 stock value ----
+    ' ---- stock value ----
 
     <Fact> Sub Stock_value_sums_the_price_books_into_START_LED()
         Run(Sub()
@@ -495,7 +495,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 16 print list, 17 graph ----
+    ' ---- print list, graph ----
 
     <Fact> Sub Print_list_gives_pages_through_the_lists_print_document()
         Run(Sub()
@@ -524,7 +524,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 19 reconcile lock ----
+    ' ---- reconcile lock ----
 
     <Fact> Sub Lock_bank_toggles_the_lock_in_bank_fil()
         Run(Sub()
@@ -539,7 +539,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 26 categories ----
+    ' ---- categories ----
 
     <Fact> Sub Category_change_is_saved_in_catnames()
         Run(Sub()
@@ -562,7 +562,7 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
-    ' ---- 21 reconcile ----
+    ' ---- reconcile ----
 
     <Fact> Sub Reconcile_marks_the_highlighted_with_the_statement_date()
         Run(Sub()

@@ -30,7 +30,7 @@ Public Class PayAndPrintTests
         saveone(Month0() & ".LG3", 0, 1, 1, RCln)
     End Sub
 
-    ' ---- 6 print one transaction ----
+    ' ---- print one transaction ----
 
     <Fact> Sub Print_one_transaction_gives_a_page()
         Run(Sub()
@@ -46,7 +46,7 @@ Public Class PayAndPrintTests
             End Sub)
     End Sub
 
-    ' ---- 11 collate ----
+    ' ---- collate ----
 
     <Fact> Sub Collate_joins_the_bills_to_one_payment()
         Run(Sub()
@@ -100,7 +100,7 @@ Public Class PayAndPrintTests
             End Sub)
     End Sub
 
-    ' ---- 12, 13 un-pay ----
+    ' ---- un-pay ----
 
     <Fact> Sub Unpay_to_creditors_moves_the_bill_to_credrec()
         Run(Sub()
@@ -127,7 +127,7 @@ Public Class PayAndPrintTests
             End Sub)
     End Sub
 
-    ' ---- 14 bulk deposit ----
+    ' ---- bulk deposit ----
 
     <Fact> Sub Bulk_deposit_goes_on_every_highlighted()
         Run(Sub()
@@ -141,7 +141,7 @@ Public Class PayAndPrintTests
             End Sub)
     End Sub
 
-    ' ---- 15 invoice view ----
+    ' ---- invoice view ----
 
     <Fact> Sub Invoice_behind_an_income_shows_in_preview()
         Run(Sub()
@@ -154,7 +154,7 @@ Public Class PayAndPrintTests
             End Sub)
     End Sub
 
-    ' ---- 30 region ----
+    ' ---- region ----
 
     <Fact> Sub Start_outside_Australia_warns_twice()
         Run(Sub()
