@@ -304,7 +304,7 @@ filllisterror:
         saleRec = Trim(invLinedata0.FileName0) & ".Pbr"
 
         ' A part record is 448 bytes.
-        FileOpen(1, NetPath & saleRec, OpenMode.Random, , OpenShare.LockReadWrite, 448)
+        FileOpen(1, NetPath & saleRec, OpenMode.Random, , OpenShare.LockReadWrite, partln)
         FileGet(1, partbin0, Val(invLinedata0.recordNum0))
 
         If AddTo = 0 Then

@@ -707,7 +707,7 @@ Public Class salesForm
                         ' errors are skipped so a failed read falls through to the check.
                         If Trim(temp0(J).partnum0) <> "" And Trim(temp0(J).FileName0) <> "" Then
                             On Error Resume Next
-                            loadone(Trim(temp0(J).FileName0) & ".Pbr", 0, Val(temp0(J).recordNum0), 1, 448)
+                            loadone(Trim(temp0(J).FileName0) & ".Pbr", 0, Val(temp0(J).recordNum0), 1, partln)
                             If UCase(Trim(partrec0.partnum0)) = UCase(Trim(temp0(J).partnum0)) Then
                                 binloc = partrec0.bin0
                                 instock = partrec0.Stock0
@@ -736,7 +736,7 @@ Public Class salesForm
                 If doctype = 22 Then
                     If Trim(temp0(J).partnum0) <> "" And Trim(temp0(J).FileName0) <> "" Then
                         On Error Resume Next
-                        loadone(Trim(temp0(J).FileName0) & ".Pbr", 0, Val(temp0(J).recordNum0), 1, 448)
+                        loadone(Trim(temp0(J).FileName0) & ".Pbr", 0, Val(temp0(J).recordNum0), 1, partln)
                         If UCase(Trim(partrec0.partnum0)) = UCase(Trim(temp0(J).partnum0)) Then
                             binloc = partrec0.bin0
                             instock = partrec0.Stock0
@@ -975,7 +975,7 @@ ERROR1:
             Sarchindex = salesarch.FocusedItem.Index
             Sarchnum = Sarchindex + 1
             If Trim(temp0(Sarchnum).partnum0) <> "" And Trim(temp0(Sarchnum).FileName0) <> "" Then
-                loadone(Trim(temp0(Sarchnum).FileName0) & ".Pbr", 0, Val(temp0(Sarchnum).recordNum0), 1, 448)
+                loadone(Trim(temp0(Sarchnum).FileName0) & ".Pbr", 0, Val(temp0(Sarchnum).recordNum0), 1, partln)
                 If UCase(Trim(partrec0.partnum0)) = UCase(Trim(temp0(Sarchnum).partnum0)) Then
                     BinBox.Text = partrec0.bin0
                 Else
