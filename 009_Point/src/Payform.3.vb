@@ -271,7 +271,7 @@ Partial Public Class Payform
             LEDrec0.colltotrecnum0 = "     "
             LEDrec0.spare10 = " "
             ' Appends a 320-byte record to the current month's ledger file.
-            newLedRec(filedate0 & ".LG3", 0, ledrecnum, 320)
+            newLedRec(filedate0 & ".LG3", 0, ledrecnum, RCln)
         End If
 
         custrecnum = Val(IvTopRec0.Actnum0)
@@ -368,7 +368,7 @@ Partial Public Class Payform
             LEDrec0.pay1tag0 = "0"
             LEDrec0.colltotrecnum0 = "     "
             LEDrec0.spare10 = " "
-            newLedRec(filedate0 & ".LG3", 0, ledrecnum, 320)
+            newLedRec(filedate0 & ".LG3", 0, ledrecnum, RCln)
 
 
             ' now update last inv to 0

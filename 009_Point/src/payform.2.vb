@@ -277,7 +277,7 @@ Partial Public Class Payform
 
         LEDrec0.spare10 = " " '203
 
-        newLedRec(filedate0 + ".LG3", 0, ledrecnum, 320)
+        newLedRec(filedate0 + ".LG3", 0, ledrecnum, RCln)
 
         ' obtain account number for customer
         custrecnum = Val(IvTopRec0.Actnum0)

@@ -284,7 +284,7 @@ err00:
             LEDrec0.spare10 = " "
             Dim filename3 As String = filedate0 & ".LG3"
             Dim filecount As Integer = 0
-            newLedRec(filename3, filecount, ledrecnum, 320)
+            newLedRec(filename3, filecount, ledrecnum, RCln)
 
         End Sub
     End Module

@@ -54,7 +54,7 @@ Partial Module rwmod
         Dim opensrcename As String = filedate0 & ".LG3"
         Dim endi0 As Integer = 0
 
-        newLedRec(opensrcename, endi0, ledrecnum, 320)
+        newLedRec(opensrcename, endi0, ledrecnum, RCln)
 
     End Sub
     Public Sub newLedRec(ByVal openname As String, ByRef endi As Integer, ByRef rcnum As Integer, ByVal ln As Integer)

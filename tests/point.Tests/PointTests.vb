@@ -276,7 +276,7 @@ Public Class PointTests
         Sold(p, "cash", 22D)
         Assert.Equal(320L, New FileInfo(led).Length)
         Dim rec As LedReccord
-        FileOpen(1, led, OpenMode.Random, , , 320) : FileGet(1, rec, 1) : FileClose(1)
+        FileOpen(1, led, OpenMode.Random, , , RCln) : FileGet(1, rec, 1) : FileClose(1)
         Assert.Equal("101", rec.cat0)
         Assert.Equal(22D, CDec(Val(rec.RecTot0)))
         Loaddaytake(Path.GetFileName(day), DayTaketop, DayTakeLn)
