@@ -651,7 +651,7 @@ Partial Public Class pointForm
         End If
         If payType = "cheque" And posCompSetup0.AskchequeNo0 = "1" Then PosTop0.chequeNo0 = InputBox("Cheque number", "Cheque", "")
 
-        Dim paid As Decimal = Math.Min(amount, total)
+        Dim paid As Decimal
         If payType = "cash" Or onAccount Then paid = Math.Min(amount, total) Else paid = total
         If loaded Then paid = Math.Min(amount, total)
         PosTop0.cash0 = Space(10) : PosTop0.Cheque0 = Space(10) : PosTop0.eftpos0 = Space(10)
