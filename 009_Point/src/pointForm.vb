@@ -229,10 +229,10 @@ Partial Public Class pointForm
         Dim price As Decimal = -1
         pre = Trim(posCompSetup0.SBPrefix0)
         If pre <> "" And Val(posCompSetup0.SBPartEnd0) > 0 And entry.StartsWith(pre) Then
-            Dim st As Integer = CInt(Val(posCompSetup0.SBPartStart0)), en As Integer = CInt(Val(posCompSetup0.SBPartEnd0))
-            Dim pst As Integer = CInt(Val(posCompSetup0.SBPriceStart0)), pen As Integer = CInt(Val(posCompSetup0.SBPriceEnd0))
-            price = Val(Mid(entry, pst, pen - pst + 1)) / 100
-            entry = CStr(Val(Mid(entry, st, en - st + 1)))
+            Dim partStart As Integer = CInt(Val(posCompSetup0.SBPartStart0)), partEnd As Integer = CInt(Val(posCompSetup0.SBPartEnd0))
+            Dim priceStart As Integer = CInt(Val(posCompSetup0.SBPriceStart0)), priceEnd As Integer = CInt(Val(posCompSetup0.SBPriceEnd0))
+            price = Val(Mid(entry, priceStart, priceEnd - priceStart + 1)) / 100
+            entry = CStr(Val(Mid(entry, partStart, partEnd - partStart + 1)))
         End If
         Dim idx As Integer = findPart(entry)
         If idx = 0 Then
@@ -289,17 +289,17 @@ Partial Public Class pointForm
             For K As Integer = 1 To endi
                 Dim rc As Integer = CInt(Val(PartBuild0(K).Partfilenum0))
                 If rc > 0 And rc <= partarayENDI Then
-                    Dim cq As Decimal = Val(PartBuild0(K).PartQty0)
-                    If posCompSetup0.buildAskQty0 <> "1" Then cq = Val(InputBox("Quantity of " & Trim(part0(rc).partname0), "Kit", cq.ToString))
-                    addLine(part0(rc), cq * qty, 0, 0)
+                    Dim kitQty As Decimal = Val(PartBuild0(K).PartQty0)
+                    If posCompSetup0.buildAskQty0 <> "1" Then kitQty = Val(InputBox("Quantity of " & Trim(part0(rc).partname0), "Kit", kitQty.ToString))
+                    addLine(part0(rc), kitQty * qty, 0, 0)
                 End If
             Next
         End If
-        Dim lk As Integer = CInt(Val(p.LinkPartrecnum0))
-        If lk > 0 And lk <= partarayENDI Then
-            Dim lq As Decimal = Val(p.LinkPartQut0)
-            If lq = 0 Then lq = 1
-            addLine(part0(lk), qty, levelPrice(part0(lk)) * lq, lq)
+        Dim linkRec As Integer = CInt(Val(p.LinkPartrecnum0))
+        If linkRec > 0 And linkRec <= partarayENDI Then
+            Dim linkQty As Decimal = Val(p.LinkPartQut0)
+            If linkQty = 0 Then linkQty = 1
+            addLine(part0(linkRec), qty, levelPrice(part0(linkRec)) * linkQty, linkQty)
         End If
         If posCompSetup0.itemsOnPole0 = "1" And posCompSetup0.poleOn0 = "1" Then
             setupform.displaypole(Trim(p.partname0), Format(price * qty, "c"), False)
@@ -365,10 +365,10 @@ Partial Public Class pointForm
         If saleList.SelectedItems.Count = 0 Then Beep() : Exit Sub
         If Not pinOk(posCompSetup0.editPinLock0) Then Exit Sub
         Dim Row As Integer = CInt(saleList.SelectedItems(0).Tag)
-        Dim q As String = InputBox("Quantity (negative for a refund)", "Line", Val(posBot0.posItem0(Row).Qty0).ToString)
-        If q = "" Then Exit Sub
-        If Val(q) < 0 And Not pinOk("1") Then Exit Sub
-        posBot0.posItem0(Row).Qty0 = Val(q).ToString
+        Dim qty As String = InputBox("Quantity (negative for a refund)", "Line", Val(posBot0.posItem0(Row).Qty0).ToString)
+        If qty = "" Then Exit Sub
+        If Val(qty) < 0 And Not pinOk("1") Then Exit Sub
+        posBot0.posItem0(Row).Qty0 = Val(qty).ToString
         showSale()
         saveCurrent()
     End Sub
@@ -377,19 +377,19 @@ Partial Public Class pointForm
         If saleList.SelectedItems.Count = 0 Then Beep() : Exit Sub
         If Not pinOk(posCompSetup0.pricePinLock0) Then Exit Sub
         Dim Row As Integer = CInt(saleList.SelectedItems(0).Tag)
-        Dim q As String = InputBox("Price", "Line", Format(Val(posBot0.posItem0(Row).Sell0), CF))
-        If q = "" Then Exit Sub
-        posBot0.posItem0(Row).Sell0 = Format(Val(q), CF)
+        Dim price As String = InputBox("Price", "Line", Format(Val(posBot0.posItem0(Row).Sell0), CF))
+        If price = "" Then Exit Sub
+        posBot0.posItem0(Row).Sell0 = Format(Val(price), CF)
         showSale()
         saveCurrent()
     End Sub
 
     Private Sub discountBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles discountBut.Click
         If Not pinOk(posCompSetup0.dissPinLock0) Then Exit Sub
-        Dim q As Decimal = Val(InputBox("Discount % on the whole sale", "Discount", "0"))
-        If q = 0 Then Exit Sub
+        Dim discount As Decimal = Val(InputBox("Discount % on the whole sale", "Discount", "0"))
+        If discount = 0 Then Exit Sub
         For Row As Integer = 0 To 79
-            posBot0.posItem0(Row).Sell0 = Format(Val(posBot0.posItem0(Row).Sell0) * (1 - q / 100), CF)
+            posBot0.posItem0(Row).Sell0 = Format(Val(posBot0.posItem0(Row).Sell0) * (1 - discount / 100), CF)
         Next
         showSale()
         saveCurrent()
@@ -584,17 +584,17 @@ Partial Public Class pointForm
     End Sub
 
     Private Sub payOkBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles payOkBut.Click
-        Dim t As String = "cash"
-        If chequeOpt.Checked Then t = "cheque"
-        If eftposOpt.Checked Then t = "eftpos"
-        If card1Opt.Checked Then t = "card1"
-        If card2Opt.Checked Then t = "card2"
-        If card3Opt.Checked Then t = "card3"
-        If card4Opt.Checked Then t = "card4"
-        If card5Opt.Checked Then t = "card5"
-        If accountOpt.Checked Then t = "account"
-        If laybyOpt.Checked Then t = "layby"
-        If paySale(t, Val(tenderBox.Text)) Then payPanel.Visible = False
+        Dim payType As String = "cash"
+        If chequeOpt.Checked Then payType = "cheque"
+        If eftposOpt.Checked Then payType = "eftpos"
+        If card1Opt.Checked Then payType = "card1"
+        If card2Opt.Checked Then payType = "card2"
+        If card3Opt.Checked Then payType = "card3"
+        If card4Opt.Checked Then payType = "card4"
+        If card5Opt.Checked Then payType = "card5"
+        If accountOpt.Checked Then payType = "account"
+        If laybyOpt.Checked Then payType = "layby"
+        If paySale(payType, Val(tenderBox.Text)) Then payPanel.Visible = False
     End Sub
 
     Private Sub quickCashBut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles quickCashBut.Click, quickEftBut.Click
