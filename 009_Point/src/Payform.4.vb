@@ -110,9 +110,9 @@ Partial Public Class Payform
     End Sub
 
     Private Sub cashoutbut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cashoutbut.Click, Label5.Click
-        Dim a As String = InputBox("Cash out amount", "Cash Out", Format(cashout, "0.00"))
-        If a = "" Then Exit Sub
-        cashout = Val(a)
+        Dim amount As String = InputBox("Cash out amount", "Cash Out", Format(cashout, "0.00"))
+        If amount = "" Then Exit Sub
+        cashout = Val(amount)
         Label5.Text = FormatCurrency(cashout)
     End Sub
 

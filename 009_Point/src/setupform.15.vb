@@ -155,10 +155,10 @@ Partial Public Class setupform
 
     Private Sub BookUpbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BookUpbut.Click
         ' bookDnBut backwards: "4" gives "3", "A" gives "9", "B" gives "A".
-        Dim a As Integer = Asc(UCase(posCompSetup0.ivprefix0))
-        If (a > 48 And a < 58) Or (a > 65 And a < 91) Then
-            posCompSetup0.ivprefix0 = Chr(a - 1)
-        ElseIf a = 65 Then
+        Dim code As Integer = Asc(UCase(posCompSetup0.ivprefix0))
+        If (code > 48 And code < 58) Or (code > 65 And code < 91) Then
+            posCompSetup0.ivprefix0 = Chr(code - 1)
+        ElseIf code = 65 Then
             posCompSetup0.ivprefix0 = "9"
         Else
             posCompSetup0.ivprefix0 = "Z"

@@ -6,7 +6,7 @@ Public Class viewform
     Dim Ht As Integer = 730
     ' Mono's preview leaves its own controller on the document, so a print from here went nowhere:
     ' the document's own is kept on showing and given back for printing and on leaving.
-    Dim keep As System.Drawing.Printing.PrintController
+    Dim keptController As System.Drawing.Printing.PrintController
 
     Private Sub viewform_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Text = CurDir() + "\ POS - " + bizName
@@ -39,7 +39,7 @@ Public Class viewform
     Private Sub viewform_VisibleChanged(sender As Object, e As EventArgs) Handles MyBase.VisibleChanged
         If Me.Visible = False Then
             nextBut.Visible = False
-            totalreport.PrintController = keep
+            totalreport.PrintController = keptController
             Exit Sub
         End If
         PrintPreviewControl1.InvalidatePreview()
@@ -57,7 +57,7 @@ Public Class viewform
         J = 0
         pageNum = 1
 
-        keep = totalreport.PrintController
+        keptController = totalreport.PrintController
         PrintPreviewControl1.Document = totalreport
 
     End Sub
@@ -168,7 +168,7 @@ Public Class viewform
             End If
             ' Each copy resets the running totals before printing, so totals never carry over
             ' between copies. If copys is 0 or less, the loop prints nothing.
-            totalreport.PrintController = keep
+            totalreport.PrintController = keptController
             If doctype > 9 And doctype <> 32 Then
                 Dim copyIndex As Integer
                 For copyIndex = 1 To copys
