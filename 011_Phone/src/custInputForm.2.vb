@@ -202,9 +202,9 @@ Partial Public Class custInputForm
     End Sub
 
     Private Sub swapBut_Click(sender As Object, e As EventArgs) Handles swapBut.Click
-        Dim a As String = Addressbox1.Text, c As String = citybox1.Text, p As String = Pcodebox1.Text
+        Dim address As String = Addressbox1.Text, city As String = citybox1.Text, postcode As String = Pcodebox1.Text
         Addressbox1.Text = AddressBox2.Text : citybox1.Text = cityBox2.Text : Pcodebox1.Text = PcodeBox2.Text
-        AddressBox2.Text = a : cityBox2.Text = c : PcodeBox2.Text = p
+        AddressBox2.Text = address : cityBox2.Text = city : PcodeBox2.Text = postcode
     End Sub
 
     Private Sub MapBut1_Click(sender As Object, e As EventArgs) Handles MapBut1.Click, MapBut2.Click
