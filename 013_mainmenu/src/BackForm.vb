@@ -402,8 +402,7 @@ L0:
         Enabled = False
 
         ' A drive that is not ready stops the run here, before any folder is rotated.
-        Dim dinfo As Boolean = driveReady(Trim(CompSetup0.BackDrive0))
-        If dinfo = False Then
+        If driveReady(Trim(CompSetup0.BackDrive0)) = False Then
             MsgBox("Drive " & Trim(drivelistBox.Text) & "is not Ready!" & Chr(13) & "Please check Drive", MsgBoxStyle.Critical, "Back Up Stopped")
             Exit Sub
         End If
@@ -603,8 +602,7 @@ L1:
         Refresh() : Application.DoEvents()
         Enabled = False
 
-        Dim dinfo As Boolean = driveReady(Trim(CompSetup0.BackDrive0))
-        If dinfo = False Then
+        If driveReady(Trim(CompSetup0.BackDrive0)) = False Then
             MsgBox("Drive " & Trim(drivelistBox.Text) & "is not Ready!" & Chr(13) & "Please check Drive", MsgBoxStyle.Critical, "Back Up Stopped")
             Exit Sub
         End If
@@ -906,8 +904,7 @@ L0:
         Enabled = False
 
 
-        Dim dinfo As Boolean = driveReady(Trim(CompSetup0.BackDrive0))
-        If dinfo = False Then
+        If driveReady(Trim(CompSetup0.BackDrive0)) = False Then
             MsgBox("Drive " & Trim(drivelistBox.Text) & "is not Ready!" & Chr(13) & "Please check Drive", MsgBoxStyle.Critical, "Back Up Stopped")
             Exit Sub
         End If
@@ -1152,8 +1149,7 @@ L0:
         Refresh() : Application.DoEvents()
         Enabled = False
 
-        Dim dinfo As Boolean = driveReady(Trim(CompSetup0.BackDrive0))
-        If dinfo = False Then
+        If driveReady(Trim(CompSetup0.BackDrive0)) = False Then
             MsgBox("Drive " & Trim(drivelistBox.Text) & "is not Ready!" & Chr(13) & "Please check Drive", MsgBoxStyle.Critical, "Back Up Stopped")
             Exit Sub
         End If
