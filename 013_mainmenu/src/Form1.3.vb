@@ -116,10 +116,7 @@ Partial Public Class Form1
                 CompSetup0.ChangeToToolbar0 = "0"
             End If
             ' Both toolbar flags are written together to the setup file for this computer.
-            Dim fnam As String = "MuSetup" & computer & ".fil"
-            Dim intt1 As Integer = 0
-            Dim intno As Integer = 1
-            Call saveone(fnam, intt1, intno, 7, compsetupln)
+            Call saveone("MuSetup" & computer & ".fil", 0, 1, 7, compsetupln)
 
         End If
     End Sub
@@ -299,10 +296,7 @@ Partial Public Class Form1
 
         Activate()
         BringToFront()
-        Dim fnam As String = "pinSetup" & computer & ".fil"
-        Dim intt1 As Integer = 0
-        Dim intno As Integer = 1
-        Call loadone(fnam, intt1, intno, 26, pinsetupln)
+        Call loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
 
         mainTimer.Start()
     End Sub
@@ -447,10 +441,7 @@ Partial Public Class Form1
         ' used.
         If chekCnt = 5 Then
 
-            Dim fnam As String = "pinSetup" & computer & ".fil"
-            Dim intt1 As Integer = 0
-            Dim intno As Integer = 1
-            Call loadone(fnam, intt1, intno, 26, pinsetupln)
+            Call loadone("pinSetup" & computer & ".fil", 0, 1, 26, pinsetupln)
 
             usernum = CInt(Val(pinSetup0.user0))
             Dim usernom As String = Trim(User0(usernum).username0)
@@ -467,9 +458,7 @@ Partial Public Class Form1
         ' Each user has a separate file, for example "memo-3.fil" for user 3.
         Dim existcheck As New FileInfo(memoPath & "memo-" & usernum.ToString & ".fil")
         If existcheck.Exists Then
-            Dim intt1 As Integer = 0
-            Dim intno As Integer = 1
-            Call loadNoPath(memoPath & "memo-" & usernum.ToString & ".fil", intt1, intno, 9, memoLn)
+            Call loadNoPath(memoPath & "memo-" & usernum.ToString & ".fil", 0, 1, 9, memoLn)
         Else
             Exit Sub
         End If
