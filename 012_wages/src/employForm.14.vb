@@ -229,9 +229,7 @@ Partial Public Class employForm
         cleanPayData(paydataRec0)
         employlist.Enabled = True
         paydata0(employrecnum) = paydataRec0
-        Dim filen1 As String = "New.run"
-        Dim num4 As Integer = 0
-        saveone(filen1, num4, employrecnum, 12, payLn)
+        saveone("New.run", 0, employrecnum, 12, payLn)
 
         ' "N" marks the row as untagged on the pay list.
         employtemparay0(employlistnum).chTag0 = "N"

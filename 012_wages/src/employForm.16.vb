@@ -15,9 +15,7 @@ Partial Public Class employForm
         Gtaxtot = 0 : taxoffset = 0 : gbonuses = 0 : gdirector = 0 : fbtreportabletot = 0
         fbtSalSacTot = 0
 
-        Dim filename As String = "employdata7.bw1"
-
-        rwmod.loadone(filename, 0, employrecnum, 10, employln)
+        rwmod.loadone("employdata7.bw1", 0, employrecnum, 10, employln)
         rwmod.loadAdjlist(employrec0.listdata0)
 
         ' Slots 1 to 20 are filled; slot 0 is a scratch value.

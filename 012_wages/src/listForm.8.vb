@@ -139,9 +139,7 @@ Partial Public Class listForm
                     taggedbut_Click(0, e)
                 End If
             End If
-            Dim filrd As String = "employdata7.bw1"
-            Dim loadn As Integer = 0
-            loadone(filrd, loadn, employrecnum, 10, employln)
+            loadone("employdata7.bw1", 0, employrecnum, 10, employln)
             loadAdjlist(employrec0.listdata0)
             Loadcust("Snamedata.bw3", custendi, custln)
             ' Loads the super fund name record whose number is the employee's superCredActNo0.
