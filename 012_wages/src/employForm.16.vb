@@ -138,7 +138,7 @@ Partial Public Class employForm
                             ' the group year. A date that will not parse skips this pay's FBT
                             ' amount, but the totals below are still added.
                             If CDate(payyear0(N).Paydate0) <= CDate("31/03/" & groupyear) Then
-                                fbtSalSacTot = CDec(fbtSalSacTot) + Val(payyear0(N).fbtReportable0)
+                                fbtSalSacTot = fbtSalSacTot + Val(payyear0(N).fbtReportable0)
                             End If
                         Catch ex As Exception
                         End Try

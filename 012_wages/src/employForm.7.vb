@@ -112,7 +112,7 @@ Partial Public Class employForm
         Dim ps As Date = CDate(Mid(paydataRec0.PaidToDate0, 7, 4) & "/" & Mid(paydataRec0.PaidToDate0, 4, 2) & "/" & Mid(paydataRec0.PaidToDate0, 1, 2))
         ' The period start is the end date less daystot0 days plus one, so both ends are counted.
         ' With daystot0 = 14, the start is 13 days before the end.
-        ps = ps.AddDays(-CDbl(Val(paydataRec0.daystot0)))
+        ps = ps.AddDays(-Val(paydataRec0.daystot0))
         wc = "Paid From Date"
         Printing.PrintText(e, wc, 500, 254, True)
         ps = ps.AddDays(1)
@@ -274,7 +274,7 @@ Partial Public Class employForm
                 Printing.PrintText(e, wc, 73, QY, False)
                 wc = "Less hours taken Non-Paid RDO"
                 Printing.PrintText(e, wc, 90, QY, True)
-                wc = Format(CDbl(Val(paydataRec0.StdHrRate10) * Val(paydataRec0.Rdo0)), "c")
+                wc = Format(Val(paydataRec0.StdHrRate10) * Val(paydataRec0.Rdo0), "c")
                 Printing.PrintText(e, wc, 625, QY, False)
                 inDayHoursOne = CDec(CDbl(inDayHoursOne) - Val(paydataRec0.Rdo0))
             Else
@@ -348,7 +348,7 @@ Partial Public Class employForm
         Printing.PFontBold = True
         wc = "Total Hours of Income "
         Printing.PrintText(e, wc, 90, QY, True)
-        wc = Format(CDbl(Val(paydataRec0.BaseWage0) - Val(paydataRec0.StdHrRate10) * tot), "c")
+        wc = Format(Val(paydataRec0.BaseWage0) - Val(paydataRec0.StdHrRate10) * tot, "c")
         Printing.PrintText(e, wc, 760, QY, False)
         Printing.PFontBold = False
         ' Loading is shown only when holidays were taken and a loading percentage is set.
@@ -414,14 +414,14 @@ Partial Public Class employForm
         Printing.PrintText(e, wc, 90, QY, True)
         ' Lump sum amounts are kept out of taxable income here. Their tax is listed separately
         ' further down.
-        wc = Format(CDbl(Val(paydataRec0.TaxableIncTot0) - Val(paydataRec0.BulkAmt0)), "c")
+        wc = Format(Val(paydataRec0.TaxableIncTot0) - Val(paydataRec0.BulkAmt0), "c")
         Printing.PrintText(e, wc, 760, QY, False)
         Printing.PFontBold = False
         QY = QY + 15
         Printing.PFontBold = False
         wc = "PAYG Tax on Taxable Income"
         Printing.PrintText(e, wc, 90, QY, True)
-        wc = "@" & Format(CDbl(Val(paydataRec0.TaxableIncTot0) - Val(paydataRec0.BulkAmt0)), "c")
+        wc = "@" & Format(Val(paydataRec0.TaxableIncTot0) - Val(paydataRec0.BulkAmt0), "c")
         Printing.PrintText(e, wc, 455, QY, False)
         Printing.PFontBold = False
         wc = Format(Val(paydataRec0.Tax0), "c")
