@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-''' <summary>Job 2: the employee list, and delete refused for someone still employed.</summary>
+''' <summary>The employee list, and delete refused for someone still employed.</summary>
 Public Class EmployeeTests
     Public Sub New()
         NewCompany()

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 
 ''' <summary>
-''' Jobs 8 to 10 on the committed pays: the year list and its totals, the STP file, the super upload.
+''' The committed pays: the year list and its totals, the STP file, the super upload.
 ''' </summary>
 Public Class ListTests
     Public Sub New()

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 ''' <summary>
-''' Jobs 4 to 7: Tag To Pay works the pay out on the summary panel, Save and Tag writes the New.run
+''' Tag To Pay works the pay out on the summary panel, Save and Tag writes the New.run
 ''' slot, Do Pays commits it to the year file and clears the slot.
 ''' </summary>
 Public Class PayRunTests

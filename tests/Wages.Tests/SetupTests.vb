@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 
 ''' <summary>
-''' Job 13: the setup panel (OK needs an e-mail address) and the tax tables kept as 12-row grids
+''' The setup panel (OK needs an e-mail address) and the tax tables kept as 12-row grids
 ''' (scale 4 as three rates).
 ''' </summary>
 Public Class SetupTests

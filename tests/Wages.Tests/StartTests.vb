@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 
 ''' <summary>
-''' Job 1, the start: Util.fil names the company folder, the trial is counted (PUP mode 4), the
+''' The start: Util.fil names the company folder, the trial is counted (PUP mode 4), the
 ''' title names the business; and the checks it rests on: the trial running out, no unlock code,
 ''' a wrong PIN.
 ''' </summary>
