@@ -60,8 +60,7 @@ Public Class PayRunTests
         loadone("employdata7.bw1", 0, 1, 10, employln)
         loadone("wages" & taxYearF(12, 2026).ToString & ".run", 0, 1, 12, payLn)
         doctype = 5 : pageNum = 1 : J = 0 : I = 0
-        Dim pages = PrintedPages(f.PrintDocument1)
-        Assert.Equal(1, pages)
+        Assert.Equal(1, PrintedPages(f.PrintDocument1))
         For Each o As Form In Application.OpenForms.Cast(Of Form).ToArray() : o.Close() : Next
     End Sub
 
