@@ -22,7 +22,7 @@ Public Class MenuTests
         File.WriteAllText(dir & "/company2/catnames.fil", "")
         File.WriteAllText(co1 & "lhead1.fil", Head("My Business Pty Ltd"))
         File.WriteAllText(co1 & "lhead2.fil", Head("Second Letterhead"))
-        File.WriteAllText(co1 & "UserName6.fil", "01Alice".PadRight(70) & "02Bob".PadRight(70) & "03Carol".PadRight(70))
+        File.WriteAllText(co1 & "UserName6.fil", "01Alice".PadRight(Userln) & "02Bob".PadRight(Userln) & "03Carol".PadRight(Userln))
         For Each w As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "*.wav")
             File.Copy(w, Path.Combine(dir, Path.GetFileName(w)))
         Next
