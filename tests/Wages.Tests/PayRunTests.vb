@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 ''' <summary>
-''' Jobs 4 to 7: Tag To Pay works the pay out on the summary panel, Save and Tag writes the New.run
+''' Tag To Pay works the pay out on the summary panel, Save and Tag writes the New.run
 ''' slot, Do Pays commits it to the year file and clears the slot.
 ''' </summary>
 Public Class PayRunTests
@@ -60,8 +60,7 @@ Public Class PayRunTests
         loadone("employdata7.bw1", 0, 1, 10, employln)
         loadone("wages" & taxYearF(12, 2026).ToString & ".run", 0, 1, 12, payLn)
         doctype = 5 : pageNum = 1 : J = 0 : I = 0
-        Dim pages = PrintedPages(f.PrintDocument1)
-        Assert.Equal(1, pages)
+        Assert.Equal(1, PrintedPages(f.PrintDocument1))
         For Each o As Form In Application.OpenForms.Cast(Of Form).ToArray() : o.Close() : Next
     End Sub
 
