@@ -79,10 +79,10 @@ Partial Public Class inputform
             End If
             ' The previous month's ledger is searched before the current month's; both receive
             ' invioceOldTop, reset to 0 above.
-            FindInvnumLedRec(filedate0 & ".LG3", 0, invioceOldTop, 320, custrec0.custnum0)
+            FindInvnumLedRec(filedate0 & ".LG3", 0, invioceOldTop, lgln, custrec0.custnum0)
             'Find month Record
             filedate0 = Trim(Format(Val(datemonth0), "00")) & datedash0 & Trim(Format(Val(dateyear0), "0000"))
-            FindInvnumLedRec(filedate0 & ".LG3", 0, invioceOldTop, 320, custrec0.custnum0)
+            FindInvnumLedRec(filedate0 & ".LG3", 0, invioceOldTop, lgln, custrec0.custnum0)
         End If
         bsbnameBox.Text = ""
         bsbNoBox.Text = ""

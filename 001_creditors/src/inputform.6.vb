@@ -234,7 +234,7 @@ Partial Public Class inputform
         LEDrec0.spare10 = " "
         filedate0 = Trim(Format(Val(MonthBox.Text), "00")) & datedash0 & Trim(Format(Val(YearBox.Text), "0000"))
         X = 0
-        FindEmptyLedRec(filedate0 & ".LG3", X, ledrecnum, 8 * 40)
+        FindEmptyLedRec(filedate0 & ".LG3", X, ledrecnum, lgln)
         For Q = 1 To payendi
             rec0(paynum(Q)).BANK0 = banknum.ToString
             rec0(paynum(Q)).chk0 = chequetype

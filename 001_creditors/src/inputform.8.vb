@@ -65,7 +65,7 @@ Partial Public Class inputform
         LEDrec0.bulkdep0 = Trim(Format(IIf(bsbstr = "Auto Deducted", Val(rec0(RCNUM).RecTot0), Val(amtbox.Text)), "#00000000.00")) ' amount
         LEDrec0.pay1tag0 = "0"
         LEDrec0.colltotrecnum0 = "     "
-        FindEmptyLedRec(filedate0 & ".LG3", 0, ledrecnum, 320)
+        FindEmptyLedRec(filedate0 & ".LG3", 0, ledrecnum, lgln)
     End Sub
 
     Private Sub banklist_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles banklist.MouseClick

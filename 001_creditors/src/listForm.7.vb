@@ -36,7 +36,7 @@ Partial Public Class listForm
         If listtype = 4 Then
             For n = 23 To 0 Step -1
                 Dim d As Date = Now.AddMonths(-n)
-                FindpaidLedRec(Format(d.Month, "00") & "-" & Format(d.Year, "0000") & ".LG3", 0, tempENDI, 320, custrecnum, linknum, Trim(finddata))
+                FindpaidLedRec(Format(d.Month, "00") & "-" & Format(d.Year, "0000") & ".LG3", 0, tempENDI, lgln, custrecnum, linknum, Trim(finddata))
             Next
         End If
         For n = 1 To tempENDI

@@ -782,8 +782,8 @@ Public Class CreditorsTests
         Run(Sub()
                 Start()
                 LEDrec0 = New LedReccord With {.cat0 = "001", .mon0 = "03", .year0 = "2026", .nam0 = "Café Müller"}
-                FindEmptyLedRec("03-2026.LG3", 0, 0, 320)
-                FindEmptyLedRec("03-2026.LG3", 0, 0, 320)
+                FindEmptyLedRec("03-2026.LG3", 0, 0, lgln)
+                FindEmptyLedRec("03-2026.LG3", 0, 0, lgln)
                 Assert.Equal(640L, New FileInfo(Company("03-2026.LG3")).Length)
             End Sub)
     End Sub
