@@ -354,13 +354,13 @@ Partial Public Class inputform
                     tot = CDec(Val(amtbox.Text))
                     ' For a grouped payment the ratio comes from the totals of the whole sublist,
                     ' not from this one record.
-                    temprub = CDec(sublisttot / sublisttax)
+                    temprub = sublisttot / sublisttax
 
                     taxbox.Text = Format(tot / temprub, "0.00")
                 End If
                 If Val(rec0(recnum).RecPer0) <> 0 Then
                     tot = CDec(Val(amtbox.Text))
-                    temprub = CDec(sublisttot / sublistper)
+                    temprub = sublisttot / sublistper
 
                     personbox.Text = Format(tot / temprub, "0.00")
                 End If

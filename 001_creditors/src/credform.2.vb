@@ -20,7 +20,7 @@ Partial Public Class credform
         Dim Resolutionn As Rectangle = Screen.PrimaryScreen.WorkingArea
         ' This only warns, and loading carries on. The flags 0 + 64 + 4096 give an OK button, an
         ' information icon and a system-modal box.
-        If CInt(Resolutionn.Size.Width) < 1000 Then MsgBox("Screen Size is set too Small For GarroNex!  Minimum size is 1024 x 768 Pixels", 0 + 64 + 4096)
+        If Resolutionn.Size.Width < 1000 Then MsgBox("Screen Size is set too Small For GarroNex!  Minimum size is 1024 x 768 Pixels", 0 + 64 + 4096)
         Me.Height = Ht
         Me.Width = wt
         Hgt = Screen.PrimaryScreen.WorkingArea.Size.Height

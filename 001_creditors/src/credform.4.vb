@@ -347,7 +347,7 @@ L01:    OpenFileDialog1.InitialDirectory = NetPath & "ABA/"
         If yearCombo.Items.Count < 40 Then
             I = 0
             Do
-                yearCombo.Items.Add((CDbl(Val(taxyear) + 1) - I).ToString)
+                yearCombo.Items.Add((Val(taxyear) + 1 - I).ToString)
                 I = I + 1
             Loop While I <= 50
         End If

@@ -495,7 +495,7 @@ Finish:
             If recentList.Items.Count > 0 Then
                 ' Duplicates are checked only against the top entry, so a supplier can appear more
                 ' than once further down.
-                If (CDbl(custrecnum) <> CDbl(Val(Mid(recentList.Items(0).ToString, 1, 5)))) Then recentList.Items.Insert(0, Format(custrecnum, "00000") + " - " + custrec0.name0)
+                If (custrecnum <> Val(Mid(recentList.Items(0).ToString, 1, 5))) Then recentList.Items.Insert(0, Format(custrecnum, "00000") + " - " + custrec0.name0)
             Else
                 recentList.Items.Insert(0, Format(custrecnum, "00000") + " - " + custrec0.name0)
             End If

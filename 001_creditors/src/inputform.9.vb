@@ -29,9 +29,9 @@ Partial Public Class inputform
             If newABA(banknum) = 0 Then
                 Dim Fstring As String
                 Fstring = "PRESS [YES] TO START A NEW ABA FILE No."
-                dings = CDbl(Val(bank0(banknum).bankreelNo0)) + 1
+                dings = Val(bank0(banknum).bankreelNo0) + 1
                 If MsgBox(Fstring + dings.ToString + vbCr + "OR" + vbCr + "PRESS [NO] TO USE EXISTING FILE No." + bank0(banknum).bankreelNo0, MsgBoxStyle.YesNo + MsgBoxStyle.Question, bank0(banknum).bankname0) = MsgBoxResult.Yes Then
-                    bank0(banknum).bankreelNo0 = (CDbl(Val(bank0(banknum).bankreelNo0)) + 1).ToString
+                    bank0(banknum).bankreelNo0 = (Val(bank0(banknum).bankreelNo0) + 1).ToString
 
                     ' The reel number wraps back to 1 when it is zero, not a number, or above 99,
                     ' e.g. 99 becomes 100, which becomes 1.
@@ -48,7 +48,7 @@ Partial Public Class inputform
         Else
             ' bsbfile still points at a missing file, so a fresh header is built, and the file is
             ' written under the advanced reel number.
-            bank0(banknum).bankreelNo0 = (CDbl(Val(bank0(banknum).bankreelNo0)) + 1).ToString
+            bank0(banknum).bankreelNo0 = (Val(bank0(banknum).bankreelNo0) + 1).ToString
             If Val(bank0(banknum).bankreelNo0) = 0 Or Val(bank0(banknum).bankreelNo0) > 99 Then
                 bank0(banknum).bankreelNo0 = "1"
             End If
@@ -85,7 +85,7 @@ Partial Public Class inputform
         bsbfile = Nothing
 
         ' Converts to cents, rounded to two places, e.g. "12.345" becomes 1235.
-        amt = CType(Val(Format(CType(Val(amtbox.Text), Double), "#00000000.00")) * 100, Decimal)
+        amt = CType(Val(Format(Val(amtbox.Text), "#00000000.00")) * 100, Decimal)
         ' The first 7 characters of BsbAcct0 are the BSB; characters 7-15 are the account,
         ' right-aligned in 9. Payment lines use code 50, the balancing line uses 13.
         newrec = "1" & custbank0.BsbAcct0.Substring(0, 7) & Format(Val((custbank0.BsbAcct0 & Space(9)).Substring(7, 9)), "########0").PadLeft(9) & " 50" & Format(amt, "0000000000") & (xmlclean(custbank0.CustBankActName0) & Space(32)).Substring(0, 32)
@@ -118,7 +118,7 @@ Partial Public Class inputform
         Dim thecredit As String = ""
         thecredit = thecredit & "1" & bank0(banknum).bankBSB0 & Format(Val(bank0(banknum).bankactnum0), "########0").PadLeft(9) & " 13" & Format(fulldebit, "0000000000") & (ALLZ & Space(32)).Substring(0, 32) & ("EFT" & Format(DateAndTime.Day(Now), "00") & Format(Month(Now), "00") & Year(Now).ToString.Substring(0, 4) & Space(18)).Substring(0, 18) & bank0(banknum).bankBSB0 & (Format(Val(bank0(banknum).bankactnum0), "########0").PadLeft(9)) & (ALLZ & Space(16)).Substring(0, 16) & "00000000"
 
-        trailer = "7999-999            " & Format(CDec(fulltotal), "0000000000") & Format(CDec(amtrec), "0000000000") & Format(CDec(fulldebit), "0000000000") & Space(24) & Format(b + 1, "000000") & Space(40)
+        trailer = "7999-999            " & Format(fulltotal, "0000000000") & Format(amtrec, "0000000000") & Format(fulldebit, "0000000000") & Space(24) & Format(b + 1, "000000") & Space(40)
 
         fullfile = header & vbCrLf & records & newrec & vbCrLf & thecredit & vbCrLf & trailer & vbCrLf
 
