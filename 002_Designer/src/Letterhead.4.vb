@@ -326,7 +326,7 @@ Partial Public Class Letterhead
 
     Private Sub SetFontInRecord(ByVal thefont As Font, ByVal fontcolor As Drawing.Color, ByVal rcnum As Integer)
         HEAD0(rcnum).fontname0 = Trim(thefont.Name)
-        HEAD0(rcnum).sizenum0 = CStr(Format((Val(thefont.Size)), "0"))
+        HEAD0(rcnum).sizenum0 = Format((Val(thefont.Size)), "0")
         HEAD0(rcnum).colorname0 = Trim(fontcolor.Name)
         If thefont.Bold Then
             HEAD0(rcnum).boldtype0 = "1"

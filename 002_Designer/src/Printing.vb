@@ -171,7 +171,7 @@ Module Printing
       ' nothing.
       Dim a As New Drawing.Printing.PrinterSettings
       If Not (a.DefaultPageSettings.PaperSize.Kind = Drawing.Printing.PaperKind.A4) Then
-        MsgBox("Printer Paper Size is set to " & CType(a.DefaultPageSettings.PaperSize.Kind, Drawing.Printing.PaperKind).ToString & " and should be set to A4 size for Bizz Wizz." & Chr(13) & " It is recommended that you fix this setting in the Windows Printer Settings before you continue.", MsgBoxStyle.SystemModal, "Paper Size set incorrectly")
+        MsgBox("Printer Paper Size is set to " & a.DefaultPageSettings.PaperSize.Kind.ToString & " and should be set to A4 size for Bizz Wizz." & Chr(13) & " It is recommended that you fix this setting in the Windows Printer Settings before you continue.", MsgBoxStyle.SystemModal, "Paper Size set incorrectly")
       End If
     End If
   End Sub
@@ -211,7 +211,7 @@ Module Printing
     End If
 
     If Not Doc.DefaultPageSettings.PaperSize.Kind = PaperKind Then
-      If MsgBox("Default Printer Paper Size is set to " & CType(Doc.DefaultPageSettings.PaperSize.Kind, Drawing.Printing.PaperKind).ToString & Chr(13) & "Do you wish to Temporarily Set it to A4?", MsgBoxStyle.YesNo, "Paper Size set incorrectly") = vbYes Then
+      If MsgBox("Default Printer Paper Size is set to " & Doc.DefaultPageSettings.PaperSize.Kind.ToString & Chr(13) & "Do you wish to Temporarily Set it to A4?", MsgBoxStyle.YesNo, "Paper Size set incorrectly") = vbYes Then
         Dim I, pcount, PaperIndex As Integer
         ' If no size matches, PaperIndex stays -1 and the lookup below raises, which lands in the
         ' handler.
