@@ -464,7 +464,6 @@ Partial Public Class Letterhead
         End If
         If K = 2 Then
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-            Dim ii As Integer
             'Set Printer Paper Details
             Dim intval As Integer
             ' PrinterSetup gives PrintDocument1 the dialog's copies, so the document is printed once;
@@ -483,7 +482,6 @@ Partial Public Class Letterhead
             pageNum = 1
             PrintDocument1.Print()
             intval = Nothing
-            ii = Nothing
 
 
         End If

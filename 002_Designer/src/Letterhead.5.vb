@@ -10,10 +10,7 @@ Partial Public Class Letterhead
     ''' </summary>
     Private Sub SaveAll(ByVal ask As Integer)
         ' saves everything
-        Dim g As System.Drawing.Graphics
         Dim mygraphic As System.Drawing.Bitmap
-        Dim SavigntoHDC As IntPtr
-        Dim SavigntoSource As IntPtr
         Dim letterpic As System.Drawing.Bitmap
         Dim saveans As Integer
         ' this does a screen dump
