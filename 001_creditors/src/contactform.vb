@@ -6,13 +6,13 @@
 Public Class contactform
 
     Public cindex As Integer
-    Private shown As Integer = -1
+    Private shownSlot As Integer = -1
 
     Private Sub contactform_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Not Me.Visible Then Exit Sub
         If contactaray0.cLine0 Is Nothing Then ReDim contactaray0.cLine0(4)
         If cindex < 0 Or cindex > 4 Then cindex = 0
-        shown = -1
+        shownSlot = -1
         FillList()
         slotList.SelectedIndex = cindex
         ShowSlot(cindex)
@@ -37,28 +37,28 @@ Public Class contactform
         emailBox.Text = Trim(c.cemail0)
         invoiceCk.Checked = (c.ctype0 = "1")
         linkBox.Text = Trim(c.cemaillink0)
-        shown = n
+        shownSlot = n
     End Sub
 
     ''' <summary>Writes the boxes back into the slot shown.</summary>
     Public Sub KeepSlot()
-        If shown < 0 Then Exit Sub
-        contactaray0.cLine0(shown).contactname0 = nameBox.Text
-        contactaray0.cLine0(shown).cposition0 = positionBox.Text
-        contactaray0.cLine0(shown).cph0 = phBox.Text
-        contactaray0.cLine0(shown).cfax0 = faxBox.Text
-        contactaray0.cLine0(shown).cMOB0 = mobBox.Text
-        contactaray0.cLine0(shown).cemail0 = emailBox.Text
-        contactaray0.cLine0(shown).ctype0 = IIf(invoiceCk.Checked, "1", "0")
-        contactaray0.cLine0(shown).cemaillink0 = linkBox.Text
-        If Trim(contactaray0.cLine0(shown).ctag0) = "" Then contactaray0.cLine0(shown).ctag0 = " "
+        If shownSlot < 0 Then Exit Sub
+        contactaray0.cLine0(shownSlot).contactname0 = nameBox.Text
+        contactaray0.cLine0(shownSlot).cposition0 = positionBox.Text
+        contactaray0.cLine0(shownSlot).cph0 = phBox.Text
+        contactaray0.cLine0(shownSlot).cfax0 = faxBox.Text
+        contactaray0.cLine0(shownSlot).cMOB0 = mobBox.Text
+        contactaray0.cLine0(shownSlot).cemail0 = emailBox.Text
+        contactaray0.cLine0(shownSlot).ctype0 = IIf(invoiceCk.Checked, "1", "0")
+        contactaray0.cLine0(shownSlot).cemaillink0 = linkBox.Text
+        If Trim(contactaray0.cLine0(shownSlot).ctag0) = "" Then contactaray0.cLine0(shownSlot).ctag0 = " "
     End Sub
 
     Private Sub slotList_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles slotList.SelectedIndexChanged
         Dim n As Integer = slotList.SelectedIndex
-        If n < 0 Or n = shown Or shown < 0 Then Exit Sub
+        If n < 0 Or n = shownSlot Or shownSlot < 0 Then Exit Sub
         KeepSlot()
-        Dim old As Integer = shown
+        Dim old As Integer = shownSlot
         ShowSlot(n)
         cindex = n
         slotList.Items(old) = (old + 1) & "  " & Trim(contactaray0.cLine0(old).contactname0)
@@ -67,7 +67,7 @@ Public Class contactform
 
     Private Sub exitbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles exitbut.Click, okbut.Click
         KeepSlot()
-        cindex = shown
+        cindex = shownSlot
         Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
