@@ -17,7 +17,7 @@ Public Class docmanform
     ''' <summary>0: Exit hides the form and goes back to the caller.</summary>
     Public returnform As Integer
 
-    Private ReadOnly Property Owner() As String
+    Private ReadOnly Property DocOwner() As String
         Get
             Dim t As String = Trim(listNameLabel.Text)
             If UCase(Microsoft.VisualBasic.Left(t, 4)) = "FOR " Then t = Trim(Mid(t, 5))
@@ -40,7 +40,7 @@ Public Class docmanform
         Dim r As New docrec
         Do While (n - 1) * docln < LOF(fn)
             FileGet(fn, r, n)
-            If Trim(r.file0) <> "" And Trim(r.owner0) = Owner Then
+            If Trim(r.file0) <> "" And Trim(r.owner0) = DocOwner Then
                 Dim it As New ListViewItem(Trim(r.des0))
                 it.SubItems.Add(Trim(r.file0))
                 it.SubItems.Add(Trim(r.date0))
@@ -87,7 +87,7 @@ Public Class docmanform
         End If
         If Trim(des) = "" Then des = name
         ' A blank owner (the menu's documents) is written as spaces: Mono writes "" as NULs.
-        Docrec0.owner0 = Owner & " "
+        Docrec0.owner0 = DocOwner & " "
         Docrec0.file0 = name
         Docrec0.des0 = des
         Docrec0.date0 = Format(Now, "dd/MM/yyyy")
