@@ -312,7 +312,6 @@ L1:
 
 
         PDrawWidth = 0.8 ' thickness of lines
-        PDrawWidth = 0.8 ' thickness of lines
         PrintRectangle(e, 15, 700, 755, 110, 0, 0)
         PrintLine(e, 460, 700, 460, 810)
         PDrawWidth = 0.4

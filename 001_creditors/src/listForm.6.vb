@@ -179,7 +179,6 @@ Partial Public Class listForm
         htmlDoc.EndTable()
         htmlDoc.WriteSpace()
         htmlDoc.FontSize = 1
-        htmlDoc.FontSize = 1
         htmlDoc.WriteSpace()
         htmlDoc.WriteLine(htmlDoc.HTMLSpecialFontString("<font color=#c0c0c0> Software Copyright www.softwarehouse.example", "Times New Roman", 0, HTMLProducer.HTMLFontStyle.Normal))
         Return htmlDoc.HTML
