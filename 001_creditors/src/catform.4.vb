@@ -25,40 +25,40 @@ Partial Public Class catform
         If If(InStr(tstr, "G10") > 0, InStr(tstr, "W1") > 0, False) Then MsgBox("You can not have a W1 and a G10 in the same Category !") : GoTo err1
         If If(InStr(tstr, "G10") > 0, InStr(tstr, "G11") > 0, False) Then MsgBox("You can not have a G10 and a G11 in the same Category !") : GoTo err1
         ' Categories numbered 100 or below may not carry these codes.
-        If If(InStr(tstr, "1C") > 0 And catnum < 101, True, False) Then MsgBox("You should NOT have a 1C in this Category !") : GoTo err1
-        If If(InStr(tstr, "1E") > 0 And catnum < 101, True, False) Then MsgBox("You should NOT have a 1E in this Category !") : GoTo err1
-        If If(InStr(tstr, "G1 ") > 0 And catnum < 101, True, False) Then MsgBox("You should NOT have a G1 in this Category !") : GoTo err1
-        If If(InStr(tstr, "G3") > 0 And catnum < 101, True, False) Then MsgBox("You should NOT have a G3 in this Category !") : GoTo err1
-        If If(InStr(tstr, "G4") > 0 And catnum < 101, True, False) Then MsgBox("You should NOT have a G4 in this Category !") : GoTo err1
-        If If(InStr(tstr, "G2") > 0 And catnum < 101, True, False) Then MsgBox("You should NOT have a G2 in this Category !") : GoTo err1
-        If If(InStr(tstr, "G18") > 0 And catnum < 101, True, False) Then MsgBox("You should NOT use G18, use G7 as ajustment is payable !") : GoTo err1
+        If InStr(tstr, "1C") > 0 And catnum < 101 Then MsgBox("You should NOT have a 1C in this Category !") : GoTo err1
+        If InStr(tstr, "1E") > 0 And catnum < 101 Then MsgBox("You should NOT have a 1E in this Category !") : GoTo err1
+        If InStr(tstr, "G1 ") > 0 And catnum < 101 Then MsgBox("You should NOT have a G1 in this Category !") : GoTo err1
+        If InStr(tstr, "G3") > 0 And catnum < 101 Then MsgBox("You should NOT have a G3 in this Category !") : GoTo err1
+        If InStr(tstr, "G4") > 0 And catnum < 101 Then MsgBox("You should NOT have a G4 in this Category !") : GoTo err1
+        If InStr(tstr, "G2") > 0 And catnum < 101 Then MsgBox("You should NOT have a G2 in this Category !") : GoTo err1
+        If InStr(tstr, "G18") > 0 And catnum < 101 Then MsgBox("You should NOT use G18, use G7 as ajustment is payable !") : GoTo err1
 
         ' Categories numbered above 100 may not carry these codes.
-        If If(InStr(tstr, "1D") > 0 And catnum > 100, True, False) Then MsgBox("You should NOT have a 1D in this Category !") : GoTo err1
-        If If(InStr(tstr, "1F") > 0 And catnum > 100, True, False) Then MsgBox("You should NOT have a 1F in this Category !") : GoTo err1
-        If If(InStr(tstr, "G7") > 0 And catnum > 100, True, False) Then MsgBox("You should NOT use G7, use G18 as ajustment is claimed !") : GoTo err1
-        If If(InStr(tstr, "G11") > 0 And catnum > 100, True, False) Then MsgBox("You should NOT have a G11 in this Category !") : GoTo err1
-        If If(InStr(tstr, "G10") > 0 And catnum > 100, True, False) Then MsgBox("You should NOT have a G10 in this Category !") : GoTo err1
-        If If(InStr(tstr, "G14") > 0 And catnum > 100, True, False) Then MsgBox("You should NOT have a G14 in this Category !") : GoTo err1
-        If If(InStr(tstr, "G13") > 0 And catnum > 100, True, False) Then MsgBox("You should NOT have a G13 in this Category !") : GoTo err1
-        If If(InStr(tstr, "G15") > 0 And catnum > 100, True, False) Then MsgBox("You should NOT have a G15 in this Category !") : GoTo err1
-        If If(InStr(tstr, "W1") > 0 And catnum > 100, True, False) Then MsgBox("You should NOT have a W1 in this Category !") : GoTo err1
-        If If(InStr(tstr, "W2") > 0 And catnum > 100, True, False) Then MsgBox("You should NOT have a W2 in this Category !") : GoTo err1
+        If InStr(tstr, "1D") > 0 And catnum > 100 Then MsgBox("You should NOT have a 1D in this Category !") : GoTo err1
+        If InStr(tstr, "1F") > 0 And catnum > 100 Then MsgBox("You should NOT have a 1F in this Category !") : GoTo err1
+        If InStr(tstr, "G7") > 0 And catnum > 100 Then MsgBox("You should NOT use G7, use G18 as ajustment is claimed !") : GoTo err1
+        If InStr(tstr, "G11") > 0 And catnum > 100 Then MsgBox("You should NOT have a G11 in this Category !") : GoTo err1
+        If InStr(tstr, "G10") > 0 And catnum > 100 Then MsgBox("You should NOT have a G10 in this Category !") : GoTo err1
+        If InStr(tstr, "G14") > 0 And catnum > 100 Then MsgBox("You should NOT have a G14 in this Category !") : GoTo err1
+        If InStr(tstr, "G13") > 0 And catnum > 100 Then MsgBox("You should NOT have a G13 in this Category !") : GoTo err1
+        If InStr(tstr, "G15") > 0 And catnum > 100 Then MsgBox("You should NOT have a G15 in this Category !") : GoTo err1
+        If InStr(tstr, "W1") > 0 And catnum > 100 Then MsgBox("You should NOT have a W1 in this Category !") : GoTo err1
+        If InStr(tstr, "W2") > 0 And catnum > 100 Then MsgBox("You should NOT have a W2 in this Category !") : GoTo err1
 
 
         ' Warning only: G13, G14 or G15 is expected alongside G11 or G10.
-        If If(InStr(tstr, "G14") > 0 And InStr(tstr, "G11") = 0 And InStr(tstr, "G10") = 0, True, False) Then MsgBox("You should have a G11 or G10 in this Category !")
-        If If(InStr(tstr, "G13") > 0 And InStr(tstr, "G11") = 0 And InStr(tstr, "G10") = 0, True, False) Then MsgBox("You should have a G11 or G10 in this Category !")
-        If If(InStr(tstr, "G15") > 0 And InStr(tstr, "G11") = 0 And InStr(tstr, "G10") = 0, True, False) Then MsgBox("You should have a G11 or G10 in this Category !")
+        If InStr(tstr, "G14") > 0 And InStr(tstr, "G11") = 0 And InStr(tstr, "G10") = 0 Then MsgBox("You should have a G11 or G10 in this Category !")
+        If InStr(tstr, "G13") > 0 And InStr(tstr, "G11") = 0 And InStr(tstr, "G10") = 0 Then MsgBox("You should have a G11 or G10 in this Category !")
+        If InStr(tstr, "G15") > 0 And InStr(tstr, "G11") = 0 And InStr(tstr, "G10") = 0 Then MsgBox("You should have a G11 or G10 in this Category !")
         ' Warning only: G3 or G4 is expected alongside G1 or G2, matched as "G1 " for the same
         ' reason as above.
-        If If(InStr(tstr, "G4") > 0 And InStr(tstr, "G1 ") = 0 And InStr(tstr, "G2") = 0, True, False) Then MsgBox("You should have a G1 or G2 in this Category !")
-        If If(InStr(tstr, "G3") > 0 And InStr(tstr, "G1 ") = 0 And InStr(tstr, "G2") = 0, True, False) Then MsgBox("You should have a G1 or G2 in this Category !")
-        If If(InStr(tstr, "G7") > 0 And InStr(tstr, "G11") > 0, True, False) Then MsgBox("You should NOT have a G10 or G11 in this Category !") : GoTo err1
-        If If(InStr(tstr, "G7") > 0 And InStr(tstr, "G10") > 0, True, False) Then MsgBox("You should NOT have a G10 or G11 in this Category !") : GoTo err1
-        If If(InStr(tstr, "G18") > 0 And InStr(tstr, "G1 ") > 0, True, False) Then MsgBox("You should NOT have a G1 or G2 in this Category !") : GoTo err1
-        If If(InStr(tstr, "G18") > 0 Or InStr(tstr, "G7") > 0, True, False) Then MsgBox("NOTE: G18 & G7 are used for extra GST Paid or Clamed and are GST amounts Only." + vbCr + "Put the same amount in the Total input box as the Tax box !")
-        If If(InStr(tstr, "W2") > 0 And InStr(tstr, "W1") = 0, True, False) Then MsgBox("You should have a W1 in this Category With a W2 !")
+        If InStr(tstr, "G4") > 0 And InStr(tstr, "G1 ") = 0 And InStr(tstr, "G2") = 0 Then MsgBox("You should have a G1 or G2 in this Category !")
+        If InStr(tstr, "G3") > 0 And InStr(tstr, "G1 ") = 0 And InStr(tstr, "G2") = 0 Then MsgBox("You should have a G1 or G2 in this Category !")
+        If InStr(tstr, "G7") > 0 And InStr(tstr, "G11") > 0 Then MsgBox("You should NOT have a G10 or G11 in this Category !") : GoTo err1
+        If InStr(tstr, "G7") > 0 And InStr(tstr, "G10") > 0 Then MsgBox("You should NOT have a G10 or G11 in this Category !") : GoTo err1
+        If InStr(tstr, "G18") > 0 And InStr(tstr, "G1 ") > 0 Then MsgBox("You should NOT have a G1 or G2 in this Category !") : GoTo err1
+        If InStr(tstr, "G18") > 0 Or InStr(tstr, "G7") > 0 Then MsgBox("NOTE: G18 & G7 are used for extra GST Paid or Clamed and are GST amounts Only." + vbCr + "Put the same amount in the Total input box as the Tax box !")
+        If InStr(tstr, "W2") > 0 And InStr(tstr, "W1") = 0 Then MsgBox("You should have a W1 in this Category With a W2 !")
         ' Return keeps the accepted path out of the error block below.
         Return
 err1:
