@@ -16,8 +16,8 @@ Public Class contactform
         FillList()
         slotList.SelectedIndex = cindex
         ShowSlot(cindex)
-        Dim f() As Control = {slotList, slotList, nameBox, phBox, faxBox, mobBox, emailBox}
-        If conpos >= 1 And conpos <= 6 Then Me.ActiveControl = f(conpos)
+        Dim focusBoxes() As Control = {slotList, slotList, nameBox, phBox, faxBox, mobBox, emailBox}
+        If conpos >= 1 And conpos <= 6 Then Me.ActiveControl = focusBoxes(conpos)
     End Sub
 
     Private Sub FillList()

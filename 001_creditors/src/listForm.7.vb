@@ -528,9 +528,9 @@ L1:     MsgBox("An Error was made Printing")
             If CNT <> 6 Or credform.agelist.SelectedIndices.Contains(J - 1) Then
                 Dim a As agearray = agetemp0(J)
                 PrintText(e, Mid(Trim(a.actnam0), 1, 28), 30, z)
-                Dim v() As Decimal = {a.a1, a.a2, a.a3, a.a4, a.a5, a.a6, a.a0}
+                Dim amounts() As Decimal = {a.a1, a.a2, a.a3, a.a4, a.a5, a.a6, a.a0}
                 For n As Integer = 0 To 6
-                    PrintText(e, Format(v(n), "currency"), 215 + n * 70, z, False)
+                    PrintText(e, Format(amounts(n), "currency"), 215 + n * 70, z, False)
                 Next
                 PrintText(e, Format(a.a7, "0"), 705, z, False)
                 z += 14
@@ -541,9 +541,9 @@ L1:     MsgBox("An Error was made Printing")
         PrintLine(e, 25, z + 2, 770, z + 2)
         PFontBold = True
         PrintText(e, "Totals", 30, z + 6)
-        Dim t() As Decimal = {agetemp0(0).a1, agetemp0(0).a2, agetemp0(0).a3, agetemp0(0).a4, agetemp0(0).a5, agetemp0(0).a6, agetemp0(0).a0}
+        Dim totals() As Decimal = {agetemp0(0).a1, agetemp0(0).a2, agetemp0(0).a3, agetemp0(0).a4, agetemp0(0).a5, agetemp0(0).a6, agetemp0(0).a0}
         For n As Integer = 0 To 6
-            PrintText(e, Format(t(n), "currency"), 215 + n * 70, z + 6, False)
+            PrintText(e, Format(totals(n), "currency"), 215 + n * 70, z + 6, False)
         Next
         PFontBold = False
         pageNum = 0
