@@ -737,7 +737,7 @@ Public Class CreditorsTests
                 cf.RecentListAadd()
                 custrecnum = 0
                 cf.recentList.SelectedIndex = 0
-                Assert.Equal(3, CInt(custrecnum))
+                Assert.Equal(3, custrecnum)
                 Assert.Equal(0, CUSTfindList)
                 Assert.StartsWith("00003 - Beta", File.ReadAllText(Company("recentSupp1.bw1")))
             End Sub)
