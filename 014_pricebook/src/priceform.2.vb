@@ -39,7 +39,7 @@ Partial Public Class priceform
       
                 Me.Cursor = Cursors.WaitCursor
 
-                LOADpartFile(FILENAME & ".Pbr", partarayENDI, 448)
+                LOADpartFile(FILENAME & ".Pbr", partarayENDI, partln)
                 Dim fileExists As New FileInfo(NetPath & FILENAME & taxyear & ".Pbs")
 
                 ' A missing sales file for the current tax year is created empty from the stock
@@ -172,7 +172,7 @@ Partial Public Class priceform
             FILENAME = BCaseF(Rub, 0, 0)
             partrecnum = 1
 
-            saveone(FILENAME & ".Pbr", 0, partrecnum, 1, 448)
+            saveone(FILENAME & ".Pbr", 0, partrecnum, 1, partln)
 
             ' Months 0 to 12 make 13 entries; every field is "0" padded with spaces to 12
             ' characters.

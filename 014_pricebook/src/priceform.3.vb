@@ -65,7 +65,7 @@ Partial Public Class priceform
 
             givenum = CInt(Val(TaxToBox.Text))
 
-            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 1, 448, takeNum, givenum, taxtype, decnum, GroupNam)
+            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 1, partln, takeNum, givenum, taxtype, decnum, GroupNam)
         End If
 
         If opt2.Checked = True Then
@@ -97,7 +97,7 @@ Partial Public Class priceform
             End If
             givenum = CInt(Val(catToBox.Text))
 
-            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 2, 448, takeNum, givenum, taxtype, decnum, GroupNam)
+            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 2, partln, takeNum, givenum, taxtype, decnum, GroupNam)
         End If
 
         If opt3.Checked = True Then
@@ -128,7 +128,7 @@ Partial Public Class priceform
             End If
             givenum = CInt(Val(supToBox.Text))
 
-            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 3, 448, takeNum, givenum, taxtype, decnum, GroupNam)
+            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 3, partln, takeNum, givenum, taxtype, decnum, GroupNam)
         End If
 
         If Opt4.Checked = True Then
@@ -139,7 +139,7 @@ Partial Public Class priceform
                 Exit Sub
             End If
 
-            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 4, 448, takeNum, givenum, taxtype, decnum, GroupNam)
+            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 4, partln, takeNum, givenum, taxtype, decnum, GroupNam)
         End If
 
         If Opt5.Checked = True Then
@@ -148,7 +148,7 @@ Partial Public Class priceform
                 Exit Sub
             End If
 
-            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 5, 448, takeNum, givenum, taxtype, decnum, GroupNam)
+            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 5, partln, takeNum, givenum, taxtype, decnum, GroupNam)
         End If
 
         If Opt6.Checked = True Then
@@ -157,7 +157,7 @@ Partial Public Class priceform
                 Exit Sub
             End If
 
-            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 6, 448, takeNum, givenum, taxtype, decnum, GroupNam)
+            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 6, partln, takeNum, givenum, taxtype, decnum, GroupNam)
         End If
 
         If Opt7.Checked = True Then
@@ -173,7 +173,7 @@ Partial Public Class priceform
             End If
             takeNum = CInt(Val(rollbackBox.Text))
 
-            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 7, 448, takeNum, givenum, taxtype, decnum, GroupNam)
+            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 7, partln, takeNum, givenum, taxtype, decnum, GroupNam)
         End If
 
         If Opt8.Checked = True Then
@@ -195,7 +195,7 @@ Partial Public Class priceform
                 taxtype = 0
             End If
 
-            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 8, 448, takeNum, givenum, taxtype, decnum, GroupNam)
+            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 8, partln, takeNum, givenum, taxtype, decnum, GroupNam)
         End If
 
         If opt9.Checked = True Then
@@ -219,7 +219,7 @@ Partial Public Class priceform
             BringToFront()
             If CNT = 0 Then Exit Sub
 
-            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 9, 448, takeNum, givenum, taxtype, decnum, GroupNam)
+            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 9, partln, takeNum, givenum, taxtype, decnum, GroupNam)
         End If
 
         If opt10.Checked = True Then
@@ -384,7 +384,7 @@ Partial Public Class priceform
                 TwoDesPoints = 9 ' marker to only update buy prices
             End If
             Me.Cursor = Cursors.WaitCursor
-            LOADpartFile(FILENAME & ".Pbr", partarayENDI, 448)
+            LOADpartFile(FILENAME & ".Pbr", partarayENDI, partln)
 
             ' The current tax year's sales file is created if it is missing, before the list form
             ' opens on this parts file.
@@ -477,7 +477,7 @@ Partial Public Class priceform
                 ' newly picked stock file.
                 FILENAME = BCaseF(temp141, 0, 0)
                 Me.Cursor = Cursors.WaitCursor
-                LOADpartFile(FILENAME & ".Pbr", partarayENDI, 448)
+                LOADpartFile(FILENAME & ".Pbr", partarayENDI, partln)
                 CfileInfo = New System.IO.FileInfo(NetPath & FILENAME & taxyear & ".Pbs")
                 If CfileInfo.Exists = False Then
                     MsgBox("Starting new sales file", MsgBoxStyle.Information, Nothing)

@@ -70,13 +70,13 @@ Partial Public Class priceform
         If presetcopy = 6 Then delpart = MsgBox("After Copying Part Delete Part from Source File Only if no stock left" & vbCr & "YES to Delete." & vbCr & "NO to Keep.", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Delete Part after copy")
         presetsales = MsgBox("When copying Sales set to copy as below" & vbCr & "YES to overwrite to new Sales quantity." & vbCr & "NO to keep old Sales quantities.", MsgBoxStyle.Question + MsgBoxStyle.YesNo, " SET SALES ")
 
-        FileOpen(2, NetPath & FILENAME & ".Pbr", OpenMode.Random, , OpenShare.LockReadWrite, 448)
+        FileOpen(2, NetPath & FILENAME & ".Pbr", OpenMode.Random, , OpenShare.LockReadWrite, partln)
         ' The record count is the file length divided by the 448-byte record size, rounded to a
         ' whole number. For example, 44800 bytes gives 100 records.
-        partarayENDI = Format((LOF(2) / 448), "0")
+        partarayENDI = Format((LOF(2) / partln), "0")
         FileClose(2)
-        FileOpen(2, NetPath & TOFILENAME & ".Pbr", OpenMode.Random, , OpenShare.LockReadWrite, 448)
-        copyarayENDI = Format((LOF(2) / 448), "0")
+        FileOpen(2, NetPath & TOFILENAME & ".Pbr", OpenMode.Random, , OpenShare.LockReadWrite, partln)
+        copyarayENDI = Format((LOF(2) / partln), "0")
         FileClose(2)
 
         ' The array holds every target part plus every source part, so parts appended during the
@@ -84,7 +84,7 @@ Partial Public Class priceform
         ReDim partcopy0(partarayENDI + copyarayENDI + 10)
 
         Me.Cursor = Cursors.WaitCursor
-        LOADpartFile(TOFILENAME & ".Pbr", copyarayENDI, 448)
+        LOADpartFile(TOFILENAME & ".Pbr", copyarayENDI, partln)
         oneinfo = New System.IO.FileInfo(NetPath & TOFILENAME & taxyear & ".Pbs")
         If oneinfo.Exists = False Then
             MsgBox("Starting new sales file", MsgBoxStyle.Information)
@@ -100,7 +100,7 @@ Partial Public Class priceform
         If copyarayENDI > 1 Then Call ArraySort(partcopy0, 1, 1, copyarayENDI)
 
         Me.Cursor = Cursors.WaitCursor
-        LOADpartFile(FILENAME & ".Pbr", partarayENDI, 448)
+        LOADpartFile(FILENAME & ".Pbr", partarayENDI, partln)
         twoinfo = New System.IO.FileInfo(NetPath & FILENAME & taxyear & ".Pbs")
         If twoinfo.Exists = False Then
             MsgBox("Starting new sales file", MsgBoxStyle.Information)
@@ -166,20 +166,20 @@ Partial Public Class priceform
             FILENAME = BCaseF(Mid(FILENAME, 1, Len(FILENAME) - 4), 0, 0)
             FILENAME = BCaseF(FILENAME, 0, 0)
 
-            FileOpen(2, NetPath & FILENAME & ".Pbr", OpenMode.Random, , OpenShare.LockReadWrite, 448)
-            partarayENDI = Format((LOF(2) / 448), "0")
+            FileOpen(2, NetPath & FILENAME & ".Pbr", OpenMode.Random, , OpenShare.LockReadWrite, partln)
+            partarayENDI = Format((LOF(2) / partln), "0")
             FileClose(2)
             ' The target count is read again for each source, so parts appended from earlier
             ' source files are counted.
-            FileOpen(2, NetPath & TOFILENAME & ".Pbr", OpenMode.Random, , OpenShare.LockReadWrite, 448)
-            copyarayENDI = Format((LOF(2) / 448), "0")
+            FileOpen(2, NetPath & TOFILENAME & ".Pbr", OpenMode.Random, , OpenShare.LockReadWrite, partln)
+            copyarayENDI = Format((LOF(2) / partln), "0")
             FileClose(2)
 
             ' The array is resized for each source because the target has grown.
             ReDim partcopy0(partarayENDI + copyarayENDI + 10)
 
             Me.Cursor = Cursors.WaitCursor
-            LOADpartFile(TOFILENAME & ".Pbr", copyarayENDI, 448)
+            LOADpartFile(TOFILENAME & ".Pbr", copyarayENDI, partln)
             oneinfo = New System.IO.FileInfo(NetPath & TOFILENAME & taxyear & ".Pbs")
             If oneinfo.Exists = False Then
                 MsgBox("Starting new sales file", MsgBoxStyle.Information)
@@ -192,7 +192,7 @@ Partial Public Class priceform
             If copyarayENDI > 1 Then Call ArraySort(partcopy0, 1, 1, copyarayENDI)
 
             Me.Cursor = Cursors.WaitCursor
-            LOADpartFile(FILENAME & ".Pbr", partarayENDI, 448)
+            LOADpartFile(FILENAME & ".Pbr", partarayENDI, partln)
             parttemp0 = part0
             ' The source is sorted as well, so the scan for each part can resume from H instead of
             ' the start.
@@ -282,7 +282,7 @@ Partial Public Class priceform
             partrec0.Documents0 = partcopy0(recnum).Documents0
             partrec0.Build0 = partcopy0(recnum).Build0
             partcopy0(recnum) = partrec0
-            saveone(TOFILENAME & ".Pbr", 0, Val(partrec0.recordNum0), 1, 448)
+            saveone(TOFILENAME & ".Pbr", 0, Val(partrec0.recordNum0), 1, partln)
             If presetsales = 6 Then
                 ' Sales are carried over for three tax years: taxyear, taxyear - 1 and taxyear -
                 ' 2. Each load must stay directly before its save.
@@ -303,7 +303,7 @@ Partial Public Class priceform
             ' needed to read the source sales.
             loadnum = Val(partrec0.recordNum0)
             partrec0.recordNum0 = Format((copyarayENDI), "####0")
-            saveone(TOFILENAME & ".Pbr", 0, copyarayENDI, 1, 448)
+            saveone(TOFILENAME & ".Pbr", 0, copyarayENDI, 1, partln)
             If presetsales = 6 Then
                 loadone(FILENAME & taxyear & ".Pbs", 0, loadnum, 8, saleLn)
                 saveone(TOFILENAME & taxyear & ".Pbs", 0, copyarayENDI, 8, saleLn)

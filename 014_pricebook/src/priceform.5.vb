@@ -54,14 +54,14 @@ Partial Public Class priceform
             part = BCaseF(Mid(part, 1, Len(part) - 4), 0, 0)
             FILENAME = BCaseF(part, 0, 0)
 
-            FileOpen(2, NetPath & FILENAME & ".Pbr", OpenMode.Random, OpenAccess.Default, OpenShare.LockReadWrite, 448)
+            FileOpen(2, NetPath & FILENAME & ".Pbr", OpenMode.Random, OpenAccess.Default, OpenShare.LockReadWrite, partln)
             ' The record count is the file length over the 448-byte record length, so 44800 bytes
             ' give 100 records.
-            partarayENDI = Format(LOF(2) / 448, "0")
+            partarayENDI = Format(LOF(2) / partln, "0")
             FileClose(2)
 
-            FileOpen(2, NetPath & TOFILENAME & ".Pbr", OpenMode.Random, OpenAccess.Default, OpenShare.LockReadWrite, 448)
-            copyarayENDI = Format(LOF(2) / 448, "0")
+            FileOpen(2, NetPath & TOFILENAME & ".Pbr", OpenMode.Random, OpenAccess.Default, OpenShare.LockReadWrite, partln)
+            copyarayENDI = Format(LOF(2) / partln, "0")
             FileClose(2)
 
             ' The array is sized for both files plus spare, so copypart can append unmatched
@@ -70,7 +70,7 @@ Partial Public Class priceform
 
 
             Cursor = Cursors.WaitCursor
-            LOADpartFile(TOFILENAME & ".Pbr", copyarayENDI, 448)
+            LOADpartFile(TOFILENAME & ".Pbr", copyarayENDI, partln)
 
 
             ' A missing sales file for the target is created first so sales history can be written
@@ -105,7 +105,7 @@ Partial Public Class priceform
 
 
             Cursor = Cursors.WaitCursor
-            LOADpartFile(FILENAME & ".Pbr", partarayENDI, 448)
+            LOADpartFile(FILENAME & ".Pbr", partarayENDI, partln)
             'reload original data
             'reload the original data
             parttemp0 = part0
@@ -306,7 +306,7 @@ Partial Public Class priceform
         End If
         ' The merged record is written back at its own record number in the target file.
         partrec0 = partcopy0(recnum)
-        Call saveone(TOFILENAME & ".Pbr", 0, Val(partrec0.recordNum0), 1, 448)
+        Call saveone(TOFILENAME & ".Pbr", 0, Val(partrec0.recordNum0), 1, partln)
 
         ' Sales history is copied for the current tax year and the two before it, each file name
         ' built by subtracting from taxyear.

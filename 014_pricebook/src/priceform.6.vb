@@ -44,7 +44,7 @@ Partial Public Class priceform
             namefix = BCaseF(filename1) ' change into proper case
             FILENAME = BCaseF(namefix)
 
-            LOADpartTotal(FILENAME & ".Pbr", 1, partarayENDI, 448, taxyear)
+            LOADpartTotal(FILENAME & ".Pbr", 1, partarayENDI, partln, taxyear)
             J = J + 1
 
             fname(J) = FILENAME & ".Pbr"
@@ -95,7 +95,7 @@ Partial Public Class priceform
             namefix = BCaseF(filename1) ' change into proper case
         FILENAME = BCaseF(namefix)
 
-        LOADpartTotal(FILENAME & ".Pbr", 4, partarayENDI, 448, taxyear)
+        LOADpartTotal(FILENAME & ".Pbr", 4, partarayENDI, partln, taxyear)
         J = J + 1 : fname(J) = FILENAME & ".Pbr"
         cost(J) = salearay0(0).salemonth0(0).cost
         exsold(J) = salearay0(0).salemonth0(0).SoldEx
@@ -106,7 +106,7 @@ Partial Public Class priceform
         ' passed on as text. The two earlier tax years are found by taking 1 and 2 off
         ' Val(taxyear).
         partdat = Trim(Str((Val(taxyear)) - 1))
-        LOADpartTotal(FILENAME & ".Pbr", 4, partarayENDI, 448, partdat)
+        LOADpartTotal(FILENAME & ".Pbr", 4, partarayENDI, partln, partdat)
         cost2(J) = salearay0(1).salemonth0(0).cost
         exsold2(J) = salearay0(1).salemonth0(0).SoldEx
 
@@ -114,7 +114,7 @@ Partial Public Class priceform
         exsoldtot2 = exsoldtot2 + salearay0(1).salemonth0(0).SoldEx
 
         partdat = Trim(Str((Val(taxyear)) - 2))
-        LOADpartTotal(FILENAME & ".Pbr", 4, partarayENDI, 448, partdat)
+        LOADpartTotal(FILENAME & ".Pbr", 4, partarayENDI, partln, partdat)
         cost3(J) = salearay0(2).salemonth0(0).cost
         exsold3(J) = salearay0(2).salemonth0(0).SoldEx
 
@@ -156,11 +156,11 @@ Partial Public Class priceform
         namefix = BCaseF(filename1)         ' change into proper case
         FILENAME = BCaseF(namefix)
         ReDim salearay0(2)  '(TAXYEAR, (TAXYEAR - 1), (TAXYEAR - 2))
-        LOADpartTotal(FILENAME & ".Pbr", 4, partarayENDI, 448, taxyear)
+        LOADpartTotal(FILENAME & ".Pbr", 4, partarayENDI, partln, taxyear)
         partdat = Trim(Str((Val(taxyear)) - 1))  'load previous years
-        LOADpartTotal(FILENAME & ".Pbr", 4, partarayENDI, 448, partdat)
+        LOADpartTotal(FILENAME & ".Pbr", 4, partarayENDI, partln, partdat)
         partdat = Trim(Str((Val(taxyear)) - 2))
-        LOADpartTotal(FILENAME & ".Pbr", 4, partarayENDI, 448, partdat)
+        LOADpartTotal(FILENAME & ".Pbr", 4, partarayENDI, partln, partdat)
         Me.Enabled = True
         loadnote.Visible = False
         landPort = False     '  LANDSCAPE OR PORTRAIT
@@ -195,11 +195,11 @@ Partial Public Class priceform
       For H = 0 To 150
         ReDim salearay0(H).salemonth0(12)
       Next
-      LOADpartTotal(FILENAME & ".Pbr", 3, partarayENDI, 448, taxyear)
+      LOADpartTotal(FILENAME & ".Pbr", 3, partarayENDI, partln, taxyear)
         partdat = Trim(Str((Val(taxyear)) - 1))  'load previous years
-        LOADpartTotal(FILENAME & ".Pbr", 3, partarayENDI, 448, partdat)
+        LOADpartTotal(FILENAME & ".Pbr", 3, partarayENDI, partln, partdat)
         partdat = Trim(Str((Val(taxyear)) - 2))
-        LOADpartTotal(FILENAME & ".Pbr", 3, partarayENDI, 448, partdat)
+        LOADpartTotal(FILENAME & ".Pbr", 3, partarayENDI, partln, partdat)
 
         Me.Enabled = True
         loadnote.Visible = False

@@ -78,7 +78,7 @@ Partial Public Class priceform
                 ' Drops the last four characters of the list entry, so "shop.Pbr" becomes "shop".
                 fil = BCaseF(Mid(fil, 1, Len(fil) - 4), 0, 0)
                 FILENAME = BCaseF(fil, 0, 0)
-                LOADpartFile(FILENAME & ".Pbr", partarayENDI, 448)
+                LOADpartFile(FILENAME & ".Pbr", partarayENDI, partln)
                 parttemp0 = part0
                 If partarayENDI > 1 Then ArraySort(parttemp0, 1, 1, partarayENDI)
                 For J = 1 To partarayENDI
@@ -126,7 +126,7 @@ Partial Public Class priceform
             End If
             LoadPDAdata(filebox.Text, dataendi, 2, delm)
             FILENAME = BCaseF(fil, 0, 0)
-            LOADpartFile(FILENAME & ".Pbr", partarayENDI, 448)
+            LOADpartFile(FILENAME & ".Pbr", partarayENDI, partln)
             ReDim parttemp0(partarayENDI + 500)
             temparayENDI = 0
             For I = 1 To partarayENDI
@@ -150,7 +150,7 @@ Partial Public Class priceform
                 For k = 1 To temparayENDI
                     If stic1 = Trim(parttemp0(k).partnum0) Then
                         Partrecnum = Val(parttemp0(k).recordNum0)
-                        loadone(FILENAME & ".Pbr", 0, Partrecnum, 1, 448) 'get file partrec0
+                        loadone(FILENAME & ".Pbr", 0, Partrecnum, 1, partln) 'get file partrec0
                         ' The record is re-read by its record number. It is written only if it
                         ' still holds the same part number; otherwise the search goes on through
                         ' later entries.
@@ -171,7 +171,7 @@ Partial Public Class priceform
                             ' Both in-memory copies are updated so later rows see the new count.
                             part0(Partrecnum) = partrec0
                             parttemp0(k) = partrec0
-                            saveone(FILENAME & ".Pbr", 0, Partrecnum, 1, 448)
+                            saveone(FILENAME & ".Pbr", 0, Partrecnum, 1, partln)
                             tt = 1
                             ' Setting k to the end stops the scan after the first match.
                             k = temparayENDI

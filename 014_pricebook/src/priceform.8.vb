@@ -233,7 +233,7 @@ Partial Public Class priceform
         ' Code 12 here. The other three markup handlers differ only in 13, 14 and 15, so a change
         ' to the shared steps belongs in all four.
         rollBack = rollBkBox.Text.Trim
-        OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 12, 448, fromM, markup, ver, round, optgrp)
+        OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 12, partln, fromM, markup, ver, round, optgrp)
         Me.Cursor = Cursors.Default
 
     End Sub
@@ -275,7 +275,7 @@ Partial Public Class priceform
         End If
 
         rollBack = rollBkBox.Text.Trim
-        OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 13, 448, fromM, markup, ver, round, optgrp)
+        OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 13, partln, fromM, markup, ver, round, optgrp)
         Me.Cursor = Cursors.Default
 
     End Sub
@@ -317,7 +317,7 @@ Partial Public Class priceform
         End If
 
         rollBack = rollBkBox.Text.Trim
-        OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 14, 448, fromM, markup, ver, round, optgrp)
+        OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 14, partln, fromM, markup, ver, round, optgrp)
         Me.Cursor = Cursors.Default
 
     End Sub
@@ -358,7 +358,7 @@ Partial Public Class priceform
         End If
 
         rollBack = rollBkBox.Text.Trim
-        OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 15, 448, fromM, markup, ver, round, optgrp)
+        OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 15, partln, fromM, markup, ver, round, optgrp)
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -395,7 +395,7 @@ Partial Public Class priceform
         End If
 
         ' Markup, ver and round go as 0; only the group and fromM narrow a roll back.
-        OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 16, 448, fromM, 0, 0, 0, optgrp)
+        OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 16, partln, fromM, 0, 0, 0, optgrp)
         Me.Cursor = Cursors.Default
 
     End Sub
@@ -471,7 +471,7 @@ Partial Public Class priceform
                 optgrp = UCase(Trim(groupComboBox.Text))
             End If
 
-            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 11, 448, buyamount, 0, 0, round, optgrp)
+            OptimisepartFile(FILENAME & ".Pbr", partarayENDI, 11, partln, buyamount, 0, 0, round, optgrp)
         Else
             upBuyBox.Focus()
             Exit Sub

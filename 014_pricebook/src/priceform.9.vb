@@ -136,7 +136,7 @@ Partial Public Class priceform
         Dim temp As String = Trim(fileListBx1.Text)
         FILENAME = BCaseF(Mid(temp, 1, Len(temp) - 4), 0, 0)
         Me.Cursor = Cursors.WaitCursor
-        LOADpartFile(FILENAME & ".Pbr", partarayENDI, 448)
+        LOADpartFile(FILENAME & ".Pbr", partarayENDI, partln)
         If Not File.Exists(NetPath & FILENAME & taxyear & ".Pbs") Then
             resetsalesFile(FILENAME & ".Pbr", FILENAME & taxyear & ".Pbs", 0, 0, saleLn)
         End If
