@@ -116,7 +116,7 @@ Failoutfalse:
     ''' Writes record rcnum of NetPath + openname with the typ codes of loadone.
     ''' </summary>
     Public Sub saveone(ByVal openname As String, ByRef endi As Integer, ByRef rcnum As Integer, ByVal typ As Integer, ByVal ln As Integer)
-        Dim h As Integer
+        Dim cnt As Integer
         On Error GoTo openerror
         FileOpen(1, NetPath & openname, OpenMode.Random, , OpenShare.LockReadWrite, ln)
         endi = Format(LOF(1) / ln, "0")
@@ -130,7 +130,7 @@ Failoutfalse:
         FileClose(1)
         Exit Sub
 openerror:
-        If lockRetry(Err.Number, h, openname) Then Resume
+        If lockRetry(Err.Number, cnt, openname) Then Resume
         FileClose(1)
         MsgBox(openname & " Record could not be saved (saveone) " & Str(Err.Number) & " - " & Err.Description)
         endi = 0
