@@ -95,7 +95,7 @@ Public Class StockTests
     End Sub
 
     Private Sub Parts(ByVal name As String, ByVal ParamArray recs() As Partrec)
-        FileOpen(1, C & name & ".Pbr", OpenMode.Random, , , 448)
+        FileOpen(1, C & name & ".Pbr", OpenMode.Random, , , partln)
         For i As Integer = 0 To recs.Length - 1
             recs(i).recordNum0 = CStr(i + 1)
             FilePut(1, Spaced(recs(i)), i + 1)
@@ -119,12 +119,12 @@ Public Class StockTests
 
     Private Function Part(ByVal file As String, ByVal n As Integer) As Partrec
         Dim r As New Partrec
-        FileOpen(1, C & file & ".Pbr", OpenMode.Random, , , 448) : FileGet(1, r, n) : FileClose(1)
+        FileOpen(1, C & file & ".Pbr", OpenMode.Random, , , partln) : FileGet(1, r, n) : FileClose(1)
         Return r
     End Function
 
     Private Function Count(ByVal file As String) As Integer
-        Return CInt(New FileInfo(C & file & ".Pbr").Length / 448)
+        Return CInt(New FileInfo(C & file & ".Pbr").Length / partln)
     End Function
 
     Private Function Sold(ByVal file As String, ByVal n As Integer) As salerec
@@ -306,11 +306,11 @@ Public Class StockTests
     <Fact>
     Public Sub OptimiseChangesOnlyMatchingPartsOfTheGroup()
         NetPath = C : loaddate()
-        OptimisepartFile("HARDWARE.Pbr", 0, 2, 448, 102, 105, 0, 0, "TOOLS")
+        OptimisepartFile("HARDWARE.Pbr", 0, 2, partln, 102, 105, 0, 0, "TOOLS")
         Assert.Equal({"101", "105", "102"}, {1, 2, 3}.Select(Function(n) Trim(Part("HARDWARE", n).categoryNum0)))
-        OptimisepartFile("HARDWARE.Pbr", 0, 3, 448, -1, 7, 0, 0, " ")
+        OptimisepartFile("HARDWARE.Pbr", 0, 3, partln, -1, 7, 0, 0, " ")
         Assert.All({1, 2, 3}, Sub(n) Assert.Equal("7", Trim(Part("HARDWARE", n).SuppAct0)))
-        OptimisepartFile("HARDWARE.Pbr", 0, 1, 448, 10, 0, 7, 0, "PAINT")
+        OptimisepartFile("HARDWARE.Pbr", 0, 1, partln, 10, 0, 7, 0, "PAINT")
         Assert.Equal({"10", "10", "0"}, {1, 2, 3}.Select(Function(n) Trim(Part("HARDWARE", n).tax0)))
     End Sub
 
@@ -320,15 +320,15 @@ Public Class StockTests
     Public Sub OptimiseDeletesCompactTheSalesAndRelink()
         NetPath = C : loaddate()
         Dim endi As Integer
-        OptimisepartFile("HARDWARE.Pbr", endi, 5, 448, 0, 0, 0, 0, " ")
+        OptimisepartFile("HARDWARE.Pbr", endi, 5, partln, 0, 0, 0, 0, " ")
         Assert.Equal(2, endi)
         Assert.Equal("C300", Trim(Part("HARDWARE", 2).partnum0))
         Assert.Equal("2", Trim(Part("HARDWARE", 2).recordNum0))
         Assert.Equal("5", Trim(Sold("HARDWARE" & (ty - 2), 2).partcost0))
         Parts("LINKS", New Partrec With {.partnum0 = "X", .Stock0 = "0"}, New Partrec With {.partnum0 = "Y", .Stock0 = "1", .LinkPartNum0 = "Z", .LinkPartrecnum0 = "3"}, New Partrec With {.partnum0 = "Z", .Stock0 = "2"})
-        OptimisepartFile("LINKS.Pbr", endi, 6, 448, 0, 0, 0, 0, " ")
+        OptimisepartFile("LINKS.Pbr", endi, 6, partln, 0, 0, 0, 0, " ")
         Assert.Equal("2", Trim(Part("LINKS", 1).LinkPartrecnum0))
-        OptimisepartFile("HARDWARE.Pbr", endi, 4, 448, 0, 0, 0, 0, " ")
+        OptimisepartFile("HARDWARE.Pbr", endi, 4, partln, 0, 0, 0, 0, " ")
         Assert.Equal(2, endi)
     End Sub
 
@@ -338,19 +338,19 @@ Public Class StockTests
     Public Sub OptimisePricesAndRollBack()
         NetPath = C : loaddate()
         rollBack = "77"
-        OptimisepartFile("HARDWARE.Pbr", 0, 15, 448, -10000, 50, 1, 6, "TOOLS")
+        OptimisepartFile("HARDWARE.Pbr", 0, 15, partln, -10000, 50, 1, 6, "TOOLS")
         Assert.Equal("16.50", Trim(Part("HARDWARE", 1).Retail0))
         Assert.Equal("8.8", Trim(Part("HARDWARE", 3).Retail0))
-        OptimisepartFile("HARDWARE.Pbr", 0, 16, 448, 0, 0, 0, 0, " ")
+        OptimisepartFile("HARDWARE.Pbr", 0, 16, partln, 0, 0, 0, 0, " ")
         Assert.Equal("22", Trim(Part("HARDWARE", 1).Retail0))
-        OptimisepartFile("HARDWARE.Pbr", 0, 13, 448, 30, 100, 0, 8, " ")
+        OptimisepartFile("HARDWARE.Pbr", 0, 13, partln, 30, 100, 0, 8, " ")
         Assert.Equal("22.00", Trim(Part("HARDWARE", 1).Bulk0))
-        OptimisepartFile("HARDWARE.Pbr", 0, 11, 448, 10, 0, 0, 6, "TOOLS")
+        OptimisepartFile("HARDWARE.Pbr", 0, 11, partln, 10, 0, 0, 6, "TOOLS")
         Assert.Equal("11.00", Format(Val(Part("HARDWARE", 1).cost0), "0.00"))
         Assert.Equal("24.20", Trim(Part("HARDWARE", 1).Retail0))
-        OptimisepartFile("HARDWARE.Pbr", 0, 11, 448, 10, 0, 0, 9, "TOOLS")
+        OptimisepartFile("HARDWARE.Pbr", 0, 11, partln, 10, 0, 0, 9, "TOOLS")
         Assert.Equal("24.20", Trim(Part("HARDWARE", 1).Retail0))
-        OptimisepartFile("HARDWARE.Pbr", 0, 7, 448, 77, 0, 0, 0, " ")
+        OptimisepartFile("HARDWARE.Pbr", 0, 7, partln, 77, 0, 0, 0, " ")
         Assert.Equal("22", Trim(Part("HARDWARE", 1).Retail0))
     End Sub
 
@@ -377,12 +377,12 @@ Public Class StockTests
     <Fact>
     Public Sub OptimiseTaxTypeAndStockReset()
         NetPath = C : loaddate()
-        OptimisepartFile("HARDWARE.Pbr", 0, 8, 448, 0, 0, 1, 0, " ")
+        OptimisepartFile("HARDWARE.Pbr", 0, 8, partln, 0, 0, 1, 0, " ")
         Assert.Equal("1", Part("HARDWARE", 2).TaxBeforMarkup0)
         Assert.Equal("44", Trim(Part("HARDWARE", 2).Retail0))
-        OptimisepartFile("HARDWARE.Pbr", 0, 9, 448, 0, 0, 6, 0, " ")
+        OptimisepartFile("HARDWARE.Pbr", 0, 9, partln, 0, 0, 6, 0, " ")
         Assert.Equal({"0", "5"}, {Trim(Part("HARDWARE", 1).Stock0), Trim(Part("HARDWARE", 1).oldStock0)})
-        OptimisepartFile("HARDWARE.Pbr", 0, 9, 448, 0, 0, 7, 0, " ")
+        OptimisepartFile("HARDWARE.Pbr", 0, 9, partln, 0, 0, 7, 0, " ")
         Assert.Equal("5", Trim(Part("HARDWARE", 1).oldStock0))
     End Sub
 
@@ -392,21 +392,21 @@ Public Class StockTests
         Dim endi As Integer
         Parts("HELD", New Partrec With {.partnum0 = "P", .cost0 = "2", .Retail0 = "3", .wholeSale0 = "2.5", .Stock0 = "4", .NormHeld0 = "1"}, New Partrec With {.partnum0 = "Q", .cost0 = "1", .Retail0 = "2", .Stock0 = "10", .NormHeld0 = "0"})
         stockall = 0
-        LOADpartTotal("HELD.Pbr", 1, endi, 448, taxyear)
+        LOADpartTotal("HELD.Pbr", 1, endi, partln, taxyear)
         Assert.Equal({8D, 2D, 10D, 12D}, {subtot, negtot, wtot, Gtot})
         stockall = 6
-        LOADpartTotal("HELD.Pbr", 1, endi, 448, taxyear)
+        LOADpartTotal("HELD.Pbr", 1, endi, partln, taxyear)
         Assert.Equal(18D, subtot)
         ReDim salearay0(2)
-        LOADpartTotal("HARDWARE.Pbr", 4, endi, 448, CStr(ty - 1))
+        LOADpartTotal("HARDWARE.Pbr", 4, endi, partln, CStr(ty - 1))
         Assert.Equal(55D, salearay0(1).salemonth0(0).cost)
         Assert.Equal(109D, salearay0(1).salemonth0(1).SoldEx)
         ReDim salearay0(150)
         For k As Integer = 0 To 150
             ReDim salearay0(k).salemonth0(12)
         Next
-        LOADpartTotal("HARDWARE.Pbr", 3, endi, 448, taxyear)
-        LOADpartTotal("HARDWARE.Pbr", 3, endi, 448, CStr(ty - 1))
+        LOADpartTotal("HARDWARE.Pbr", 3, endi, partln, taxyear)
+        LOADpartTotal("HARDWARE.Pbr", 3, endi, partln, CStr(ty - 1))
         Assert.Equal(60D, salearay0(101).salemonth0(0).cost)
         Assert.Equal(50D, salearay0(102).salemonth0(0).cost)
     End Sub
