@@ -244,7 +244,7 @@ Public Class addForm
         If DiaryModule.AddChangeMode = 1 Then
             ' Changes are dropped. The calendar and selection are restored from diaryArray0, not
             ' from diaryRec0, which DatePicker_ValueChanged may have altered.
-            saveone("DiaryRec" & Usernum.ToString & ".Dy4", 0, CInt(Val(diaryRec0.Recnum0)), 1, dyln)
+            saveone("DiaryRec" & Usernum.ToString & ".Dy4", 0, CInt(Val(diaryRec0.Recnum0)), LenOf.dy, dyln)
             Dim D1 As Date = New Date(CInt(Val(diaryArray0(CInt(Val(diaryRec0.Recnum0))).year0)), CInt(Val(diaryArray0(CInt(Val(diaryRec0.Recnum0))).month0)), CInt(Val(diaryArray0(CInt(Val(diaryRec0.Recnum0))).day0)))
             mainWindow.Calendar.SetDate(D1)
             SelDay = D1.Day

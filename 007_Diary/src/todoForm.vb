@@ -705,7 +705,7 @@ Lerror:
             ' to the slot after the main window's day view has been rebuilt.
             diaryRec0 = diaryfound0(todoListIndex)
             CleanDiaryRec(diaryArray0(arrayrecnum))
-            saveone("DiaryRec" & Usernum.ToString & ".Dy4", 0, arrayrecnum, 1, dyln)
+            saveone("DiaryRec" & Usernum.ToString & ".Dy4", 0, arrayrecnum, LenOf.dy, dyln)
             StopRelist = 1
             mainWindow.DayOpt_Click(Nothing, Nothing)
             StopRelist = 0
