@@ -26,10 +26,9 @@ Partial Public Class custForm
         Dim user As String = Trim(Mid(mainWindow.salesCombo.Text, 6))
         Select Case DiaryModule.doctype
             Case 4
-                Dim list As ListView = mainWindow.diarylist
                 diaryTitle = "Diary " & user & "   " & Format(mainWindow.Calendar.SelectionStart, "dd-MM-yyyy")
                 If mainWindow.Calendar.SelectionEnd.Date <> mainWindow.Calendar.SelectionStart.Date Then diaryTitle &= " to " & Format(mainWindow.Calendar.SelectionEnd, "dd-MM-yyyy")
-                diaryListRows(list, listEndi)
+                diaryListRows(mainWindow.diarylist, listEndi)
             Case 5
                 diaryTitle = "Appointment " & user
                 diaryRecordRows(listArray0(dyListIndex))
