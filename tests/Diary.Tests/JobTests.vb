@@ -202,7 +202,7 @@ Public Class JobTests
                    Assert.True(t.PointToClient(t.contactListBut.PointToScreen(New System.Drawing.Point(t.contactListBut.Width, 0))).X <= t.ClientSize.Width)
                    Assert.Equal(2, DyFoundEndi)
                    Invoke(t, "ToDoList_ColumnClick", t.ToDoList, New ColumnClickEventArgs(2))
-                   Assert.Equal("Priority", Trim(t.ToDoList.Columns(0).Text))      ' slip 3: the marker came off column 0
+                   Assert.Equal("Priority", Trim(t.ToDoList.Columns(0).Text))      ' the marker came off column 0
                    Assert.Equal("*Name", Replace(t.ToDoList.Columns(2).Text, " ", ""))
                    Assert.Equal("Acme Supplies", Trim(diaryfound0(1).name0))
                    Pick(t.ToDoList, 0)

@@ -1,6 +1,6 @@
 Imports Diary.My
 
-''' <summary>The record layouts, the day grid, the free-record finders, sort keys, checks and slips.</summary>
+''' <summary>The record layouts, the day grid, the free-record finders, sort keys, checks and mends.</summary>
 Public Class RuleTests
     Public Sub New()
         UI.Run(AddressOf Data.Make)
@@ -76,15 +76,15 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub SlipsMendedUtilSavedWeekLabelAndToDoDate()
+    Public Sub TrialSerialGoesToUtilWeekLabelShowsDayNumbersAndToDoDateIsKept()
         UI.Run(Sub()
                    Dim w As mainWindow = Data.Start()
                    loadNoPath("Util.fil", 0, 1, 2, utln)
-                   Assert.Equal("Trial", Trim(Utilfile0.serialNum0))        ' slip 1
-                   Assert.Matches("^All Week \d+/\d+$", w.WeekOpt.Text)       ' slip 2
+                   Assert.Equal("Trial", Trim(Utilfile0.serialNum0))        ' written to Util.fil, not AllSetup.fil
+                   Assert.Matches("^All Week \d+/\d+$", w.WeekOpt.Text)       ' both day numbers, no "&d"
                    Pick(w.diarylist, Row("09:00"))
                    w.changebut.PerformClick()
-                   Assert.Equal(Today, MyProject.Forms.addForm.DatePickerToDo.Value.Date)   ' slip 5
+                   Assert.Equal(Today, MyProject.Forms.addForm.DatePickerToDo.Value.Date)   ' the record's do-by date
                End Sub)
     End Sub
 
