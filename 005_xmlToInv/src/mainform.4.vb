@@ -156,16 +156,6 @@ Partial Public Class mainform
                     printCond = 0
                 End If
             End If
-            ' Once the last line has been printed, the page is also broken when the terms box
-            ' would not fit. It needs about 148 units above bottom.
-            If invModule.viewtype <> 2 Then
-                If printCond = 1 AndAlso topdown > bottom - 148 AndAlso invModule.J >= CInt(Val(invModule.IvTopRec0.PageLen0)) Then
-                    Str = "Page" + Conversion.Str(invModule.pageNum)
-                    Printing.PrintText(e, Str, 765, 185, False)
-                    bottom = 0
-                    Return
-                End If
-            End If
             ' A page break happens only when lines are still left. If the last line runs past
             ' bottom, the page ends normally.
             If topdown > bottom AndAlso invModule.J < CInt(Val(invModule.IvTopRec0.PageLen0)) Then
@@ -176,12 +166,15 @@ Partial Public Class mainform
                 Return
             End If
         End While
-        If invModule.viewtype <> 2 AndAlso printCond = 1 AndAlso topdown > bottom - 148 AndAlso invModule.J >= CInt(Val(invModule.IvTopRec0.PageLen0)) Then
-            Printing.PFontSize = 10
-            Str = "Page" + Conversion.Str(invModule.pageNum)
-            Printing.PrintText(e, Str, 765, 185, False)
-            bottom = 0
-            Return
+        ' Once the last line has been printed, the page is also broken when the terms box
+        ' would not fit. It needs about 148 units above bottom.
+        If invModule.viewtype <> 2 Then
+            If printCond = 1 AndAlso topdown > bottom - 148 AndAlso invModule.J >= CInt(Val(invModule.IvTopRec0.PageLen0)) Then
+                Str = "Page" + Conversion.Str(invModule.pageNum)
+                Printing.PrintText(e, Str, 765, 185, False)
+                bottom = 0
+                Return
+            End If
         End If
         ' The page number is printed only from page 2 onward.
         If invModule.pageNum > 1 Then

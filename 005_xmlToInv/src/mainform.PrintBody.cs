@@ -206,18 +206,6 @@ namespace xmlToInv
 						printCond = 0;
 					}
 				}
-				// Once the last line has been printed, the page is also broken when the terms box
-				// would not fit. It needs about 148 units above bottom.
-				if (invModule.viewtype != 2)
-				{
-					if (checked(printCond == 1 && topdown > bottom - 148 && invModule.J >= (int)Math.Round(Conversion.Val(invModule.IvTopRec0.PageLen0))))
-					{
-						Str = "Page" + Conversion.Str(invModule.pageNum);
-						Printing.PrintText(ref e, ref Str, 765, 185, Reprint: false);
-						bottom = 0;
-						return;
-					}
-				}
 				// A page break happens only when lines are still left. If the last line runs past
 				// bottom, the page ends normally.
 				if (topdown > bottom && invModule.J < checked((int)Math.Round(Conversion.Val(invModule.IvTopRec0.PageLen0))))
@@ -229,13 +217,17 @@ namespace xmlToInv
 					return;
 				}
 			}
-			if (invModule.viewtype != 2 && printCond == 1 && topdown > checked(bottom - 148) && invModule.J >= checked((int)Math.Round(Conversion.Val(invModule.IvTopRec0.PageLen0))))
+			// Once the last line has been printed, the page is also broken when the terms box
+			// would not fit. It needs about 148 units above bottom.
+			if (invModule.viewtype != 2)
 			{
-				Printing.PFontSize = 10;
-				Str = "Page" + Conversion.Str(invModule.pageNum);
-				Printing.PrintText(ref e, ref Str, 765, 185, Reprint: false);
-				bottom = 0;
-				return;
+				if (checked(printCond == 1 && topdown > bottom - 148 && invModule.J >= (int)Math.Round(Conversion.Val(invModule.IvTopRec0.PageLen0))))
+				{
+					Str = "Page" + Conversion.Str(invModule.pageNum);
+					Printing.PrintText(ref e, ref Str, 765, 185, Reprint: false);
+					bottom = 0;
+					return;
+				}
 			}
 			// The page number is printed only from page 2 onward.
 			if (invModule.pageNum > 1)

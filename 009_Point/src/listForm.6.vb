@@ -313,22 +313,6 @@ Partial Public Class listForm
                     End If
                 End If
 
-                If doctype <> 2 Then
-                    ' The conditions box spans bottom-150 to bottom+30. If the last line ends
-                    ' below bottom-148, the page is ended so the box gets a page of its own.
-                    If printCond = 1 And V > bottom - 148 And J >= CInt(Val(IvTopRec0.PageLen0)) Then
-                        Out = "Page" & Str(pageNum)
-
-                        Printing.PrintText(e, Out, 15, 205)
-
-                        ' A bottom of 0 marks that the list stopped before its last line.
-                        bottom = 0
-                        Exit Sub
-
-
-                    End If
-                End If
-
                 ' A page break happens only while lines remain. The last line may run past bottom.
                 If V > bottom And J < CInt(Val(IvTopRec0.PageLen0)) Then
                     Printing.PFontSize = 11
@@ -342,11 +326,20 @@ Partial Public Class listForm
             End If
 
         Loop
-        If printCond = 1 And doctype <> 2 And V > bottom - 148 And J >= CInt(Val(IvTopRec0.PageLen0)) Then
-            Out = "Page" & Str(pageNum)
-            Printing.PrintText(e, Out, 15, 205)
-            bottom = 0
-            Exit Sub
+        If doctype <> 2 Then
+            ' The conditions box spans bottom-150 to bottom+30. If the last line ends
+            ' below bottom-148, the page is ended so the box gets a page of its own.
+            If printCond = 1 And V > bottom - 148 And J >= CInt(Val(IvTopRec0.PageLen0)) Then
+                Out = "Page" & Str(pageNum)
+
+                Printing.PrintText(e, Out, 15, 205)
+
+                ' A bottom of 0 asks for another page, which holds the box.
+                bottom = 0
+                Exit Sub
+
+
+            End If
         End If
         ' Page numbers appear only once a second page exists.
         If pageNum > 1 Then
