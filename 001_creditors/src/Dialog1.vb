@@ -164,7 +164,7 @@ Public Class Dialog1
     Private Sub userBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles userBox.KeyDown
 
         If e.KeyData = Keys.Enter Or e.KeyCode = Keys.OemMinus Or e.KeyCode = Keys.Subtract Then
-            salesCombo.SelectedIndex = Val(userBox.Text) - 1
+            If Val(userBox.Text) <= salesCombo.Items.Count Then salesCombo.SelectedIndex = Val(userBox.Text) - 1
             e.SuppressKeyPress = True
             staffOKBut_Click(Nothing, Nothing)
 
@@ -173,7 +173,7 @@ Public Class Dialog1
     End Sub
 
     Private Sub userBox_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles userBox.Leave
-        If Val(userBox.Text) < 1 Or Val(userBox.Text) > 99 Then
+        If Val(userBox.Text) < 1 Or Val(userBox.Text) > salesCombo.Items.Count Then
             Exit Sub
         End If
         salesCombo.SelectedIndex = Val(userBox.Text) - 1
