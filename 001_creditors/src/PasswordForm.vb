@@ -85,7 +85,7 @@ Public Class PasswordForm
 
         PasswordBox.Select()
 
-        'alternate pin = (month + year) * 3/2 for temporary access
+        'date value = (month + year) * 3/2
         Dim pin1 As Integer = 0
         pin1 = (Now.Month + Now.Year) * 3 / 2
 
@@ -98,7 +98,7 @@ Public Class PasswordForm
             pinx = "-6076"
         End If
 
-        If pinx = pin Or pinx = Trim(Str(pin1)) Or pinx = "-6076" Or pinx = Trim(pinSetup0.pinMaster0) Then
+        If pinx = pin Or (Trim(pinSetup0.pinMaster0) <> "" And pinx = Trim(pinSetup0.pinMaster0)) Then
             Me.Hide()
         Else
             password = 0 ' set password to no access
