@@ -78,6 +78,7 @@ Partial Public Class catform
         listindex = catlist.FocusedItem.Index
         If catlist.Items(listindex).Selected = False Then
             MsgBox("Category is not selected or More than one was selected", MsgBoxStyle.Exclamation)
+            Exit Sub
         End If
 		changePanel.Visible = True
 		changePanel.Enabled = True
@@ -192,10 +193,10 @@ Partial Public Class catform
             For I = 1 To 150
                 cat0(I).tag0 = "0"
             Next I
-            ' A tag is set through the number shown in the row, not the row index, because sorting
-            ' changes which record a row shows.
+            ' A tag is set through the row index and the list offset, the same slot the row reads,
+            ' because sorting changes which record a slot holds.
             For Each I In catlist.SelectedIndices
-                cat0(Val(catlist.Items(I).Text)).tag0 = "1"
+                cat0(I + catlisttype + 1).tag0 = "1"
             Next I
         End If
         catlist.Focus()
@@ -381,7 +382,7 @@ Partial Public Class catform
 			End If
 		End If
 		If basck1.Checked = True Then
-			basck7.Enabled = True
+			basck7.Enabled = False
 			basck7.Checked = False
 		Else
 			basck7.Enabled = True
@@ -390,8 +391,8 @@ Partial Public Class catform
 	Private Sub basck7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles basck7.Click
 		If basck7.Checked = False Then
 			basck1.Enabled = True
-			basck2.Enabled = True
-			basck3.Enabled = True
+			If catnum < 101 Then basck2.Enabled = True
+			If catnum < 101 Then basck3.Enabled = True
 			basck4.Enabled = True
 			basck5.Enabled = True
 			If catnum > 100 Then basck6.Enabled = True
