@@ -19,10 +19,14 @@ Partial Public Class catform
         fn = "pinSetup" & computer & ".fil"
         saveone(fn, 0, 1, 26, pinsetupln)
 
-        ' Write the same record to the shared file as well, so both files hold the same sort
+        ' Set the same sort flag in the shared file as well, so both files hold the same sort
         ' choice.
         fn = "pinSetup.fil"
+        loadone(fn, 0, 1, 26, pinsetupln)
+        If catsortCk.Checked Then pinSetup0.catsort0 = "1" Else pinSetup0.catsort0 = "0"
         saveone(fn, 0, 1, 26, pinsetupln)
+        fn = "pinSetup" & computer & ".fil"
+        loadone(fn, 0, 1, 26, pinsetupln)
     End Sub
 
     Private Sub PTopBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PTopBut.Click
