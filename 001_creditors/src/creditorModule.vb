@@ -1121,6 +1121,7 @@ Module creditorModule
         panelRect.Height -= 1
         panelRect.Width -= 1
         e.Graphics.DrawRectangle(myPen, panelRect)
+        myPen.Dispose()
     End Sub
     ''' <summary>
     ''' Sends keystr to list, waits half a second, then repeats it until another handler sets
@@ -1136,7 +1137,7 @@ Module creditorModule
         sw.Start()
         Do While sw.Elapsed.Milliseconds < 500
             Application.DoEvents()
-            If keyrept = 0 Then Exit Sub
+            If keyrept = 0 Then Exit Do
         Loop
         sw.Reset()
         Application.DoEvents()
@@ -1190,7 +1191,8 @@ Module creditorModule
         modem.WriteLine("ATH" & vbCrLf)
         'Release the serial port
 Sum:
-        modem.Close()
+        If Err.Number <> 0 Then MsgBox("Phone Dialing could not use " & Portnum & Chr(13) & Err.Description, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Phone Dialing")
+        If Not modem Is Nothing Then modem.Close()
 
     End Sub
     ''' <summary>
