@@ -281,7 +281,7 @@ err_Renamed:
             While J <= custtempendi
                 PrintListLine(e, T, J)
                 J = J + 1
-                If T > 1050 Then
+                If T > 1050 And J <= custtempendi Then
                     pageNum = pageNum + 1
                     GoTo exit2
 
