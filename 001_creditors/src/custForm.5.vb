@@ -67,7 +67,6 @@ Partial Public Class custForm
                 custlist.Columns.Item(csort).Text = Mid(custlist.Columns.Item(csort).Text, 2, Len(custlist.Columns.Item(csort).Text) - 1)
                 csort = 1
                 custlist.Columns.Item(csort).Text = "*" + custlist.Columns.Item(csort).Text
-                custlistindex = custlist.FocusedItem.Index
                 If custlist.Items.Count < 1 Then
                     Beep()
                     Exit Sub
@@ -228,7 +227,9 @@ Partial Public Class custForm
 
     Public Sub finddatasub()
         Dim lastnum As Integer
+        Dim firstnum As Integer
         If subfind = 0 Then
+            firstnum = 2
             lastnum = custendi
             ' Array assignment shares the array rather than copying it. With subfind = 1 the
             ' filter reads and writes the same array, which works because the write index
@@ -236,6 +237,7 @@ Partial Public Class custForm
             ReDim findaray0(lastnum)
             findaray0 = custaray0
         Else
+            firstnum = 1
             lastnum = custtempendi
             ReDim findaray0(lastnum)
             findaray0 = custtemparay0
@@ -245,7 +247,7 @@ Partial Public Class custForm
             toplabel.Text = "SELECT SUPPLIER "
             exitbut.Text = "E&xit"
             exitbut.BackColor = Color.Transparent
-            For I = 2 To lastnum
+            For I = firstnum To lastnum
                 ' Deactivated suppliers are hidden only while DeactivateCK is checked. Only
                 ' records with rate0 = "C" are ever listed.
                 If Val(findaray0(I).deActive0) = 0 Or DeactivateCK.Checked = False Then
@@ -261,7 +263,7 @@ Partial Public Class custForm
             toplabel.Text = "FIND MODE"
             exitbut.Text = "E&xit Find"
             exitbut.BackColor = Color.Coral
-            For I = 2 To lastnum
+            For I = firstnum To lastnum
                 If Val(findaray0(I).deActive0) = 0 Or DeactivateCK.Checked = False Then
                     ' A blank name gives an empty first letter, and InStr of an empty string
                     ' returns 1, so blank names pass this letter test whenever FindLett is not
@@ -281,7 +283,7 @@ Partial Public Class custForm
             toplabel.Text = "FIND MODE"
             exitbut.Text = "E&xit Find"
             exitbut.BackColor = Color.OrangeRed
-            For I = 2 To lastnum
+            For I = firstnum To lastnum
                 If Val(findaray0(I).deActive0) = 0 Or DeactivateCK.Checked = False Then
                     If Trim(findaray0(I).name0) <> "" And findaray0(I).rate0 = "C" Then
                         If InStr(UCase(GetDataStringf(I)), FindText) > 0 Then
@@ -298,7 +300,7 @@ Partial Public Class custForm
             toplabel.Text = "FIND MODE"
             exitbut.Text = "E&xit Find"
             exitbut.BackColor = Color.Coral
-            For I = 2 To lastnum
+            For I = firstnum To lastnum
                 If Val(findaray0(I).deActive0) = 0 Or DeactivateCK.Checked = False Then
                     If InStr(FindLett, UCase(Mid(findaray0(I).name0, 1, 1))) > 0 And findaray0(I).rate0 = "C" Then
                         custtempendi = custtempendi + 1
