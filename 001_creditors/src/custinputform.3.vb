@@ -1,14 +1,18 @@
 Partial Public Class custInputForm
     Inherits System.Windows.Forms.Form
 
+    Private custSaved As Boolean
+
     Private Sub okbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles okbut.Click
         Dim ans As Integer
+        custSaved = False
         ' A blank name is treated as cancel, so the user gets the delete or abort prompt instead
         ' of a save.
         If Trim(namebox.Text) = "" Then
             exitbut_Click(sender, e)
             Exit Sub
         End If
+        Dim custrecOld = custrec0
         custrec0.name0 = BCaseF(Trim(namebox.Text))
         If mailOpt2.Checked = True Then
             custrec0.add2Tag0 = "1"
@@ -31,12 +35,15 @@ Partial Public Class custInputForm
             End If
         End If
 
-        ' If checkcust leaves ans at 0, the save stops here and nothing is written, though
-        ' custrec0 already holds the name, tags and link set above.
+        ' If checkcust leaves ans at 0, the save stops here and nothing is written, and
+        ' custrec0 is put back as it was before the name, tags and link were set above.
         ans = 0
         If optContr.Checked = True Then
             checkcust(ans)
-            If ans = 0 Then Exit Sub
+            If ans = 0 Then
+                custrec0 = custrecOld
+                Exit Sub
+            End If
         End If
 
         custrec0.contact0 = BCaseF(Trim(Contactbox.Text)) & " "
@@ -134,6 +141,7 @@ Partial Public Class custInputForm
         saveone("SNameNote.bw1", 0, custrecnum, 12, 2000)
         saveone("SNamebank.bw1", 0, custrecnum, 14, 128) 'banking
         saveone("SNamecont.bw1", 0, custrecnum, 13, 750)
+        custSaved = True
 
         custForm.RecentListAadd()
         ' Only the OK button closes the form; Print and Doc reuse this save and stay open, and
@@ -423,6 +431,7 @@ Partial Public Class custInputForm
     Private Sub Emailbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Emailbut.Click
         ' Save and close before starting the email so the list form is enabled again.
         okbut_Click(sender, e)
+        If Not custSaved Then Exit Sub
         exitsub()
         custForm.EmailCust()
     End Sub
