@@ -268,9 +268,10 @@ Partial Public Class inputform
                 okbut.Visible = True
             End If
 
-            ' catnum is replaced by the record's category, but the tax and personal labels above
-            ' were set from the earlier catnum.
+            ' catnum is replaced by the record's category, so the personal label is set again
+            ' from it.
             catnum = Val(temprec0.cat0)
+            personlabel.Text = " Personal percentage = " & cat0(catnum).catper0
             catnamelabel.Text = Trim(cat0(catnum).catnam0) & " / " & Trim(cat0(catnum).Field10) & " / " & Trim(cat0(catnum).Field20) & " / " & Trim(cat0(catnum).Field30) & " / " & Trim(cat0(catnum).Field40)
             catnumlabel.Text = Str(catnum)
             loadbanklist()
@@ -389,6 +390,7 @@ Partial Public Class inputform
             PartPayLabel.Text = "NOTE: Change amount to part pay bill."
 
             catnum = Val(temprec0.cat0)
+            personlabel.Text = " Personal percentage = " & cat0(catnum).catper0
             catnamelabel.Text = Trim(cat0(catnum).catnam0) & " / " & Trim(cat0(catnum).Field10) & " / " & Trim(cat0(catnum).Field20) & " / " & Trim(cat0(catnum).Field30) & " / " & Trim(cat0(catnum).Field40)
             catnumlabel.Text = Str(catnum)
             amtbox.Focus()
@@ -447,11 +449,9 @@ Partial Public Class inputform
                 loadone("SNamebank.bw1", 0, custrecnum, 14, 128)
                 bsbnameBox.Text = Trim(custbank0.CustBankActName0)
                 bsbNoBox.Text = Trim(Mid(custbank0.BsbAcct0, 1, 7))
-                ' Unlike the other modes, this keeps everything after the 7-character BSB, not at
-                ' most 9 characters. Padding with 9 spaces keeps Substring(7) from throwing on a
-                ' short value. For example, "1234567ABCDEFGHI" gives "ABCDEFGHI" followed by the
-                ' padding, untrimmed.
-                acctBox.Text = (Trim(custbank0.BsbAcct0) & Space(9)).Substring(7)
+                ' As in the other modes, the account is at most 9 characters after the 7-character
+                ' BSB, trimmed.
+                acctBox.Text = Trim(Mid(custbank0.BsbAcct0, 8, 9))
                 If payendi > 1 Then
                     ' Pay-several writes the reference into rec0(recnum), not temprec0. It
                     ' overwrites any reference already there, where change mode fills one only
