@@ -134,7 +134,7 @@ Label18.MouseEnter, Label19.MouseEnter, Label20.MouseEnter
             Exit Sub
         End If
         If e.KeyData = Keys.Enter Then
-            If mainpanel.Enabled = True Then
+            If mainpanel.Enabled = True AndAlso banklist.FocusedItem IsNot Nothing Then
                 ' The first two characters of a list item are its bank number.
                 bankbox.Text = Mid(banklist.FocusedItem.Text, 1, 2)
                 bankbox.Focus()
