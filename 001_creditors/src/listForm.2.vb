@@ -379,9 +379,11 @@ Partial Public Class listForm
         ' The export always sorts on column 3 and reloads the full list first.
         sort = 3
         Listall.Columns(sort).Text = "*" + Listall.Columns(sort).Text
-        listallindex = Listall.FocusedItem.Index
-        listallnum = listallindex + 1
-        recnum = Val(temp0(listallnum).recnum0)
+        If Listall.FocusedItem IsNot Nothing Then
+            listallindex = Listall.FocusedItem.Index
+            listallnum = listallindex + 1
+            recnum = Val(temp0(listallnum).recnum0)
+        End If
         allbut_Click(sender, e)
         If Listall.Items.Count = 0 Then
             MsgBox("No Items In List ")
