@@ -125,7 +125,7 @@ Partial Public Class listForm
         If J = 0 Then J = 2
         Do While J <= payendi
             ' ~------------  print info per page -------
-            On Error Resume Next
+            On Error GoTo L1
             Rub = Trim(rec0(paynum(J)).day0) _
                 + "-" + Trim(rec0(paynum(J)).mon0) _
                 + "-" + Mid(rec0(paynum(J)).year0, 3, 2)
