@@ -1075,7 +1075,7 @@ Rep_Error:
         ' The padding assumes reportyear is 4 characters: 17 + 11 + 1 + 4 + 4 + 13 = 50, plus 654
         ' spaces = 704.
         ident0str = ident0str & "P" & 3106 & reportyear & "PCMFPAIVV01.0"
-        ascClean(ident0str)
+        ident0str = ascClean(ident0str)
         ident0str = ident0str & Space(654)
 
         ' A wrong length only shows a message; the record is still added.
@@ -1093,7 +1093,7 @@ Rep_Error:
         ident0str = ident0str & Space(16)
 
 
-        ascClean(ident0str)
+        ident0str = ascClean(ident0str)
         ' 17 + 200 + 38 + 15 + 15 + 16 = 301, plus 403 = 704.
         ident0str = ident0str & Space(403)
         If Len(ident0str) <> 704 Then MsgBox(Len(ident0str) & "..." & ident0str, MsgBoxStyle.Critical, "ERROR IN FILE LENGTH - IDENTREGISTER2 label record")
@@ -1122,7 +1122,7 @@ Rep_Error:
         ident0str = ident0str & "0000"
         ident0str = ident0str & Space(20)
         ident0str = ident0str & (Trim(pinSetup0.EmailAdd0) & Space(76)).Substring(0, 76)
-        ascClean(ident0str)
+        ident0str = ascClean(ident0str)
         ' The fields so far total 353 characters, plus 351 = 704.
         ident0str = ident0str & Space(351)
         If Len(ident0str) <> 704 Then MsgBox(Len(ident0str) & "..." & ident0str, MsgBoxStyle.Critical, "ERROR IN FILE LENGTH - IDENTREGISTER3 label record")
@@ -1163,13 +1163,13 @@ Rep_Error:
         ' 11 + 11 + 3 + 4 + 200 + 200 + 76 + 27 + 3 + 4 + 20 + 38 + 15 + 15 + 76 = 703, so one
         ' space makes 704 with a 4-character reportyear.
         identtop = identtop & Space(1)
-        ascClean(identtop)
+        identtop = ascClean(identtop)
         If Len(identtop) <> 704 Then MsgBox(Len(identtop) & "..." & identtop, MsgBoxStyle.Critical, "ERROR IN FILE LENGTH - IDENTITY label record")
         empletter = empletter & logtxtfile & identtop
 
         identname = "704SOFTWARE"      ' 'TOTAL 704 characters
         identname = identname & ("COMMERCIAL GARRONEX SOFTWARE V25" & Space(80)).Substring(0, 80)
-        ascClean(identname)
+        identname = ascClean(identname)
         ' 11 + 80 + 613 = 704.
         identname = identname & Space(613)
         If Len(identname) <> 704 Then MsgBox(Len(identname) & "..." & identname, MsgBoxStyle.Critical, "ERROR IN FILE LENGTH - SOFTWARE label record")
@@ -1229,15 +1229,15 @@ Rep_Error:
                 ' A city ending in a state code loses its last three characters, and the code goes
                 ' to the state field: "Perth WA" gives "Perth" and "WA ", "Hobart TAS" gives
                 ' "Hobart ". Any other city keeps its text and takes the business's own state.
-                If UCase(Microsoft.VisualBasic.Right(Rub, 2)) = "WA" Then
+                If UCase(Microsoft.VisualBasic.Right(Rub, 2)) = "WA" AndAlso Not Char.IsLetter(Microsoft.VisualBasic.Right(Rub, 3), 0) Then
                     dkext(cntj) = dkext(cntj) & (Mid(Rub, 1, Len(Rub) - 3) & Space(27)).Substring(0, 27)
                     dkext(cntj) = dkext(cntj) & "WA "
                 Else
-                    If UCase(Microsoft.VisualBasic.Right(Rub, 2)) = "SA" Then
+                    If UCase(Microsoft.VisualBasic.Right(Rub, 2)) = "SA" AndAlso Not Char.IsLetter(Microsoft.VisualBasic.Right(Rub, 3), 0) Then
                         dkext(cntj) = dkext(cntj) & (Mid(Rub, 1, Len(Rub) - 3) & Space(27)).Substring(0, 27)
                         dkext(cntj) = dkext(cntj) & "SA "
                     Else
-                        If UCase(Microsoft.VisualBasic.Right(Rub, 2)) = "NT" Then
+                        If UCase(Microsoft.VisualBasic.Right(Rub, 2)) = "NT" AndAlso Not Char.IsLetter(Microsoft.VisualBasic.Right(Rub, 3), 0) Then
                             dkext(cntj) = dkext(cntj) & (Mid(Rub, 1, Len(Rub) - 3) & Space(27)).Substring(0, 27)
                             dkext(cntj) = dkext(cntj) & "NT "
 
@@ -1293,7 +1293,7 @@ Rep_Error:
                 End If
                 dkext(cntj) = dkext(cntj) & "O"
 
-                ascClean(dkext(cntj))
+                dkext(cntj) = ascClean(dkext(cntj))
                 ' 674 characters so far, plus 30 spaces = 704.
                 dkext(cntj) = dkext(cntj) & Space(30)
                 If Len(dkext(cntj)) <> 704 Then MsgBox(Len(dkext(cntj)) & "..." & dkext(cntj), MsgBoxStyle.Critical, "ERROR IN FILE LENGTH - DPAIVS label record")
@@ -1305,7 +1305,7 @@ Rep_Error:
         ' The count includes the six fixed records, this one among them, so four payees give
         ' 00000010.
         identname = identname & Format(cntj + 6, "00000000").Substring(0, 8)
-        ascClean(identname)
+        identname = ascClean(identname)
         identname = identname & Space(683)
         If Len(identname) <> 704 Then MsgBox(Len(identname) & "..." & identname, MsgBoxStyle.Critical, "ERROR IN FILE LENGTH - FILE-TOTAL label record")
         empletter = empletter & logtxtfile & identname
