@@ -119,22 +119,30 @@ Partial Public Class Letterhead
         ' A payment picture whose file is missing has its stored name cleared rather than left
         ' pointing at nothing.
         If File.Exists(Trim(NetPath & HEAD0(PAY1PIC).textdata0)) Then
+            Dim oldPic As Image = Pay1PicBox.BackgroundImage
             Pay1PicBox.BackgroundImage = New Bitmap(NetPath & Trim(HEAD0(PAY1PIC).textdata0))
+            DisposeReplaced(oldPic, Pay1PicBox.BackgroundImage)
         Else
             HEAD0(PAY1PIC).textdata0 = ""
         End If
         If File.Exists(Trim(NetPath & HEAD0(PAY2PIC).textdata0)) Then
+            Dim oldPic As Image = Pay2PicBox.BackgroundImage
             Pay2PicBox.BackgroundImage = New Bitmap(NetPath & Trim(HEAD0(PAY2PIC).textdata0))
+            DisposeReplaced(oldPic, Pay2PicBox.BackgroundImage)
         Else
             HEAD0(PAY2PIC).textdata0 = ""
         End If
         If File.Exists(Trim(NetPath & HEAD0(PAY3PIC).textdata0)) Then
+            Dim oldPic As Image = Pay3PicBox.BackgroundImage
             Pay3PicBox.BackgroundImage = New Bitmap(Trim(NetPath & HEAD0(PAY3PIC).textdata0))
+            DisposeReplaced(oldPic, Pay3PicBox.BackgroundImage)
         Else
             HEAD0(PAY3PIC).textdata0 = ""
         End If
         If File.Exists(Trim(NetPath & HEAD0(16).textdata0)) Then
+            Dim oldPic As Image = Pay4PicBox.BackgroundImage
             Pay4PicBox.BackgroundImage = New Bitmap(Trim(NetPath & HEAD0(16).textdata0))
+            DisposeReplaced(oldPic, Pay4PicBox.BackgroundImage)
         Else
             HEAD0(16).textdata0 = ""
         End If
@@ -173,9 +181,11 @@ Partial Public Class Letterhead
             HEAD0(LOGO).textdata0 = "white.jpg"
         End If
         On Error Resume Next
+        Dim oldLogo As Image = LogoImage
         LogoImage = New Bitmap(NetPath & Trim(HEAD0(LOGO).textdata0))
         LogoImagePanel.BackgroundImage = LogoImage
         LogoPicThumb.BackgroundImage = LogoImage
+        DisposeReplaced(oldLogo, LogoImage)
         allBlank = True
         ' allBlank stays True only if every record from 1 to PAY4TEXT has empty text.
         For index = 1 To PAY4TEXT
@@ -322,12 +332,13 @@ Partial Public Class Letterhead
                 KeepResizing = False
                 LogoImagePanel.Width = LogoImage.Width / ResizeFactor
                 If LogoImagePanel.Height > DisplayPanel.Height Then
-                    ResizeFactor = LogoImagePanel.Height / DisplayPanel.Height
+                    ResizeFactor *= LogoImagePanel.Height / DisplayPanel.Height
+                    LogoImagePanel.Height = DisplayPanel.Height
                     KeepResizing = True
                     GoTo LoopExit
                 End If
                 If LogoImagePanel.Width > DisplayPanel.Width Then
-                    ResizeFactor = LogoImagePanel.Width / DisplayPanel.Width
+                    ResizeFactor *= LogoImagePanel.Width / DisplayPanel.Width
                     KeepResizing = True
                     GoTo LoopExit
                 End If
@@ -344,6 +355,12 @@ LoopExit:
                 LogoImagePanel.Left = (DisplayPanel.Width - LogoImagePanel.Width)
             End If
             UpdateRecords()
+        End If
+    End Sub
+
+    Private Sub DisposeReplaced(ByVal oldImage As Image, ByVal newImage As Image)
+        If oldImage IsNot Nothing AndAlso oldImage IsNot newImage Then
+            oldImage.Dispose()
         End If
     End Sub
 
