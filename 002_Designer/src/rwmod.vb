@@ -49,13 +49,16 @@ Module rwmod
 
 openini:
         ' Errors 70 and 75 mean the file is held by someone else. Resume reruns the statement that
-        ' failed after a short busy wait, with no limit on retries.
+        ' failed after a short busy wait, for as long as the user chooses to retry.
         If Err.Number = 70 Or Err.Number = 75 Then
             Dim kill As Integer
             For kill = 1 To 1000000
             Next kill
             Beep()
-            Resume
+            If MsgBox(openname & " is in use or cannot be opened." & Chr(13) & "Press Retry to try again.", _
+                MsgBoxStyle.RetryCancel + MsgBoxStyle.Exclamation) = MsgBoxResult.Retry Then
+                Resume
+            End If
         End If
         ' File number 1 is shared by every routine here, so it must be closed before another one
         ' opens it.
@@ -85,7 +88,10 @@ openini:
             Dim kill As Integer
             For kill = 1 To 1000000
             Next kill
-            Resume
+            If MsgBox(NetPath & openname & " is in use or cannot be opened." & Chr(13) & "Press Retry to try again.", _
+                MsgBoxStyle.RetryCancel + MsgBoxStyle.Exclamation) = MsgBoxResult.Retry Then
+                Resume
+            End If
         End If
         FileClose(1)
         endi = 0
@@ -110,7 +116,10 @@ openini:
             Dim kill As Integer
             For kill = 1 To 1000000
             Next kill
-            Resume
+            If MsgBox(NetPath & openname & " is in use or cannot be opened." & Chr(13) & "Press Retry to try again.", _
+                MsgBoxStyle.RetryCancel + MsgBoxStyle.Exclamation) = MsgBoxResult.Retry Then
+                Resume
+            End If
         End If
         FileClose(1)
         endi = 0
@@ -159,6 +168,7 @@ openini:
 
                 FilePut(1, HEAD0(i), i)
             Next i
+            endi = Val(Format((LOF(1) / ln), "0"))
             FileClose(1)
 
             Exit Sub
@@ -177,7 +187,10 @@ openini:
             Dim kill As Integer
             For kill = 1 To 1000000
             Next kill
-            Resume
+            If MsgBox(NetPath & openname & " is in use or cannot be opened." & Chr(13) & "Press Retry to try again.", _
+                MsgBoxStyle.RetryCancel + MsgBoxStyle.Exclamation) = MsgBoxResult.Retry Then
+                Resume
+            End If
         End If
         FileClose(1)
         MsgBox(NetPath & openname & Str(i) & " Record could not be loaded " & Str(Err.Number) & _
@@ -238,6 +251,7 @@ NetProbe:
         rc.Width -= 1
 
         e.Graphics.DrawRectangle(MyPen, rc)
+        MyPen.Dispose()
 
     End Sub
     Public Sub loadprogram(ByVal program As String, ByVal noDir As Integer, ByVal noMin As Integer)
