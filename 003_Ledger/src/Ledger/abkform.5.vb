@@ -97,7 +97,7 @@ Partial Public Class abkform
         End If
         ' h first holds the MsgBox answer. loadone then overwrites it.
         If todayDate0 <> datemonth0 & datedash0 & dateyear0 Then
-            h = MsgBox("PLEASE CHECK " & datemonth0 & datedash0 & dateyear0 & " IS THE MONTH YOU WISH TO ADD TOO.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question)
+            h = MsgBox("PLEASE CHECK " & datemonth0 & datedash0 & dateyear0 & " IS THE MONTH YOU WISH TO ADD TOO.", MsgBoxStyle.OkCancel + MsgBoxStyle.Question)
             If h = MsgBoxResult.Cancel Then Exit Sub
         End If
 
