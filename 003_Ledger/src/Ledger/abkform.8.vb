@@ -18,6 +18,8 @@ Partial Public Class abkform
             listForm.Show()
             Cursor = Cursors.Default : Hide()
             listForm.graphbut_Click(Nothing, Nothing)
+        Else
+            Cursor = Cursors.Default
         End If
     End Sub
 
