@@ -348,7 +348,8 @@ Start:
             Beep()
             Exit Sub
         Else
-            listallindex = Listall.FocusedItem.Index
+            listallindex = 0
+            If Listall.FocusedItem IsNot Nothing Then listallindex = Listall.FocusedItem.Index
             listallnum = listallindex + 1
             recnum = Val(temp0(listallnum).araynum0)
             resetlistall()
