@@ -76,7 +76,7 @@ Partial Public Class bankinform
             If MsgBox("The Bank transaction is Reconciled !" + vbCr + _
                         "Press Yes Override Tag to Un-Reconciled." + vbCr + "NOTE this will not un-tag in the list above." + vbCr + _
                         "Use the Un-Reconciled button to do Both.", _
-                        MsgBoxStyle.YesNo + vbCritical + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxSetForeground, _
+                        MsgBoxStyle.YesNo + vbCritical + MsgBoxStyle.MsgBoxSetForeground, _
                         " Change Bank Record") = MsgBoxResult.Yes Then
                 bankinrec0(bkrecnum).stat0 = "0"
                 Dim fileName As String = "bankin" + banknum.ToString + ".lg3"
