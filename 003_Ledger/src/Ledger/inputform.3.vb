@@ -30,7 +30,7 @@ Partial Public Class inputform
             bankbox.Focus()
             Exit Sub
         End If
-        If recyesbut.Checked = True And Trim(recdateBox.Text) = "" Then
+        If recyesbut.Checked = True And (Trim(recdateBox.Text) = "" Or recdateBox.Text = "Click Here---->") Then
             MsgBox(" You must enter a Reconciled Date into the Bank Box. ")
             recdateBox.Text = "Click Here---->"
             recdateBox.Focus()
@@ -383,7 +383,7 @@ Partial Public Class inputform
     End Sub
 
     Private Sub banklist_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles banklist.Leave
-        If mainpanel.Visible Then bankbox.Focus() Else bank2box.Focus()
+        If mainpanel.Enabled Then bankbox.Focus() Else bank2box.Focus()
     End Sub
 
     Private Sub exitinbut_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles okbut.MouseLeave, okbut.Leave, fundsbut.MouseLeave, catbut.MouseLeave, exitinbut.MouseLeave, exitinbut.Leave, okfundsbut.MouseLeave, exitfundsbut.MouseLeave
