@@ -58,7 +58,6 @@ Partial Public Class inputform
             topLabel.Text = "  New Record"
             printBut.Visible = False
             deposlabel.Text = ""
-            catchangerefresh()
             loadbanklist()
             ' The category's default bank overrides the shown bank. The user is warned only when
             ' the two differ.
@@ -81,6 +80,7 @@ Partial Public Class inputform
             End If
             banklist.Items(banklistindex).Focused = True
             banklist.Items(banklistindex).Selected = True
+            catchangerefresh()
             ' A bank with reconlock0 = 1 locks the reconciliation panel. A new record is then
             ' never pre-marked as reconciled, even one from a statement line.
             If Val(bank0(Val(bankbox.Text)).reconlock0) = 1 Then
