@@ -1162,6 +1162,7 @@ L0:     On Error Resume Next
         Panrec.Height = Panrec.Height - 1
         Panrec.Width = Panrec.Width - 1
         e.Graphics.DrawRectangle(Wp, Panrec)
+        Wp.Dispose()
     End Sub
 
     Public Sub loadYearFile()
@@ -1263,6 +1264,7 @@ L0:     On Error Resume Next
         abkform.Cursor = Cursors.Default
         Exit Sub
 L0:     MsgBox("error in loadYearFile")
+        abkform.Cursor = Cursors.Default
 
     End Sub
 
