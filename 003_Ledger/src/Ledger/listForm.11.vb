@@ -34,9 +34,11 @@ Partial Public Class listForm
                 Exit Sub
             End If
 
-            ' Val reads leading digits only, so "12.5x" gives 12.5 and text with no number gives
-            ' 0.
-            b = Val(Rub)
+            ' The whole entry must read as a number, with "." as the decimal point.
+            If Not Decimal.TryParse(Rub, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, b) Then
+                MsgBox("Change Aborted", MsgBoxStyle.Critical)
+                Exit Sub
+            End If
 
             For Each I In Listall.SelectedIndices
                 filedate0 = temp0(I + 1).mon0 & "-" & temp0(I + 1).year0
