@@ -127,7 +127,8 @@ Partial Public Class listForm
 			End If
 		End If
 		Listall.Columns(sort).Text = "*" & Listall.Columns(sort).Text 'column title to bold
-		listallindex = Listall.FocusedItem.Index
+		listallindex = 0
+		If Listall.FocusedItem IsNot Nothing Then listallindex = Listall.FocusedItem.Index
 		' listallnum is the 1-based temp0 index of the focused row.
 		listallnum = (listallindex + 1)
 		recnum = (Val(temp0(listallnum).araynum0))
@@ -304,6 +305,7 @@ Partial Public Class listForm
 
 
 PrintError:
+		Cursor = Cursors.Default
 		MsgBox(" Error in document " & Str(Err.Number) & Err.Description)
 
 	End Sub
