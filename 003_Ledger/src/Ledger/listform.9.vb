@@ -199,9 +199,9 @@ Partial Public Class listForm
         ' "00042".
         collrecnum = FILErecnum
 
-        temprec0.tax0 = watertax.ToString
-        temprec0.RecPer0 = waterperson.ToString
-        temprec0.RecTot0 = waterprice.ToString
+        temprec0.tax0 = watertax.ToString(System.Globalization.CultureInfo.InvariantCulture)
+        temprec0.RecPer0 = waterperson.ToString(System.Globalization.CultureInfo.InvariantCulture)
+        temprec0.RecTot0 = waterprice.ToString(System.Globalization.CultureInfo.InvariantCulture)
         ' The leading "#" is toggled: it is removed if present and added if absent.
         If Mid(temprec0.dis0, 1, 1) = "#" Then
             temprec0.dis0 = Mid(temprec0.dis0, 2)
