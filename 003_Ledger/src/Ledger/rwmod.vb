@@ -541,8 +541,8 @@ L0:
             ' access during the load.
             FileOpen(2, NetPath + openname, OpenMode.Random, , OpenShare.LockReadWrite, ln)
             endi = Format((LOF(2) / ln), "0")
+            FileClose(2)
             If endi <> 0 Then
-                FileClose(2)
                 fs = New FileStream(NetPath + openname, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
                 sr = New StreamReader(fs)
 
@@ -559,13 +559,15 @@ L0:
                     ' later records are not read.
                     If araycnt >= 99999 Then
                         MsgBox(openname + " Too many Transactions Have Been Loaded 99999", MsgBoxStyle.Critical)
+                        sr = Nothing
+                        fs.Close()
                         Exit Sub
                     Else
                         araycnt += 1
                     End If
 
                     sr.ReadBlock(buffer, 0, ln)
-                    readstr = LTrim(buffer)
+                    readstr = New String(buffer)
                     ' recnum0 is the position in this file, not the stored number, so it matches
                     ' the record number FileGet and FilePut use on this file.
                     rec0(araycnt).recnum0 = LTrim(Str(j))
