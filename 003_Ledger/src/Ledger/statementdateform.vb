@@ -31,7 +31,7 @@ Public Class statementDateForm
                         Try
                             ' Rows whose reconDate0 cannot be converted are skipped by the empty
                             ' Catch.
-                            If CDate(rec0(I).reconDate0) <> Podd2 Then
+                            If CDate(rec0(I).reconDate0) <> Podd2 OrElse StatmentCombo.Items.Count = 0 Then
                                 Podd2 = CDate(rec0(I).reconDate0)
                                 Rub = Podd2.Year.ToString & Format(Podd2.Month, "00") & Format(Podd2.Day, "00")
                                 ' FindString matches prefixes, but every key has eight digits, so
