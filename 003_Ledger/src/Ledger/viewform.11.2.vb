@@ -171,7 +171,6 @@ printerror:
         ' The stock total is worked out once per tax year; asking again for the same year returns
         ' at once.
         If LoadedBeforeYear = Val(taxyear) Then Exit Sub
-        LoadedBeforeYear = Val(taxyear)
         Me.Cursor = Cursors.WaitCursor
 
         ' if current tax year then
@@ -228,6 +227,7 @@ printerror:
         start0(41) = Format(Val(start0(41)), "0.00") & " "
         FILENAME = ""
         Me.Cursor = Cursors.Default
+        LoadedBeforeYear = Val(taxyear)
         Exit Sub
 seterror:
         MsgBox("Error getting Stock totals.", vbExclamation)
