@@ -320,7 +320,6 @@ Err_kanew1:
         ' Stock totals are worked out once per tax year; a repeat call for the same year does
         ' nothing.
         If LoadedBeforeYear = CInt(Val(taxyear)) Then Exit Sub
-        LoadedBeforeYear = CInt(Val(taxyear))
         Cursor = Cursors.WaitCursor
         totstock = 0
         If Not Val(taxyear) = Val(todaytaxyear0) Then
@@ -366,6 +365,7 @@ Err_kanew1:
         start0(41) = Format(Val(start0(41)), "0.00") & " "
         FILENAME = ""
         Cursor = Cursors.Default
+        LoadedBeforeYear = CInt(Val(taxyear))
         Exit Sub
 ERR_LOGIN1:
         MsgBox("Error getting Stock totals.", MsgBoxStyle.Exclamation)
