@@ -179,8 +179,8 @@ Printerr:
         Dim rep As Decimal
 
         ' Factor turning a GST amount into the gross amount: a rate of 10 gives 110 / 10 = 11. A
-        ' zero rate makes this fail and jumps to Printerr.
-        rep = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
+        ' zero rate leaves it at 0.
+        If Val(AllSetup0.taxdefault0) <> 0 Then rep = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
 
         Rub = "BAS Code " & C & " Report For "
 
