@@ -8,7 +8,10 @@ Partial Public Class viewform
     Public Sub PrintGcodeReportLine(ByVal e As Object, ByVal L As Integer, ByRef T As Integer)
         ' Multiplier that turns a tax amount into a tax-inclusive gross. A rate of 10 gives (100 +
         ' 10) / 10 = 11, so 5 of tax becomes 55.
-        Dim temptax As Decimal = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
+        Dim temptax As Decimal = 0
+        If Val(AllSetup0.taxdefault0) <> 0 Then
+            temptax = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
+        End If
         temptot = 0
         temprub = 0
         postot = 0
@@ -31,17 +34,17 @@ Partial Public Class viewform
 
                 ' Removes the gross that subtot of tax implies. At a rate of 10, subtot 6 takes
                 ' away 66.
-                temptot = temprub - ((subtot * CDec(Val(AllSetup0.taxdefault0))) + subtot)
+                temptot = temprub - (subtot * temptax)
                 ' Results whose whole part is zero are not added, which leaves postot at 0 so no
                 ' line is printed.
                 If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then
-                    postot = temprub - ((subtot * CDec(Val(AllSetup0.taxdefault0))) + subtot)
+                    postot = temprub - (subtot * temptax)
                     Gtot = Gtot + postot
                 End If
             Else
-                temptot = Val(temprec0.RecTot0) - ((Val(temprec0.tax0) * Val(AllSetup0.taxdefault0)) + Val(temprec0.tax0))
+                temptot = Val(temprec0.RecTot0) - (Val(temprec0.tax0) * temptax)
                 If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then
-                    postot = Val(temprec0.RecTot0) - ((Val(temprec0.tax0) * Val(AllSetup0.taxdefault0)) + Val(temprec0.tax0))
+                    postot = Val(temprec0.RecTot0) - (Val(temprec0.tax0) * temptax)
                     Gtot = Gtot + postot
                 End If
             End If
