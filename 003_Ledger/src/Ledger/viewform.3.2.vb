@@ -23,6 +23,9 @@ Partial Public Class viewform
         PrintTopBox(e, Rub, 0)
         x = 10
         y = 70
+        postot = 0
+        negtot = 0
+        Gtot = 0
         If basSetup0(endmonth).BasTic0 = "1" Then
             PFontName = "times new roman"
             PFontBold = True
@@ -39,6 +42,8 @@ Partial Public Class viewform
                 Printcode(e, "Pre-set GST Payable", "by ATO option 3.", "G21", x, y, G21)
                 ' A negative preset amount goes to the claimable side as a positive figure. Int
                 ' rounds down, so a G21 of -10.5 becomes 11 claimable.
+                temptot = 0
+                subtot = 0
                 If Int(G21) >= 0 Then temptot = Int(G21) Else subtot = Int(Math.Abs(G21))
                 postot = Int(temptot)
                 negtot = Int(subtot)
@@ -214,7 +219,7 @@ Partial Public Class viewform
                 PFontSize = 9
                 y = y + 15
                 PFontBold = True
-                If G21 >= 0 Then
+                If subtot >= 0 Then
                     PrintText(e, "Total transferred to 5A", 295, y + 12, False)
                 Else
                     PrintText(e, "Total transferred to 5B", 295, y + 12, False)
@@ -260,7 +265,7 @@ Partial Public Class viewform
                 PFontSize = 9
                 y = y + 15
                 PFontBold = True
-                If G21 >= 0 Then
+                If subtot >= 0 Then
                     PrintText(e, "Total transferred to 5A", 295, y + 12, False)
                 Else
                     PrintText(e, "Total transferred to 5B", 295, y + 12, False)
