@@ -216,21 +216,21 @@ err0:
                 Else
                     subtot = 0
                 End If
-                ' Removes the tax-inclusive amount that the business tax implies (tax × rate +
-                ' tax). For example, 55 − (5 × 10 + 5) = 0.
-                temptot = temprub - ((subtot * CDec(Val(AllSetup0.taxdefault0))) + subtot)
+                ' Removes the tax-inclusive amount that the business tax implies (tax ×
+                ' taxper). For example, 55 − (5 × 11) = 0.
+                temptot = temprub - (subtot * taxper)
                 ' Fix truncates toward zero, so a remainder under one whole unit either way counts
                 ' as rounding and is neither printed nor totalled.
                 If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then
-                    postot = temprub - ((subtot * CDec(Val(AllSetup0.taxdefault0))) + subtot)
+                    postot = temprub - (subtot * taxper)
                     Gtot = Gtot + postot
                 End If
             Else
                 ' Code amount is the part of the total that carries no tax. For example, 220 − (10
-                ' × 10 + 10) = 110 at a rate of 10.
-                temptot = Val(temprec0.RecTot0) - ((Val(temprec0.tax0) * Val(AllSetup0.taxdefault0)) + Val(temprec0.tax0))
+                ' × 11) = 110 at a rate of 10.
+                temptot = Val(temprec0.RecTot0) - (Val(temprec0.tax0) * taxper)
                 If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then
-                    postot = Val(temprec0.RecTot0) - ((Val(temprec0.tax0) * Val(AllSetup0.taxdefault0)) + Val(temprec0.tax0))
+                    postot = Val(temprec0.RecTot0) - (Val(temprec0.tax0) * taxper)
                     Gtot = Gtot + postot
                 End If
             End If
