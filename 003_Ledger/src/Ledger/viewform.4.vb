@@ -38,6 +38,9 @@ Partial Public Class viewform
         ' W = 10 is the left column and W + 460 the right one. Each row pair moves Z down by 30.
         W = 10
         Z = 70
+        postot = 0
+        negtot = 0
+        Gtot = 0
 
         If basSetup0(endmonth).BasTic0 = "1" Then
             PFontName = "times new roman"
@@ -59,6 +62,8 @@ Partial Public Class viewform
                 Printcode(e, "Pre-set GST Payable", "by ATO option 3.", "G21", W, Z, G21)
                 ' Int rounds down, so a G21 of -250.4 becomes -251 and goes to the claimable side
                 ' as 251.
+                temptot = 0
+                subtot = 0
                 If Int(G21) < 0 Then
                     subtot = Int(Abs(G21))
                 Else
@@ -267,13 +272,14 @@ Partial Public Class viewform
                 Z = Z + 25
                 PFontBold = False
 
+                W = 10
                 Printcode(e, "Pre-set PAYG instalment", "set by ATO.", "T7", W, Z, T7)
                 subtot = Int(T7)
                 PFontSize = 9
                 Z = Z + 15
                 PFontBold = True
 
-                If G21 >= 0 Then
+                If subtot >= 0 Then
                     Txt = "Total transferred to 5A"
                     PrintText(e, Txt, 295, Z + 12, False)
                 Else
@@ -332,7 +338,7 @@ Partial Public Class viewform
                     PFontSize = 9
                     Z = Z + 15
                     PFontBold = True
-                    If G21 >= 0 Then
+                    If subtot >= 0 Then
                         Txt = "Total transferred to 5A"
                         PrintText(e, Txt, 295, Z + 12, False)
                     Else
@@ -362,6 +368,7 @@ Partial Public Class viewform
                 Z = Z + 25
                 PFontBold = False
 
+                W = 10
                 Printcode(e, "Pre-set FBT instalment", "set by ATO.", "F1", W, Z, F1)
                 PFontSize = 9
                 Z = Z + 15
