@@ -146,8 +146,8 @@ tryagain:
     Sub addBAScodes()
         Dim x As Decimal
         ' With a tax rate of 10, x = 110 / 10 = 11, so a GST-tagged total of 50 adds 550 to G7 or
-        ' G18. A zero rate gives an infinite value that cannot be stored in a Decimal.
-        x = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
+        ' G18. A zero rate leaves x at 0.
+        If Val(AllSetup0.taxdefault0) <> 0 Then x = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
         ' Categories up to 100 carry the G10-G15, W and 1D/1F labels. Those above 100 carry the
         ' G1-G4, 1C/1E, 7D and T1 labels.
         If Val(temprec0.cat0) < 101 Then
