@@ -14,6 +14,8 @@ Partial Public Class viewform
     Public Sub balance(ByVal e As Object)
         Dim ua As Integer, ub As Integer
         Dim auxb As String
+        Static tot1 As Decimal
+        Static tot2 As Decimal
         ' Any runtime error jumps to PROC_ERR, which lies past PROC_EXIT. The column rules and
         ' footer are then not drawn for that page.
         On Error GoTo PROC_ERR
@@ -571,12 +573,10 @@ Partial Public Class viewform
             subtot = 0
             I = 1
             H = 1
+            tot1 = 0
+            tot2 = 0
             J = 13
         End If
-        Dim tot1 As Decimal
-        Dim tot2 As Decimal
-        tot1 = 0
-        tot2 = 0
         If J = 13 Then
             Do While I <= 40
                 If ub > 1050 Then
@@ -1054,6 +1054,7 @@ PROC_EXIT:
         Else
             Printing.PrintLine(e, 0, ub, 765, ub)
             Printing.PDrawWidth = 0.25
+            J = 0
         End If
 
 
