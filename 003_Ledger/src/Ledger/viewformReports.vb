@@ -689,11 +689,13 @@ Partial Public Class viewform
             H = 1
             J = 13
         End If
-        ' These two are local and reset on every call. After a page break inside the bank list,
-        ' they hold only the rows printed during this call.
-        Dim datest, topos As Decimal
-        datest = Nothing
-        topos = Nothing
+        ' These two persist between calls and are reset when the bank list starts at I = 1, so
+        ' after a page break inside the bank list they still hold every row printed.
+        Static datest, topos As Decimal
+        If I = 1 Then
+            datest = Nothing
+            topos = Nothing
+        End If
         If J = 13 Then
             While I <= 40
                 If y > 1050 Then
@@ -1176,13 +1178,13 @@ Partial Public Class viewform
                 PrintLine(e, Nothing, y, 765, y)
                 PDrawWidth = 0.25
             End If
-            ' Totals are cleared here, but J stays nonzero.
+            ' Totals are cleared here, and J is cleared at TheEnd.
             tot = Nothing
             subtot = Nothing
             negtot = Nothing
             postot = Nothing
             Gtot = Nothing
-            ' J is left at 19, not reset, so TheEnd shortens the rule at 215.
+            ' J is left at 19 here so TheEnd shortens the rule at 215, then clears it.
             J = 19
 
         End If
@@ -1220,6 +1222,7 @@ TheEnd:
         Else
             PrintLine(e, Nothing, y, 765, y)
             PDrawWidth = 0.25
+            J = Nothing
         End If
 
         Exit Sub
