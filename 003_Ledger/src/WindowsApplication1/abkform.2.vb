@@ -393,6 +393,7 @@ Partial Public Class abkform
     Private Sub chbankbut_mouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbankbut.Click
         ' A focused item in banklist is required. Bank numbers are 1-based, so list index 0 is
         ' bank 1.
+        If banklist.FocusedItem Is Nothing Then Exit Sub
         banklistindex = banklist.FocusedItem.Index
         banknum = banklistindex + 1
         bank0(banknum).bankname0 = Trim(BCaseF(banknambox.Text)) & " "
