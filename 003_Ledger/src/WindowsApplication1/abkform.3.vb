@@ -395,7 +395,7 @@ KEYAGAIN:
             ' When no earlier search text exists, the current day is offered as the default.
             If finddata = "" Then finddata = dateday0
             finddata = InputBox$(" TYPE IN THE DAY NUMBER YOU WISH TO FIND." & Chr$(13) & " The day number is a number between 1 and 31 for that day of the month. ", " FIND DAY'S INCOME ", finddata)
-            If Val(finddata) < 0 Or Val(finddata) > 31 Then Exit Sub
+            If Val(finddata) < 1 Or Val(finddata) > 31 Then Exit Sub
             listForm.Show()
             Me.Hide()
         End If
