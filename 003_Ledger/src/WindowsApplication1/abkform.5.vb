@@ -62,12 +62,16 @@ Partial Public Class abkform
         ' DrawRectangle draws one pixel past the width and height, so the rectangle is shrunk by
         ' one pixel on each side to keep the right and bottom edges visible.
         regSize.Inflate(-1, -1)
-        e.Graphics.DrawRectangle(New Pen(Color.FromArgb(202, 153, 40)), regSize)
+        Using borderPen As New Pen(Color.FromArgb(202, 153, 40))
+            e.Graphics.DrawRectangle(borderPen, regSize)
+        End Using
     End Sub
     Private Sub Label10_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Label10.Paint
         Dim regSize As Rectangle = sender.DisplayRectangle
         regSize.Inflate(-1, -1)
-        e.Graphics.DrawRectangle(New Pen(Color.FromArgb(134, 203, 50)), regSize)
+        Using borderPen As New Pen(Color.FromArgb(134, 203, 50))
+            e.Graphics.DrawRectangle(borderPen, regSize)
+        End Using
     End Sub
     Private Sub t7Box_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles t7Box.Leave
         ' T2Box and t7Box are mutually exclusive: a nonzero value in one zeroes the other. Val
