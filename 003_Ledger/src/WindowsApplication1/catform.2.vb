@@ -30,7 +30,7 @@ Partial Public Class catform
         changePanel.Visible = False
         changePanel.Enabled = False
         listpanel.Visible = True
-        If catnum < 100 Then
+        If catnum < 101 Then
             listexpbut_Click(0, e)
             catlisttype = 0
         Else
@@ -156,7 +156,7 @@ Partial Public Class catform
         End If
         '--- GST Yes/Excl for Bas Exclusion
         If basck1.Checked = True Then
-            basck7.Enabled = True   '-- GST selectable
+            basck7.Enabled = False   '-- GST not selectable
             basck7.Checked = False
         Else
             basck7.Enabled = True   '-- GST Yes/Excl Set unchecked
@@ -341,7 +341,7 @@ Partial Public Class catform
         changePanel.Visible = False
         changePanel.Enabled = False
         listpanel.Visible = True
-        If catnum < 100 Then
+        If catnum < 101 Then
             listexpbut_Click(0, e)
             catlisttype = 0
         Else
@@ -495,7 +495,7 @@ Partial Public Class catform
             codecheckF = 1
         ElseIf Trim(txt) = "G21" Then
             codecheckF = 1
-        ElseIf Trim(txt) = "D7" Then
+        ElseIf Trim(txt) = "7D" Then
             codecheckF = 1
         ElseIf Trim(txt) = "W1" Then
             codecheckF = 1
