@@ -27,9 +27,9 @@ Partial Public Class catform
                 Me.notetoplabel.Text = "G.S.T. Codes && Personal"
                 Me.notelabel.Text = " "
             End If
-            ' A category number below 100 opens the expense list and anything else opens the
+            ' A category number up to 100 opens the expense list and anything else opens the
             ' income list. catlisttype records which one, as 0 or 100.
-            If catnum < 100 Then listexpbut_Click(0, e) : catlisttype = 0 Else listincbut_Click(0, e) : catlisttype = 100
+            If catnum <= 100 Then listexpbut_Click(0, e) : catlisttype = 0 Else listincbut_Click(0, e) : catlisttype = 100
 
             If pinSetup0.catsort0 = "1" Then Me.catsortCk.Checked = True : sort = 1 Else Me.catsortCk.Checked = False : sort = 0
 
@@ -123,7 +123,7 @@ Partial Public Class catform
     End Sub
     Private Sub changebut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles changebut.Click
         listindex = catlist.FocusedItem.Index
-        If catlist.Items(listindex).Selected = False Then MsgBox("Category is not selected or More than one was selected", MsgBoxStyle.Exclamation)
+        If catlist.Items(listindex).Selected = False Then MsgBox("Category is not selected or More than one was selected", MsgBoxStyle.Exclamation) : Exit Sub
         changePanel.Visible = True
         changePanel.Enabled = True
         ' catlisttype is 0 or 100, and filldottext treats every nonzero value as income.
