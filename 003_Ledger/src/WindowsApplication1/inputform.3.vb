@@ -24,7 +24,6 @@ Partial Public Class inputform
 			lastlabel.Text = lastrecin
 			topLabel.Text = "  New Record"
 			deposlabel.Text = ""
-			catchangerefresh()
 			Call loadbanklist()
 			' Bank numbers run from 1 to 20, and the list is zero-based, so bank 3 is item 2.
 			' Anything else falls back to bank 1.
@@ -35,6 +34,7 @@ Partial Public Class inputform
 				banknum = 1 : banklistindex = 0
 				bankbox.Text = "1"
 			End If
+			catchangerefresh()
 			' loadbanklist must run first, because it adds exactly 20 items and this index reads
 			' from them.
 			banklist.Items(banklistindex).Focused = True
