@@ -860,6 +860,7 @@ L0:
         recPanel.Height = recPanel.Height - 1
         recPanel.Width = recPanel.Width - 1
         e.Graphics.DrawRectangle(p, recPanel)
+        p.Dispose()
     End Sub
     ''' <summary>
     ''' Works in two passes. The first pass only adds up H from loadone for each of the twelve month
@@ -949,6 +950,7 @@ L0:
         abkform.Cursor = Cursors.Default
         Exit Sub
 L0:
+        abkform.Cursor = Cursors.Default
         MsgBox("error in loadYearFile")
     End Sub
 
