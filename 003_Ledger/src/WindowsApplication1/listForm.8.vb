@@ -69,7 +69,7 @@ Partial Public Class listForm
                     J = J + 1
                 End While
                 ' A category's subtotal block is printed only when its amount total is nonzero.
-                If tot <> 0 Then CatEndTotSpread(e, T, linestart)
+                If tot <> 0 Then CatEndTotSpread(e, T, linestart) Else temptot = 0 : negtot = 0 : postot = 0 : tot = 0 : subtot = 0 : Gtot = 0
                 J = 1 : I = I + 1
             End While
         Else
@@ -79,7 +79,7 @@ Partial Public Class listForm
                     J = J + 1
                     If T > 1050 Then pageNum = pageNum + 1 : GoTo L0
                 End While
-                If tot <> 0 Then CatEndTotSpread(e, T, linestart)
+                If tot <> 0 Then CatEndTotSpread(e, T, linestart) Else temptot = 0 : negtot = 0 : postot = 0 : tot = 0 : subtot = 0 : Gtot = 0
                 J = 1 : I = I + 1
             End While
         End If
@@ -338,6 +338,7 @@ L1:     MsgBox("line" & Str(J) & " Error in document " & _
 
     Private Sub invbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles invbut.Click, invbut2.Click
         If Listall.Items.Count < 1 Then Beep() : Exit Sub
+        If Listall.FocusedItem Is Nothing Then Beep() : Exit Sub
 
         listallindex = Listall.FocusedItem.Index
         ' Exactly one item must be selected, and it must be the focused one.
