@@ -45,12 +45,12 @@ Module rwmod
         Exit Sub
 RW_err1:
         ' Errors 70 and 75 are treated as the file being locked by another user. The handler waits
-        ' one second and Resume retries the failed statement. Only on the sixth failure is the
-        ' user asked. Any other error falls through to the failure path below.
+        ' one second and Resume retries the failed statement. From the sixth failure on, the
+        ' user is asked. Any other error falls through to the failure path below.
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -60,7 +60,7 @@ RW_err1:
         ' On failure endi is set to 0, which is how the caller can tell that nothing was read or
         ' written.
         endi = 0
-        MsgBox(openname & " Record could not be saved " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal)
+        MsgBox(openname & " Record could not be saved " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal)
 
     End Sub
     Sub loadNoPath(ByVal openname As String, ByRef endi As Integer, ByRef rcnum As Integer, ByVal typ As Integer, ByVal ln As Integer)
@@ -315,6 +315,8 @@ RW_err5:
             ' keeps its count.
             If araycnt >= 99999 Then
                 MsgBox(openname & " Too many Transactions Have Been Loaded 99999", MsgBoxStyle.Critical)
+                objStreamReader = Nothing
+                objFileStream.Close()
                 Exit Sub
             End If
             araycnt = araycnt + 1
