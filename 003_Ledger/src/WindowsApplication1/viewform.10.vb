@@ -546,8 +546,12 @@ SkipPers2:  rubb = Format(subtot, "currency")
             H = 1
             J = 13
         End If
-        Dim bnegtot, bpostot As Decimal
+        Static bnegtot, bpostot As Decimal
         If J = 13 Then
+            If I = 1 Then
+                bnegtot = 0
+                bpostot = 0
+            End If
             ' Up to 20 banks. The page check is at the top of this loop, so it runs before each
             ' bank row rather than after it.
             Do While I <= 20
@@ -935,7 +939,7 @@ ContBank:   Gtot = Gtot - subtot
                 negtot = 0
                 postot = 0
                 Gtot = 0
-                J = 18
+                J = 0
             End If
         Else
             ' Without the other balances the report is complete, so state is cleared and the next
