@@ -373,7 +373,6 @@ this:
             ' Cached per tax year. A second call for the same year does nothing.
             If LoadedBeforeYear = Val(taxyear) Then Exit Sub
 
-            LoadedBeforeYear = Val(taxyear)
             Cursor = Cursors.WaitCursor
 
             totstock = 0
@@ -429,6 +428,7 @@ this:
             End If
 
             start0(21) = Format(Val(start0(21)), "0.00") & " "
+            LoadedBeforeYear = Val(taxyear)
             FILENAME = ""
             Cursor = Cursors.Default
 
