@@ -311,6 +311,7 @@ Partial Public Class viewform
         tot = 0
         subtot = 0
         Gtot = 0
+        If viewtype = 9 Then notincdTot = 0
 
         ' This document is totalreport, set in Show and Load, so the same PrintPage handler draws
         ' the printed pages.
