@@ -27,14 +27,15 @@ Partial Public Class viewform
         If I = 5 Then G.SelectedFormat = DocumentFormats.PDF
         G.SilentMode = False
         G.ShowPropertiesDialog = True
-        ' From here on, errors are skipped, so Kill on an empty or missing folder does not stop
+        ' During the clean-up, errors are skipped, so Kill on an empty or missing folder does not stop
         ' the export.
         On Error Resume Next
         If MsgBox("It is recommended to clear all old export files before doing a new Export" & vbCr & vbCr & _
-           "Press Yes to Clear Files", vbYesNo + vbCritical + vbQuestion, "Export") = MsgBoxResult.Yes Then
+           "Press Yes to Clear Files", vbYesNo + vbQuestion, "Export") = MsgBoxResult.Yes Then
             ' Deletes every file in this computer's export folder, whatever its format.
             Kill(NetPath & "documents\computer" & computer & "\*.*")
         End If
+        On Error GoTo exportErr
         ' Each format gets its own file name in the same per-computer folder, and the selected
         ' format decides which one is written.
         G.DOCProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.DOC"
@@ -154,6 +155,10 @@ Partial Public Class viewform
 
         Me.Cursor = Cursors.Default  ' Change mouse pointer to normal.
 
+        Exit Sub
+exportErr:
+        Me.Cursor = Cursors.Default
+        MsgBox(" Error in export " & Str(Err.Number) & Err.Description)
     End Sub
     ''' <summary>
     ''' Single-page list of expense categories 1 to 100 and income categories 101 to 150, two to a
