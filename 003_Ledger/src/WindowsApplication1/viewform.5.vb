@@ -14,9 +14,15 @@ Partial Public Class viewform
         Dim x2 As Integer
         Dim tempval As Decimal
         ' This is the divisor that turns a GST-inclusive total into its GST part. At a 10% rate it
-        ' is 110 / 10 = 11, so 1100 gives 100. A zero or blank rate makes this line fail, and
-        ' control jumps to Err_Handler before anything is printed.
-        tempval = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
+        ' is 110 / 10 = 11, so 1100 gives 100. Only the GST section uses it. When GST is reported,
+        ' a zero or blank rate makes this line fail, and control jumps to Err_Handler before
+        ' anything is printed.
+        If basSetup0(endmonth).BasTic0 = "1" Then
+            tempval = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
+        End If
+        postot = 0
+        negtot = 0
+        Gtot = 0
 
         Rub = "Business Activity Statement from  "
         a = Trim(Str(StartDateNum))
@@ -47,6 +53,7 @@ Partial Public Class viewform
                 x2 = x2 + 15
                 PFontBold = False
                 Printcode(e, "Pre-set GST Payable", "by ATO option 3.", "G21", x1, x2, G21)
+                subtot = 0
                 If Int(G21) < 0 Then
                     subtot = Int(Math.Abs(G21))
                 Else
@@ -218,12 +225,13 @@ Partial Public Class viewform
                 PrintText(e, "PAYG Tax On Income", 320, x2, True)
                 x2 = x2 + 25
                 PFontBold = False
+                x1 = 10
                 Printcode(e, "Pre-set PAYG instalment", "set by ATO.", "T7", x1, x2, T7)
                 subtot = Int(T7)
                 PFontSize = 9
                 x2 = x2 + 15
                 PFontBold = True
-                If G21 < 0 Then
+                If subtot < 0 Then
                     PrintText(e, "Total transfered to 5B", 295, x2 + 12, False)
                 Else
                     PrintText(e, "Total transfered to 5A", 295, x2 + 12, False)
@@ -274,7 +282,7 @@ Partial Public Class viewform
                     PFontSize = 9
                     x2 = x2 + 15
                     PFontBold = True
-                    If G21 < 0 Then
+                    If subtot < 0 Then
                         PrintText(e, "Total transfered to 5B", 295, x2 + 12, False)
                     Else
                         PrintText(e, "Total transfered to 5A", 295, x2 + 12, False)
