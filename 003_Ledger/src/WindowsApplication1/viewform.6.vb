@@ -104,7 +104,7 @@ Partial Public Class viewform
     Sub addBAScodes()
         ' Turns a tax-only amount into its tax-inclusive value. At rate 10: (100+10)/10 = 11, so
         ' 10 of tax gives 110.
-        Dim GST As Decimal = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
+        Dim GST As Decimal = If(Val(AllSetup0.taxdefault0) <> 0, CDec((100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)), 0D)
 
         ' Categories up to 100 and above 100 take separate code sets; wage codes are only read
         ' here.
