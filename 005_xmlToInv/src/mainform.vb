@@ -226,7 +226,9 @@ Partial Public Class mainform
             ' textstr is reset first so that a failed read does not leave the previous file's text
             ' in place.
             textstr = " "
+            Err.Clear()
             textstr = My.Computer.FileSystem.ReadAllText(NetPath & filefolder & BA)
+            If Err.Number <> 0 Then Continue For
             ' The "PO_" prefix is matched in any case. Every other name is handled as a web order.
             If UCase(Mid(xmlName, 1, 3)) = "PO_" Then
                 getxml(BA)
