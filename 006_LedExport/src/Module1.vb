@@ -190,17 +190,13 @@ Module Module1
             bizName = Trim(Utilfile0.Bname100)
         End If
 
-        ' Called with type 0 only to get the current record count of the month file, for example
-        ' "12-2015.LG3".
-        loadone(ledrec0.mon0 & "-" & ledrec0.year0 & ".LG3", ledENDI, 0, 0, ledln)
-
+        ' Counts the records of the month file, for example "12-2015.LG3", and writes the entry in
+        ' the same open.
         ' The new entry is appended after the last record. A 3200-byte file holds 10 records, so
         ' the entry becomes record 11.
-        ledENDI = ledENDI + 1
-        lednum = ledENDI
         ' Only five characters are stored, so record numbers above 99999 don't fit.
-        ledrec0.recnum0 = lednum.ToString()
-        loadone(ledrec0.mon0 & "-" & ledrec0.year0 & ".LG3", ledENDI, lednum, 2, ledln)
+        appendone(ledrec0.mon0 & "-" & ledrec0.year0 & ".LG3", ledENDI, ledln)
+        lednum = ledENDI
 
         Application.Exit()
         End
@@ -234,6 +230,28 @@ ErrorHandler:
         End If
         FileClose(1)
         ' On any other error the count is reported as 0.
+        endi = 0
+        MsgBox(openname & " Record could not be loaded " & Str(Err.Number) & " - " & Err.Description)
+    End Sub
+
+    Private Sub appendone(ByVal openname As String, ByRef endi As Integer, ByVal ln As Integer)
+        On Error GoTo ErrorHandler
+        FileOpen(1, NetPath & openname, OpenMode.Random, OpenAccess.Default, OpenShare.LockReadWrite, ln)
+        endi = Val(Format(LOF(1) / ln, "0")) + 1
+        ledrec0.recnum0 = endi.ToString()
+        FilePut(1, ledrec0, endi)
+        FileClose(1)
+
+        Return
+ErrorHandler:
+        If Err.Number = 70 Then
+            Dim i As Integer
+
+            For i = 1 To 1000000
+            Next
+            Resume
+        End If
+        FileClose(1)
         endi = 0
         MsgBox(openname & " Record could not be loaded " & Str(Err.Number) & " - " & Err.Description)
     End Sub
