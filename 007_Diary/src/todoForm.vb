@@ -170,7 +170,7 @@ Public Class todoForm
             leapyrtodo = 0
         End If
 
-        Dim Mydate As New Date(Val(diaryfound0(e.ItemIndex + 1).year0) + leapyrtodo, Val(diaryfound0(e.ItemIndex + 1).month0) + leapyrtodo, Val(diaryfound0(e.ItemIndex + 1).day0) + leapyrtodo)
+        Dim Mydate As New Date(Val(diaryfound0(e.ItemIndex + 1).year0) + leapyrtodo, Val(diaryfound0(e.ItemIndex + 1).month0), Val(diaryfound0(e.ItemIndex + 1).day0))
         e.Item.SubItems.Add(diaryfound0(e.ItemIndex + 1).time0 & Format(Mydate.Date, ". dd-MM-yyyy ddd"))
         e.Item.SubItems.Add(Trim(diaryfound0(e.ItemIndex + 1).description0) & " ")
         e.Item.SubItems.Add(Trim(diaryfound0(e.ItemIndex + 1).address0) & "  " & Trim(diaryfound0(e.ItemIndex + 1).city0) & " ")
