@@ -119,7 +119,7 @@ Partial Public Class ArcForm
                 toplabel.Text = "Find Mode in "
                 If actnum = 0 Then toplabel.Text = toplabel.Text + "All Accounts"
                 If actnum = 1 Then toplabel.Text = toplabel.Text + "Cash Accounts"
-                If actnum > 2 Then toplabel.Text = toplabel.Text + "Account " + actnum.ToString
+                If actnum > 1 Then toplabel.Text = toplabel.Text + "Account " + actnum.ToString
 
                 toplabel.BackColor = Color.OrangeRed
                 FindText = findBox.Text
