@@ -281,7 +281,7 @@ Restart:
         R = R + 5
         'draw columns
         PFontSize = 8
-        lcount = 0
+        If J = 1 Then lcount = 0
         If CNT = 6 Then
             While J <= postopendi
                 ' Only the rows selected in the list are printed. lcount counts them for the
