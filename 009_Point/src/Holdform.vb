@@ -44,9 +44,12 @@ Public Class Holdform
         Dim inthetime As DateTime
         inthetime = Date.Now
         loadPosToInvoicingREC(PosTop0, posBot0, 1)
-        ' "*" cannot appear in a Windows file name, so it is replaced with a space before the name
-        ' becomes part of one.
+        ' Characters that cannot appear in a Windows file name are replaced with a space before the
+        ' name becomes part of one.
         Dim custid As String = Replace(PosTop0.Name0, "*", " ")
+        For Each badch As Char In System.IO.Path.GetInvalidFileNameChars()
+            custid = custid.Replace(badch, " "c)
+        Next
         ' Pads the name and cuts it to 30 characters, then trims it, so a long name cannot stretch
         ' the file name.
         custid = Trim(Mid(custid & Space(30), 1, 30))
@@ -76,11 +79,10 @@ Public Class Holdform
             Beep()
         Else
             Rub = fileListBox2.SelectedItem.ToString
-            ' On any error the message is shown and the remaining steps still run, so the form is
-            ' still reloaded and hidden.
+            ' On any error the message is shown and the remaining steps are skipped, so the held
+            ' files are kept.
             On Error GoTo loaderror
             FileCopy(NetPath & Rub, NetPath & "Curtop" & computer & ".pos")
-            Kill(NetPath & Rub)
             ' For "name .H03", the text two characters past the last dot is "03", so the matching
             ' body file is "name .B03".
             Dim pnum As String = Rub.Substring(Rub.LastIndexOf(".") + 2)
@@ -88,12 +90,13 @@ Public Class Holdform
             Rub = Rub & ".B" & pnum
             FileCopy(NetPath & Rub, NetPath & "Curbot" & computer & ".pos")
             Kill(NetPath & Rub)
+            Kill(NetPath & fileListBox2.SelectedItem.ToString)
             Call pointForm.pointForm_Load(Nothing, Nothing)
             Hide()
             Exit Sub
 loaderror:
             MsgBox("An error loading the Held Invoice! " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.Critical, "ERROR")
-            Resume Next
+            Exit Sub
         End If
     End Sub
 
