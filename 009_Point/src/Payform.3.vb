@@ -55,6 +55,11 @@ Partial Public Class Payform
         ' Zero means everything is paid in full. Otherwise the last invoice loaded takes the part
         ' payment. For example, 500.00 selected and 450.00 paid leaves tot = 50.00.
         tot = Val(ivpayaray0(0).invTotal0) - Val(amtbox.Text)
+        If tot < 0 Then
+            MsgBox(" The Amount is more than the total of the selected Invoices. ")
+            amtbox.Focus()
+            Exit Sub
+        End If
         loadInvoice(Pre, InvNumber)  ' need to read back last invoice read so changes can be made and saved.
         If tot <> 0 Then
             ' The shortfall has to fit within this invoice's outstanding balance. Otherwise
@@ -72,13 +77,13 @@ Partial Public Class Payform
             ' gives 30.00, so PartPaid0 becomes 30.00.
             tot = CDec(Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0)) - tot
             IvTopRec0.PartPaid0 = Format(Val(IvTopRec0.PartPaid0) + tot, "0.00")
-            IvTopRec0.PaymentType0 = Trim(cqhbox.Text)
             ' PageLen0 counts the note lines. It is raised first and then used as the index, so
             ' each note is added after the last existing line.
             IvTopRec0.PageLen0 = (Val(IvTopRec0.PageLen0) + 1).ToString
             If Trim(cqhbox.Text) = "" Then
                 cqhbox.Text = "CASH"
             End If
+            IvTopRec0.PaymentType0 = Trim(cqhbox.Text)
             ivlist0(Val(IvTopRec0.PageLen0)).partnum0 = "*PART PAID on multiple Invoices* "
             ivlist0(Val(IvTopRec0.PageLen0)).partname0 = Format(Val(amtbox.Text), "c") & " on " & daybox.Text & _
                 "-" & filedate0 & " by " & Trim(cqhbox.Text) & " - Till " & computer
@@ -88,7 +93,6 @@ Partial Public Class Payform
             tot = Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0)
             IvTopRec0.PartPaid0 = "0.00"
             IvTopRec0.Stat0 = "P"
-            IvTopRec0.PaymentType0 = Trim(cqhbox.Text)
             IvTopRec0.IDay0 = Format(Val(daybox.Text), "#00")
             IvTopRec0.IMonth0 = Microsoft.VisualBasic.Left(filedate0, 2)
             IvTopRec0.IYear0 = Microsoft.VisualBasic.Right(filedate0, 4)
@@ -96,6 +100,7 @@ Partial Public Class Payform
             If Trim(cqhbox.Text) = "" Then
                 cqhbox.Text = "CASH"
             End If
+            IvTopRec0.PaymentType0 = Trim(cqhbox.Text)
             ivlist0(Val(IvTopRec0.PageLen0)).partnum0 = "*FULLY PAID on multiple Invoices* "
             ivlist0(Val(IvTopRec0.PageLen0)).partname0 = Format(Val(amtbox.Text), "c") & " on " & daybox.Text & _
                 "-" & filedate0 & " by " & Trim(cqhbox.Text) & " - Till " & computer
@@ -346,7 +351,7 @@ Partial Public Class Payform
             LEDrec0.remit0 = "0000-000"
             LEDrec0.deposit0 = " "
             LEDrec0.bkrec0 = "0"
-            LEDrec0.crdate0 = Mid(ivpayaray0(0).crdate0, 1, 4) & Mid(ivpayaray0(0).crdate0, 5, 2)
+            LEDrec0.crdate0 = Mid(ivpayaray0(I).crdate0, 1, 4) & Mid(ivpayaray0(I).crdate0, 5, 2)
             If Trim(LEDrec0.crdate0) = "" Or Val(Mid(LEDrec0.crdate0, 1, 4)) < 2000 Then
                 LEDrec0.crdate0 = ivpayaray0(0).IYear0 & ivpayaray0(0).IMonth0
                 MsgBox(" Creation Date was reset to " & ivpayaray0(0).IYear0 & "-" & ivpayaray0(0).IMonth0)
