@@ -248,7 +248,7 @@ filllisterror:
         ' The ex-tax total is worked from the line quantity, not from the linked unit count.
         partTotalEx = ((sellprice - TaxBeforMarkup0) * Val(invLinedata0.Qty0))
         ' Keeps two to four decimals: 12.345678 becomes 12.3457.
-        partTotalEx = Val(Format(partTotalEx, "0.00##"))
+        partTotalEx = Math.Round(partTotalEx, 4, MidpointRounding.AwayFromZero)
 
         Dim taxyear0 As Integer
         taxyear0 = taxYearF(monthin, yearin)
