@@ -444,6 +444,7 @@ Partial Public Class custForm
         Exit Sub
 fail:
         MsgBox("line" & Str(J) & " Error in document " & Str(Err.Number) & Err.Description)
+        pageNum = 0
     End Sub
 
     Sub PrintTopBox(e As Object, captions As String, w As Integer)
