@@ -221,7 +221,6 @@ nextitem0:
             custlist.Columns(csort).Text = Mid(custlist.Columns(csort).Text, 2, Len(custlist.Columns(csort).Text) - 1)
             csort = 0
             custlist.Columns(csort).Text = "*" & custlist.Columns(csort).Text
-            custlistindex = custlist.FocusedItem.Index
             If custlist.Items.Count < 1 Then
                 Beep()
                 Exit Sub
@@ -237,7 +236,6 @@ nextitem0:
             custlist.Columns(csort).Text = Mid(custlist.Columns(csort).Text, 2, Len(custlist.Columns(csort).Text) - 1)
             csort = 1
             custlist.Columns(csort).Text = "*" & custlist.Columns(csort).Text
-            custlistindex = custlist.FocusedItem.Index
             If custlist.Items.Count < 1 Then
                 Beep()
                 Exit Sub
@@ -484,9 +482,9 @@ nextitem0:
             toplabel.Text = "CUSTOMER FIND MODE"
             exitbut.Text = "E&xit Find"
             exitbut.BackColor = System.Drawing.Color.Coral
-            ' The find modes start at record 2, so record 1 never appears in a find result. The
-            ' full list starts at 1 and instead drops records with a blank name.
-            For I = 2 To w
+            ' The find modes start at record 2 of the customer file, so record 1 never appears in
+            ' a find result. The full list starts at 1 and instead drops records with a blank name.
+            For I = 2 - subfind To w
                 If Val(findaray0(I).deActive0) = 0 Or DeactivateCK.Checked = False Then
                     ' FindLett is a set of first letters, e.g. "ABK" keeps names beginning with A,
                     ' B or K. The text must also appear in the record's data string.
@@ -522,7 +520,7 @@ nextitem0:
             exitbut.BackColor = System.Drawing.Color.Coral
             For I = 2 To w
                 If Val(findaray0(I).deActive0) = 0 Or DeactivateCK.Checked = False Then
-                    If InStr(FindLett, VB.UCase(Mid(findaray0(I).name0, 1, 1))) > 0 Then
+                    If Trim(findaray0(I).name0) <> "" And InStr(FindLett, VB.UCase(Mid(findaray0(I).name0, 1, 1))) > 0 Then
                         custtempendi = custtempendi + 1
                         custtemparay0(custtempendi) = findaray0(I)
                     End If
