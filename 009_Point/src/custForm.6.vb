@@ -111,7 +111,7 @@ Partial Public Class custForm
 
     Private Sub Selectbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Selectbut.Click
 
-        If custlist.Items.Count < 1 Then
+        If custlist.Items.Count < 1 OrElse custlist.FocusedItem Is Nothing Then
             Beep() : Exit Sub
         End If
 
