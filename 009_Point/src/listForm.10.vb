@@ -67,7 +67,7 @@ Partial Public Class listForm
                 End If
                 A = A & Mid(Rub, I, 1)
             Next
-            head.WriteLine(Rub)
+            head.WriteLine(A)
         End If
 
         head.FontSize = 1
@@ -523,10 +523,10 @@ Partial Public Class listForm
     Private Sub EnteredBkCk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnteredBkCk.Click
         ' The book list falls back to the current invoice prefix, then to "A", so bookBox is never
         ' left blank. The Asc test catches a field filled with Chr(0), which Trim leaves in place.
-        If Trim(ivCompSetup0.ivprelist0) = "" Or Asc(ivCompSetup0.ivprelist0) = 0 Then
+        If Trim(ivCompSetup0.ivprelist0) = "" OrElse Asc(ivCompSetup0.ivprelist0) = 0 Then
             ivCompSetup0.ivprelist0 = posCompSetup0.ivprefix0
         End If
-        If Trim(ivCompSetup0.ivprelist0) = "" Or Asc(ivCompSetup0.ivprelist0) = 0 Then
+        If Trim(ivCompSetup0.ivprelist0) = "" OrElse Asc(ivCompSetup0.ivprelist0) = 0 Then
             ivCompSetup0.ivprelist0 = "A"
         End If
         bookBox.Text = ivCompSetup0.ivprelist0
