@@ -129,6 +129,7 @@ L1:
             h = Val(IvAray0(AC).Actnum0).ToString()
             Call PrintText(e, h, 83, T, False)
         End If
+        listage = ""
         If IvAray0(AC).Stat0 = "N" Then
             If IvAray0(AC).hiretag0 <> "O" Then listage = " Inv." Else listage = " O-Inv."
         End If
