@@ -195,6 +195,7 @@ Partial Public Class listForm
                     PrintPaymenttext(e, 9, 30, 985)
                 End If
                 Dim signPic As Integer
+                Dim signImage As Bitmap = Nothing
                 signPic = Val(posCompSetup0.Sign40)
                 ' Status "S" never shows a stored signature image.
                 If IvTopRec0.Stat0 = "S" Then signPic = 0
@@ -205,7 +206,7 @@ Partial Public Class listForm
                     ' turns the signature image off.
                     sign = NetPath & Mid(IvTopRec0.crdate0, 1, 4) & "/" & Pre & Format(InvNumber, "0000") & ".gif"
                     If File.Exists(sign) Then
-                        payImage2 = New Bitmap(sign)
+                        signImage = New Bitmap(sign)
                     Else
                         signPic = 0
                     End If
@@ -217,7 +218,8 @@ Partial Public Class listForm
                     PrintPaymenttext(e, 10, 30, 1035)
                 Else
                     If signPic = 1 Then
-                        PrintImage(e, payImage2, 90, 1030, 200, 50)
+                        PrintImage(e, signImage, 90, 1030, 200, 50)
+                        signImage.Dispose()
                     End If
                     Printing.PFontBold = True
                     ivText = "Signature "
