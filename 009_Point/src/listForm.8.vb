@@ -239,7 +239,7 @@ Label5:
             If I < 1 Then toname = EmailForm.ToTxt.Text
             ' A True result from SendSMTPEmail is handled as a failure. GoTo Label5 reopens the
             ' dialog, so this repeats until the send succeeds or the user cancels.
-            If EmailForm.SendSMTPEmail(Trim(pinSetup0.EmailSMTP0), EmailForm.Message, EmailForm.HTMLMessage, EmailForm.FromTxt.Text, EmailForm.ToTxt.Text, tomailadd, EmailForm.SubjectTxt.Text, EmailForm.Attachments) Then
+            If EmailForm.SendSMTPEmail(Trim(pinSetup0.EmailSMTP0), EmailForm.Message, EmailForm.HTMLMessage, EmailForm.FromTxt.Text, toname, tomailadd, EmailForm.SubjectTxt.Text, EmailForm.Attachments) Then
                 MsgBox("ERROR in sending mail please check the " + Rub, vbCritical, "EMAIL ERROR") : pointForm.Cursor = Cursors.Default : GoTo Label5
             End If
 
