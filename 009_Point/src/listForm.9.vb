@@ -365,6 +365,7 @@ Partial Public Class listForm
                     A &= Mid$(Rub, I, 1)
                 End If
             Next
+            If A <> "" Then HTML.WriteLine(A)
             HTML.WriteLine(" ")
         End If
         HTML.FontSize = 1
