@@ -4,8 +4,8 @@ Partial Public Class Payform
 
     Private Sub okbut_Click(sender As Object, e As EventArgs) Handles okbut.Click
 
-        ' Any runtime error skips only the failing statement, and every later step still runs.
-        On Error Resume Next
+        ' Any runtime error stops the payment and is reported to the user.
+        On Error GoTo payErr
 
         ' Keeps the category within 101 to 150 before it is written to this till's setup record.
         If catnum > 150 Or catnum < 101 Then
@@ -56,6 +56,11 @@ Partial Public Class Payform
         loadInvoice(Pre, InvNumber)
         If tot <> 0 Then
             loadInvoice(Pre, InvNumber)
+            If tot < 0 Then
+                MsgBox(" The Amount is more than the total of the selected invoices. ")
+                amtbox.Focus()
+                Exit Sub
+            End If
             ' check if paid amount is to big for last invoice in list
             If tot > Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0) Then
                 MsgBox("The Last Invoice that was selected will hold the part payment amount" + vbCr + "This Invoice is to small an amount to do this and Payment will be stopped!" + _
@@ -360,7 +365,10 @@ Partial Public Class Payform
         End If
 
         Me.Hide()
+        Exit Sub
 
+payErr:
+        MsgBox("The payment could not be completed: " + Err.Description, MsgBoxStyle.Critical)
     End Sub
 
 End Class
