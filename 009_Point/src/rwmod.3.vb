@@ -1,6 +1,10 @@
 Namespace Point
 Partial Module rwmod
     Public Sub loadPosToInvoicingREC(ByVal Top0 As postop, ByVal Bot0 As posbot, Optional ByVal log As Integer = 0)
+        If Val(Top0.actnum0) = 0 Then
+            MsgBox("Account number is not right!, it will be set to 1 Cash Customer")
+            Top0.actnum0 = "1"
+        End If
         loadone("Anamedata.bw3", 0, Val(Top0.actnum0), 10, custln)
         ' Only new sales on a real account (1 is the cash customer) stamp the last invoice and
         ' date back onto the customer record.
@@ -63,10 +67,6 @@ Partial Module rwmod
         IvTopRec0.Stat0 = Top0.Stat0
         IvTopRec0.printStat0 = "0"
 
-        If Val(Top0.actnum0) = 0 Then
-            MsgBox("Account number is not right!, it will be set to 1 Cash Customer")
-            Top0.actnum0 = "1"
-        End If
         IvTopRec0.Actnum0 = Top0.actnum0
         IvTopRec0.name0 = Top0.Name0
         IvTopRec0.add0 = Top0.add0
