@@ -16,13 +16,19 @@ Partial Module rwmod
         End If
         Dim arf As New Font(Trim(HEAD0(rcnum).fontname0), 22, FontStyle.Regular)
         If HEAD0(rcnum).boldtype0.Equals("1") Then
-            arf = New Font(arf, arf.Style Or FontStyle.Bold)
+            Dim prevf As Font = arf
+            arf = New Font(prevf, prevf.Style Or FontStyle.Bold)
+            prevf.Dispose()
         End If
         If HEAD0(rcnum).ittype0.Equals("1") Then
-            arf = New Font(arf, arf.Style Or FontStyle.Italic)
+            Dim prevf As Font = arf
+            arf = New Font(prevf, prevf.Style Or FontStyle.Italic)
+            prevf.Dispose()
         End If
         If HEAD0(rcnum).underline0.Equals("1") Then
-            arf = New Font(arf, arf.Style Or FontStyle.Underline)
+            Dim prevf As Font = arf
+            arf = New Font(prevf, prevf.Style Or FontStyle.Underline)
+            prevf.Dispose()
         End If
 
         Return arf
@@ -111,6 +117,7 @@ Partial Module rwmod
                     User0(I).userpin0 = Space(4)
                     FilePut(1, User0(I), I)
                 Next I
+                endi = 50
             Else
                 ' A non-empty user file is always read as 50 records, whatever its size.
                 endi = 50
@@ -253,7 +260,7 @@ Errhand:
         endi = 1
         FS = New FileStream(NetPath & openname, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, ln)
         endi = Val(FS.Length) / ln
-        SR = New StreamReader(FS)
+        SR = New StreamReader(FS, System.Text.Encoding.Default)
         ReDim custaray0(endi + 500) 'erase existing
         ReDim custtemparay0(endi + 500) 'erase existing
         Dim CharsRead(ln) As Char
