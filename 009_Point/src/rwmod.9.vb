@@ -31,6 +31,7 @@ Partial Module rwmod
         On Error Resume Next
         ' A missing picture file clears its name and uses a white bitmap, so later drawing always
         ' has an image.
+        If LogoImage IsNot Nothing Then LogoImage.Dispose()
         If System.IO.File.Exists(NetPath & Trim(HEAD0(17).textdata0)) Then
             LogoImage = New Bitmap(NetPath & Trim(HEAD0(17).textdata0))
         Else
@@ -38,6 +39,7 @@ Partial Module rwmod
             LogoImage = New Bitmap(My.Resources.white)
         End If
 
+        If payImage1 IsNot Nothing Then payImage1.Dispose()
         If System.IO.File.Exists(NetPath & Trim(HEAD0(13).textdata0)) Then
             payImage1 = New Bitmap(NetPath & Trim(HEAD0(13).textdata0))
         Else
@@ -45,6 +47,7 @@ Partial Module rwmod
             payImage1 = New Bitmap(My.Resources.white)
         End If
 
+        If payImage2 IsNot Nothing Then payImage2.Dispose()
         If System.IO.File.Exists(NetPath & Trim(HEAD0(14).textdata0)) Then
             payImage2 = New Bitmap(NetPath & Trim(HEAD0(14).textdata0))
         Else
@@ -52,6 +55,7 @@ Partial Module rwmod
             payImage2 = New Bitmap(My.Resources.white)
         End If
 
+        If payImage3 IsNot Nothing Then payImage3.Dispose()
         If System.IO.File.Exists(NetPath & Trim(HEAD0(15).textdata0)) Then
             payImage3 = New Bitmap(NetPath & Trim(HEAD0(15).textdata0))
         Else
@@ -59,6 +63,7 @@ Partial Module rwmod
             payImage3 = New Bitmap(My.Resources.white)
         End If
 
+        If payImage4 IsNot Nothing Then payImage4.Dispose()
         If System.IO.File.Exists(NetPath & Trim(HEAD0(16).textdata0)) Then
             payImage4 = New Bitmap(NetPath & Trim(HEAD0(16).textdata0))
         Else
@@ -162,7 +167,7 @@ PathNoEXISTS:
         Reset()
         ' Answering No ends the program. Yes falls back to the current directory.
         If MsgBox(NetPath & vbCr & "Files were not found or Network not found. " & vbCr & "Press YES to fix or change" & vbCr & "Press NO to exit", MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, "Invalid Path or Network Path") <> MsgBoxResult.Yes Then End
-        MsgBox("Network path has been set but not saved to the Bizz Wizz Folder " & vbCr & CurDir() & vbCr & "PLEASE Check Company Setups.", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal + MsgBoxStyle.Question)
+        MsgBox("Network path has been set but not saved to the Bizz Wizz Folder " & vbCr & CurDir() & vbCr & "PLEASE Check Company Setups.", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal)
         NetPath = CurDir() & "/"
     End Sub
 
