@@ -221,6 +221,7 @@ Public Class salesForm
                                 ' into the copied row. Every later rebuild therefore sees 1 for
                                 ' that line.
                                 parch0(I).Qty0 = "1 "
+                                temp0(tempENDI).Qty0 = "1 "
                             End If
                             temptot = Val(parch0(I).Sell0) * Val(parch0(I).Qty0)
                             tempcost = Val(parch0(I).cost0) * Val(parch0(I).Qty0)
@@ -675,7 +676,7 @@ Public Class salesForm
         PrintText(e, "Unit Sell+T", 383, T, True)
         PrintText(e, "Qty Sold", 470, T, True)
         PrintText(e, "Total+Tax", 550, T, True)
-        If CollateCk.Checked And doctype = 21 Then
+        If archtype = 4 And doctype = 21 Then
             PrintText(e, "G.Profit%", 623, T, True)
             PrintText(e, "Profit $", 705, T, True)
         ElseIf doctype = 22 Then
@@ -791,7 +792,7 @@ ENDPAGE:
             If CNT = 6 Then
                 ok = Format(subSarctot, "currency")
                 PrintText(e, ok, 623, T, False)
-                If CollateCk.Checked And doctype = 21 Then
+                If archtype = 4 And doctype = 21 Then
                     ok = Format(subSarchGP, "0.00")
                     PrintText(e, ok, 673, T, False)
                     ok = Format(subSarchProf, "currency")
@@ -800,7 +801,7 @@ ENDPAGE:
             Else
                 ok = Format(Sarctot, "currency")
                 PrintText(e, ok, 623, T, False)
-                If CollateCk.Checked And doctype = 21 Then
+                If archtype = 4 And doctype = 21 Then
                     ok = Format(SarchGP, "0.00")
                     PrintText(e, ok, 673, T, False)
                     ok = Format(SarchProf, "currency")
@@ -834,7 +835,7 @@ ERROR1:
         PrintText(e, ok, 532, T, False)
         ok = Format(Val(temp0(AC).Sell0) * Val(temp0(AC).Qty0), "currency")
         PrintText(e, ok, 623, T, False)
-        If CollateCk.Checked And doctype = 21 Then
+        If archtype = 4 And doctype = 21 Then
             ok = Format(Val(temp0(AC).posInvRecnum0), "0.00")
             PrintText(e, ok, 673, T, False)
             ok = Format(Val(temp0(AC).Retail0), "c")
