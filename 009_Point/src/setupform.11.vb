@@ -9,7 +9,8 @@ Partial Public Class setupform
     Inherits System.Windows.Forms.Form
 
     Public Sub winInvoicePrint(ByVal e As Object)
-        Dim docY, ratio As Integer
+        Dim docY As Integer
+        Dim ratio As Double
         Dim I As Integer
         Dim outs As String = " "
 
@@ -19,9 +20,10 @@ Partial Public Class setupform
         Dim rmargin As Integer
         Dim seto As Integer
         Dim pwidth As Integer
-        ' pwidth is the amount taken off the full width, not the width itself. A blank or sub-40
-        ' docket width (Val of "" is 0) gives the narrow layout: pwidth 40 and seto 20, so rules
-        ' end at 250. Any width of 40 or more gives pwidth 0 and rules to 290.
+        ' pwidth is the amount taken off the full width, not the width itself. A docket width
+        ' of 30 to 39 gives the narrow layout: pwidth 40 and seto 20, so rules end at 250. A
+        ' blank or sub-30 width (Val of "" is 0) is taken as the default 40, and any width of 40
+        ' or more gives pwidth 0 and rules to 290.
         pwidth = Val(posCompSetup0.DocketWD0)
         If pwidth < 30 Then pwidth = 40
         If pwidth < 40 Then
@@ -32,7 +34,7 @@ Partial Public Class setupform
             seto = 0
         End If
 
-        ' ratio is an Integer, so the aspect is rounded. For example, a 300 x 100 logo gives 3,
+        ' ratio keeps the fractional aspect. For example, a 300 x 100 logo gives 3,
         ' and a FULL logo is then drawn 280 / 3 = 93 high.
         ratio = Val(Trim(HEAD0(17).width0)) / Val(Trim(HEAD0(17).height0))
         'print logo
