@@ -347,7 +347,11 @@ Partial Public Class setupform
         ' Reset is offered here only when the ledger button is disabled. Otherwise LogDaybut_Click
         ' deletes the file after posting.
         If LogDaybut.Enabled = False Then
-            If MsgBox("Would you like to Delete and Reset days Takings", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Reset") = vbYes Then Kill(NetPath & dayFileNameDate)
+            If MsgBox("Would you like to Delete and Reset days Takings", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Reset") = vbYes Then
+                Kill(NetPath & dayFileNameDate)
+                ReDim DayTakeAy0(10)
+                DayTaketop = 0
+            End If
         End If
 
 
@@ -445,7 +449,7 @@ Partial Public Class setupform
         If InvBookBox.Text = "" Or posCompSetup0.ivprefix0 = "" Then
             InvBookBox.Text = "A"
         End If
-        If InStr("ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789", InvBookBox.Text) = 0 Then
+        If InStr("ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789", UCase(InvBookBox.Text)) = 0 Then
             InvBookBox.Text = "A"
         End If
         posCompSetup0.ivprefix0 = Chr(Asc(UCase(InvBookBox.Text)))
