@@ -416,7 +416,7 @@ Partial Public Class setupform
         If Val(payBox6.Text) <> Val(DayTakeAy0(1).Cheque0) Then tot += CDec(Val(payBox6.Text) - Val(DayTakeAy0(1).Cheque0))
         If Val(payBox7.Text) <> Val(DayTakeAy0(1).eftpos0) Then tot += CDec(Val(payBox7.Text) - Val(DayTakeAy0(1).eftpos0))
         ' payBox8 shows cash net of cash-out, so its difference is taken against that net figure.
-        If Val(payBox8.Text) <> Val(DayTakeAy0(1).cash0) Then tot += CDec(Val(payBox8.Text) - (Val(DayTakeAy0(1).cash0) - Val(DayTakeAy0(1).cashout0)))
+        If Val(payBox8.Text) <> Val(DayTakeAy0(1).cash0) - Val(DayTakeAy0(1).cashout0) Then tot += CDec(Val(payBox8.Text) - (Val(DayTakeAy0(1).cash0) - Val(DayTakeAy0(1).cashout0)))
 
         ' Tax is recomputed for the adjusted total. Only the change in tax is stored.
         tax = GettaxonsubF(tot, Gtot, tax)
