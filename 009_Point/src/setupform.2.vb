@@ -54,11 +54,11 @@ Partial Public Class setupform
         If Val(posCompSetup0.LineDiscountShow0) = 1 Then LineDiscShowCk.Checked = True Else LineDiscShowCk.Checked = False
         If Val(posCompSetup0.Sign40) = 1 Then SignCk.Checked = True Else SignCk.Checked = False
 
-        ' The box shows the stored value before the repair below. With two screens and a stored 3,
-        ' the box shows 3 but "1" is saved.
-        scrNoBox.Text = Val(posCompSetup0.ScrNo0).ToString
+        ' The box shows the stored value after the repair below. With two screens and a stored 3,
+        ' the box shows 1 and "1" is saved.
         If Val(posCompSetup0.ScrNo0) > Screen.AllScreens.Length Then posCompSetup0.ScrNo0 = "1"
         If Val(posCompSetup0.ScrNo0) = 0 Then posCompSetup0.ScrNo0 = "1"
+        scrNoBox.Text = Val(posCompSetup0.ScrNo0).ToString
 
         noteBox1.Text = Trim(posCompSetup0.invnote10)
         noteBox2.Text = Trim(posCompSetup0.invnote20)
@@ -142,7 +142,7 @@ Partial Public Class setupform
         allPrintopt.Checked = True
         If Val(posCompSetup0.IusePrinterOpt0) = 1 Then paidOnlyopt.Checked = True
         If Val(posCompSetup0.IusePrinterOpt0) = 2 Then ask2printopt.Checked = True
-        ' The docket width is kept to 30 to 42 characters, and anything else becomes 40. Unlike
+        ' The docket width is kept to 30 to 42 characters, and anything else becomes 40. Like
         ' the screen number, the box shows the repaired value.
         If Val(posCompSetup0.DocketWD0) < 30 Or Val(posCompSetup0.DocketWD0) > 42 Then posCompSetup0.DocketWD0 = "40"
         chrBox.Text = posCompSetup0.DocketWD0 : linesBox.Text = Trim(posCompSetup0.docLines0) : pictureBox.Text = Trim(posCompSetup0.IDPictSize0)
@@ -176,7 +176,7 @@ Partial Public Class setupform
         If InStr(Trim(posCompSetup0.EmailDefault0), " ") > 0 Then posCompSetup0.EmailDefault0 = Trim(pinSetup0.EmailAdd0)
         ' EmailDefault.Text still holds the text from before this load, because it is set only
         ' after this line.
-        If InStr(Trim(posCompSetup0.EmailDefault0), "@") = 0 And Len(EmailDefault.Text) > 0 Then posCompSetup0.EmailDefault0 = Trim(pinSetup0.EmailAdd0)
+        If InStr(Trim(posCompSetup0.EmailDefault0), "@") = 0 And Len(Trim(posCompSetup0.EmailDefault0)) > 0 Then posCompSetup0.EmailDefault0 = Trim(pinSetup0.EmailAdd0)
 
         EmailDefault.Text = Trim(posCompSetup0.EmailDefault0)
 
