@@ -37,7 +37,7 @@ Partial Public Class setupform
                         GetDocketPrinter(posCompSetup0.docketName0)
                         PrintDocument1.PrinterSettings.PrinterName = Trim(posCompSetup0.docketName0)
                     End If
-                    ' Doctype 30 makes PrintPage draw nothing and only clear I.
+                    ' Doctype 30 makes PrintPage draw nothing, clear I and end the job.
                     doctype = 30
                     PrintDocument1.Print()
 
@@ -62,7 +62,7 @@ Partial Public Class setupform
                     lptPort1.Open()
 
                     If posCompSetup0.IDocketBrand0 = "0" Or posCompSetup0.IDocketBrand0 = "2" Then ' old printer or star
-                        lptPort1.Write(Chr(27) & "p" & Chr(0) & Chr(24))
+                        lptPort1.Write(Chr(27) & "p" & Chr(0) & Chr(24) & Chr(150))
                     End If
                     If posCompSetup0.IDocketBrand0 = "1" Then ' american poly
                         lptPort1.Write(Chr(7))
@@ -89,7 +89,7 @@ err1:
             SerialPort1.Close()
         End If
 
-        If Mid(posCompSetup0.IDrawPort0, 1, 3) = "COM" And posCompSetup0.IDocketBaud0 <> "V-PORT" Then
+        If Mid(posCompSetup0.IDrawPort0, 1, 3) = "COM" And posCompSetup0.IDrawBaud0 <> "V-PORT" Then
             SerialPort1.Close()
         End If
     End Sub
@@ -190,6 +190,7 @@ err1:
         If Mid(posCompSetup0.IDocketPort0, 1, 3) = "COM" And posCompSetup0.IDocketBaud0 <> "V-PORT" Then ' setup for write to serial line
             setComPort(posCompSetup0.IDocketPort0, posCompSetup0.IDocketBaud0)
             ' The port is opened and closed once for each copy; copys of 0 prints nothing.
+            On Error GoTo WinError
             For kNum = 1 To copys
                 SerialPort1.Open() 'no dragers here
                 If doctype = 32 Then escInvoicePrint(SerialPort1)
@@ -261,6 +262,7 @@ err1:
         End If
         Exit Sub
 WinError:
+        SerialPort1.Close()
         MsgBox("Printer setups are not right" & posCompSetup0.docketName0, MsgBoxStyle.Critical, "Error Printing")
         Exit Sub
 WinPrinterError:
@@ -345,6 +347,7 @@ printStart:
                 PrintDocument1.Print()
             Next
             j1 = 0
+            Cursor = Cursors.Default
         End If
 
         If K = 2 Then
@@ -428,7 +431,10 @@ ErrorHandler:
         If doctype = 2 Then listForm.PrintsmallformData(e)
         If doctype = 3 Then listForm.PrintlongformData(e)
 
-        If doctype = 30 Then I = 0
+        If doctype = 30 Then
+            I = 0
+            pageNum = 0
+        End If
         If doctype = 31 Then
             PrinttestWin(e)
             pageNum = 0
