@@ -210,8 +210,8 @@ Partial Public Class setupform
         LeftpadN = LeftpadN + 12
         Printing.PrintText(e, "Cash", 20, LeftpadN, True)
 
-        ' The label and the netting of both columns depend only on the cash out in row 1.
-        If Val(DayTakeAy0(1).cashout0) <> 0 Then
+        ' The label and the netting of both columns depend on the cash out in row 1 or row 0.
+        If Val(DayTakeAy0(1).cashout0) <> 0 Or Val(DayTakeAy0(0).cashout0) <> 0 Then
             Printing.PrintText(e, "- Less Cash Out", 50, LeftpadN, True)
             Printing.PrintText(e, Format(Val(DayTakeAy0(1).cash0) - Val(DayTakeAy0(1).cashout0), "c"), 250, LeftpadN, False)
             Printing.PrintText(e, Format(Val(DayTakeAy0(0).cash0) - Val(DayTakeAy0(0).cashout0), "c"), 350, LeftpadN, False)
