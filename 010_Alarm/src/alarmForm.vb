@@ -270,9 +270,12 @@ Errorhandler:
     End Sub
 
     Private Sub doneBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles doneBut.Click
-        ' Only the time is written. The date fields keep their values even if the added minutes
-        ' pass midnight.
+        ' The time and the date are written from altime, so a time past midnight moves the date
+        ' on.
         alarmrec0.alarmtime0 = timeLabel.Text
+        alarmrec0.day0 = Format(altime, "dd")
+        alarmrec0.month0 = Format(altime, "MM")
+        alarmrec0.year0 = Format(altime, "yyyy")
 
         alarmrec0.diarynum0 = diaryNum.ToString.PadRight(10)
         loadNoPath("alarmRec.Dy4", alarmEndi, alarmrecnum, 4, alarmLn)
