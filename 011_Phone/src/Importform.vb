@@ -225,7 +225,7 @@ Partial Public Class Importform
         ' fieldlist(1).
         e.Item = New ListViewItem((e.ItemIndex + 1) & " - " & fieldlist(e.ItemIndex + 1))
 
-        e.Item.ForeColor = RGB(0, 64, 0)
+        e.Item.ForeColor = Color.FromArgb(0, 64, 0)
 
         ' Entries starting with "CR -" are drawn in blue.
         If Mid(fieldlist(e.ItemIndex + 1), 1, 4) = "CR -" Then
