@@ -272,6 +272,7 @@ Partial Public Class custForm
             If Stickerform.showboxCk.Checked Then
                 Dim newpen As New System.Drawing.Pen(System.Drawing.Color.Black, 0.2)
                 e.Graphics.DrawRectangle(newpen, X + alinex, Y + aliney, stkWidth, stkHeight)
+                newpen.Dispose()
             End If
 
             ' J advances on every sticker, but a page break is only tested once a full row is
