@@ -150,7 +150,7 @@ Public Class Dialog1
         If Rub <> "" Then
             User0(UH + 1).username0 = Rub
             Rub = BCaseF(InputBox(" Type in Sales Person's Email Address in < 50 characters ", "Change Sales person Email", User0(UH + 1).userEmail0), 0)
-            User0(UH + 1).userEmail0 = Rub
+            If Rub <> "" Then User0(UH + 1).userEmail0 = Rub
             salesCombo.Items(UH) = (User0(UH + 1).userNum0 & " - " & User0(UH + 1).username0)
         End If
         saveNoPath(memopath & "UserName6.fil", 0, UH + 1, 4, Userln) ' user default
@@ -175,6 +175,11 @@ Public Class Dialog1
 
     Private Sub userBox_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles userBox.KeyDown
         If (e.KeyData = Keys.Enter) Or (e.KeyCode = Keys.OemMinus) Or (e.KeyCode = Keys.Subtract) Then
+            If Val(userBox.Text) > salesCombo.Items.Count Then
+                e.SuppressKeyPress = True
+                Beep()
+                Exit Sub
+            End If
             salesCombo.SelectedIndex = Val(userBox.Text) - 1
             e.SuppressKeyPress = True
 
