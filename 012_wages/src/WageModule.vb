@@ -1221,7 +1221,7 @@ Module wageModule
         custrec0.free0 = " "
     End Sub
 
-    Public Sub ClearcredRecord(ByVal rec0 As reccord)
+    Public Sub ClearcredRecord(ByRef rec0 As reccord)
         rec0.cat0 = "0 "
         rec0.mon0 = " "
         rec0.year0 = " "
@@ -1526,6 +1526,7 @@ Module wageModule
         myRect.Height -= 1
         myRect.Width -= 1
         e.Graphics.DrawRectangle(pen, myRect)    ' drawcurrent
+        pen.Dispose()
     End Sub
 
     ''' <summary>
@@ -1588,7 +1589,8 @@ Module wageModule
         MsgBox("Dialing " & number & " Please Pick Up Hand set and click Ok" & Chr(13) & "OR Press OK to Hang Up", MsgBoxStyle.Information)
         DialComport.WriteLine("ATH" & Chr(13) & Chr(10))
 ' Any error during setup or dialing jumps here to close the port.
-l0:     DialComport.Close()
+l0:     If Err.Number <> 0 Then MsgBox("Phone Dialing Failed" & Chr(13) & Err.Description, MsgBoxStyle.Critical)
+        DialComport.Close()
     End Sub
 
     ''' <summary>
