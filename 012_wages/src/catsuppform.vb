@@ -143,6 +143,7 @@ Public Class catsuppform
         listcats.Columns(sort).Text = "*" + listcats.Columns(sort).Text
         ' Remembers the focused record's number before re-sorting, so resetlistall can reselect
         ' the same record.
+        If listcats.FocusedItem Is Nothing Then Exit Sub
         listindex = listcats.FocusedItem.Index
         If catlistType = 0 Then  '0 - suppcat
             listrecnum = Val(custaray0(listindex + 1).custnum0)
@@ -166,6 +167,7 @@ Public Class catsuppform
 
     Private Sub listcats_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles listcats.KeyDown
         Dim k As Integer
+        Dim kc As Integer
         Dim found As Boolean
         If e.Alt Then Exit Sub
         If e.KeyData = Keys.Enter Then  'enter
@@ -174,9 +176,10 @@ Public Class catsuppform
         End If
         ' Space clears the typed search. Its key code 32 then falls out at the range check.
         If e.KeyData = Keys.Space Then keysfind = ""
-        If e.KeyValue < 48 Or e.KeyValue > 122 Then Exit Sub
+        If e.KeyValue >= 96 And e.KeyValue <= 105 Then kc = e.KeyValue - 48 Else kc = e.KeyValue
+        If kc < 48 Or (kc > 57 And kc < 65) Or kc > 90 Then Exit Sub
 
-        keysfind = UCase(keysfind & Chr(e.KeyValue))
+        keysfind = UCase(keysfind & Chr(kc))
         found = False
         e.SuppressKeyPress = True
         ' The first pass searches with all keys typed so far. If nothing matches, it beeps and
@@ -202,7 +205,7 @@ Public Class catsuppform
             listcats.Focus()
             listcats.EnsureVisible(k)
             If H <> -1 Or found = True Then Exit Do
-            keysfind = Chr(e.KeyValue)  'reset keysfind
+            keysfind = Chr(kc)  'reset keysfind
             found = True
             Beep()
         Loop
@@ -210,6 +213,7 @@ Public Class catsuppform
     End Sub
 
     Private Sub okbut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles okbut.Click
+        If listcats.FocusedItem Is Nothing Then Exit Sub
         listindex = listcats.FocusedItem.Index
         If catlistType = 0 Then  '0 - suppcat
             listrecnum = Val(custaray0(listindex + 1).custnum0)
