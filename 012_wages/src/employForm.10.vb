@@ -249,7 +249,11 @@ errorhand:
                 PaidToDateBox.Value = paydata0(employrecnum).PaidToDate0
                 rdoBox.Text = Format(Val(paydata0(employrecnum).Rdo0), "0.0")
                 rdoacrueBox.Text = Format(Val(paydata0(employrecnum).rdoacrue0), "0.0")
-                rdodaysBox.Text = Format(Val(paydata0(employrecnum).Rdo0) / Val(employaray0(employrecnum).HoursPerDay0), "0.0")
+                If Val(employaray0(employrecnum).HoursPerDay0) <> 0 Then
+                    rdodaysBox.Text = Format(Val(paydata0(employrecnum).Rdo0) / Val(employaray0(employrecnum).HoursPerDay0), "0.0")
+                Else
+                    rdodaysBox.Text = ""
+                End If
                 If Val(rdoBox.Text) = 0 Then rdoBox.Text = ""
 
             End If
@@ -366,7 +370,7 @@ errorhand:
                 employlist.Columns(csort).Text = VB.Mid(employlist.Columns(csort).Text, 2, Len(employlist.Columns(csort).Text) - 1)
                 csort = 0
                 employlist.Columns(csort).Text = "*" & employlist.Columns(csort).Text
-                employlistindex = employlist.FocusedItem.Index
+                If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
                 If employlist.Items.Count < 1 Then Beep() : Exit Sub
                 employlistindex = employlist.FocusedItem.Index
                 employlistnum = employlistindex + 1
@@ -379,7 +383,7 @@ errorhand:
                 employlist.Columns(csort).Text = VB.Mid(employlist.Columns(csort).Text, 2, Len(employlist.Columns(csort).Text) - 1)
                 csort = 2
                 employlist.Columns(csort).Text = "*" & employlist.Columns(csort).Text
-                employlistindex = employlist.FocusedItem.Index
+                If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
                 If employlist.Items.Count < 1 Then Beep() : Exit Sub
                 employlistindex = employlist.FocusedItem.Index
                 employlistnum = employlistindex + 1
