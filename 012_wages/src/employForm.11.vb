@@ -75,6 +75,7 @@ Partial Public Class employForm
         employlist.Focus()
         ' The focused item can differ from the selection, so the focused row must also be selected
         ' before it is used.
+        If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         employlistindex = employlist.FocusedItem.Index
         If Not employlist.FocusedItem.Selected Then
             MsgBox("The Last employee Clicked was not Highlighted with Focus." & Chr(13) & _
@@ -100,12 +101,13 @@ Partial Public Class employForm
         ' Leave hours are paid at Std rate 1, so their total is checked against Standard1 hours.
         ' Payterm 4 is left out of this check.
         If Val(RunHoursStd1Box.Text) < Val(rdoBox.Text) + Val(HoliHoursBox.Text) + Val(SickHoursBox.Text) + Val(lslhoursBox.Text) Then
-            If Val(employrec0.payterm0) <> 4 Then
+            If Val(employtemparay0(employlistnum).payterm0) <> 4 Then
                 Beep()
                 MsgBox("ERROR NEEDS TO BE FIXED FIRST" & vbCr & _
                        "Total RDO, holidays, Sick and long Service," & vbCr & _
                        "is greater than Standard1 hours!(add leave Hrs) " & vbCr & _
                        "Holiday and sick Pay rates are Part of Std rate 1 ", MsgBoxStyle.Information, "ERROR NEEDS TO BE FIXED FIRST")
+                Exit Sub
             End If
         End If
 
