@@ -72,9 +72,10 @@ Partial Public Class employForm
 
 
         paydataRec0.PaidToDate0 = PaidToDateBox.Text
-        ' A short date only shows a message. The save still goes ahead.
+        ' A short date shows a message and nothing is saved.
         If Len(Trim(paydataRec0.PaidToDate0)) < 9 Then
             MsgBox("date error")
+            Exit Sub
         End If
         ' A 9-character date gets a leading "0" so the field is 10 characters.
         If Len(Trim(paydataRec0.PaidToDate0)) = 9 Then paydataRec0.PaidToDate0 = "0" &
