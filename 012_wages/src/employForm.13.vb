@@ -97,6 +97,7 @@ Partial Public Class employForm
                 ClearcredRecord(creddata0)
                 If Adjmain0(I).AdjustType0 = "1" And Val(Adjmain0(I).AdjBank0) > 0 Then
                     adjwagescost = adjwagescost + CDec(Val(adjcost0(I)))
+                    banknum = Val(Adjmain0(I).AdjBank0)
                     If Val(Adjmain0(I).AdjCat0) = 0 Then
                         Adjmain0(I).AdjCat0 = employrec0.wagesCatNo0
                     End If
@@ -128,6 +129,7 @@ Partial Public Class employForm
                         ' employees committed, and the run date is not cleared.
                         If H = 0 Then
                             MsgBox(ledrec0.inv0 & " could not be saved. ", MsgBoxStyle.Critical, "File full or Error")
+                            Cursor = Cursors.Default
                             Exit Sub
                         End If
                     Else
@@ -165,6 +167,7 @@ Partial Public Class employForm
                             FindEmptyLedRec(filedate0 & ".LG3", H, 320)
                             If H = 0 Then
                                 MsgBox(ledrec0.inv0 & " could not be saved. ", MsgBoxStyle.Critical, "File full or Error")
+                                Cursor = Cursors.Default
                                 Exit Sub
                             End If
                         Else
@@ -202,6 +205,7 @@ Partial Public Class employForm
                             FindEmptyLedRec(filedate0 & ".LG3", H, 320)
                             If H = 0 Then
                                 MsgBox(ledrec0.inv0 & " could not be saved. ", MsgBoxStyle.Critical, "File full or Error")
+                                Cursor = Cursors.Default
                                 Exit Sub
                             End If
                         Else
@@ -249,6 +253,7 @@ Partial Public Class employForm
                     FindEmptyLedRec(filedate0 & ".LG3", H, 320)
                     If H = 0 Then
                         MsgBox(ledrec0.inv0 & " could not be saved. ", MsgBoxStyle.Critical, "File full or Error")
+                        Cursor = Cursors.Default
                         Exit Sub
                     End If
                 Else
@@ -294,6 +299,7 @@ Partial Public Class employForm
                     FindEmptyLedRec(filedate0 & ".LG3", H, 320)
                     If H = 0 Then
                         MsgBox(ledrec0.inv0 & " could not be saved. ", MsgBoxStyle.Critical, "File full or Error")
+                        Cursor = Cursors.Default
                         Exit Sub
                     End If
                 Else
@@ -334,6 +340,7 @@ Partial Public Class employForm
                     FindEmptyLedRec(filedate0 & ".LG3", H, 320)
                     If H = 0 Then
                         MsgBox(ledrec0.inv0 & " could not be saved. ", MsgBoxStyle.Critical, "File full or Error")
+                        Cursor = Cursors.Default
                         Exit Sub
                     End If
                 Else
@@ -367,7 +374,7 @@ payments:
             saveone("payMemo" & Trim(dateval) & ".run", 0, H, 8, 256)
             getYTDtotals("wages" & Trim(dateval) & ".run", payyearendi, y, payLn)
             If printem = 1 Or printem = 6 Then
-                ' From here to the end of the sub, runtime errors are skipped, not raised.
+                ' While printing, runtime errors are skipped, not raised.
                 On Error Resume Next
                 doctype = 5
                 Cursor = Cursors.WaitCursor
@@ -381,6 +388,7 @@ payments:
                 alinex = Val(CompSetup0.LEFTaline0) * 3.935
                 aliney = Val(CompSetup0.TOPaline0) * 3.935
                 PrintDocument1.Print()
+                On Error GoTo 0
             End If
             If printem = 4 Or printem = 6 Then
                 doctype = 5
