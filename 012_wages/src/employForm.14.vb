@@ -198,6 +198,10 @@ Partial Public Class employForm
             Exit Sub
         End If
         employlist.Focus()
+        If employlist.FocusedItem Is Nothing Then
+            Beep()
+            Exit Sub
+        End If
         employlistindex = employlist.FocusedItem.Index
 
         ' The focused item must also be selected, so the index taken above matches what the user
