@@ -236,7 +236,7 @@ Partial Class employForm
         Me.rdoBox.BackColor = System.Drawing.Color.White
         Me.rdoBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.rdoBox.Location = New System.Drawing.Point(569, 48)
-        Me.rdoBox.MaxLength = 2
+        Me.rdoBox.MaxLength = 5
         Me.rdoBox.Name = "rdoBox"
         Me.rdoBox.Size = New System.Drawing.Size(54, 22)
         Me.rdoBox.TabIndex = 5
