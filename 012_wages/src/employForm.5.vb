@@ -178,6 +178,7 @@ Partial Public Class employForm
         ' Year - 1 and Month - 1 as whole years and months. Example: 10,000 days gives 19 May
         ' 0028, printed as "Age 27Y 4M". Leap days are counted from year 1, not from the real
         ' birth years, so the months can drift by a day or so.
+        penser = Today
         penser = employrec0.datebirth0
         PensageT = Today - penser
         pensageD = pensageD.AddDays(PensageT.Days)
@@ -193,6 +194,7 @@ Partial Public Class employForm
         Line = Line + 25
         'DATE Employed
         On Error Resume Next
+        penser = Today
         penser = employrec0.DateEmploy0
         PensageT = Today - penser
         ' pensageD still holds the age from the birth date block. AddDays adds to what is already
