@@ -134,7 +134,8 @@ Partial Public Class employForm
 
         ' This converts holiday-counting hours to days, capped at the days worked. For example, 76
         ' hours at 7.6 hours a day gives 10 days; with daysWork0 = 8 the result is 8.
-        Dim DHr As Decimal = CDec(HourHol / Val(employrec0.HoursPerDay0))
+        Dim DHr As Decimal = 0
+        If Val(employrec0.HoursPerDay0) <> 0 Then DHr = CDec(HourHol / Val(employrec0.HoursPerDay0))
         If Val(paydataRec0.daysWork0) < DHr Then DHr = CDec(Val(paydataRec0.daysWork0))
         Dim PeriodInHolidays As Integer = Val(Format(DHr, "0"))
         Dim PeriodWorkDays As Integer = Val(paydataRec0.daysWork0)
@@ -343,7 +344,7 @@ Partial Public Class employForm
         tot = 0
         If Val(employrec0.Rdotype0) > 3 Then tot = CDec(Val(paydataRec0.Rdo0))
         ' Overtime hours enter the total whether or not their lines were printed above.
-        wc = Format(inDayHoursOne + inDayHoursTwo + inDayHoursThr + CDec(Val(paydataRec0.HoursWorkedOvT10) + Val(paydataRec0.HoursWorkedOvT20)) - tot, "0.##")
+        wc = Format(inDayHoursOne + inDayHoursTwo + inDayHoursThr + CDec(Val(paydataRec0.HoursWorkedOvT10) + Val(paydataRec0.HoursWorkedOvT20)), "0.##")
         Printing.PrintText(e, wc, 73, QY, False)
         Printing.PFontBold = True
         wc = "Total Hours of Income "
