@@ -347,7 +347,7 @@ Partial Public Class employForm
                     ' -1 and Mid rejects the negative length.
                     J = STP20(I).Descript0.IndexOf(":")
                     PrintText(e, Trim(Mid(STP20(I).Descript0, 1, J)), 20, y, True)
-                    PrintText(e, Trim(Mid(STP20(I).Descript0 & Space(100), J, 100)), 350, y, True)
+                    PrintText(e, Trim(Mid(STP20(I).Descript0 & Space(100), J + 2, 100)), 350, y, True)
                     PFontBold = True
                     PFontItalic = True
                     PFontSize = 10
