@@ -146,6 +146,7 @@ Partial Public Class employForm
                     If Val(findaray0(I).payterm0) = 2 Then term = 14  ' fortnightly
                     If Val(findaray0(I).payterm0) = 3 Then term = 28
                     If Val(findaray0(I).payterm0) = 4 Then term = 30  ' monthly
+                    If Val(findaray0(I).payterm0) = 5 Then term = 1
 
                     dt0 = findaray0(I).PaidToDate0
                     dt0 = dt0.AddDays(term)
@@ -247,7 +248,6 @@ Partial Public Class employForm
 #End Region
     Private Sub DocBut_Click(sender As Object, e As EventArgs) Handles DocBut.Click
         If employlist.Items.Count < 1 Then Beep() : Exit Sub
-        Timer1.Enabled = False
 
         ' List rows are 0-based and employtemparay0 is 1-based, so row n is entry n+1. This relies
         ' on the list rows being in employtemparay0 order.
@@ -257,6 +257,7 @@ Partial Public Class employForm
         employlistnum = employlistindex + 1
         employrecnum = Val(employtemparay0(employlistnum).employnum0)
         If employrecnum = 0 Then Beep() : Exit Sub
+        Timer1.Enabled = False
         docmanform.listNameLabel.Text = "For " & employtemparay0(employlistnum).name0
         employlist.Focus()
         ' The form is hidden while the document dialog is modal and shown again when it closes.
@@ -312,7 +313,7 @@ Partial Public Class employForm
         employlistnum = employlistindex + 1
         employrecnum = Val(employtemparay0(employlistnum).employnum0)
         attachfile = ""
-        If employrecnum = 0 Then employrecnum = 1
+        If employrecnum = 0 Then Beep() : Exit Sub
         Call loadone("employdata7.bw1", 0, employrecnum, 10, employln)
         EmailForm.To = employrec0.email0
         Email()
@@ -366,7 +367,7 @@ Partial Public Class employForm
                     ' address in the subject.
                     If EmailForm.copyCk.Checked Then
                         Application.DoEvents()
-                        Dim sentmessage = "Sent: " & Trim(custrec0.name0)
+                        Dim sentmessage = "Sent: " & Trim(employrec0.name0)
                         If EmailForm.SendSMTPEmail(Trim(pinSetup0.EmailSMTP0), EmailForm.Message, EmailForm.HTMLMessage, EmailForm.FromTxt.Text, EmailForm.FromTxt.Text, " ",
                                     "(COPY) " & sentmessage & " / " & EmailForm.SubjectTxt.Text & " / " & toadd, EmailForm.Attachments) <> 0 Then MsgBox("ERROR in sending email 'COPY' please check " & Rub & " settings", MsgBoxStyle.Critical, "EMAIL ERROR")
 
