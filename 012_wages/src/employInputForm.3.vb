@@ -39,7 +39,8 @@ Partial Public Class employInputForm
         Labelnote.Visible = False
         loadone("AllSetup.fil", 0, 1, 6, SUln)
         ' From here on, a failing step is skipped and loading continues. A bad stored date at
-        ' CDate or an out-of-range combo index leaves that control holding its previous value.
+        ' CDate leaves today's date shown, and an out-of-range combo index leaves that control
+        ' holding its previous value.
         On Error Resume Next
         paymentPanel.Visible = True
         taxtypOldIndex = -1
@@ -102,8 +103,10 @@ Partial Public Class employInputForm
         If employrec0.medicarelevy0 = "1" Then clamMedCk.Checked = True Else clamMedCk.Checked = False
         If clamMedCk.Checked Then Medibut.BackColor = Color.Violet Else Medibut.BackColor = Color.Transparent
         If Val(employrec0.doc0) = 0 Then docCk.Checked = False : Docbut.BackColor = Color.Transparent Else docCk.Checked = True : Docbut.BackColor = Color.DeepSkyBlue
+        LastPayDatebox.Value = Today
         LastPayDatebox.Value = CDate(Trim(employrec0.datelastpay0))
         LastPayDatebox.Refresh()
+        PaidToDate.Value = Today
         PaidToDate.Value = CDate(Trim(employrec0.PaidToDate0))
         PaidToDate.Refresh()
         ' The paid-to date shown is never earlier than the last pay date.
@@ -116,8 +119,10 @@ Partial Public Class employInputForm
         HoursStd1Box.Text = Trim(employrec0.HoursNormWork10)
         HoursStd2Box.Text = Trim(employrec0.HoursNormWork20)
         HoursStd3Box.Text = Trim(employrec0.HoursNormWork30)
-        HourOvT1Box.Text = Trim(employrec0.HoursOvertime10)
-        HourOvT2Box.Text = Trim(employrec0.HoursOvertime20)
+        If payTypeCombo.SelectedIndex <> 1 Then
+            HourOvT1Box.Text = Trim(employrec0.HoursOvertime10)
+            HourOvT2Box.Text = Trim(employrec0.HoursOvertime20)
+        End If
         RdoPerweekBox.Text = Trim(employrec0.RdoPerweek0)
         Dim mytot As Decimal = 0.0
         If rdoTypeCombo.SelectedIndex > 0 And rdoTypeCombo.SelectedIndex < 4 Then
