@@ -326,6 +326,10 @@ Partial Public Class employInputForm
             Beep()
         Else
             adjustmentList.Focus()
+            If adjustmentList.FocusedItem Is Nothing Then
+                MsgBox("The Last Adjustment Clicked was not Highlighted with Focus." & Chr(13) & "Please Click and Highlight the Last Adjustment Even if it looks ok.", MsgBoxStyle.Critical, "Adjustment list ")
+                Exit Sub
+            End If
             adjustmentListindex = adjustmentList.FocusedItem.Index
             ' A row can hold focus without being selected. Only a selected row is accepted, so the
             ' record edited is the one the user highlighted.
