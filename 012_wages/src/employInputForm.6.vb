@@ -234,10 +234,10 @@ Partial Public Class employInputForm
                     GoTo 38
                 End If
                 If Adjline0(AdjRecnum).AllowType0 = "E" Then
-                    ' InputBox returns an empty string on Cancel. The description then becomes "
-                    ' Back Pay\Lump Sum", replacing the 28-character one set earlier.
+                    ' InputBox returns an empty string on Cancel, which keeps the 28-character
+                    ' description set earlier. Otherwise the year leads the text, cut to 28 characters.
                     Rub = InputBox("Please input the Year back pay", "Year Must Be Entered", Year(Now).ToString)
-                    Adjline0(AdjRecnum).DesAdjust0 = Rub & " Back Pay\Lump Sum"
+                    If Rub <> "" Then Adjline0(AdjRecnum).DesAdjust0 = Mid(Rub & " Back Pay\Lump Sum" & Space(28), 1, 28)
                 End If
             End If
             If SpecialAllowCombo.SelectedIndex = 6 Then
@@ -251,7 +251,7 @@ Partial Public Class employInputForm
                 utilform.tableBut.Visible = False
                 utilform.ShowDialog()
                 Adjline0(AdjRecnum).AllowType0 = UCase(utilform.allowtypeBox.Text)
-                If InStr("ROSPDBNT", Adjline0(AdjRecnum).AllowType0) = 0 Then
+                If InStr(" ROSPDBNT", Adjline0(AdjRecnum).AllowType0) < 2 Then
                     Beep()
                     GoTo 39
                 End If
@@ -397,7 +397,7 @@ Partial Public Class employInputForm
     End Sub
 
     Private Sub DescripBox_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles DescripBox.Enter
-        C1Spell1.CheckTyping(SpousenamBox)
+        C1Spell1.CheckTyping(DescripBox)
         helpbox.Text = sender.tag
     End Sub
 
