@@ -100,7 +100,7 @@ Partial Public Class employInputForm
             contactaray0.cLine0(0).cfax0 = custrec0.fax0
             contactaray0.cLine0(0).cMOB0 = custrec0.MOB0
             contactaray0.cLine0(0).cemail0 = custrec0.email0
-            loadone("SNamecont.bw1", 0, custnum, 13, 750)
+            saveone("SNamecont.bw1", 0, custnum, 13, 750)
         Else
 
             loadone("Snamedata.bw3", 0, custnum, 9, custln)
@@ -195,6 +195,7 @@ yy:
         If adjustmentList.Items.Count < 1 Then Beep() : Exit Sub
 
         adjustmentList.Focus()
+        If adjustmentList.FocusedItem Is Nothing Then Beep() : Exit Sub
         adjustmentListindex = adjustmentList.FocusedItem.Index
 
         ' The focused row must also be highlighted, so the row deleted is the one the user can
