@@ -276,7 +276,7 @@ eh:
             contactaray0.cLine0(0).cfax0 = custrec0.fax0
             contactaray0.cLine0(0).cMOB0 = custrec0.MOB0
             contactaray0.cLine0(0).cemail0 = custrec0.email0
-            rwmod.loadone("SNamecont.bw1", 0, custnum, 13, 750)
+            rwmod.saveone("SNamecont.bw1", 0, custnum, 13, 750)
             custbank0.CustBankName0 = " "
             custbank0.CustBankBranch0 = " "
             custbank0.CustBankActName0 = Trim(Trim(employrec0.first0) & " " & Trim(employrec0.name0)) & " "
@@ -423,7 +423,7 @@ ex:
             contactaray0.cLine0(0).cfax0 = custrec0.fax0
             contactaray0.cLine0(0).cMOB0 = custrec0.MOB0
             contactaray0.cLine0(0).cemail0 = custrec0.email0
-            rwmod.loadone("SNamecont.bw1", 0, custnum, 13, 750)
+            rwmod.saveone("SNamecont.bw1", 0, custnum, 13, 750)
         Else
             custnum = CInt(Val(employrec0.superCredActNo0))
 
