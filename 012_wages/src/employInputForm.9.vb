@@ -128,9 +128,9 @@ Partial Public Class employInputForm
     End Sub
 
     Private Sub AnnualFBTbox_Leave(sender As Object, e As EventArgs) Handles AnnualFBTbox.Leave
-        ' Rewrites the box as a plain number. Val stops at the first character it cannot read, so
-        ' "1,200" becomes "1" and text with no leading number becomes "0".
-        AnnualFBTbox.Text = Val(AnnualFBTbox.Text).ToString
+        ' Rewrites the box as a plain number. Commas are removed first, so "1,200" becomes "1200".
+        ' Val stops at the first character it cannot read, so text with no leading number becomes "0".
+        AnnualFBTbox.Text = Val(AnnualFBTbox.Text.Replace(",", "")).ToString
     End Sub
 
     Private Sub AdjTabBut_MouseEnter(sender As Object, e As EventArgs) Handles AdjTabBut.MouseEnter, empTabBut.MouseEnter
@@ -377,7 +377,7 @@ Partial Public Class employInputForm
 
         End If
         ' Leaving index 0 needs confirmation. Cancel puts the combo back to 0.
-        If salyOldIndex = 0 Then
+        If salyOldIndex = 0 And payTypeCombo.SelectedIndex <> salyOldIndex Then
             If MsgBox("If you are re-employing this employee they must be set to the same income type as before OR If not re-entered as a New Employee and this old record must be left as not employed!" & vbCr & "Press Cancel to Stay Unimployed ", MsgBoxStyle.Critical + MsgBoxStyle.OkCancel, "PLEASE NOTE ") = MsgBoxResult.Cancel Then
                 payTypeCombo.SelectedIndex = salyOldIndex
             End If
@@ -390,7 +390,7 @@ Partial Public Class employInputForm
         If employrec0.HasHadPay0 = "1" Then '0=no 1 yes pay history
             ' After pay, the tax type may only move within one group: 0-2, 3-5, 6-7 or 11-13. Any
             ' other change is reverted to the index saved on Enter.
-            If taxtypOldIndex = -1 Then Exit Sub
+            If taxtypOldIndex = -1 Or TaxCodeCombo.SelectedIndex = taxtypOldIndex Then Exit Sub
             If taxtypOldIndex < 3 And TaxCodeCombo.SelectedIndex < 3 Then Exit Sub
             If taxtypOldIndex > 10 And taxtypOldIndex < 14 And TaxCodeCombo.SelectedIndex < 14 And TaxCodeCombo.SelectedIndex > 10 Then Exit Sub
             If taxtypOldIndex > 5 And taxtypOldIndex < 8 And TaxCodeCombo.SelectedIndex < 8 And TaxCodeCombo.SelectedIndex > 5 Then Exit Sub
