@@ -98,7 +98,7 @@ l0:
             Do Until J > employtempendi
                 If employlist.Items(J - 1).Selected = True Then
                     PrintListLine((e), I, J)
-                    If I > 1050 And J <= employtempendi Then J = J + 1 : pageNum = pageNum + 1 : GoTo l0
+                    If I > 1050 And J < employtempendi Then J = J + 1 : pageNum = pageNum + 1 : GoTo l0
                 End If
                 J = J + 1
             Loop
