@@ -90,10 +90,10 @@ Partial Public Class listForm
         wordcount.Write("<tns:ElectronicContact>" & vbNewLine)
         wordcount.Write("<tns:ElectronicMailAddressT>" & Trim(ascClean(employrec0.email0 & " ")) & "</tns:ElectronicMailAddressT>" & vbNewLine)
         Rub = cleannumber(employrec0.ph0)
-        ' The mobile is used only when the phone has no numeric value. Val drops leading zeros, so
-        ' "0412345678" becomes "412345678".
+        ' The mobile is used only when the phone has no numeric value. Leading zeros are kept, so
+        ' "0412345678" is written as it is.
         If Val(Rub) = 0 Then
-            Rub = Val(cleannumber(employrec0.MOB0)).ToString
+            Rub = cleannumber(employrec0.MOB0)
         End If
         ' If neither number gives a value above zero, no telephone element is written.
         If Val(Rub) > 0 Then
@@ -413,8 +413,9 @@ BADemployComplete:
         Application.Exit()
         End
 errorend:
+        Dim errText As String = Str(Err.Number) & " - " & Err.Description
         On Error Resume Next
-        MsgBox("Error in Header Record Wages program will end!. " & Str(Err.Number) & " - " & Err.Description)
+        MsgBox("Error in Header Record Wages program will end!. " & errText)
         If wordcount IsNot Nothing Then wordcount.Close()
         Kill(outFile)
         Application.Exit()
