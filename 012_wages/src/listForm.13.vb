@@ -99,7 +99,7 @@ Partial Public Class listForm
         ' WPN and no ABN, the WPN becomes the file identifier. Otherwise the ABN is used.
         If Len(Trim(WPN)) = 0 Then
             If Len(abn) <> 11 Then
-                abn = InputBox("Input your ABN ", abn)
+                abn = cleannumber(InputBox("Input your ABN ", , abn))
             End If
             FileABN = abn
             If Len(abn) <> 11 Then
