@@ -370,6 +370,11 @@ Partial Public Class listForm
                         recnumtemp = Val(tempyear0(J).employnum0)
                         paydataRec0 = tempyear0(J)
 
+                        recnumPay = Val(tempyear0(J).YearRecnum0)
+                        filename = "payMemo" + Trim(listyear) + ".run"
+                        n = 0
+                        rwmod.loadone(filename, n, recnumPay, 8, 256)
+
                         filename = "employdata7.bw1"
                         recnum = 0
                         rwmod.loadone(filename, recnum, recnumtemp, 10, employln)
