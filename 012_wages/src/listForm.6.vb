@@ -127,12 +127,13 @@ Partial Public Class listForm
         draw.EndPage()
         draw.EndDoc()
         exportboxs = 0
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         On Error Resume Next
         If doctype = 4 Then
-            tot = 0
+            If J = 0 Then tot = 0
 
             Printsuper(e)
         End If
