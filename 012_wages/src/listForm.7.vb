@@ -522,7 +522,7 @@ error22:
                     PrintListLine(e, y, J)
                     ' The page breaks once y passes 1050 and rows remain. J is advanced before
                     ' leaving, because the J = J + 1 below is skipped by the jump.
-                    If y > 1050 And J <= tempendi Then
+                    If y > 1050 And J < tempendi Then
                         J = J + 1
                         pageNum = pageNum + 1
                         GoTo endpage
