@@ -8,8 +8,8 @@ Partial Public Class listForm
 
     Sub STPbut_Click(ByVal sender As System.Object,
     ByVal e As System.EventArgs) Handles STPbut.Click
-        ' Stops before FocusedItem is read on an empty list.
-        If Listall.Items.Count = 0 Then Exit Sub
+        ' Stops before FocusedItem is read on an empty list or when no row has focus.
+        If Listall.Items.Count = 0 OrElse Listall.FocusedItem Is Nothing Then Exit Sub
         ' Drops the leading "*" that marks the current sort column before column 1 takes the
         ' marker.
         Listall.Columns(sort).Text = Mid(Listall.Columns(sort).Text, 2, Len(Listall.Columns(sort).Text) - 1)
