@@ -188,11 +188,12 @@ Partial Public Class listForm
         bulk = 0.0
         bulkTax = 0.0
         tottaxableInc = 0.0
+        printHours = 0
         For Each H In Listall.SelectedIndices
             base = base + CDec(Val(tempyear0(H + 1).HoursWorked10) + Val(tempyear0(H + 1).HoursWorked20) + Val(tempyear0(H + 1).HoursWorked30))
             totHours2 = totHours2 + CDec(Val(tempyear0(H + 1).HoursWorkedOvT10) + Val(tempyear0(H + 1).HoursWorkedOvT20))
             ' Recomputed each pass, so it ends as ordinary plus overtime hours. With nothing
-            ' selected the loop never runs and printHours keeps its earlier value.
+            ' selected the loop never runs and printHours stays at the 0 set above.
             printHours = totHours2 + base
             Gross = Gross + CDec(Val(tempyear0(H + 1).Gross0))
             taxtot = taxtot + CDec(Val(tempyear0(H + 1).allTaxTot0))
