@@ -157,6 +157,8 @@ Public Class utilform
         P = 0
         Me.Cursor = Cursors.Default
         Me.Hide()
+        formatPanel.Visible = False
+        PrintPanel.Visible = False
     End Sub
 
     ''' <summary>
