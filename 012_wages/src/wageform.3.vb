@@ -79,10 +79,10 @@ Partial Public Class wageform
 
         ' An ABN has 11 digits. Anything else after cleaning prompts the user again.
         If Not Len(Rub) = 11 Then
-            ' InputBox's second argument is the title, so the cleaned number appears as the title
-            ' and the box starts empty. Cancel returns "", which is then stored as the tax
-            ' reference.
-            Rub = InputBox("Input your ABN ", Rub)
+            ' The cleaned number is the default answer. Cancel or an empty answer keeps the
+            ' cleaned number as the tax reference.
+            Dim abnInput As String = InputBox("Input your ABN ", , Rub)
+            If abnInput <> "" Then Rub = abnInput
         End If
         AllSetup0.TaxPayRef0 = Rub
         taxReferBox.Text = Rub
