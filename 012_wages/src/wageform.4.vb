@@ -366,7 +366,7 @@ Partial Public Class wageform
             Exit Sub
         End If
         ' Key codes are checked rather than typed characters, so both digit ranges must be tested.
-        If e.KeyValue < Keys.D0 Or e.KeyValue > Keys.D9 Then
+        If e.KeyValue < Keys.D0 Or e.KeyValue > Keys.D9 Or e.Modifiers <> Keys.None Then
             If e.KeyValue < Keys.NumPad0 Or e.KeyValue > Keys.NumPad9 Then   'and keys numpad too
                 e.SuppressKeyPress = True
             End If
