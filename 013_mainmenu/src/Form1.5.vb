@@ -278,41 +278,49 @@ Partial Public Class Form1
     Private Sub swapBut1_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles swapBut1.MouseHover
         '    <swapBut1.MouseHover>
         '  Purpose: displays territory
+        Dim oldImg As System.Drawing.Image = swapPictBox.BackgroundImage
         Try
             swapPictBox.BackgroundImage = System.Drawing.Bitmap.FromFile(NetPath + "lheadpic1.jpg")
         Catch ex As Exception
             swapPictBox.BackgroundImage = Global.mainmenu.My.Resources.Resources.white
         End Try
+        If oldImg IsNot Nothing Then oldImg.Dispose()
 
     End Sub
     Private Sub swapBut2_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles swapBut2.MouseHover
         '    <swapBut2.MouseHover>
         '  Purpose: displays territory
+        Dim oldImg As System.Drawing.Image = swapPictBox.BackgroundImage
         Try
             swapPictBox.BackgroundImage = System.Drawing.Bitmap.FromFile(NetPath + "lheadpic2.jpg")
         Catch ex As Exception
             swapPictBox.BackgroundImage = Global.mainmenu.My.Resources.Resources.white
         End Try
+        If oldImg IsNot Nothing Then oldImg.Dispose()
 
     End Sub
     Private Sub swapBut3_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles swapBut3.MouseHover
         '    <swapBut3.MouseHover>
         '  Purpose: displays territory
+        Dim oldImg As System.Drawing.Image = swapPictBox.BackgroundImage
         Try
             swapPictBox.BackgroundImage = System.Drawing.Bitmap.FromFile(NetPath + "lheadpic3.jpg")
         Catch ex As Exception
             swapPictBox.BackgroundImage = Global.mainmenu.My.Resources.Resources.white
         End Try
+        If oldImg IsNot Nothing Then oldImg.Dispose()
 
     End Sub
     Private Sub swapBut4_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles swapBut4.MouseHover
         '    <swapBut4.MouseHover>
         '  Purpose: displays territory
+        Dim oldImg As System.Drawing.Image = swapPictBox.BackgroundImage
         Try
             swapPictBox.BackgroundImage = System.Drawing.Bitmap.FromFile(NetPath + "lheadpic4.jpg")
         Catch ex As Exception
             swapPictBox.BackgroundImage = Global.mainmenu.My.Resources.Resources.white
         End Try
+        If oldImg IsNot Nothing Then oldImg.Dispose()
 
     End Sub
 
