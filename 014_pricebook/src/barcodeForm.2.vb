@@ -42,7 +42,7 @@ Partial Public Class barcodeForm
         Else
             DescripionLabel.Text = Trim(parttemp0(listnum).partname0)
         End If
-        DescripionLabel.Width = (3.935 * (Val(WidthBox.Text) - Val(leftMarginBox.Text) - Val(leftMarginBox.Text)))
+        DescripionLabel.Width = (3.935 * (Val(WidthBox.Text) - Val(leftMarginBox.Text) - Val(RightMarginBox.Text)))
         ' The height is three times the font size, so a size 8 gives 24.
         DescripionLabel.Height = Val(DescriptionCombo.Text) * 3
         If Val(barHeightBox.Text) < 2 Or Val(barHeightBox.Text) > 15 Then
