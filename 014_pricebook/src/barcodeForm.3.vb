@@ -133,7 +133,7 @@ Partial Public Class barcodeForm
     End Sub
     Private Sub bNameCk_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bNameCk.Leave, bnoteCk.Leave, priceRightJustCk.Leave, PriceCk.Leave, DescripCk.Leave, extaxCk.Leave, addchecksumCk.Leave, showboxCk.Leave, catlogCk.Leave
 
-        sender.ForeColor = RGB(64, 0, 0)
+        sender.ForeColor = Color.FromArgb(64, 0, 0)
     End Sub
 
 
