@@ -216,6 +216,10 @@ Partial Public Class priceform
                 End If
                 ' Parts with a blank number are never copied.
                 If Trim(parttemp0(J).partnum0) = "" Then Continue For
+                If copyarayENDI = 0 Then
+                    copypart(0)
+                    Continue For
+                End If
                 For P = H To copyarayENDI
                     If UCase(Trim(partcopy0(P).partnum0)) = UCase(Trim(parttemp0(J).partnum0)) Then
                         ' A match needs the part number, name and catalog number to be equal,
