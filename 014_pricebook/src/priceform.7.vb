@@ -35,6 +35,7 @@ Partial Public Class priceform
             Me.Enabled = False
             ' Random mode writes fixed-length records of ExportLN bytes. The header goes to record
             ' 1 and parts follow from record 2, so cc is both the record number and the row count.
+            If System.IO.File.Exists(Trim(filebox.Text)) Then System.IO.File.Delete(Trim(filebox.Text))
             FileOpen(1, Trim(filebox.Text), OpenMode.Random, , OpenShare.LockReadWrite, ExportLN)
             cc = 0
             If headck.Checked = True Then
@@ -157,7 +158,7 @@ Partial Public Class priceform
                         If Trim(partrec0.partnum0) = stic1 Then
                             ' Stamps the date as a two-digit month, a dash and a two-digit year,
                             ' but only when the count changes and chDateQTY0 is 0.
-                            If Val(data(row, 1)) <> Val(partrec0.Stock0) And Val(AllSetup0.chDateQTY0) = 0 Then partrec0.PartDate0 = Format(Month(Now), "00") & "-" & Mid(Trim(Str(Year(Now))), 3, 2)
+                            If ((headck.Checked = True And Val(data(row, 1)) <> 0) Or (headck.Checked = False And Val(data(row, 1)) <> Val(partrec0.Stock0))) And Val(AllSetup0.chDateQTY0) = 0 Then partrec0.PartDate0 = Format(Month(Now), "00") & "-" & Mid(Trim(Str(Year(Now))), 3, 2)
                             ' In import mode the header check box means something else: when
                             ' checked, the imported count is added to the current stock; when
                             ' clear, it replaces it.
@@ -187,14 +188,16 @@ Partial Public Class priceform
                 End If
             Next
 
-            ' Errors from Kill and Rename below are ignored.
+            ' Errors from Kill and Rename below do not stop the import.
             On Error Resume Next
             ' fil1 is set only when some row went unmatched. In that case the import file is
             ' replaced by the unfound list, so the same path can be imported again after fixing.
             If Trim(fil1) <> "" Then
                 Kill(filebox.Text)
                 Rename(fil2, filebox.Text)
-                If MsgBox("ALL NOT-FOUND PARTS ARE RESAVED TO THE FILE - " & filebox.Text & vbCr & "Do you wish to open file to view?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then loadprogram("notepad.exe ", 1, filebox.Text)
+                Dim unf As String = filebox.Text
+                If Err.Number <> 0 Then unf = fil2 : Err.Clear()
+                If MsgBox("ALL NOT-FOUND PARTS ARE RESAVED TO THE FILE - " & unf & vbCr & "Do you wish to open file to view?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then loadprogram("notepad.exe ", 1, unf)
             Else
                 ' Yes deletes both the import file and the unfound file.
                 If MsgBox(" IMPORT ALL DONE " & vbCr & "Press Yes To delete the import file" & vbCr & "Press NO to keep.", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then Kill(filebox.Text) : Kill(fil2)
