@@ -267,7 +267,7 @@ err_Renamed:
                     ' The overflow test runs after a record is printed, so the last record may
                     ' extend past 1050. A record without contact rows takes 30 units when P <> 0
                     ' (13 + 15 + 2) and 56 when P = 0 (13 + 13 + 13 + 15 + 2).
-                    If T > 1050 Then
+                    If T > 1050 And J < custtempendi Then
                         ' J is advanced here because the jump skips the increment below. The next
                         ' page then starts at the record after the one just printed.
                         J = J + 1
