@@ -140,9 +140,7 @@ Partial Public Class listForm
             J = 2
         End If
         Do Until J > payendi
-            ' This replaces L1 for the rest of the sub. A failing line is skipped and no message
-            ' is shown.
-            On Error Resume Next
+            On Error GoTo L1
 
             ' Only the last two digits of the year are used, e.g. "2024" prints as "24".
             Rub = Trim(rec0(paynum(J)).day0) + "-" + Trim(rec0(paynum(J)).mon0) + "-" + Mid(rec0(paynum(J)).year0, 3, 2)

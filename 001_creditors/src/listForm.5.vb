@@ -14,7 +14,7 @@ Partial Public Class listForm
         PFontSize = 16 : PFontBold = True : PFontItalic = False : PFontUnderline = False : PForeColor = Color.Black
         PrintText(e, "Remittance Advice", CInt(Val(HEAD0(1).width0)) + 40, CInt(Val(HEAD0(1).height0)) + 5)
 
-        ' Any error up to the listing shows one message and resets the page count.
+        ' Any error from here on shows one message and resets the page count.
         On Error GoTo Tryagain
         Dim x As Integer
         Dim y As Integer
@@ -113,9 +113,7 @@ Partial Public Class listForm
         ' entry 2; entry 1 is printed last, after the loop.
         If J = 0 Then J = 2
         While J <= payendi
-            ' From here on a failing statement is skipped instead of jumping to Tryagain, so a bad
-            ' record leaves a gap in its row rather than stopping the page.
-            On Error Resume Next
+            On Error GoTo Tryagain
             ' Only the third and fourth characters of the year are kept, so a four-digit year
             ' prints as two digits.
             Rub = Trim(rec0(paynum(J)).day0) & "-" & Trim(rec0(paynum(J)).mon0) & "-" & Mid(rec0(paynum(J)).year0, 3, 2)
