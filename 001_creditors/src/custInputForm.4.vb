@@ -255,9 +255,9 @@ Partial Public Class custInputForm
         Rub = Trim(inputform.dotclean(citybox1.Text))
         ' The state must be the last two or three letters of the city box after dotclean. If it is
         ' missing, the remaining checks are skipped.
-        If UCase(Microsoft.VisualBasic.Right(Rub, 2)) = "WA" Then
-        ElseIf UCase(Microsoft.VisualBasic.Right(Rub, 2)) = "SA" Then
-        ElseIf UCase(Microsoft.VisualBasic.Right(Rub, 2)) = "NT" Then
+        If UCase(Microsoft.VisualBasic.Right(Rub, 2)) = "WA" AndAlso Not Char.IsLetter(Microsoft.VisualBasic.Right(Rub, 3), 0) Then
+        ElseIf UCase(Microsoft.VisualBasic.Right(Rub, 2)) = "SA" AndAlso Not Char.IsLetter(Microsoft.VisualBasic.Right(Rub, 3), 0) Then
+        ElseIf UCase(Microsoft.VisualBasic.Right(Rub, 2)) = "NT" AndAlso Not Char.IsLetter(Microsoft.VisualBasic.Right(Rub, 3), 0) Then
         ElseIf UCase(Microsoft.VisualBasic.Right(Rub, 3)) = "ACT" Then
         ElseIf UCase(Microsoft.VisualBasic.Right(Rub, 3)) = "QLD" Then
         ElseIf UCase(Microsoft.VisualBasic.Right(Rub, 3)) = "NSW" Then
