@@ -849,6 +849,111 @@ Public Class CreditorsTests
                 Assert.Equal("03", f2.Substring(20, 2))
             End Sub)
     End Sub
+
+    ' ---- PIN box, user number, contractor save and report, sub-find, shared sort flag ----
+
+    <Fact> Sub An_empty_PIN_box_does_not_open_an_area_while_no_master_PIN_is_set()
+        Run(Sub()
+                pinSetup0.pinCredit0 = "1234" : pinSetup0.pinMaster0 = Space(4)
+                saveone("pinSetup1.fil", 0, 1, 26, pinsetupln)
+                Dim p = Prog.Forms.PasswordForm
+                password = 8
+                p.Show()
+                p.PasswordBox.Text = ""
+                p.OK_Button.PerformClick()
+                Assert.Equal(0, password)
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_user_number_past_the_list_selects_no_user_and_does_not_fail()
+        Run(Sub()
+                Start()
+                Dim d = Prog.Forms.Dialog1
+                ' With no users the load and the Enter both say "No Name selected".
+                Answer("OK", "OK")
+                d.Show()
+                d.userBox.Text = "60"
+                Fire(d, "userBox_Leave")
+                Fire(d, "userBox_KeyDown", New KeyEventArgs(Keys.Enter))
+                Assert.Equal(0, d.salesCombo.SelectedIndex)
+            End Sub)
+    End Sub
+
+    <Fact> Sub An_abort_after_a_refused_contractor_save_keeps_the_supplier_as_it_was()
+        Run(Sub()
+                Supplier(2, "Alpha")
+                Start()
+                Prog.Forms.custForm.Show()
+                SelectSupplier(0)
+                Dim ci = Prog.Forms.custInputForm
+                Answer("custInputForm", Sub(f)
+                                            ci.namebox.Text = "Alpha Two" : ci.Contactbox.Text = "Jo" : ci.taxbox.Text = "12345678901"
+                                            ci.Addressbox1.Text = "1 Main St" : ci.citybox1.Text = "Sydney NSW" : ci.Pcodebox1.Text = "2000"
+                                            ci.optContr.Checked = True
+                                            ci.citybox1.Text = "Sydney"
+                                            ci.okbut.PerformClick()
+                                        End Sub)
+                Answer("OK")
+                Answer("custInputForm", Sub(f) Fire(ci, "texitbut_Click"))
+                Answer("Yes")
+                Fire(Prog.Forms.custForm, "changebut_Click")
+                loadone("Snamedata.bw3", 0, 2, 10, custln)
+                Assert.Equal("Alpha", Trim(custrec0.name0))
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_sub_find_keeps_the_first_supplier_of_the_results()
+        Run(Sub()
+                Supplier(2, "Alpha") : Supplier(3, "Beta") : Supplier(4, "Alfred")
+                Start()
+                Dim cf = Prog.Forms.custForm
+                cf.Show()
+                cf.findLetBox.Text = "A"
+                Fire(cf, "findOkBut_Click")
+                Assert.Equal(2, custtempendi)
+                Fire(cf, "SubFindBut_Click")
+                Assert.Equal(2, custtempendi)
+                Fire(cf, "exitbut_Click")
+            End Sub)
+    End Sub
+
+    <Fact> Sub The_sort_flag_keeps_the_other_settings_of_the_shared_file()
+        Run(Sub()
+                pinSetup0.EmailAdd0 = "shared@example.com"
+                saveone("pinSetup.fil", 0, 1, 26, pinsetupln)
+                pinSetup0 = New pinSetup
+                Start()
+                Dim c = Prog.Forms.catform
+                CredNew = 1
+                Answer("catform", Sub(f)
+                                      c.catsortCk.Checked = True : Fire(c, "catsortCk_Click")
+                                      Fire(c, "exitBut_Click")
+                                  End Sub)
+                c.ShowDialog()
+                loadone("pinSetup.fil", 0, 1, 26, pinsetupln)
+                Assert.Equal("1 shared@example.com", pinSetup0.catsort0 & " " & Trim(pinSetup0.EmailAdd0))
+            End Sub)
+    End Sub
+
+    <Fact> Sub The_contractor_report_takes_no_state_from_a_city_merely_ending_in_nt()
+        Run(Sub()
+                Supplier(2, "Builder")
+                custrec0.employtag0 = "C" : custrec0.taxnum0 = "12 345 678 901" : custrec0.pointBAL0 = "500"
+                custrec0.add0 = "1 Main St" : custrec0.city0 = "Kent" : custrec0.post0 = "2000"
+                saveone("Snamedata.bw3", 0, 2, 10, custln)
+                Start()
+                Dim c = Prog.Forms.credform
+                Fire(c, "Button1_Click")
+                c.yearCombo.Text = "2026" : reportyear = "2026"
+                c.companybox.Text = "Test Co" : c.ABNBox.Text = "98765432109" : c.AddBox.Text = "2 High St"
+                c.CityBox.Text = "Perth" : c.stateBox.Text = "WA" : c.pcodeBox.Text = "6000" : c.contactBox.Text = "Jo"
+                c.phBox.Text = "0899999999"
+                Answer("OK")
+                Fire(c, "contractorOKBut_Click")
+                Dim lines() As String = File.ReadAllLines(Company("ATO-contractors/2026/TPAR.C01"))
+                Assert.Contains(lines, Function(l) l.ToUpper().Contains("KENT" & Space(23) & "WA "))
+            End Sub)
+    End Sub
 End Class
 
 ''' <summary>A local SMTP listener (aiosmtpd) that prints each mail's recipients and content.</summary>
