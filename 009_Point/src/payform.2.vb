@@ -72,11 +72,11 @@ Partial Public Class Payform
             ' of 50 means 100 - 50 = 50 is added, so PartPaid becomes 70.
             tot = CDec(Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0)) - tot
             IvTopRec0.PartPaid0 = Format(Val(IvTopRec0.PartPaid0) + tot, "0.00")
-            IvTopRec0.PaymentType0 = Trim(cqhbox.Text)
             IvTopRec0.PageLen0 = (Val(IvTopRec0.PageLen0) + 1).ToString
             If Trim(cqhbox.Text) = "" Then
                 cqhbox.Text = "CASH"
             End If
+            IvTopRec0.PaymentType0 = Trim(cqhbox.Text)
             ' PageLen0 is the note line count, so it is increased first and the note goes in the
             ' next free line.
             ivlist0(Val(IvTopRec0.PageLen0)).partnum0 = "*PART PAID* "
@@ -84,7 +84,6 @@ Partial Public Class Payform
         Else
             IvTopRec0.PartPaid0 = "0.00"
             IvTopRec0.Stat0 = "P"
-            IvTopRec0.PaymentType0 = Trim(cqhbox.Text)
 
             IvTopRec0.IDay0 = Format(Val(daybox.Text), "#00") ' set stamp on last invoice as change ov has to be forced to last invoice
             IvTopRec0.IMonth0 = Microsoft.VisualBasic.Left(filedate0, 2)
@@ -93,6 +92,7 @@ Partial Public Class Payform
             If Trim(cqhbox.Text) = "" Then
                 cqhbox.Text = "CASH"
             End If
+            IvTopRec0.PaymentType0 = Trim(cqhbox.Text)
             ivlist0(Val(IvTopRec0.PageLen0)).partnum0 = "*FULLY PAID* "
             ivlist0(Val(IvTopRec0.PageLen0)).partname0 = Format(Val(amtbox.Text), "c") + " on " + daybox.Text + "-" + filedate0 + " by " + Trim(cqhbox.Text) + " - Till " + computer
         End If
