@@ -5,9 +5,9 @@ Partial Public Class Payform
     Inherits System.Windows.Forms.Form
 
     Private Sub multbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles multbut.Click
-        ' Any failing call, such as a load, save or missing selection, is skipped and the routine
-        ' carries on with the next line.
-        On Error Resume Next
+        ' Any failing call, such as a load, save or missing selection, stops the payment and is
+        ' reported to the user.
+        On Error GoTo payErr
         ' The category must lie in 101..150 and falls back to 101. It is saved to the setup file
         ' before any input checks, so it is kept even if payment is refused.
         If catnum > 150 Or catnum < 101 Then
@@ -421,6 +421,10 @@ jump:
         End If
 
         Me.Hide()
+        Exit Sub
+
+payErr:
+        MsgBox("The payment could not be completed: " & Err.Description, MsgBoxStyle.Critical)
     End Sub
 
 End Class
