@@ -9,8 +9,9 @@ Partial Public Class listForm
         e.Item = New ListViewItem(IvAray0(e.ItemIndex + 1).ArayRecNum0)
         taglink = "    "
 
-        ' A status code not tested below leaves listage as it was for the previous row drawn,
-        ' because listage is a form field and is not cleared here.
+        ' listage is a form field, so it is cleared first and a status code not tested below
+        ' leaves the status column blank.
+        listage = ""
         If IvAray0(e.ItemIndex + 1).Stat0 = "N" Then
             If IvAray0(e.ItemIndex + 1).hiretag0 <> "O" Then
                 listage = "Invoice"
