@@ -488,7 +488,7 @@ nextitem0:
                 If Val(findaray0(I).deActive0) = 0 Or DeactivateCK.Checked = False Then
                     ' FindLett is a set of first letters, e.g. "ABK" keeps names beginning with A,
                     ' B or K. The text must also appear in the record's data string.
-                    If InStr(FindLett, VB.UCase(Mid(findaray0(I).name0, 1, 1))) > 0 Then
+                    If Trim(findaray0(I).name0) <> "" And InStr(FindLett, VB.UCase(Mid(findaray0(I).name0, 1, 1))) > 0 Then
                         If InStr(VB.UCase(GetDataStringf(I)), FindText) > 0 Then
                             custtempendi = custtempendi + 1
                             custtemparay0(custtempendi) = findaray0(I)
@@ -502,7 +502,7 @@ nextitem0:
             toplabel.Text = "FIND MODE"
             exitbut.Text = "E&xit Find"
             exitbut.BackColor = System.Drawing.Color.OrangeRed
-            For I = 2 To w
+            For I = 2 - subfind To w
                 If Val(findaray0(I).deActive0) = 0 Or DeactivateCK.Checked = False Then
                     If Trim(findaray0(I).name0) <> "" Then
                         If InStr(VB.UCase(GetDataStringf(I)), FindText) > 0 Then
@@ -518,7 +518,7 @@ nextitem0:
             toplabel.Text = "FIND MODE"
             exitbut.Text = "E&xit Find"
             exitbut.BackColor = System.Drawing.Color.Coral
-            For I = 2 To w
+            For I = 2 - subfind To w
                 If Val(findaray0(I).deActive0) = 0 Or DeactivateCK.Checked = False Then
                     If Trim(findaray0(I).name0) <> "" And InStr(FindLett, VB.UCase(Mid(findaray0(I).name0, 1, 1))) > 0 Then
                         custtempendi = custtempendi + 1
