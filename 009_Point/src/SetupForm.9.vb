@@ -25,25 +25,25 @@ Partial Public Class setupform
         End If
         ' Logo aspect ratio used to scale the height, e.g. a 300x150 logo gives 2, so at 1/2 size
         ' it prints 140 wide and 70 high.
-        J = Val(Trim(HEAD0(17).width0)) / Val(Trim(HEAD0(17).height0))
+        Dim ratio As Double = Val(Trim(HEAD0(17).width0)) / Val(Trim(HEAD0(17).height0))
         If Trim(posCompSetup0.IDPictSize0) = "FULL" Then 'if zero then print as the full size
-            iHeight = (280 - Y) / J
+            iHeight = (280 - Y) / ratio
             listForm.PrintImage(e, LogoImage, 1, 1, 280 - Y, iHeight)
         End If
         If Trim(posCompSetup0.IDPictSize0) = "2/3" Then
-            iHeight = 186 / J
+            iHeight = 186 / ratio
             listForm.PrintImage(e, LogoImage, 48 - w, 1, 186, iHeight)
         End If
         If Trim(posCompSetup0.IDPictSize0) = "1/2" Then
-            iHeight = 140 / J
+            iHeight = 140 / ratio
             listForm.PrintImage(e, LogoImage, 70 - w, 1, 140, iHeight)
         End If
         If Trim(posCompSetup0.IDPictSize0) = "1/3" Then
-            iHeight = 105 / J
+            iHeight = 105 / ratio
             listForm.PrintImage(e, LogoImage, 90 - w, 1, 105, iHeight)
         End If
         If Trim(posCompSetup0.IDPictSize0) = "1/4" Then
-            iHeight = 70 / J
+            iHeight = 70 / ratio
             listForm.PrintImage(e, LogoImage, 105 - w, 1, 70, iHeight)
         End If
         PFontName = "Arial"
