@@ -178,7 +178,7 @@ Partial Public Class setupform
         S = Format(Val(DayTakeAy0(0).eftpos0), "c") : PrintText(e, S, 250 - X, N, False)
 
         N = N + 18 : S = "Cash" : PrintText(e, S, 1, N, True)
-        If Val(DayTakeAy0(1).cashout0) <> 0 Then
+        If Val(DayTakeAy0(1).cashout0) <> 0 Or Val(DayTakeAy0(0).cashout0) <> 0 Then
             S = Format(Val(DayTakeAy0(1).cash0) - Val(DayTakeAy0(1).cashout0), "c")
             PrintText(e, S, 170 - X, N, False)
             S = Format(Val(DayTakeAy0(0).cash0) - Val(DayTakeAy0(0).cashout0), "c")

@@ -142,9 +142,9 @@ Partial Public Class setupform
 
         ' Eftpos always prints, even at zero.
         e.WriteLine(Mid("Eftpos".PadRight(10) + Format(Val(DayTakeAy0(1).eftpos0), "c").PadLeft(11) + Format(Val(DayTakeAy0(0).eftpos0), "c").PadLeft(12) + Space(CharLines), 1, CharLines))
-        ' Cash is shown net of cash out only when entry 1 has cash out, and then both columns are
-        ' netted. For example, 200 cash with 50 out shows 150.
-        If Val(DayTakeAy0(1).cashout0) <> 0 Then
+        ' Cash is shown net of cash out when entry 1 or entry 0 has cash out, and then both
+        ' columns are netted. For example, 200 cash with 50 out shows 150.
+        If Val(DayTakeAy0(1).cashout0) <> 0 Or Val(DayTakeAy0(0).cashout0) <> 0 Then
             e.WriteLine(Mid("Cash ".PadRight(10) + Format(Val(DayTakeAy0(1).cash0) - Val(DayTakeAy0(1).cashout0), "c").PadLeft(11) + Format(Val(DayTakeAy0(0).cash0) - Val(DayTakeAy0(0).cashout0), "c").PadLeft(12) + Space(CharLines), 1, CharLines))
         Else
             e.WriteLine(Mid("Cash ".PadRight(10) + Format(Val(DayTakeAy0(1).cash0), "c").PadLeft(11) + Format(Val(DayTakeAy0(0).cash0), "c").PadLeft(12) + Space(CharLines), 1, CharLines))
