@@ -717,4 +717,84 @@ Public Class PointTests
         s.Hide()
         Assert.Equal(1, pc.GetPreviewPageInfo().Length)
     End Sub
+    <Fact>
+    Public Sub HoldAndLoadASaleForACustomerWithASlashInTheName()
+        AddCust(2, "Smith/Jones", "12 High St", "30", "500")
+        Dim p As pointForm = Started()
+        p.resetpos()
+        p.selectCustomer(2)
+        p.addEntry("HAM")
+        Dim h As Holdform = Global.My.MyProject.Forms.Holdform
+        h.Show()
+        Application.DoEvents()
+        Dim held As String() = Directory.GetFiles("company1", "*.H01")
+        Assert.Single(held)
+        h.fileListBox2.SetSelected(0, True)
+        h.LoadBut.PerformClick()
+        Assert.Equal(1, p.saleList.Items.Count)
+        Assert.Empty(Directory.GetFiles("company1", "*.H01"))
+    End Sub
+
+    <Fact>
+    Public Sub PayingInvoicesRefusesMoreThanTheirTotalAndStampsCashOnABlankType()
+        Dim p As pointForm = Started()
+        Sold(p, "account", 0D)
+        Sold(p, "account", 0D)
+        Dim l As listForm = Global.My.MyProject.Forms.listForm
+        ' 50.00 is refused for the two invoices of 22.00 by Pay as One and by Pay as Multiple.
+        For Each pay As String In {"One 50.00", "Multiple 50.00", "Multiple 44.00"}
+            Dim multiple As Boolean = pay.StartsWith("Multiple")
+            Dim amount As String = pay.Substring(pay.Length - 5)
+            l.Show()
+            l.AllActBut.PerformClick()
+            l.FormAllCk.Checked = True : l.PayAllCk.Checked = True : l.SalesCk.Checked = True
+            l.OkTopBut.PerformClick()
+            Application.DoEvents()
+            l.Listall.Items(0).Selected = True
+            l.Listall.Items(1).Selected = True
+            l.Listall.Items(1).Focused = True
+            payformFill = Sub()
+                              payformFill = Nothing
+                              Dim pf As Payform = Global.My.MyProject.Forms.Payform
+                              pf.cashCk.PerformClick()
+                              pf.amtbox.Text = amount : pf.taxbox.Text = "4.00" : pf.personbox.Text = "0" : pf.daybox.Text = dateday0 : pf.cqhbox.Text = ""
+                              ' Clicked from the dialog's own loop, so the timer can answer the refusal's message box.
+                              pf.BeginInvoke(Sub()
+                                                 Call If(multiple, pf.multbut, pf.okbut).PerformClick()
+                                                 If pf.Visible Then pf.exitinbut.PerformClick()
+                                             End Sub)
+                          End Sub
+            l.PayBut.PerformClick()
+            l.Hide()
+            For n As Integer = 1 To 2
+                loadone("Ainvtop.iv3", 0, n, 20, IvTopLn)
+                If amount = "50.00" Then
+                    Assert.NotEqual("P", IvTopRec0.Stat0)
+                    Assert.Equal(0D, CDec(Val(IvTopRec0.PartPaid0)))
+                Else
+                    Assert.Equal("P", IvTopRec0.Stat0)
+                    Assert.Equal("CASH", Trim(IvTopRec0.PaymentType0))
+                End If
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub SubFindKeepsTheFirstOfTheCurrentResults()
+        Started()
+        AddCust(3, "Smithers", "3 Low Rd", "30", "0")
+        Dim c As custForm = Global.My.MyProject.Forms.custForm
+        c.Show()
+        Application.DoEvents()
+        c.NameCk.Checked = True
+        c.findBut.PerformClick()
+        c.findTextBox.Text = "Smith" : c.findLetBox.Text = ""
+        c.findOkBut.PerformClick()
+        Assert.Equal(2, c.custlist.Items.Count)
+        c.findBut.PerformClick()
+        c.findTextBox.Text = "Smith"
+        c.SubFindBut.PerformClick()
+        Assert.Equal(2, c.custlist.Items.Count)
+        c.Hide()
+    End Sub
 End Class
