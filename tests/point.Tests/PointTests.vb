@@ -797,4 +797,14 @@ Public Class PointTests
         Assert.Equal(2, c.custlist.Items.Count)
         c.Hide()
     End Sub
+    <Fact>
+    Public Sub EmailedConditionsKeepTheirLastLineAndWriteEachLineOnce()
+        Started()
+        File.WriteAllText("company1/condition.fil", "Goods stay ours until paid." & vbCr & "Returns within 7 days.")
+        Dim l As listForm = Global.My.MyProject.Forms.listForm
+        emailType = 3
+        Assert.Contains("Returns within 7 days.", l.GetHTMLMessage())
+        emailType = 4
+        Assert.Single(Text.RegularExpressions.Regex.Matches(l.GetPdfMessage(), "Goods stay ours"))
+    End Sub
 End Class
