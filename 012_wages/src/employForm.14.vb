@@ -262,7 +262,11 @@ Partial Public Class employForm
     Private Sub rdoBox_Leave(sender As Object, e As EventArgs) Handles rdoBox.Leave
         ' RDO hours and days are kept in step through HoursPerDay0. Going over the due amount only
         ' warns.
-        rdodaysBox.Text = Format(Val(rdoBox.Text) / Val(employaray0(employrecnum).HoursPerDay0), "0.0")
+        If Val(employaray0(employrecnum).HoursPerDay0) <> 0 Then
+            rdodaysBox.Text = Format(Val(rdoBox.Text) / Val(employaray0(employrecnum).HoursPerDay0), "0.0")
+        Else
+            rdodaysBox.Text = ""
+        End If
         If Val(rdoBox.Text) > Val(RdoDueBox.Text) Then MsgBox("RDO hours is greater than hours due.", vbExclamation, "Please Check")
     End Sub
 
