@@ -239,7 +239,7 @@ Partial Public Class listForm
         ' With no WPN an 11-digit ABN is required, with one prompt to enter it. An 11-digit WPN is
         ' used as the file identifier only when the ABN is blank.
         If Len(Trim(WPN)) = 0 Then
-            If Len(abn) <> 11 Then abn = InputBox("Input your ABN ", abn)
+            If Len(abn) <> 11 Then abn = cleannumber(InputBox("Input your ABN ", , abn))
             FileABN = abn
             If Len(abn) <> 11 Then
                 MsgBox("No ABN Upload Aborted")
