@@ -299,7 +299,7 @@ Partial Public Class employInputForm
         If e.KeyData = Keys.Delete Then Exit Sub
         ' Keys outside the top-row digits (48 to 57) and the keypad digits (96 to 105) are
         ' swallowed.
-        If e.KeyValue < 48 Or e.KeyValue > 57 Then
+        If e.KeyValue < 48 Or e.KeyValue > 57 Or e.Modifiers <> Keys.None Then
             If e.KeyValue < 96 Or e.KeyValue > 105 Then
                 e.SuppressKeyPress = True
             End If
