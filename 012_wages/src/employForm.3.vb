@@ -259,7 +259,7 @@ Partial Public Class employForm
         employlist.Columns.Item(csort).Text = Mid(employlist.Columns.Item(csort).Text, 2, Len(employlist.Columns.Item(csort).Text) - 1)
         csort = e.Column
         employlist.Columns.Item(csort).Text = "*" & employlist.Columns.Item(csort).Text
-        employlistindex = employlist.FocusedItem.Index
+        If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         If employlist.Items.Count < 1 Then
             Beep()
             Exit Sub
@@ -345,6 +345,7 @@ Partial Public Class employForm
         End If
         employlist.Focus()
         If changetag1 = 1 Then Call TagToPayBut_Click(Nothing, Nothing)
+        If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         employlistindex = employlist.FocusedItem.Index
         ' The focused row must also be selected, otherwise a different employee than the one shown
         ' could be edited.
@@ -405,6 +406,7 @@ Partial Public Class employForm
             Beep()
             Exit Sub
         End If
+        If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         employlistindex = employlist.FocusedItem.Index
         If employlist.FocusedItem.Selected = False Then
             MsgBox("The Last Employee Clicked was not Highlighted with Focus." & Chr(13) & "Please Click and Highlight the Last Employee Even if it looks ok.", +MsgBoxStyle.Critical + +MsgBoxStyle.OkOnly, "Invoice list ")
