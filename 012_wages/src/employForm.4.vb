@@ -38,6 +38,7 @@ Partial Public Class employForm
         Dim I As Integer
         employlist.Focus()
         If employlist.Items.Count < 1 Then Beep() : Exit Sub
+        If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         employlistindex = employlist.FocusedItem.Index
         ' The record printed is the focused item, so it must also be highlighted to be sure it is
         ' the one the user means.
