@@ -92,6 +92,7 @@ Partial Public Class employForm
             employlist.Focus()
             ' Uses the focused item, not the selection, so it is rejected unless that item is also
             ' selected and is the only selection.
+            If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
             employlistindex = employlist.FocusedItem.Index
             If employlist.FocusedItem.Selected = False Then
                 MsgBox("The Last employee Clicked was not Highlighted with Focus." + vbCr +
@@ -314,6 +315,7 @@ Partial Public Class employForm
         End If
 
         employlist.Focus()
+        If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         employlistindex = employlist.FocusedItem.Index
         If employlist.FocusedItem.Selected = False Then
             MsgBox("The Last employee Clicked was not Highlighted with Focus." + vbCr +
@@ -375,6 +377,7 @@ Partial Public Class employForm
         End If
 
         employlist.Focus()
+        If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         employlistindex = employlist.FocusedItem.Index
         If employlist.FocusedItem.Selected = False Then
             MsgBox("The Last employee Clicked was not Highlighted with Focus." + vbCr +
