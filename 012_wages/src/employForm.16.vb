@@ -227,6 +227,7 @@ Partial Public Class employForm
         employlist.Focus() : If employlist.Items.Count < 1 Then Beep() : Exit Sub
         ' FocusedItem decides which employee is meant, so a focused item that is not highlighted
         ' is refused.
+        If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         employlistindex = employlist.FocusedItem.Index
         If employlist.FocusedItem.Selected = False Then MsgBox("The Last Employee Clicked" _
       & " was not Highlighted with Focus." & Chr(13) & "Please Click and Highlight the Last " _
