@@ -251,6 +251,7 @@ Partial Public Class employForm
 
         ' List rows are 0-based and employtemparay0 is 1-based, so row n is entry n+1. This relies
         ' on the list rows being in employtemparay0 order.
+        If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         employlistindex = employlist.FocusedItem.Index
         If employlist.Items.Item(employlistindex).Selected = False Or employlist.SelectedIndices.Count > 1 Then MsgBox("Record is not selected or More than one was selected", MsgBoxStyle.Exclamation) : Exit Sub
 
@@ -275,6 +276,7 @@ Partial Public Class employForm
     Private Sub Selectbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Selectbut.Click
         If employlist.Items.Count < 1 Then Beep() : Exit Sub
         employlist.Focus()
+        If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         employlistindex = employlist.FocusedItem.Index
         ' In a ListView the focused item need not be selected, so both the focus and the selection
         ' are checked before use.
@@ -306,6 +308,7 @@ Partial Public Class employForm
 
     Private Sub Emailbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Emailbut.Click
         If employlist.Items.Count < 1 Then Beep() : Exit Sub
+        If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         employlistindex = employlist.FocusedItem.Index
         If employlist.FocusedItem.Selected = False Then MsgBox("The Last employee Clicked was not Highlighted with Focus." & Chr(13) & "Please Click and Highlight the Last employee Even if it looks ok.", MsgBoxStyle.Critical, "Invoice list ") : Exit Sub
         If employlist.SelectedIndices.Count > 1 Then MsgBox("More than one employee was selected" & Chr(13) & "Use Phone book to email more than one contact.", MsgBoxStyle.Exclamation) : Exit Sub
