@@ -113,6 +113,7 @@ Partial Public Class listForm
 
         ' The focused row can differ from the selected rows. It sets the employee for the list
         ' path only.
+        If Listall.FocusedItem Is Nothing Then Beep() : Exit Sub
         listallindex = Listall.FocusedItem.Index
 
 
@@ -324,6 +325,7 @@ Partial Public Class listForm
         End If
 
 
+        If Listall.FocusedItem Is Nothing Then Beep() : Exit Sub
         listallindex = Listall.FocusedItem.Index
         listallnum = listallindex + 1
         recnum = Val(tempyear0(listallnum).YearRecnum0)
