@@ -124,6 +124,7 @@ Partial Public Class listForm
             ' The super summary expects the rows in pay-run-date order (sort column 1). It only
             ' warns here and still goes on.
             If sort <> 1 Then MsgBox("Note this list is not sorted by Pay Run Date! Please resort.")
+            If Listall.FocusedItem Is Nothing Then Beep() : Exit Sub
             listallindex = Listall.FocusedItem.Index
             Me.Cursor = Cursors.WaitCursor
             CNT = 0
@@ -288,6 +289,7 @@ L0:
         End If
         ' Removes the leading "*" sort marker from the current sort column's header and makes
         ' column 1 the sort column. This assumes that header starts with the marker.
+        If Listall.FocusedItem Is Nothing Then Beep() : Exit Sub
         Listall.Columns(sort).Text = Mid(Listall.Columns(sort).Text, 2, Len(Listall.Columns(sort).Text) - 1) : sort = 1
         Listall.Columns(sort).Text = "*" & Listall.Columns(sort).Text : listallindex = Listall.FocusedItem.Index : listallnum = listallindex + 1
         recnum = Val(tempyear0(listallnum).YearRecnum0) : resetlistall() : Listall.Focus()
