@@ -66,6 +66,7 @@ Partial Public Class listForm
         sort = e.Column
         Listall.Columns(sort).Text = "*" & Listall.Columns(sort).Text
         ' Read before resetlistall, while tempyear0 still has the order the user saw.
+        If Listall.FocusedItem Is Nothing Then Beep() : Exit Sub
         listallindex = Listall.FocusedItem.Index
         listallnum = listallindex + 1
         recnum = Val(tempyear0(listallnum).YearRecnum0)
@@ -281,6 +282,7 @@ Partial Public Class listForm
         Listall.Focus()
         If Listall.Items.Count = 0 Then MsgBox("No Items In List ") : Exit Sub
         If Listall.SelectedIndices.Count = 0 Then MsgBox("A Reccord Was Not Selected") : Exit Sub
+        If Listall.FocusedItem Is Nothing Then Beep() : Exit Sub
         listallindex = Listall.FocusedItem.Index
         ' The record number comes from the focused row, so the focused row must also be the only
         ' selected one, or a different payment could be deleted.
