@@ -207,4 +207,31 @@ Public Class PayRunTests
         Assert.StartsWith("%PDF", File.ReadAllText(NetPath & "documents/computer1/Page.PDF").Substring(0, 4))
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub DoPaysPostsEachEntryFromAClearedRecordAndTheAllowanceToItsOwnBank()
+        Dim a = Adj("1", "1", 25) : a.AdjBank0 = "3"
+        creddata0.remit0 = "OLD"                     ' left over from an earlier entry
+        CommitOnePay(Employee(), a)
+        Dim led As String = File.ReadAllText(NetPath & "credrec.led")
+        Dim recs = Enumerable.Range(0, led.Length \ 256).Select(Function(r) led.Substring(r * 256, 256)).ToList()
+        Dim allowance = recs.Single(Function(r) Mid(r, 47, 6) = "Adjust")
+        Assert.Equal("3", Trim(Mid(allowance, 99, 2)))
+        Assert.All(recs, Sub(r) Assert.Equal("", Trim(Mid(r, 138, 8))))
+        For Each o As Form In Application.OpenForms.Cast(Of Form).ToArray() : o.Close() : Next
+    End Sub
+
+    <Fact>
+    Public Sub TagToPayStopsWhenLeaveHoursExceedTheStandardHours()
+        SaveEmployee(1, Employee())
+        Dim f = PayTab("10")
+        f.HoliHoursBox.Text = "15.2"
+        Dim t = Answer("OK")
+        f.TagToPayBut.PerformClick()
+        t.Stop()
+        Assert.False(f.sumeryPanel.Visible)
+        loadone("employdata7.bw1", 0, 1, 10, employln)
+        Assert.NotEqual("1", employrec0.locktag0)
+        f.Close()
+    End Sub
 End Class
