@@ -113,4 +113,22 @@ Public Class ListTests
         Assert.Equal(188D, CDec(Val(paydataRec0.Tax0)))
         CloseAll()
     End Sub
+
+    <Fact>
+    Public Sub STPFileKeepsTheMobilesLeadingZero()
+        Dim emp = Employee() : emp.ph0 = "" : emp.MOB0 = "0412 345 678"
+        CommitOnePay(emp)
+        Dim l = wages.My.MyProject.Forms.listForm
+        l.certCk.Checked = True
+        FillPayer(l)
+        Dim closer As New System.Windows.Forms.Timer With {.Interval = 300}
+        AddHandler closer.Tick, Sub() If wages.My.MyProject.Forms.helpstpform.Visible Then wages.My.MyProject.Forms.helpstpform.texitbut.PerformClick()
+        closer.Start()
+        Dim t = Answer("OK", "Yes")
+        l.updateSTPBut.PerformClick()
+        t.Stop() : closer.Stop()
+        Dim xml As String = File.ReadAllText(Directory.GetFiles(NetPath & "ATO-Wages/STP", "*.XML")(0))
+        Assert.Contains("<tns:TelephoneMinimalN>0412345678</tns:TelephoneMinimalN>", xml)
+        CloseAll()
+    End Sub
 End Class
