@@ -79,7 +79,8 @@ Partial Public Class listForm
         Else
             ' The focused record's araynum0 is kept in recnum before resetlistall re-sorts the
             ' list.
-            listallindex = Listall.FocusedItem.Index
+            listallindex = 0
+            If Listall.FocusedItem IsNot Nothing Then listallindex = Listall.FocusedItem.Index
             listallnum = listallindex + 1
             recnum = Val(temp0(listallnum).araynum0)
             resetlistall()
