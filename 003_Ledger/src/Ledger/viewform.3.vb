@@ -14,8 +14,8 @@ Partial Public Class viewform
         Dim taxper As Decimal
 
         ' Factor that grosses a GST-only amount up to its full value. For example, a rate of 10
-        ' gives (100 + 10) / 10 = 11. A zero rate fails here and ends in err0.
-        taxper = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
+        ' gives (100 + 10) / 10 = 11. A zero rate leaves it at 0.
+        If Val(AllSetup0.taxdefault0) <> 0 Then taxper = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
         Rub = "BAS Code " & C & " Report For "
         A = Trim(Str(StartDateNum))
         B = Trim(Str(EndDateNum))
@@ -200,7 +200,7 @@ err0:
         Dim taxper As Decimal
         Dim Rub As String
 
-        taxper = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
+        If Val(AllSetup0.taxdefault0) <> 0 Then taxper = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
 
         'change to a temp Tot not the ledger total
         temptot = 0 : temprub = 0 : postot = 0 : subtot = 0 : D = " "
