@@ -615,4 +615,73 @@ Public Class LedgerTests
         Fire(lf, "reconcileBut_Click")
     End Sub
 
+    ' ---- month files, bulk deposit, reconcile date, statement list ----
+
+    <Fact> Sub A_record_with_a_blank_record_number_is_read_in_its_columns()
+        Run(Sub()
+                Trans(1, Today, 1, "Paper", 12.5D)
+                Dim bytes = File.ReadAllBytes(Company(Month0() & ".LG3"))
+                For i = 0 To 4 : bytes(i) = AscW(" "c) : Next
+                File.WriteAllBytes(Company(Month0() & ".LG3"), bytes)
+                ReDim rec0(5) : recENDI = 0
+                LOADrecFile(Month0() & ".LG3", recENDI, RCln)
+                Assert.Equal("001", rec0(1).cat0)
+                Assert.Equal("Paper", Trim(rec0(1).nam0))
+                Assert.Equal(12.5D, CDec(Val(rec0(1).RecTot0)))
+            End Sub)
+    End Sub
+
+    <Fact> Sub An_empty_month_file_does_not_stop_the_next_month_loading()
+        Run(Sub()
+                Trans(1, Today, 1, "Paper", 12.5D)
+                File.WriteAllText(Company("01-2001.LG3"), "")
+                ReDim rec0(5) : recENDI = 0
+                LOADrecFile("01-2001.LG3", recENDI, RCln)
+                LOADrecFile(Month0() & ".LG3", recENDI, RCln)
+                Assert.Equal(1, recENDI)
+                Assert.Equal("Paper", Trim(rec0(1).nam0))
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_bulk_deposit_that_is_not_a_number_changes_nothing()
+        Run(Sub()
+                Trans(1, Today, 1, "A", 5D)
+                Dim before = Rec(Today, 1).bulkdep0
+                Start()
+                Fire(Prog.Forms.abkform, "allbut_Click")
+                Dim lf = Prog.Forms.listForm
+                lf.Listall.Items(0).Selected = True : lf.Listall.Items(0).Focused = True
+                AnswerText("ten")
+                Answer("OK")
+                Fire(lf, "chBulkBut_Click")
+                Assert.Equal(before, Rec(Today, 1).bulkdep0)
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_reconciled_entry_is_not_saved_without_its_date_on_a_second_OK()
+        Run(Sub()
+                Start()
+                PickCategory(1)
+                Fire(Prog.Forms.abkform, "addbut_Click")
+                Dim f = Prog.Forms.inputform
+                f.namebox.Text = "Office Works" : f.amtbox.Text = "22.00" : f.taxbox.Text = "2.00" : f.personbox.Text = "0"
+                f.bankbox.Text = "1" : f.daybox.Text = "3"
+                f.recyesbut.Checked = True : f.recdateBox.Text = ""
+                Answer("OK", "OK")
+                Fire(f, "okbut_Click")
+                Fire(f, "okbut_Click")
+                Assert.False(File.Exists(Company(Month0() & ".LG3")))
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_statement_on_the_first_day_of_the_tax_year_is_listed()
+        Run(Sub()
+                taxyear = "2026" : firstmonth = 7 : banknum = 1 : listtype = -12
+                ReDim rec0(2) : recENDI = 1
+                rec0(1) = New reccord With {.BANK0 = "01", .bkrec0 = "1", .cat0 = "001", .reconDate0 = "01/07/2025"}
+                Prog.Forms.statementDateForm.Show()
+                Assert.Equal({"01/07/2025"}, Prog.Forms.statementDateForm.StatmentCombo.Items.Cast(Of String)().ToArray())
+            End Sub)
+    End Sub
+
 End Class
