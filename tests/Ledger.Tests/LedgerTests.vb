@@ -684,4 +684,27 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
+
+    <Fact> Sub BAS_codes_take_out_the_tax_inclusive_amount_at_the_set_rate_or_none()
+        Run(Sub()
+                Dim saved = basSetup0(1)
+                Try
+                    AllSetup0.taxdefault0 = "15" : endmonth = 1
+                    basSetup0(1).BasTic0 = "1" : basSetup0(1).G21amount0 = "0"
+                    cat0(1).Field10 = "G13"
+                    temprec0 = New reccord With {.cat0 = "001", .RecTot0 = "230.00", .tax0 = "15.00", .RecPer0 = "0"}
+                    G13 = 0
+                    Prog.Forms.viewform.addBAScodes()
+                    Assert.Equal(115D, G13)
+                    ' A business without GST sets the rate to 0.
+                    AllSetup0.taxdefault0 = "0" : G13 = 0
+                    temprec0.tax0 = "0.00"
+                    Prog.Forms.viewform.addBAScodes()
+                    Assert.Equal(230D, G13)
+                Finally
+                    basSetup0(1) = saved
+                End Try
+            End Sub)
+    End Sub
+
 End Class
