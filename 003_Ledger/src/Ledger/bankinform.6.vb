@@ -77,7 +77,7 @@ Partial Public Class bankinform
         Dim nottag As Integer
 
         If bank0(banknum).reconlock0 = "1" Then
-            MsgBox(" THE BANK'S RECONCILE LOCK IS ON AND MUST BE TURNED OF TO RECONCILE OR UN-RECONCILE. ", MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxSetForeground, "BANK IS LOCKED")
+            MsgBox(" THE BANK'S RECONCILE LOCK IS ON AND MUST BE TURNED OF TO RECONCILE OR UN-RECONCILE. ", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "BANK IS LOCKED")
             Exit Sub
         End If
 
@@ -193,7 +193,7 @@ Partial Public Class bankinform
         Dim daynot As String
 
         If Val(bank0(banknum).reconlock0) = 1 Then
-            MsgBox(" THE BANK'S RECONCILE LOCK IS ON AND MUST BE TURNED OF TO RECONCILE OR UN-RECONCILE. ", MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxSetForeground, "BANK IS LOCKED")
+            MsgBox(" THE BANK'S RECONCILE LOCK IS ON AND MUST BE TURNED OF TO RECONCILE OR UN-RECONCILE. ", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "BANK IS LOCKED")
             Exit Sub
         End If
 
@@ -352,7 +352,7 @@ Partial Public Class bankinform
         End If
 
 
-        H = MsgBox("Do you wish to delete " & Trim(rec0(recnum).nam0) & Chr(13) & " " & Chr(13) & "TIP: To delete a lot of records use the move button and move to 1980", vbOKCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, " DELETE TRANSACTION ")
+        H = MsgBox("Do you wish to delete " & Trim(rec0(recnum).nam0) & Chr(13) & " " & Chr(13) & "TIP: To delete a lot of records use the move button and move to 1980", vbOKCancel + MsgBoxStyle.Critical, " DELETE TRANSACTION ")
 
         If H = vbCancel Then Exit Sub
 
