@@ -55,7 +55,7 @@ Partial Public Class listForm
             If Trim(temp0(TransIndex + 1).bulkdep0) <> "" And pay1tag = 0 Then
                 If MsgBox("Any Bulk Deposit amount or Tags will be lost!." & Chr(13) &
                           "Should other transactions be part of the Bulk Deposit the amount may have to be changed manually on others." _
-                            , MsgBoxStyle.OkCancel + vbCritical + vbQuestion + vbMsgBoxSetForeground) = vbCancel Then Exit Sub
+                            , MsgBoxStyle.OkCancel + vbCritical + vbMsgBoxSetForeground) = vbCancel Then Exit Sub
                 ' pay1tag starts at 0 on each click; setting it to 1 means the bulk deposit
                 ' warning is shown at most once, however many selected rows carry a bulk deposit.
                 pay1tag = 1 ' So it dosen't get asked twice
