@@ -1604,7 +1604,7 @@ L0:
         Else
             End
         End If
-        MsgBox("Network path has been set but not saved to the Bizz Wizz Folder " + vbCr + CurDir() + vbCr + "PLEASE Check Company Setups.", MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal)
+        MsgBox("Network path has been set but not saved to the Bizz Wizz Folder " + vbCr + CurDir() + vbCr + "PLEASE Check Company Setups.", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal)
         NetPath = CurDir() + "/"
 
     End Sub
