@@ -91,7 +91,7 @@ Partial Public Class listForm
                         GoTo NextJ
                     Else
                         temprec0 = temp0(J)
-                        temprec0.RecTot0 = (Val(temprec0.RecTot0) + subtot).ToString
+                        temprec0.RecTot0 = (Val(temprec0.RecTot0) + subtot).ToString(System.Globalization.CultureInfo.InvariantCulture)
                         subtot = 0
                     End If
 
@@ -103,7 +103,7 @@ Partial Public Class listForm
                         GoTo NextJ
                     Else
                         temprec0 = temp0(J)
-                        temprec0.RecTot0 = (Val(temprec0.RecTot0) + subtot).ToString
+                        temprec0.RecTot0 = (Val(temprec0.RecTot0) + subtot).ToString(System.Globalization.CultureInfo.InvariantCulture)
                         subtot = 0
                     End If
                 Else
