@@ -81,7 +81,7 @@ RW_err2:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -146,7 +146,7 @@ RW_err3:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -215,7 +215,7 @@ RW_err4:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -268,7 +268,7 @@ RW_err5:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -363,7 +363,7 @@ RW_err6:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -498,7 +498,7 @@ RW_err7:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -578,7 +578,7 @@ RW_err8:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -662,7 +662,7 @@ RW_err9:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -764,7 +764,7 @@ RW_err10:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -835,7 +835,7 @@ RW_err11:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -889,7 +889,7 @@ RW_err12:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
