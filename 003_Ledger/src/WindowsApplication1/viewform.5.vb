@@ -305,6 +305,7 @@ Partial Public Class viewform
                 PrintText(e, "Fringe Benefits Tax", 320, x2, True)
                 x2 = x2 + 25
                 PFontBold = False
+                x1 = 10
                 Printcode(e, "Pre-set FBT instalment", "set by ATO.", "F1", x1, x2, F1)
                 PFontSize = 9
                 x2 = x2 + 15
