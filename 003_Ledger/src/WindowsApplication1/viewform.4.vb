@@ -16,7 +16,7 @@ Partial Public Class viewform
         Dim i, y As Integer
         ' Multiplier that turns a pure tax amount into its gross amount. A rate of 10 gives 110 /
         ' 10 = 11.
-        Dim gst As Decimal = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
+        Dim gst As Decimal = If(Val(AllSetup0.taxdefault0) <> 0, CDec((100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)), 0D)
         Rub = "BAS Code " & C & " Report For "
         A = Trim(Str(StartDateNum))
         B = Trim(Str(EndDateNum))
@@ -213,7 +213,7 @@ Err0:
     Public Sub PrintGcodeReportLine(ByVal e As Object, ByVal L As Integer, ByRef T As Integer)
         '   Print Acc report lines
         '   Put Personal Amt and GST Amt into their Code Places
-        Dim gst As Decimal = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
+        Dim gst As Decimal = If(Val(AllSetup0.taxdefault0) <> 0, CDec((100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)), 0D)
         Dim Txt As String
         temptot = 0
         temprub = 0
