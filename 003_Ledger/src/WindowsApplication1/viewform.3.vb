@@ -72,6 +72,7 @@ Partial Public Class viewform
         tot = 0
         subtot = 0
         Gtot = 0
+        If viewtype = 9 Then notincdTot = 0
         ' Alignment offsets from setup are scaled by 3.935, so a setting of 2 becomes 7.87.
         alinex = Val(CompSetup0.LEFTaline0) * 3.935
         aliney = Val(CompSetup0.TOPaline0) * 3.935
