@@ -220,10 +220,11 @@ begin:
 			Export.SilentMode = False
 			Export.ShowPropertiesDialog = True
 
-			' From here errors are skipped, not sent to errexit, so a Kill on an empty folder
-			' doesn't stop the export.
+			' During the clean-up, errors are skipped, not sent to errexit, so a Kill on an empty
+			' folder doesn't stop the export.
 			On Error Resume Next
 			If MsgBox("It is recommended to clear all old export files before doing a new Export" & vbCr & vbCr & "Press Yes to Clear Files", 52, "Export") = MsgBoxResult.Yes Then Kill(NetPath & "documents\computer" & computer & "\*.*")
+			On Error GoTo errexit
 			Export.DOCProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.DOC"
 			Export.DOCProperties.Save.ViewCreatedFile = False
 			Export.DOCProperties.Save.OpenFolder = True
@@ -286,6 +287,7 @@ begin:
 		Me.Cursor = Cursors.Default
 		Exit Sub
 errexit:
+		Me.Cursor = Cursors.Default
 		MsgBox(" Error in document " & Str(Err.Number) & Err.Description)
 	End Sub
 
