@@ -138,7 +138,7 @@ Partial Public Class listForm
 		Listall.Columns(sort).Text = Mid(Listall.Columns(sort).Text, 2, Len(Listall.Columns(sort).Text) - 1)
 		sort = 6
 		Listall.Columns(sort).Text = "*" & Listall.Columns(sort).Text
-		listallindex = Listall.FocusedItem.Index
+		If Listall.FocusedItem Is Nothing Then listallindex = 0 Else listallindex = Listall.FocusedItem.Index
 		listallnum = listallindex + 1
 		recnum = Val(temp0(listallnum).araynum0)
 		resetlistall()
