@@ -35,6 +35,7 @@ Partial Public Class abkform
     End Sub
 
     Private Sub lockbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lockbut.Click
+        If banklist.FocusedItem Is Nothing Then Exit Sub
         banklistindex = banklist.FocusedItem.Index
         banknum = banklistindex + 1
         ' Any nonzero lock value counts as locked, and toggling always writes back exactly "0" or
