@@ -214,6 +214,7 @@ Partial Public Class abkform
 
     Private Sub chbankbut_mouseClick(sender As Object, e As EventArgs) Handles chbankbut.Click
         ' Needs a focused item in banklist. List index i maps to bank i+1.
+        If banklist.FocusedItem Is Nothing Then Exit Sub
         banklistindex = banklist.FocusedItem.Index
         banknum = banklistindex + 1
         ' All stored fields except the BSB get a trailing space. Every display path trims it off
@@ -280,6 +281,7 @@ Partial Public Class abkform
     ''' or "1".
     ''' </summary>
     Private Sub lockbut_Click(sender As Object, e As EventArgs) Handles lockbut.Click
+        If banklist.FocusedItem Is Nothing Then Exit Sub
         banklistindex = banklist.FocusedItem.Index
         banknum = banklistindex + 1
         If Val(bank0(banknum).reconlock0) <> 0 Then
