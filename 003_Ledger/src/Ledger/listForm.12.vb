@@ -131,10 +131,10 @@ Partial Public Class listForm
 
     Private Sub changebut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles changebut.Click, changebut2.Click
         If (Listall.Items.Count < 1) Then : Beep() : Exit Sub : End If
-        listallindex = Listall.FocusedItem.Index
+        If Listall.FocusedItem Is Nothing Then listallindex = -1 Else listallindex = Listall.FocusedItem.Index
         ' Exactly one entry must be selected, and it must be the focused one, so that the record
         ' edited is the one highlighted.
-        If Listall.Items(listallindex).Selected = 0 Or Listall.SelectedIndices.Count > 1 Then
+        If listallindex < 0 OrElse (Listall.Items(listallindex).Selected = 0 Or Listall.SelectedIndices.Count > 1) Then
             MsgBox("Record is not selected with Focus or More than one was selected.  Please Re-Select!", MsgBoxStyle.Exclamation) : Exit Sub
         End If
         listallnum = listallindex + 1
@@ -347,6 +347,7 @@ Partial Public Class listForm
 
     Private Sub invbut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles invbut.Click, invbut2.Click
         If Listall.Items.Count < 1 Then Beep() : Exit Sub
+        If Listall.FocusedItem Is Nothing Then Beep() : Exit Sub
 
         listallindex = Listall.FocusedItem.Index
         ' Exactly one item must be selected, and it must be the focused one.
