@@ -20,8 +20,8 @@ Partial Public Class listForm
             Exit Sub
         End If
 
-        listallindex = Listall.FocusedItem.Index
-        If Not Listall.Items(listallindex).Selected Or Listall.SelectedIndices.Count > 1 Then
+        If Listall.FocusedItem Is Nothing Then listallindex = -1 Else listallindex = Listall.FocusedItem.Index
+        If listallindex < 0 OrElse (Not Listall.Items(listallindex).Selected Or Listall.SelectedIndices.Count > 1) Then
             MsgBox("Record is not selected with Focus or More than one was selected.  Please Re-Select!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
             Exit Sub
         End If
