@@ -89,6 +89,7 @@ Partial Public Class catform
         listindex = catlist.FocusedItem.Index
         If catlist.Items(listindex).Selected = False Then
             MsgBox("Category is not selected or More than one was selected", MsgBoxStyle.Exclamation)
+            Exit Sub
         End If
 
         changePanel.Visible = True
@@ -368,7 +369,7 @@ Partial Public Class catform
         End If
 
         If basck1.Checked = True Then
-            basck7.Enabled = True
+            basck7.Enabled = False
             basck7.Checked = False
         Else
             basck7.Enabled = True
@@ -788,7 +789,7 @@ Partial Public Class catform
             codecheckF = 1 'g21 = 1
             Exit Function
         End If
-        If Trim(txt) = "D7" Then
+        If Trim(txt) = "7D" Then
             codecheckF = 1 'd7 = 1
             Exit Function
         End If
