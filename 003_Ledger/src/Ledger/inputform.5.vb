@@ -219,7 +219,7 @@ Partial Public Class inputform
         ' Years outside 2000-2200 are rejected. The two characters after the dash are then checked
         ' and padded to two digits, so "2006-6" becomes "2006-06".
         If Val(Mid(creatbox.Text, 1, 4)) < 2000 Or Val(Mid(creatbox.Text, 1, 4)) > 2200 Then GoTo wrongdate
-        If Val(Mid(creatbox.Text & " ", 6, 2)) > 31 Or Val(Mid(creatbox.Text & " ", 6, 2)) < 1 Then GoTo wrongdate
+        If Val(Mid(creatbox.Text & " ", 6, 2)) > 12 Or Val(Mid(creatbox.Text & " ", 6, 2)) < 1 Then GoTo wrongdate
         creatbox.Text = Mid(creatbox.Text & " ", 1, 4) & "-" & Format(Val(Mid(creatbox.Text & " ", 6, 2)), "#00")
         ' Str puts a leading space before the year, which is why Mid starts at position 2. A
         ' creation month other than the current one is shown in yellow.
