@@ -22,9 +22,8 @@ Partial Public Class viewform
         On Error GoTo catcher
 
         ' With a rate of 10 this is 110 / 10 = 11, so a GST-inclusive total divided by it gives
-        ' the GST part (1100 / 11 = 100). A rate of zero cannot become a Decimal, so control jumps
-        ' to catcher before anything is printed.
-        GSTSPLIT = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
+        ' the GST part (1100 / 11 = 100). A zero rate leaves it at 0, and no GST is worked out.
+        If Val(AllSetup0.taxdefault0) <> 0 Then GSTSPLIT = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
 
         Rub = "Business Activity Statement from  "
         A = Trim(Str$(StartDateNum))
@@ -182,8 +181,10 @@ Partial Public Class viewform
                 Printcode(e, "Total Taxable Expenses", "G10+G11+G18-(G13+G14+G15)", "G19", W, Z, subtot)
                 ' CInt rounds to the nearest whole number and sends halves to the even one. With a
                 ' rate of 10, a G8 of 1105 gives 100.45 and prints as 100.
-                postot = CInt(temptot / GSTSPLIT)
-                negtot = CInt(subtot / GSTSPLIT)
+                If GSTSPLIT <> 0 Then
+                    postot = CInt(temptot / GSTSPLIT)
+                    negtot = CInt(subtot / GSTSPLIT)
+                End If
             End If
             Z = Z + 40
             W = 10
