@@ -200,7 +200,7 @@ Partial Public Class listForm
 			If I = 0 Then
 				Exit Sub
 			End If
-			Dim cdir As String = CurDir() & "\"
+			Dim cdir As String = CurDir() & "/"
 			Cursor = Cursors.WaitCursor
 			Dim ddc As RareFind.DigitalDocumentCreation.Graphics = New RareFind.DigitalDocumentCreation.Graphics
 			Dim gg As PrintGraphicsWrapper = New PrintGraphicsWrapper(ddc)
@@ -223,13 +223,13 @@ Partial Public Class listForm
 
 			ddc.SilentMode = False
 			ddc.ShowPropertiesDialog = True
-			' From here on errors are ignored, so a failed Kill or export step does not reach
-			' PrintError.
+			' During the clean-up errors are ignored, so a failed Kill does not reach PrintError.
 			On Error Resume Next
 			If MsgBox("It is recommended to clear all old export files before doing a new Export" _
 			 & vbCr & vbCr & "Press Yes to Clear Files", MsgBoxStyle.Question + MsgBoxStyle.YesNo + +MsgBoxStyle.Critical, "Export") = MsgBoxResult.Yes Then
 				Kill(NetPath & "documents/computer" & computer & "/*.*")
 			End If
+			On Error GoTo PrintError
 			ddc.DOCProperties.Save.FileName = NetPath & "documents/computer" & computer & "/page.DOC"
 			ddc.DOCProperties.Save.ViewCreatedFile = False
 			ddc.DOCProperties.Save.OpenFolder = True
