@@ -15,7 +15,7 @@ Partial Public Class viewform
 
         Me.Cursor = Cursors.WaitCursor
 
-        Dim currdir2 As String = System.IO.Directory.GetCurrentDirectory & "\"
+        Dim currdir2 As String = System.IO.Directory.GetCurrentDirectory & "/"
 
         Dim objGraph As New RareFind.DigitalDocumentCreation.Graphics
         Dim objGraphicsWrapper As New Printing.PrintGraphicsWrapper(objGraph)
@@ -30,8 +30,7 @@ Partial Public Class viewform
 
         objGraph.SilentMode = False
         objGraph.ShowPropertiesDialog = True
-        ' From here to the end of the procedure any failing statement is passed over and the next
-        ' one runs.
+        ' During the clean-up any failing statement is passed over and the next one runs.
         On Error Resume Next
 
 
@@ -41,6 +40,7 @@ Partial Public Class viewform
         If MsgBox("It is recommended to clear all old export files before doing a new Export" & Chr(13) & Chr(13) & "Press Yes to Clear Files", MsgBoxStyle.Exclamation + MsgBoxStyle.YesNo, "Export") = MsgBoxResult.Yes Then
             Kill(NetPath & "documents/computer" & computer & "/*.*")
         End If
+        On Error GoTo exportErr
 
         ' Every format's save path points at the same per-computer folder, so whichever format is
         ' chosen lands where the clear above deletes.
@@ -127,6 +127,10 @@ Partial Public Class viewform
 
         objGraph.EndDoc()
         Me.Cursor = Cursors.Default
+        Exit Sub
+exportErr:
+        Me.Cursor = Cursors.Default
+        MsgBox(" Error in export " & Str(Err.Number) & Err.Description)
     End Sub
 
     ''' <summary>
