@@ -226,7 +226,7 @@ Partial Public Class listForm
 			' During the clean-up errors are ignored, so a failed Kill does not reach PrintError.
 			On Error Resume Next
 			If MsgBox("It is recommended to clear all old export files before doing a new Export" _
-			 & vbCr & vbCr & "Press Yes to Clear Files", MsgBoxStyle.Question + MsgBoxStyle.YesNo + +MsgBoxStyle.Critical, "Export") = MsgBoxResult.Yes Then
+			 & vbCr & vbCr & "Press Yes to Clear Files", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Export") = MsgBoxResult.Yes Then
 				Kill(NetPath & "documents/computer" & computer & "/*.*")
 			End If
 			On Error GoTo PrintError
