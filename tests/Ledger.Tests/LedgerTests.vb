@@ -707,4 +707,19 @@ Public Class LedgerTests
             End Sub)
     End Sub
 
+    <Fact> Sub A_statement_is_drawn_at_a_tax_rate_of_0()
+        Run(Sub()
+                Dim saved = basSetup0(1)
+                Try
+                    Start()
+                    AllSetup0.taxdefault0 = "0" : endmonth = 1 : viewtype = 8
+                    basSetup0(1).BasTic0 = "1" : basSetup0(1).G21amount0 = "0"
+                    Prog.Forms.viewform.Show()
+                    Assert.True(ReportPages() >= 1)
+                Finally
+                    basSetup0(1) = saved
+                End Try
+            End Sub)
+    End Sub
+
 End Class
