@@ -209,7 +209,7 @@ Partial Public Class custInputForm
 
     Private Sub MapBut1_Click(sender As Object, e As EventArgs) Handles MapBut1.Click, MapBut2.Click
         If sender Is MapBut1 Then Rub = Addressbox1.Text & " " & citybox1.Text & " " & Pcodebox1.Text Else Rub = AddressBox2.Text & " " & cityBox2.Text & " " & PcodeBox2.Text
-        loadprogramNoDir("https://www.google.com/maps/search/" + Replace(Replace(Trim(Rub), "&", "+"), " ", "+"))
+        loadprogramNoDir("https://www.google.com/maps/search/" + Uri.EscapeDataString(Trim(Rub)))
     End Sub
 
     Private Sub DeactivateCK_Click(sender As Object, e As EventArgs) Handles DeactivateCK.Click, allactCk.Click, LabelDeact.Click
