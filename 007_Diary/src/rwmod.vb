@@ -1036,7 +1036,7 @@ RESETPATH:
         Dim spacen As Integer = 0
         Dim char1(0) As Char
         For I = 1 To endi
-            stReader.Read(char1, 0, 1)
+            If stReader.Read(char1, 0, 1) = 0 Then Exit For
 
             If New String(char1) <> "" Then
                 ' CR, LF and the delimiter all end a field. A run of them starts only one new
@@ -1135,9 +1135,10 @@ ERRORfileload:
         Dim fi As Integer ' used in code as to avoid confusion
         fi = 1
         Dim spacen As Integer = 0
+        Dim atend As Integer = 0
 
         'index "3" is file #
-        For I = 1 To endi
+        For I = 1 To endi + 1
             ClearcustRecord()
             ' As elsewhere, a target file name starting with "S" means suppliers.
             If UCase(Mid(openname2, 1, 1)) = "S" Then  'set actTYPE for suppliers = C
@@ -1145,7 +1146,12 @@ ERRORfileload:
             Else
                 custrec0.ActType0 = "0"
             End If
-            stReader.Read(char1, 0, 1)
+            If stReader.Read(char1, 0, 1) = 0 Then
+                ' At the end of the file one line break is supplied, so a last row without one
+                ' is still written (a last run of blanks is not a row).
+                If atend = 1 Or Trim(Join(fielddata, "")) = "" Then Exit For
+                char1(0) = ControlChars.Lf : atend = 1
+            End If
             If New String(char1) <> "" Then
                 If New String(char1) = vbCr Or New String(char1) = vbLf Or New String(char1) = Chr(DL) Then
                     If spacen = 1 And New String(char1) = Chr(DL) Then
