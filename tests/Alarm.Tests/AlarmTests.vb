@@ -60,4 +60,18 @@ Public Class AlarmTests
         Assert.True(run.Ended())
         Assert.Equal(before, File.ReadAllText(Path.Combine(dir, "alarmRec.Dy4")))
     End Sub
+
+    <Fact>
+    Public Sub SnoozePastMidnightMovesTheDateOn()
+        File.WriteAllText(Path.Combine(dir, "alarmRec.Dy4"), Rec("1", "9", "23:55", "23:50", "Smith Plumbing"))
+        Dim run As New RunningProgram(exe, dir, "1")
+        Assert.NotEqual("", run.WaitWindow("Alarm - My Business"))
+        run.Click(319, 162)
+        run.Click(39 + 186, 85 + 81)
+        run.Click(39 + 82, 85 + 68)
+        Assert.True(run.Ended())
+        Dim r As String = Record(1)
+        Assert.Equal("00:20", r.Substring(202, 5))
+        Assert.Equal("12172026", r.Substring(20, 8))
+    End Sub
 End Class
