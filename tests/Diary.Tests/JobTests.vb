@@ -352,4 +352,16 @@ Public Class JobTests
                    Assert.Equal("https://www.google.com/maps/place/12%20High%20St+Sydney+2000", Rub)
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ToDoRowWithoutAnAppointmentYearShowsItsOwnDayAndMonth()
+        UI.Run(Sub()
+                   Dim w As mainWindow = Data.Start()
+                   w.todobut.PerformClick()
+                   Dim t As todoForm = MyProject.Forms.todoForm
+                   diaryfound0(1).day0 = "31" : diaryfound0(1).month0 = "12" : diaryfound0(1).year0 = "0"
+                   Assert.Contains(". 31-12-0001 ", t.ToDoList.Items(0).SubItems(3).Text)
+                   t.ExitBut.PerformClick()
+               End Sub)
+    End Sub
 End Class
