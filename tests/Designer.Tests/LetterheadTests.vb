@@ -411,6 +411,22 @@ Public Class LetterheadTests
     End Sub
 
     <Fact>
+    Public Sub ScalingAWideLogoInATallPanelEndsInsideTheDisplay()
+        UI.Run(Sub()
+                   Open()
+                   Picture(Path.Combine(dir, "company1", "wide.bmp"), 4000, 100)
+                   HEAD0(Letterhead.LOGO).textdata0 = "wide.bmp".PadRight(100)
+                   saveone("lhead1.fil", 18, Letterhead.LOGO, 5, 192)
+                   Form.loadpage()
+                   Dim logo As Panel = Form.LogoImagePanel
+                   logo.Height = Form.DisplayPanel.Height + 40
+                   Form.LogoScaleBut.PerformClick()
+                   Assert.True(logo.Height <= Form.DisplayPanel.Height)
+                   Assert.True(logo.Width <= Form.DisplayPanel.Width)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CopyLoadsAnotherSlotIntoTheOneBeingEdited()
         UI.Run(Sub()
                    Open()
