@@ -303,20 +303,18 @@ Partial Public Class custInputForm
     End Sub
 
     Private Sub MapBut2_Click(sender As Object, e As EventArgs) Handles MapBut2.Click
-        ' Spaces inside the fields are not replaced here, unlike in the web search.
-        Rub = Trim(AddressBox2.Text) + "+" + Trim(cityBox2.Text) + "+" + Trim(PcodeBox2.Text)
+        Rub = Uri.EscapeDataString(Trim(AddressBox2.Text)) + "+" + Uri.EscapeDataString(Trim(cityBox2.Text)) + "+" + Uri.EscapeDataString(Trim(PcodeBox2.Text))
         loadprogramNoDir("https://www.google.com/maps/place/" + Rub)
     End Sub
 
     Private Sub MapBut1_Click(sender As Object, e As EventArgs) Handles MapBut1.Click
-        Rub = Trim(Addressbox1.Text) + "+" + Trim(citybox1.Text) + "+" + Trim(Pcodebox1.Text)
+        Rub = Uri.EscapeDataString(Trim(Addressbox1.Text)) + "+" + Uri.EscapeDataString(Trim(citybox1.Text)) + "+" + Uri.EscapeDataString(Trim(Pcodebox1.Text))
         loadprogramNoDir("https://www.google.com/maps/place/" + Rub)
     End Sub
 
     Private Sub findBut_Click(sender As Object, e As EventArgs) Handles findBut.Click
-        Rub = Trim(namebox.Text) + "+" + Trim(Addressbox1.Text) + "+" + Trim(citybox1.Text) + "+" + Trim(Pcodebox1.Text)
-        ' Spaces and ampersands become "+". An "&" would otherwise begin a new query parameter and
-        ' cut off the search.
+        Rub = Uri.EscapeDataString(Trim(namebox.Text)) + "+" + Uri.EscapeDataString(Trim(Addressbox1.Text)) + "+" + Uri.EscapeDataString(Trim(citybox1.Text)) + "+" + Uri.EscapeDataString(Trim(Pcodebox1.Text))
+        ' Each field is escaped above, so "&", "#" and spaces reach the URL as "%26", "%23" and "%20".
         Rub = Replace(Rub, " ", "+")
         Rub = Replace(Rub, "&", "+")
         loadprogramNoDir("https://www.google.com/search?q=" + Rub)
