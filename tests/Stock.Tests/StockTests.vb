@@ -26,7 +26,7 @@ Public Class StockTests
         Directory.CreateDirectory(Path.Combine(dir, C))
         ChDir(dir)
         File.WriteAllText(C & "catnames.fil", "")
-        tagCompany = 0 : FILENAME = "" : stickercount = 0 : settingsLoaded = 0
+        tagCompany = 0 : FILENAME = "" : stickercount = 0 : settingsLoaded = 0 : pinSetup0 = New pinSetup
         Utilfile0 = New Utilfil With {.ComputerNum0 = "1", .CompanyNum0 = "1", .memoCompanyNum0 = "1", .Bname10 = "My Business", .Bpath10 = "company1"}
         FileOpen(1, "Util.fil", OpenMode.Random, , , utln) : FilePut(1, Spaced(Utilfile0), 1) : FileClose(1)
         NetPath = C
