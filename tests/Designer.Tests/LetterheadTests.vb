@@ -281,6 +281,13 @@ Public Class LetterheadTests
     ''' <summary>Answers the next file dialog with that file (Nothing: Cancel).</summary>
     Private Shared Sub ChooseFile(ByVal file As String)
         UI.Answer(Nothing, Sub(f)
+                               ' Mono's file dialog draws the pictures' thumbnails on a thread that waits for
+                               ' this one, and Open waits for that thread: let it finish first.
+                               Dim settled As Date = Now.AddMilliseconds(500)
+                               Do While Now < settled
+                                   Application.DoEvents()
+                                   Threading.Thread.Sleep(10)
+                               Loop
                                If file IsNot Nothing Then
                                    For Each c As ComboBox In f.Controls.OfType(Of ComboBox)()
                                        If c.DropDownStyle = ComboBoxStyle.DropDown Then c.Text = file
