@@ -2128,9 +2128,9 @@ Namespace Point
             MsgBox("Dialing " & number & " Please Pick Up Hand set and click Ok" & vbCr & "OR Press OK to Hang Up", MsgBoxStyle.Information)
             ' ATH drops the modem off the line once the user has picked up or chosen to hang up.
             dialPort.WriteLine("ATH" & vbCrLf)
-' Any error from opening or writing to the port lands here, where the port is closed without
-' showing a message.
+' Any error from opening or writing to the port lands here, where it is shown and the port closed.
 L0:
+            If Err.Number <> 0 Then MsgBox("Phone Dialing Failed" & vbCr & Err.Description, MsgBoxStyle.Critical)
             If dialPort IsNot Nothing Then dialPort.Close()
         End Sub
 

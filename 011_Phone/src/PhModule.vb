@@ -1027,6 +1027,7 @@ Module PhModule
         MsgBox("Dialing " & number & " Please Pick Up Hand set and click Ok" & vbCr & "OR Press OK to Hang Up", MsgBoxStyle.Information)
         dialPort.WriteLine("ATH" & vbCrLf)
 L0:
+        If Err.Number <> 0 Then MsgBox("Phone Dialing Failed" & vbCr & Err.Description, MsgBoxStyle.Critical)
         dialPort.Close()
     End Sub
 
