@@ -350,7 +350,7 @@ erro1:
         saveone(supername, start, ends, 7, compsetupln)
 
         If emailCleantag = 1 Then
-            If MsgBox("It is Recommended to clear all old export and Email files before Ending Creditors" & Chr(13) & Chr(13) & "Press Yes to Clear Files", MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Remove Old Files") = vbYes Then
+            If MsgBox("It is Recommended to clear all old export and Email files before Ending Creditors" & Chr(13) & Chr(13) & "Press Yes to Clear Files", MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "Remove Old Files") = vbYes Then
                 ' This deletes every file in this computer's documents folder, not just the export
                 ' and e-mail files.
                 Kill(NetPath & "documents/computer" & computer & "/*.*")

@@ -59,7 +59,7 @@ Partial Public Class inputform
         For Q = 2 To payendi
             If Val(rec0(paynum(1)).cat0) = Val(rec0(paynum(Q)).cat0) Then
             Else
-                X = MsgBox(" The Bills Selected do not have the same Category Number for Paying as One! " & Chr(13) & "Press YES to Still do the payment.", vbCritical + vbQuestion + vbYesNo, "PAY AS ONE")
+                X = MsgBox(" The Bills Selected do not have the same Category Number for Paying as One! " & Chr(13) & "Press YES to Still do the payment.", vbCritical + vbYesNo, "PAY AS ONE")
                 If X = vbNo Then Exit Sub
             End If
         Next Q
@@ -91,7 +91,7 @@ Partial Public Class inputform
         End If
         ' A year more than one away from the current year needs confirmation before posting to it.
         If Math.Abs(Val(YearBox.Text) - (Year(Now))) > 1 Then
-            H = MsgBox("IS THIS THE MONTH YOU WISH TO SAVE TO " & Format(Val(MonthBox.Text), "#00") & "-" & Format(Val(YearBox.Text), "#0000"), vbQuestion + vbCritical + vbYesNo)
+            H = MsgBox("IS THIS THE MONTH YOU WISH TO SAVE TO " & Format(Val(MonthBox.Text), "#00") & "-" & Format(Val(YearBox.Text), "#0000"), vbCritical + vbYesNo)
             If H = vbYes Then Else MonthBox.Focus() : Exit Sub
         End If
         ' A bill that is not yet saved is first saved by okbut_Click. listreturn is kept across

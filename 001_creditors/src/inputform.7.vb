@@ -72,7 +72,7 @@ Partial Public Class inputform
 
         ' A year more than one away from the current year needs confirmation. 6 is the Yes answer.
         If Math.Abs(Val(YearBox.Text) - DateAndTime.Year(Now)) > 1 Then
-            H = MsgBox("IS THIS THE MONTH YOU WISH TO SAVE TO " & Format(Val(MonthBox.Text), "#00") & "-" & Format(Val(YearBox.Text), "#0000"), MsgBoxStyle.Question Or MsgBoxStyle.YesNo Or MsgBoxStyle.Critical)
+            H = MsgBox("IS THIS THE MONTH YOU WISH TO SAVE TO " & Format(Val(MonthBox.Text), "#00") & "-" & Format(Val(YearBox.Text), "#0000"), MsgBoxStyle.YesNo Or MsgBoxStyle.Critical)
             If H <> 6 Then
                 MonthBox.Focus()
                 Exit Sub

@@ -267,7 +267,7 @@ Partial Public Class listForm
         If H = vbCancel Then Exit Sub
         rec0(recnum) = temprec0
         rec0(recnum).locktag0 = "0"
-        H = MsgBox("Do you wish to delete " + Trim(rec0(recnum).nam0) + vbCr + Format(rec0(recnum).RecTot0, "currency"), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, " DELETE TRANSACTION ")
+        H = MsgBox("Do you wish to delete " + Trim(rec0(recnum).nam0) + vbCr + Format(rec0(recnum).RecTot0, "currency"), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, " DELETE TRANSACTION ")
         If H = vbCancel Then Exit Sub
         delnum = recnum
         ' Only the last deleted record is kept for undelete. A new delete replaces it.

@@ -1403,7 +1403,7 @@ Rep_Error:
                       "Press NO to exit", MsgBoxStyle.YesNo + MsgBoxStyle.Critical _
                     + MsgBoxStyle.SystemModal, "Invalid Path or Network Path") = MsgBoxResult.No Then End
         MsgBox("Network path has been set but not saved to the GarroNex Folder " & vbCr & Microsoft.VisualBasic.CurDir() & _
-               vbCr & "PLEASE Check Company Setups.", MsgBoxStyle.Critical + MsgBoxStyle.Question + _
+               vbCr & "PLEASE Check Company Setups.", MsgBoxStyle.Critical + _
                MsgBoxStyle.SystemModal)
         NetPath = FileSystem.CurDir() & "\"
 
