@@ -227,7 +227,7 @@ NetProbe:
         End If
 
         MsgBox("Network path has been set but not saved to the GarroNex Folder " & Chr(13) _
-               & CurDir() & Chr(13) & "PLEASE Check Company Setups.", MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal)
+               & CurDir() & Chr(13) & "PLEASE Check Company Setups.", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal)
 
         NetPath = ""
 
