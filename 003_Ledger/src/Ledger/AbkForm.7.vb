@@ -110,9 +110,8 @@ Partial Public Class abkform
         ' Starts at zero; whatever the loop leaves in totstock is shown and saved as the
         ' year-start stock.
         totstock = 0.0
-        ' Critical (16) Or Question (32) gives 48, which shows the Exclamation icon; OkCancel
-        ' makes Cancel the only way out.
-        J = MsgBox("Danger You are about to change the year start stock value amount to the current stock value ", MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical Or MsgBoxStyle.Question)
+        ' OkCancel makes Cancel the only way out.
+        J = MsgBox("Danger You are about to change the year start stock value amount to the current stock value ", MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical)
         If J = MsgBoxResult.Cancel Then
             Me.Cursor = Cursors.Default
             Exit Sub

@@ -61,7 +61,7 @@ tryagain:
                 Beep()
                 Beep()
                 Beep()
-                MsgBox("ALL MONTHS OF SELECTED WAGES WILL SHOW ! ", MsgBoxStyle.Question + MsgBoxStyle.MsgBoxSetForeground + MsgBoxStyle.Critical, "BAS WAGES")
+                MsgBox("ALL MONTHS OF SELECTED WAGES WILL SHOW ! ", MsgBoxStyle.MsgBoxSetForeground + MsgBoxStyle.Critical, "BAS WAGES")
             Else
                 ' Month numbers are characters 5-6 of the date number, so 20240315 gives 3. Cancel
                 ' returns an empty string, Val gives 0, and all months are listed.

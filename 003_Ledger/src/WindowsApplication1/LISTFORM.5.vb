@@ -147,7 +147,7 @@ Partial Public Class listForm
         End If
 
         ' H = 2 is Cancel.
-        H = MsgBox("Do you wish to delete " & Trim(rec0(recnum).nam0) & vbCr & " " & vbCr & "TIP: To delete a lot of records use the move button and move to 1980", vbCritical + vbOKCancel + vbQuestion, " DELETE TRANSACTION ")
+        H = MsgBox("Do you wish to delete " & Trim(rec0(recnum).nam0) & vbCr & " " & vbCr & "TIP: To delete a lot of records use the move button and move to 1980", vbCritical + vbOKCancel, " DELETE TRANSACTION ")
         If H = 2 Then Exit Sub
         FILErecnum = Val(rec0(recnum).recnum0)
         filedate0 = temp0(listallnum).mon0 & "-" & temp0(listallnum).year0

@@ -317,7 +317,7 @@ Partial Public Class abkform
         ' totstock starts at zero before the per-file loads. Its value after the loop is what is
         ' shown and stored.
         totstock = 0
-        J = MsgBox("Danger You are about to change the year start stock value amount to the current stock value ", vbCritical Or MsgBoxStyle.Question Or MsgBoxStyle.OkCancel)
+        J = MsgBox("Danger You are about to change the year start stock value amount to the current stock value ", vbCritical Or MsgBoxStyle.OkCancel)
         ' J holds the message box result here and is reused as the loop counter below.
         If J = vbCancel Then Cursor = Cursors.Default : Exit Sub
         J = 0
