@@ -158,7 +158,7 @@ openerror:
         Exit Sub
 PathNoEXISTS:
         If MsgBox(NetPath & vbCr & "Files were not found or Network not found. " & vbCr & "Press YES to fix or change" & vbCr & "Press NO to exit", MsgBoxStyle.YesNo + MsgBoxStyle.SystemModal + MsgBoxStyle.Critical, "Invalid Path or Network Path") <> MsgBoxResult.Yes Then End
-        MsgBox("Network path has been set but not saved to the Bizz Wizz Folder " & vbCr & CurDir() & vbCr & "PLEASE Check Company Setups.", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal + MsgBoxStyle.Question)
+        MsgBox("Network path has been set but not saved to the Bizz Wizz Folder " & vbCr & CurDir() & vbCr & "PLEASE Check Company Setups.", MsgBoxStyle.Critical + MsgBoxStyle.SystemModal)
         NetPath = CurDir() & "/"
     End Sub
 
@@ -231,7 +231,7 @@ niceConfig:
         Application.DoEvents()
         Exit Sub
 filllisterror:
-        If MsgBox(" Error in file list load " & Chr(13) & frompath1 & Chr(13) & Err.Description & Chr(13) & "Cancel will end program !", vbCritical + vbQuestion + vbOKCancel) = MsgBoxResult.Cancel Then
+        If MsgBox(" Error in file list load " & Chr(13) & frompath1 & Chr(13) & Err.Description & Chr(13) & "Cancel will end program !", vbCritical + vbOKCancel) = MsgBoxResult.Cancel Then
             Application.Exit()
         End If
         Resume Next
