@@ -282,7 +282,7 @@ ErrorHandler:
             End
         End If
 
-        MsgBox("Network path has been set but not saved to the GarroNex Folder " & Chr(13) & CurDir() & Chr(13) & "PLEASE Check Company Setups.", MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.OkOnly)
+        MsgBox("Network path has been set but not saved to the GarroNex Folder " & Chr(13) & CurDir() & Chr(13) & "PLEASE Check Company Setups.", MsgBoxStyle.SystemModal + MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
         ' With an empty NetPath, later ledger files open relative to the current directory.
         NetPath = ""
     End Sub
