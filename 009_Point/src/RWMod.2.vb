@@ -215,7 +215,7 @@ openerror:
         ' happens inside a button's mouse press, and under Mono the release taken then loses the click.
         Exit Sub
 filllisterror:
-        If MsgBox(" Error in file list load " & Chr(13) & Trim(searchstr) & Chr(13) & Err.Description & Chr(13) & "Cancel will end program !", vbCritical + vbQuestion + vbOKCancel) = MsgBoxResult.Cancel Then
+        If MsgBox(" Error in file list load " & Chr(13) & Trim(searchstr) & Chr(13) & Err.Description & Chr(13) & "Cancel will end program !", vbCritical + vbOKCancel) = MsgBoxResult.Cancel Then
             Application.Exit()
         End If
         ' Skips the failing step and carries on, unless the user chose Cancel.

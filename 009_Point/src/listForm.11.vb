@@ -75,7 +75,7 @@ Partial Public Class listForm
         loadone(Pre & "invtop.iv3", InvEndi, InvNumber, 20, IvTopLn)
         If IvTopRec0.locktag0 = "1" Then
             If MsgBox("This Invoice is tagged as being edited by another user." + vbCr + _
-                        "Please check, if not press Yes to override tag.", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Critical, "Networking Warning") = MsgBoxResult.No Then
+                        "Please check, if not press Yes to override tag.", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Critical, "Networking Warning") = MsgBoxResult.No Then
                 Exit Sub
             Else
                 Dim A As String = UCase(InputBox("Type 'OK' to Enter Network Locked Invoice", " Network Locked Invoice"))
@@ -382,7 +382,7 @@ Partial Public Class listForm
         End If
         If IvTopRec0.locktag0 = "1" Then
             If MsgBox("This Invoice is tagged as being edited by another user." + vbCr + _
-                        "Please check, if not press Yes to override tag.", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Critical, "Networking Warning") = MsgBoxResult.No Then
+                        "Please check, if not press Yes to override tag.", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Critical, "Networking Warning") = MsgBoxResult.No Then
                 Exit Sub
             Else
                 Dim A As String = UCase(InputBox("Type 'OK' to Enter Network Locked Invoice", " Network Locked Invoice"))

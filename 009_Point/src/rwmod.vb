@@ -107,7 +107,7 @@ errr:
             End If
         End If
         FileClose(1)
-        MsgBox(openname & " Record could not be saved " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.SystemModal + MsgBoxStyle.Question + MsgBoxStyle.Critical)
+        MsgBox(openname & " Record could not be saved " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.SystemModal + MsgBoxStyle.Critical)
         ' endi is 0 after any failure.
         endi = 0
     End Sub
