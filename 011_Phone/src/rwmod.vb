@@ -46,7 +46,7 @@ Module rwmod
         Exit Sub
 DIRerror:
 
-        If MsgBox(" Error in file list load " & vbCr & Trim(DIRtosc) & vbCr & Err.Description & vbCr & "Cancel will end program !", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.Critical) = MsgBoxResult.Cancel Then
+        If MsgBox(" Error in file list load " & vbCr & Trim(DIRtosc) & vbCr & Err.Description & vbCr & "Cancel will end program !", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical) = MsgBoxResult.Cancel Then
             Application.Exit()
         End If
         ' Skips the failing statement and carries on with the rest of the list.
@@ -260,7 +260,7 @@ errorsavefile:
         End If
         FileClose(1)
         endi = 0
-        MsgBox(openname & " Record could not be saved " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal, Nothing)
+        MsgBox(openname & " Record could not be saved " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, Nothing)
         Exit Sub
     End Sub
 
