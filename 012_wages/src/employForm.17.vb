@@ -131,13 +131,13 @@ Partial Public Class employForm
 
         If Trim(AllSetup0.PayRunDate0) = "" Then
             ' With no pay run date, only Cancel stops; OK still clears the records.
-            If MsgBox("NO PAY RUN FOUND", vbCritical + vbOKCancel + vbQuestion, "NO FILE") = vbCancel Then Exit Sub
+            If MsgBox("NO PAY RUN FOUND", vbCritical + vbOKCancel, "NO FILE") = vbCancel Then Exit Sub
         Else
             ' No is the default button, so pressing Enter does not delete.
             If MsgBox("You are about to Delete the Current Pay Run " & vbCr _
                       & "For " & AllSetup0.PayRunDate0 & vbCr &
                       "All Tagged setting will revert back to default Hours" & vbCr _
-                       & "To Continue Deleting this File press Yes", vbCritical + vbYesNo + vbQuestion + vbDefaultButton2, " DELETE FILE ") <> vbYes Then Exit Sub
+                       & "To Continue Deleting this File press Yes", vbCritical + vbYesNo + vbDefaultButton2, " DELETE FILE ") <> vbYes Then Exit Sub
         End If
 
 

@@ -428,7 +428,7 @@ Partial Public Class employForm
         If employrec0.locktag0 = "1" Then
             I = MsgBox("THIS RECORD IS TAGGED AS IN USE BY ANOTHER USER PLEASE CHECK" & Chr(13) & _
             "THAT NO OTHER USER HAS THIS RECORD OPEN " & Chr(13) & _
-            "Press OK if safe to change only.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question)
+            "Press OK if safe to change only.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical)
             If I = MsgBoxResult.Cancel Then
                 Exit Sub
             End If

@@ -354,7 +354,7 @@ Partial Public Class employInputForm
                 Beep()
                 Beep()
                 ' The answer to this warning is not read, so editing always goes on.
-                MsgBox("DANGER a Adjustment should only be Edited to Fix or Change details or rate price ELSE do after the End of Year reports have been done if a pay has been done with an amount on this Adjustment.", MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxSetForeground)
+                MsgBox("DANGER a Adjustment should only be Edited to Fix or Change details or rate price ELSE do after the End of Year reports have been done if a pay has been done with an amount on this Adjustment.", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground)
                 Q = 0
                 StopDate.Text = Adjline0(AdjRecnum).StopDate0
                 If Adjline0(AdjRecnum).UseStopDate0 = "1" Then

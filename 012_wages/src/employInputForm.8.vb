@@ -206,7 +206,7 @@ eh:
             If custnum = 0 Then GoTo ex
             If UCase(Trim(employrec0.name0)) <> UCase(Trim(custaray0(custnum).name0)) And custnum > 1 Then
                 ' OK goes on to link despite the surname mismatch, and only Cancel stops.
-                If MsgBox("Surname is not the same. Please fix before link can be made", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Check") = MsgBoxResult.Cancel Then GoTo ex
+                If MsgBox("Surname is not the same. Please fix before link can be made", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, "Check") = MsgBoxResult.Cancel Then GoTo ex
             End If
             If custnum < 2 Then
                 If MsgBox("No Creditor record was Selected for Employee. So a new account will now be Started", MsgBoxStyle.OkCancel, "Employee Data") = MsgBoxResult.Cancel Then GoTo ex

@@ -55,10 +55,10 @@ Partial Public Class listForm
         Dim cmp As Integer = DateTime.Compare(daterun, datenow)
         ' A pay run dated after today is refused.
         If cmp > 0 Then
-            MsgBox("A update can only be done after the date of the Payrun " & Chr(13) & "DO NOT upload file before this the PAYRUN DATE!!.", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground)
+            MsgBox("A update can only be done after the date of the Payrun " & Chr(13) & "DO NOT upload file before this the PAYRUN DATE!!.", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground)
             Exit Sub
         End If
-        Dim ans = MsgBox("This option is ONLY used to DO a End of Financial Year, for any Employees that have been paid in pay runs." & Chr(13) & "Only use this option after Final Pay Run has been sent to Tax office as this is a EOFY tag via an Update Report." & Chr(13) & "NOTE : The Last Pay Run Date must be used for the Financial Year in this Report ", MsgBoxStyle.Question + MsgBoxStyle.OkCancel + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "END OF YEAR")
+        Dim ans = MsgBox("This option is ONLY used to DO a End of Financial Year, for any Employees that have been paid in pay runs." & Chr(13) & "Only use this option after Final Pay Run has been sent to Tax office as this is a EOFY tag via an Update Report." & Chr(13) & "NOTE : The Last Pay Run Date must be used for the Financial Year in this Report ", MsgBoxStyle.OkCancel + MsgBoxStyle.DefaultButton2 + MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "END OF YEAR")
 
         If ans = MsgBoxResult.Cancel Then
             Exit Sub
@@ -110,7 +110,7 @@ Partial Public Class listForm
     Private Sub updateSTPBut_Click(sender As Object, e As EventArgs) Handles updateSTPBut.Click
         ' The warning comes before the date check here, so the user confirms first and may still
         ' be refused.
-        Dim ans = MsgBox("This option is ONLY used to Update and Correct Year to Date Totals for ALL Employees that have been paid in pay runs to Tax office." & Chr(13) & " Update Reports are year to date and will correct all ALREADY PAID ONLY employees totals ect.." & Chr(13) & "NOTE : The Last Pay Run Date must be used for this Report " & Chr(13) & "DO NOT upload file before this DATE!!.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.MsgBoxSetForeground)
+        Dim ans = MsgBox("This option is ONLY used to Update and Correct Year to Date Totals for ALL Employees that have been paid in pay runs to Tax office." & Chr(13) & " Update Reports are year to date and will correct all ALREADY PAID ONLY employees totals ect.." & Chr(13) & "NOTE : The Last Pay Run Date must be used for this Report " & Chr(13) & "DO NOT upload file before this DATE!!.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground)
         If ans = MsgBoxResult.Cancel Then
             Exit Sub
         End If
@@ -118,7 +118,7 @@ Partial Public Class listForm
         Dim datenow As Date = CDate((dateyear0 & "-" & datemonth0 & "-" & dateday0))
         Dim cmp As Integer = DateTime.Compare(daterun, datenow)
         If cmp > 0 Then
-            MsgBox("A update can only be done after the date of the Payrun " & Chr(13) & "DO NOT upload file before this the PAYRUN DATE!!.", MsgBoxStyle.Question + MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground)
+            MsgBox("A update can only be done after the date of the Payrun " & Chr(13) & "DO NOT upload file before this the PAYRUN DATE!!.", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground)
             Exit Sub
         End If
         amendCk.Checked = True

@@ -42,7 +42,7 @@ Partial Public Class listForm
         draw.SilentMode = False
         draw.ShowPropertiesDialog = True
         Dim filemsg As Microsoft.VisualBasic.MsgBoxResult
-        filemsg = MsgBox("It is recommended to clear all old export files before doing a new Export" & vbCr & vbCr & "Press Yes to Clear Files", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Export")
+        filemsg = MsgBox("It is recommended to clear all old export files before doing a new Export" & vbCr & vbCr & "Press Yes to Clear Files", MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Export")
         ' From here on, run-time errors do not stop the export. This also covers Kill, which
         ' raises an error when the folder has no files to delete.
         On Error Resume Next

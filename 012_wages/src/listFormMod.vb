@@ -295,7 +295,7 @@ Partial Public Class listForm
         loadone("wages" & Trim(listyear) & ".run", H, recnum, 12, payLn)
         loadone("employdata7.bw1", 0, Val(paydataRec0.employnum0), 10, employln)
 
-        H = MsgBox("Do you wish to delete Wage to " & Trim(employaray0(Val(paydataRec0.employnum0)).name0) & " " & Trim(paydataRec0.fname0) & vbCr & paydataRec0.Paydate0 & " to " & paydataRec0.PaidToDate0 & vbCr & "NOTE: Payment Transactions sent to Creditors or Ledger will need to be corrected or deleted manually", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, " DELETE TRANSACTION ")
+        H = MsgBox("Do you wish to delete Wage to " & Trim(employaray0(Val(paydataRec0.employnum0)).name0) & " " & Trim(paydataRec0.fname0) & vbCr & paydataRec0.Paydate0 & " to " & paydataRec0.PaidToDate0 & vbCr & "NOTE: Payment Transactions sent to Creditors or Ledger will need to be corrected or deleted manually", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, " DELETE TRANSACTION ")
         ' MsgBox returns 2 for Cancel.
         If H = 2 Then Exit Sub
         ' Only the latest deletion can be undone: delnum and delyear hold a single slot, and a
@@ -356,7 +356,7 @@ Partial Public Class listForm
         saveone("employdata7.bw1", 0, H, 10, employln)
         delnum = 0
         Me.listForm_VisibleChanged(0, e)
-        H = MsgBox("Wage to " & Trim(employaray0(Val(paydataRec0.employnum0)).name0) & " " & Trim(paydataRec0.fname0) & vbCr & paydataRec0.Paydate0 & " to " & paydataRec0.PaidToDate0 & vbCr & "Has been Undeleted", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, " DELETE TRANSACTION ")
+        H = MsgBox("Wage to " & Trim(employaray0(Val(paydataRec0.employnum0)).name0) & " " & Trim(paydataRec0.fname0) & vbCr & paydataRec0.Paydate0 & " to " & paydataRec0.PaidToDate0 & vbCr & "Has been Undeleted", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, " DELETE TRANSACTION ")
     End Sub
 
 End Class

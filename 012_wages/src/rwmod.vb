@@ -118,7 +118,7 @@ filelock:
         ' endi = 0 tells the caller that the operation failed.
         endi = 0
         FileClose(1)
-        MsgBox(openname & " Record could not be saved " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.SystemModal Or MsgBoxStyle.Question Or MsgBoxStyle.Critical)
+        MsgBox(openname & " Record could not be saved " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.SystemModal Or MsgBoxStyle.Critical)
     End Sub
     Sub loadNoPath(ByVal openname As String, ByRef endi As Integer, ByRef rcnum As Integer, ByVal typ As Integer, ByVal ln As Integer)
         Dim lockTries As Integer = 0
@@ -1737,7 +1737,7 @@ invalidpath:
         Reset()
         ' Any answer other than Yes ends the program. Yes falls back to the current directory.
         If MsgBox(NetPath & vbCr & "Files were not found or Network not found. " & vbCr & "Press YES to fix or change" & vbCr & "Press NO to exit", MsgBoxStyle.SystemModal Or MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, "Invalid Path or Network Path") <> MsgBoxResult.Yes Then End
-        MsgBox("Network path has been set but not saved to the GarroNex Folder " & vbCr & CurDir() & vbCr & "PLEASE Check Company Setups.", MsgBoxStyle.SystemModal Or MsgBoxStyle.Question Or MsgBoxStyle.Critical)
+        MsgBox("Network path has been set but not saved to the GarroNex Folder " & vbCr & CurDir() & vbCr & "PLEASE Check Company Setups.", MsgBoxStyle.SystemModal Or MsgBoxStyle.Critical)
         NetPath = CurDir() & "/"
     End Sub
 End Module

@@ -13,12 +13,12 @@ Partial Public Class wageform
 
         If Trim(AllSetup0.PayRunDate0) = "" Then
             ' With no pay run date, OK still goes on to clear the slots. Only Cancel stops it.
-            If MsgBox("NO PAY RUN FOUND", vbOKCancel + vbQuestion + vbCritical, "NO FILE") = vbCancel Then
+            If MsgBox("NO PAY RUN FOUND", vbOKCancel + vbCritical, "NO FILE") = vbCancel Then
                 Exit Sub
             End If
         Else
             ' vbDefaultButton2 makes No the default, so pressing Enter does not delete.
-            If MsgBox("You are about to Delete the Current Pay Run " + Chr(13) + "For " + AllSetup0.PayRunDate0 + Chr(13) + "To Continue Deleting this File press Yes", vbYesNo + vbQuestion + vbCritical + vbDefaultButton2, " DELETE FILE ") <> vbYes Then
+            If MsgBox("You are about to Delete the Current Pay Run " + Chr(13) + "For " + AllSetup0.PayRunDate0 + Chr(13) + "To Continue Deleting this File press Yes", vbYesNo + vbCritical + vbDefaultButton2, " DELETE FILE ") <> vbYes Then
                 Exit Sub
             End If
         End If
@@ -452,7 +452,7 @@ Partial Public Class wageform
         If scalechange = 1 Then
             ' OK abandons the unsaved edits and loads the chosen scale. Cancel, the default, keeps
             ' the current table.
-            If MsgBox("You have not saved Scale Table", vbOKCancel + vbQuestion + vbCritical + vbDefaultButton2, "SAVE TABLE") = vbCancel Then Exit Sub
+            If MsgBox("You have not saved Scale Table", vbOKCancel + vbCritical + vbDefaultButton2, "SAVE TABLE") = vbCancel Then Exit Sub
         End If
 
         ' ReDim without Preserve gives 12 fresh lines, 0 to 11, dropping the previous scale's
