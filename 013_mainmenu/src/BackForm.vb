@@ -574,7 +574,7 @@ L0:
 
 L1:
         If MsgBox(" Error in copy to Cloud " & Chr(13) & topath & "  to  " & Trim(pinSetup0.cloudDrive0) _
-            & foldername & "\" & Chr(13) & Err.Description, MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question) = MsgBoxResult.Cancel Then Resume L0
+            & foldername & "\" & Chr(13) & Err.Description, MsgBoxStyle.OkCancel + MsgBoxStyle.Critical) = MsgBoxResult.Cancel Then Resume L0
         Resume Next
 
     End Sub
@@ -841,7 +841,7 @@ L0:
         Exit Sub
 
 L1:
-        If MsgBox(" Error in copy to Cloud " & Chr(13) & topath & "  to  " & Trim(pinSetup0.cloudDrive0) & foldername & "\" & Chr(13) & Err.Description, MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question) = MsgBoxResult.Cancel Then Resume L0
+        If MsgBox(" Error in copy to Cloud " & Chr(13) & topath & "  to  " & Trim(pinSetup0.cloudDrive0) & foldername & "\" & Chr(13) & Err.Description, MsgBoxStyle.OkCancel + MsgBoxStyle.Critical) = MsgBoxResult.Cancel Then Resume L0
         Resume Next
 
     End Sub
@@ -879,7 +879,7 @@ L0:
         If UCase(Strings.Right(Trim(Rub), 3)) = "BMP" Or UCase(Strings.Right(Trim(Rub), 3)) = "JPG" Then Resume Next
 
         If MsgBox(" Error in copy File " & Chr(13) & Trim(Rub) & "  to  " & Trim(picex) & Chr(13) & Err.Description & Chr(13) & _
-                  "Cancel will end program !", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question) = MsgBoxResult.Cancel Then
+                  "Cancel will end program !", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical) = MsgBoxResult.Cancel Then
             Application.Exit()
         End If
         Resume Next
@@ -888,7 +888,7 @@ L0:
 
     Private Sub restoreBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles restoreBut.Click
         If MsgBox("** DANGER ** YOU ARE ABOUT TO RESTORE DATA" & Chr(13) & _
-"ARE YOU SURE AS THIS WILL OVERWRITE DATA", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Overwrite Data") = MsgBoxResult.No Then Exit Sub
+"ARE YOU SURE AS THIS WILL OVERWRITE DATA", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, "Overwrite Data") = MsgBoxResult.No Then Exit Sub
         If Val(pinSetup0.pinBackup0) <> 0 Then
             PasswordForm.Label2.Text = "Velravan Cynefen Backup Pin"
             password = 2 : PasswordForm.ShowDialog() : BringToFront()
@@ -928,7 +928,7 @@ L0:
         If IO.Directory.Exists(ss & "old/") Then
             ' No keeps the existing snapshot, so a second restore on the same day does not replace
             ' the data saved before the first one.
-            If MsgBox("If You have already done One or More Restores today press NO " & Chr(13) & "If you need to keep a copy of the current Data press Yes ", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Keep a Copy of current data") = MsgBoxResult.Yes Then
+            If MsgBox("If You have already done One or More Restores today press NO " & Chr(13) & "If you need to keep a copy of the current Data press Yes ", MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Keep a Copy of current data") = MsgBoxResult.Yes Then
                 IO.Directory.Delete(ss & "old/", True)
                 If IO.Directory.Exists(frompath) Then _
                     My.Computer.FileSystem.CopyDirectory(frompath, ss & "old/", True)
