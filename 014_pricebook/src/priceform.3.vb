@@ -51,7 +51,7 @@ Partial Public Class priceform
                     MsgBoxStyle.YesNo + MsgBoxStyle.Question, " ADJUST PRICES ")
             End If
 
-            If MsgBox("You are about to change the Tax rates in the " & FILENAME & " file! ", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, _
+            If MsgBox("You are about to change the Tax rates in the " & FILENAME & " file! ", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, _
                 " CHANGE TAX RATE ") = MsgBoxResult.Cancel Then
                 Exit Sub
             End If
@@ -86,7 +86,7 @@ Partial Public Class priceform
                 MsgBox("The TO category box is not set right.", MsgBoxStyle.Critical, " DATA NOT ENTERED ")
                 Exit Sub
             End If
-            If MsgBox("You are about to change some categories in the " & FILENAME & " file! ", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, _
+            If MsgBox("You are about to change some categories in the " & FILENAME & " file! ", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, _
                 " CHANGE CATEGORIES ") = MsgBoxResult.Cancel Then
                 Exit Sub
             End If
@@ -117,7 +117,7 @@ Partial Public Class priceform
                 MsgBox("The TO supplier box is not set right.", MsgBoxStyle.Critical, " DATA NOT ENTERED ")
                 Exit Sub
             End If
-            If MsgBox("You are about to change some suppliers in the " & FILENAME & " file! ", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, _
+            If MsgBox("You are about to change some suppliers in the " & FILENAME & " file! ", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, _
                 " CHANGE SUPPLIERS ") = MsgBoxResult.Cancel Then
                 Exit Sub
             End If
@@ -134,7 +134,7 @@ Partial Public Class priceform
         If Opt4.Checked = True Then
             ' Options 4 to 6 read no boxes. takeNum and givenum are still at their default of 0
             ' when passed.
-            If MsgBox("You are about to delete all temporary Parts with 0 stock in the " & FILENAME & " file! " & Chr(13) & " NOTE: Sales amounts will also be deleted for these parts! " & Chr(13) & " Print out sale if needed or only delete at end of year.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, _
+            If MsgBox("You are about to delete all temporary Parts with 0 stock in the " & FILENAME & " file! " & Chr(13) & " NOTE: Sales amounts will also be deleted for these parts! " & Chr(13) & " Print out sale if needed or only delete at end of year.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, _
              " DELETE  temporary Parts with 0 stock ") = MsgBoxResult.Cancel Then
                 Exit Sub
             End If
@@ -143,7 +143,7 @@ Partial Public Class priceform
         End If
 
         If Opt5.Checked = True Then
-            If MsgBox("You are about to delete all temporary Parts in the " & FILENAME & " file! " & Chr(13) & " NOTE: Sales amounts will also be deleted for these parts! " & Chr(13) & " Print out sale if needed or only delete at end of year.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, _
+            If MsgBox("You are about to delete all temporary Parts in the " & FILENAME & " file! " & Chr(13) & " NOTE: Sales amounts will also be deleted for these parts! " & Chr(13) & " Print out sale if needed or only delete at end of year.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, _
              " DELETE temporary Parts ") = MsgBoxResult.Cancel Then
                 Exit Sub
             End If
@@ -152,7 +152,7 @@ Partial Public Class priceform
         End If
 
         If Opt6.Checked = True Then
-            If MsgBox("You are about to delete all Parts with 0 stock in the " & FILENAME & " file! " & Chr(13) & " NOTE: Sales amounts will also be deleted for these parts! " & Chr(13) & " Print out sale if needed or only delete at end of year.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, _
+            If MsgBox("You are about to delete all Parts with 0 stock in the " & FILENAME & " file! " & Chr(13) & " NOTE: Sales amounts will also be deleted for these parts! " & Chr(13) & " Print out sale if needed or only delete at end of year.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, _
              " DELETE Parts with 0 stock") = MsgBoxResult.Cancel Then
                 Exit Sub
             End If
@@ -167,7 +167,7 @@ Partial Public Class priceform
                 MsgBox("The Roll back box is not set right.", MsgBoxStyle.Critical, " DATA NOT ENTERED ")
                 Exit Sub
             End If
-            If MsgBox("You are about to roll back sale Prices in the " & FILENAME & " file! " & Chr(13) & " NOTE: Sales number = " & rollbackBox.Text, MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, _
+            If MsgBox("You are about to roll back sale Prices in the " & FILENAME & " file! " & Chr(13) & " NOTE: Sales number = " & rollbackBox.Text, MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, _
              " ROLL BACK SALE PRICES ") = MsgBoxResult.Cancel Then
                 Exit Sub
             End If
@@ -183,7 +183,7 @@ Partial Public Class priceform
                 MsgBox("The tax rate check boxes are not set right.", MsgBoxStyle.Critical, " CHECK BOX NOT SELECTED ")
                 Exit Sub
             End If
-            If MsgBox("You are about to change all tax settings in the " & FILENAME & " file! " & Chr(13) & " NOTE: Selling prices will not be changed but markups will be adjusted. ", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, _
+            If MsgBox("You are about to change all tax settings in the " & FILENAME & " file! " & Chr(13) & " NOTE: Selling prices will not be changed but markups will be adjusted. ", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, _
              " Change tax type ") = MsgBoxResult.Cancel Then
                 Exit Sub
             End If
@@ -204,7 +204,7 @@ Partial Public Class priceform
             ' stock values.
             taxtype = MsgBox("Press YES to Keep a record of old stock values ", MsgBoxStyle.YesNo + MsgBoxStyle.Question, " STOCK RESET ")
 
-            If MsgBox("You are about to make changers to the " & FILENAME & " file! " & Chr(13) & " NOTE:  If old stock amounts are needed Print them first OR only reset at the end of the year.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, _
+            If MsgBox("You are about to make changers to the " & FILENAME & " file! " & Chr(13) & " NOTE:  If old stock amounts are needed Print them first OR only reset at the end of the year.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, _
              " DELETE Stock Values ") = MsgBoxResult.Cancel Then
                 Exit Sub
             End If
@@ -230,7 +230,7 @@ Partial Public Class priceform
                 Exit Sub
             End If
 
-            If MsgBox("You are about to reset all Parts to 0 sales in the " & FILENAME & " file! " & Chr(13) & " NOTE: All sales amounts will be reset to 0 for all parts in all years! " & Chr(13) & " Print out sales if amounts are needed OR only reset at the end of the year.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, _
+            If MsgBox("You are about to reset all Parts to 0 sales in the " & FILENAME & " file! " & Chr(13) & " NOTE: All sales amounts will be reset to 0 for all parts in all years! " & Chr(13) & " Print out sales if amounts are needed OR only reset at the end of the year.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, _
              " DELETE Sales Values ") = MsgBoxResult.Cancel Then
                 Exit Sub
             End If

@@ -378,7 +378,7 @@ Partial Public Class priceform
 
         ' "#" gives Val 0 here, so it skips this prompt even though it is sent as -10000 below.
         If fromM <> 0 Then
-            If MsgBox("Roll back only with set markup of " & Trim(fromMBox.Text) & " has been set.  " & "This will be matched to the Retail markup only", vbOKCancel + vbCritical + vbQuestion) = vbCancel Then
+            If MsgBox("Roll back only with set markup of " & Trim(fromMBox.Text) & " has been set.  " & "This will be matched to the Retail markup only", vbOKCancel + vbCritical) = vbCancel Then
                 Me.Cursor = Cursors.Default
                 Exit Sub
             End If
