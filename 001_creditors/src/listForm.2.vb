@@ -267,7 +267,7 @@ Partial Public Class listForm
         If H = vbCancel Then Exit Sub
         rec0(recnum) = temprec0
         rec0(recnum).locktag0 = "0"
-        H = MsgBox("Do you wish to delete " + Trim(rec0(recnum).nam0) + vbCr + Format(rec0(recnum).RecTot0, "currency"), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, " DELETE TRANSACTION ")
+        H = MsgBox("Do you wish to delete " + Trim(rec0(recnum).nam0) + vbCr + Format(rec0(recnum).RecTot0, "currency"), MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, " DELETE TRANSACTION ")
         If H = vbCancel Then Exit Sub
         delnum = recnum
         ' Only the last deleted record is kept for undelete. A new delete replaces it.
@@ -379,9 +379,11 @@ Partial Public Class listForm
         ' The export always sorts on column 3 and reloads the full list first.
         sort = 3
         Listall.Columns(sort).Text = "*" + Listall.Columns(sort).Text
-        listallindex = Listall.FocusedItem.Index
-        listallnum = listallindex + 1
-        recnum = Val(temp0(listallnum).recnum0)
+        If Listall.FocusedItem IsNot Nothing Then
+            listallindex = Listall.FocusedItem.Index
+            listallnum = listallindex + 1
+            recnum = Val(temp0(listallnum).recnum0)
+        End If
         allbut_Click(sender, e)
         If Listall.Items.Count = 0 Then
             MsgBox("No Items In List ")

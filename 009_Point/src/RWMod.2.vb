@@ -215,7 +215,7 @@ openerror:
         ' happens inside a button's mouse press, and under Mono the release taken then loses the click.
         Exit Sub
 filllisterror:
-        If MsgBox(" Error in file list load " & Chr(13) & Trim(searchstr) & Chr(13) & Err.Description & Chr(13) & "Cancel will end program !", vbCritical + vbQuestion + vbOKCancel) = MsgBoxResult.Cancel Then
+        If MsgBox(" Error in file list load " & Chr(13) & Trim(searchstr) & Chr(13) & Err.Description & Chr(13) & "Cancel will end program !", vbCritical + vbOKCancel) = MsgBoxResult.Cancel Then
             Application.Exit()
         End If
         ' Skips the failing step and carries on, unless the user chose Cancel.
@@ -248,7 +248,7 @@ filllisterror:
         ' The ex-tax total is worked from the line quantity, not from the linked unit count.
         partTotalEx = ((sellprice - TaxBeforMarkup0) * Val(invLinedata0.Qty0))
         ' Keeps two to four decimals: 12.345678 becomes 12.3457.
-        partTotalEx = Val(Format(partTotalEx, "0.00##"))
+        partTotalEx = Math.Round(partTotalEx, 4, MidpointRounding.AwayFromZero)
 
         Dim taxyear0 As Integer
         taxyear0 = taxYearF(monthin, yearin)

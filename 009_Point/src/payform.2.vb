@@ -4,8 +4,8 @@ Partial Public Class Payform
 
     Private Sub okbut_Click(sender As Object, e As EventArgs) Handles okbut.Click
 
-        ' Any runtime error skips only the failing statement, and every later step still runs.
-        On Error Resume Next
+        ' Any runtime error stops the payment and is reported to the user.
+        On Error GoTo payErr
 
         ' Keeps the category within 101 to 150 before it is written to this till's setup record.
         If catnum > 150 Or catnum < 101 Then
@@ -56,6 +56,11 @@ Partial Public Class Payform
         loadInvoice(Pre, InvNumber)
         If tot <> 0 Then
             loadInvoice(Pre, InvNumber)
+            If tot < 0 Then
+                MsgBox(" The Amount is more than the total of the selected invoices. ")
+                amtbox.Focus()
+                Exit Sub
+            End If
             ' check if paid amount is to big for last invoice in list
             If tot > Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0) Then
                 MsgBox("The Last Invoice that was selected will hold the part payment amount" + vbCr + "This Invoice is to small an amount to do this and Payment will be stopped!" + _
@@ -67,11 +72,11 @@ Partial Public Class Payform
             ' of 50 means 100 - 50 = 50 is added, so PartPaid becomes 70.
             tot = CDec(Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0)) - tot
             IvTopRec0.PartPaid0 = Format(Val(IvTopRec0.PartPaid0) + tot, "0.00")
-            IvTopRec0.PaymentType0 = Trim(cqhbox.Text)
             IvTopRec0.PageLen0 = (Val(IvTopRec0.PageLen0) + 1).ToString
             If Trim(cqhbox.Text) = "" Then
                 cqhbox.Text = "CASH"
             End If
+            IvTopRec0.PaymentType0 = Trim(cqhbox.Text)
             ' PageLen0 is the note line count, so it is increased first and the note goes in the
             ' next free line.
             ivlist0(Val(IvTopRec0.PageLen0)).partnum0 = "*PART PAID* "
@@ -79,7 +84,6 @@ Partial Public Class Payform
         Else
             IvTopRec0.PartPaid0 = "0.00"
             IvTopRec0.Stat0 = "P"
-            IvTopRec0.PaymentType0 = Trim(cqhbox.Text)
 
             IvTopRec0.IDay0 = Format(Val(daybox.Text), "#00") ' set stamp on last invoice as change ov has to be forced to last invoice
             IvTopRec0.IMonth0 = Microsoft.VisualBasic.Left(filedate0, 2)
@@ -88,6 +92,7 @@ Partial Public Class Payform
             If Trim(cqhbox.Text) = "" Then
                 cqhbox.Text = "CASH"
             End If
+            IvTopRec0.PaymentType0 = Trim(cqhbox.Text)
             ivlist0(Val(IvTopRec0.PageLen0)).partnum0 = "*FULLY PAID* "
             ivlist0(Val(IvTopRec0.PageLen0)).partname0 = Format(Val(amtbox.Text), "c") + " on " + daybox.Text + "-" + filedate0 + " by " + Trim(cqhbox.Text) + " - Till " + computer
         End If
@@ -360,7 +365,10 @@ Partial Public Class Payform
         End If
 
         Me.Hide()
+        Exit Sub
 
+payErr:
+        MsgBox("The payment could not be completed: " + Err.Description, MsgBoxStyle.Critical)
     End Sub
 
 End Class

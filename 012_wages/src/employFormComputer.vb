@@ -146,6 +146,7 @@ Partial Public Class employForm
                     If Val(findaray0(I).payterm0) = 2 Then term = 14  ' fortnightly
                     If Val(findaray0(I).payterm0) = 3 Then term = 28
                     If Val(findaray0(I).payterm0) = 4 Then term = 30  ' monthly
+                    If Val(findaray0(I).payterm0) = 5 Then term = 1
 
                     dt0 = findaray0(I).PaidToDate0
                     dt0 = dt0.AddDays(term)
@@ -247,16 +248,17 @@ Partial Public Class employForm
 #End Region
     Private Sub DocBut_Click(sender As Object, e As EventArgs) Handles DocBut.Click
         If employlist.Items.Count < 1 Then Beep() : Exit Sub
-        Timer1.Enabled = False
 
         ' List rows are 0-based and employtemparay0 is 1-based, so row n is entry n+1. This relies
         ' on the list rows being in employtemparay0 order.
+        If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         employlistindex = employlist.FocusedItem.Index
         If employlist.Items.Item(employlistindex).Selected = False Or employlist.SelectedIndices.Count > 1 Then MsgBox("Record is not selected or More than one was selected", MsgBoxStyle.Exclamation) : Exit Sub
 
         employlistnum = employlistindex + 1
         employrecnum = Val(employtemparay0(employlistnum).employnum0)
         If employrecnum = 0 Then Beep() : Exit Sub
+        Timer1.Enabled = False
         docmanform.listNameLabel.Text = "For " & employtemparay0(employlistnum).name0
         employlist.Focus()
         ' The form is hidden while the document dialog is modal and shown again when it closes.
@@ -274,6 +276,7 @@ Partial Public Class employForm
     Private Sub Selectbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Selectbut.Click
         If employlist.Items.Count < 1 Then Beep() : Exit Sub
         employlist.Focus()
+        If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         employlistindex = employlist.FocusedItem.Index
         ' In a ListView the focused item need not be selected, so both the focus and the selection
         ' are checked before use.
@@ -305,6 +308,7 @@ Partial Public Class employForm
 
     Private Sub Emailbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Emailbut.Click
         If employlist.Items.Count < 1 Then Beep() : Exit Sub
+        If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         employlistindex = employlist.FocusedItem.Index
         If employlist.FocusedItem.Selected = False Then MsgBox("The Last employee Clicked was not Highlighted with Focus." & Chr(13) & "Please Click and Highlight the Last employee Even if it looks ok.", MsgBoxStyle.Critical, "Invoice list ") : Exit Sub
         If employlist.SelectedIndices.Count > 1 Then MsgBox("More than one employee was selected" & Chr(13) & "Use Phone book to email more than one contact.", MsgBoxStyle.Exclamation) : Exit Sub
@@ -312,7 +316,7 @@ Partial Public Class employForm
         employlistnum = employlistindex + 1
         employrecnum = Val(employtemparay0(employlistnum).employnum0)
         attachfile = ""
-        If employrecnum = 0 Then employrecnum = 1
+        If employrecnum = 0 Then Beep() : Exit Sub
         Call loadone("employdata7.bw1", 0, employrecnum, 10, employln)
         EmailForm.To = employrec0.email0
         Email()
@@ -366,7 +370,7 @@ Partial Public Class employForm
                     ' address in the subject.
                     If EmailForm.copyCk.Checked Then
                         Application.DoEvents()
-                        Dim sentmessage = "Sent: " & Trim(custrec0.name0)
+                        Dim sentmessage = "Sent: " & Trim(employrec0.name0)
                         If EmailForm.SendSMTPEmail(Trim(pinSetup0.EmailSMTP0), EmailForm.Message, EmailForm.HTMLMessage, EmailForm.FromTxt.Text, EmailForm.FromTxt.Text, " ",
                                     "(COPY) " & sentmessage & " / " & EmailForm.SubjectTxt.Text & " / " & toadd, EmailForm.Attachments) <> 0 Then MsgBox("ERROR in sending email 'COPY' please check " & Rub & " settings", MsgBoxStyle.Critical, "EMAIL ERROR")
 

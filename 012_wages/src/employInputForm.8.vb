@@ -206,7 +206,7 @@ eh:
             If custnum = 0 Then GoTo ex
             If UCase(Trim(employrec0.name0)) <> UCase(Trim(custaray0(custnum).name0)) And custnum > 1 Then
                 ' OK goes on to link despite the surname mismatch, and only Cancel stops.
-                If MsgBox("Surname is not the same. Please fix before link can be made", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Check") = MsgBoxResult.Cancel Then GoTo ex
+                If MsgBox("Surname is not the same. Please fix before link can be made", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, "Check") = MsgBoxResult.Cancel Then GoTo ex
             End If
             If custnum < 2 Then
                 If MsgBox("No Creditor record was Selected for Employee. So a new account will now be Started", MsgBoxStyle.OkCancel, "Employee Data") = MsgBoxResult.Cancel Then GoTo ex
@@ -276,7 +276,7 @@ eh:
             contactaray0.cLine0(0).cfax0 = custrec0.fax0
             contactaray0.cLine0(0).cMOB0 = custrec0.MOB0
             contactaray0.cLine0(0).cemail0 = custrec0.email0
-            rwmod.loadone("SNamecont.bw1", 0, custnum, 13, 750)
+            rwmod.saveone("SNamecont.bw1", 0, custnum, 13, 750)
             custbank0.CustBankName0 = " "
             custbank0.CustBankBranch0 = " "
             custbank0.CustBankActName0 = Trim(Trim(employrec0.first0) & " " & Trim(employrec0.name0)) & " "
@@ -423,7 +423,7 @@ ex:
             contactaray0.cLine0(0).cfax0 = custrec0.fax0
             contactaray0.cLine0(0).cMOB0 = custrec0.MOB0
             contactaray0.cLine0(0).cemail0 = custrec0.email0
-            rwmod.loadone("SNamecont.bw1", 0, custnum, 13, 750)
+            rwmod.saveone("SNamecont.bw1", 0, custnum, 13, 750)
         Else
             custnum = CInt(Val(employrec0.superCredActNo0))
 

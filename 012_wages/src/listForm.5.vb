@@ -113,6 +113,7 @@ Partial Public Class listForm
 
         ' The focused row can differ from the selected rows. It sets the employee for the list
         ' path only.
+        If Listall.FocusedItem Is Nothing Then Beep() : Exit Sub
         listallindex = Listall.FocusedItem.Index
 
 
@@ -324,6 +325,7 @@ Partial Public Class listForm
         End If
 
 
+        If Listall.FocusedItem Is Nothing Then Beep() : Exit Sub
         listallindex = Listall.FocusedItem.Index
         listallnum = listallindex + 1
         recnum = Val(tempyear0(listallnum).YearRecnum0)
@@ -369,6 +371,11 @@ Partial Public Class listForm
                     If Listall.Items(J - 1).Selected = True Then
                         recnumtemp = Val(tempyear0(J).employnum0)
                         paydataRec0 = tempyear0(J)
+
+                        recnumPay = Val(tempyear0(J).YearRecnum0)
+                        filename = "payMemo" + Trim(listyear) + ".run"
+                        n = 0
+                        rwmod.loadone(filename, n, recnumPay, 8, 256)
 
                         filename = "employdata7.bw1"
                         recnum = 0

@@ -42,7 +42,7 @@ Partial Public Class listForm
         draw.SilentMode = False
         draw.ShowPropertiesDialog = True
         Dim filemsg As Microsoft.VisualBasic.MsgBoxResult
-        filemsg = MsgBox("It is recommended to clear all old export files before doing a new Export" & vbCr & vbCr & "Press Yes to Clear Files", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, "Export")
+        filemsg = MsgBox("It is recommended to clear all old export files before doing a new Export" & vbCr & vbCr & "Press Yes to Clear Files", MsgBoxStyle.YesNo + MsgBoxStyle.Critical, "Export")
         ' From here on, run-time errors do not stop the export. This also covers Kill, which
         ' raises an error when the folder has no files to delete.
         On Error Resume Next
@@ -127,12 +127,13 @@ Partial Public Class listForm
         draw.EndPage()
         draw.EndDoc()
         exportboxs = 0
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         On Error Resume Next
         If doctype = 4 Then
-            tot = 0
+            If J = 0 Then tot = 0
 
             Printsuper(e)
         End If

@@ -66,6 +66,7 @@ Partial Public Class listForm
         sort = e.Column
         Listall.Columns(sort).Text = "*" & Listall.Columns(sort).Text
         ' Read before resetlistall, while tempyear0 still has the order the user saw.
+        If Listall.FocusedItem Is Nothing Then Beep() : Exit Sub
         listallindex = Listall.FocusedItem.Index
         listallnum = listallindex + 1
         recnum = Val(tempyear0(listallnum).YearRecnum0)
@@ -188,11 +189,12 @@ Partial Public Class listForm
         bulk = 0.0
         bulkTax = 0.0
         tottaxableInc = 0.0
+        printHours = 0
         For Each H In Listall.SelectedIndices
             base = base + CDec(Val(tempyear0(H + 1).HoursWorked10) + Val(tempyear0(H + 1).HoursWorked20) + Val(tempyear0(H + 1).HoursWorked30))
             totHours2 = totHours2 + CDec(Val(tempyear0(H + 1).HoursWorkedOvT10) + Val(tempyear0(H + 1).HoursWorkedOvT20))
             ' Recomputed each pass, so it ends as ordinary plus overtime hours. With nothing
-            ' selected the loop never runs and printHours keeps its earlier value.
+            ' selected the loop never runs and printHours stays at the 0 set above.
             printHours = totHours2 + base
             Gross = Gross + CDec(Val(tempyear0(H + 1).Gross0))
             taxtot = taxtot + CDec(Val(tempyear0(H + 1).allTaxTot0))
@@ -280,6 +282,7 @@ Partial Public Class listForm
         Listall.Focus()
         If Listall.Items.Count = 0 Then MsgBox("No Items In List ") : Exit Sub
         If Listall.SelectedIndices.Count = 0 Then MsgBox("A Reccord Was Not Selected") : Exit Sub
+        If Listall.FocusedItem Is Nothing Then Beep() : Exit Sub
         listallindex = Listall.FocusedItem.Index
         ' The record number comes from the focused row, so the focused row must also be the only
         ' selected one, or a different payment could be deleted.
@@ -292,7 +295,7 @@ Partial Public Class listForm
         loadone("wages" & Trim(listyear) & ".run", H, recnum, 12, payLn)
         loadone("employdata7.bw1", 0, Val(paydataRec0.employnum0), 10, employln)
 
-        H = MsgBox("Do you wish to delete Wage to " & Trim(employaray0(Val(paydataRec0.employnum0)).name0) & " " & Trim(paydataRec0.fname0) & vbCr & paydataRec0.Paydate0 & " to " & paydataRec0.PaidToDate0 & vbCr & "NOTE: Payment Transactions sent to Creditors or Ledger will need to be corrected or deleted manually", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, " DELETE TRANSACTION ")
+        H = MsgBox("Do you wish to delete Wage to " & Trim(employaray0(Val(paydataRec0.employnum0)).name0) & " " & Trim(paydataRec0.fname0) & vbCr & paydataRec0.Paydate0 & " to " & paydataRec0.PaidToDate0 & vbCr & "NOTE: Payment Transactions sent to Creditors or Ledger will need to be corrected or deleted manually", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, " DELETE TRANSACTION ")
         ' MsgBox returns 2 for Cancel.
         If H = 2 Then Exit Sub
         ' Only the latest deletion can be undone: delnum and delyear hold a single slot, and a
@@ -353,7 +356,7 @@ Partial Public Class listForm
         saveone("employdata7.bw1", 0, H, 10, employln)
         delnum = 0
         Me.listForm_VisibleChanged(0, e)
-        H = MsgBox("Wage to " & Trim(employaray0(Val(paydataRec0.employnum0)).name0) & " " & Trim(paydataRec0.fname0) & vbCr & paydataRec0.Paydate0 & " to " & paydataRec0.PaidToDate0 & vbCr & "Has been Undeleted", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question, " DELETE TRANSACTION ")
+        H = MsgBox("Wage to " & Trim(employaray0(Val(paydataRec0.employnum0)).name0) & " " & Trim(paydataRec0.fname0) & vbCr & paydataRec0.Paydate0 & " to " & paydataRec0.PaidToDate0 & vbCr & "Has been Undeleted", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical, " DELETE TRANSACTION ")
     End Sub
 
 End Class

@@ -281,6 +281,13 @@ Public Class LetterheadTests
     ''' <summary>Answers the next file dialog with that file (Nothing: Cancel).</summary>
     Private Shared Sub ChooseFile(ByVal file As String)
         UI.Answer(Nothing, Sub(f)
+                               ' Mono's file dialog draws the pictures' thumbnails on a thread that waits for
+                               ' this one, and Open waits for that thread: let it finish first.
+                               Dim settled As Date = Now.AddMilliseconds(500)
+                               Do While Now < settled
+                                   Application.DoEvents()
+                                   Threading.Thread.Sleep(10)
+                               Loop
                                If file IsNot Nothing Then
                                    For Each c As ComboBox In f.Controls.OfType(Of ComboBox)()
                                        If c.DropDownStyle = ComboBoxStyle.DropDown Then c.Text = file
@@ -407,6 +414,22 @@ Public Class LetterheadTests
                    Form.LogoScaleBut.PerformClick()
                    Assert.Equal(198, logo.Width)
                    Assert.Equal(logo.Width.ToString(), HEAD0(Letterhead.LOGO).width0.Trim())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ScalingAWideLogoInATallPanelEndsInsideTheDisplay()
+        UI.Run(Sub()
+                   Open()
+                   Picture(Path.Combine(dir, "company1", "wide.bmp"), 4000, 100)
+                   HEAD0(Letterhead.LOGO).textdata0 = "wide.bmp".PadRight(100)
+                   saveone("lhead1.fil", 18, Letterhead.LOGO, 5, 192)
+                   Form.loadpage()
+                   Dim logo As Panel = Form.LogoImagePanel
+                   logo.Height = Form.DisplayPanel.Height + 40
+                   Form.LogoScaleBut.PerformClick()
+                   Assert.True(logo.Height <= Form.DisplayPanel.Height)
+                   Assert.True(logo.Width <= Form.DisplayPanel.Width)
                End Sub)
     End Sub
 

@@ -14,8 +14,8 @@ Partial Public Class viewform
         Dim taxper As Decimal
 
         ' Factor that grosses a GST-only amount up to its full value. For example, a rate of 10
-        ' gives (100 + 10) / 10 = 11. A zero rate fails here and ends in err0.
-        taxper = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
+        ' gives (100 + 10) / 10 = 11. A zero rate leaves it at 0.
+        If Val(AllSetup0.taxdefault0) <> 0 Then taxper = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
         Rub = "BAS Code " & C & " Report For "
         A = Trim(Str(StartDateNum))
         B = Trim(Str(EndDateNum))
@@ -200,7 +200,7 @@ err0:
         Dim taxper As Decimal
         Dim Rub As String
 
-        taxper = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
+        If Val(AllSetup0.taxdefault0) <> 0 Then taxper = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
 
         'change to a temp Tot not the ledger total
         temptot = 0 : temprub = 0 : postot = 0 : subtot = 0 : D = " "
@@ -216,21 +216,21 @@ err0:
                 Else
                     subtot = 0
                 End If
-                ' Removes the tax-inclusive amount that the business tax implies (tax × rate +
-                ' tax). For example, 55 − (5 × 10 + 5) = 0.
-                temptot = temprub - ((subtot * CDec(Val(AllSetup0.taxdefault0))) + subtot)
+                ' Removes the tax-inclusive amount that the business tax implies (tax ×
+                ' taxper). For example, 55 − (5 × 11) = 0.
+                temptot = temprub - (subtot * taxper)
                 ' Fix truncates toward zero, so a remainder under one whole unit either way counts
                 ' as rounding and is neither printed nor totalled.
                 If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then
-                    postot = temprub - ((subtot * CDec(Val(AllSetup0.taxdefault0))) + subtot)
+                    postot = temprub - (subtot * taxper)
                     Gtot = Gtot + postot
                 End If
             Else
                 ' Code amount is the part of the total that carries no tax. For example, 220 − (10
-                ' × 10 + 10) = 110 at a rate of 10.
-                temptot = Val(temprec0.RecTot0) - ((Val(temprec0.tax0) * Val(AllSetup0.taxdefault0)) + Val(temprec0.tax0))
+                ' × 11) = 110 at a rate of 10.
+                temptot = Val(temprec0.RecTot0) - (Val(temprec0.tax0) * taxper)
                 If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then
-                    postot = Val(temprec0.RecTot0) - ((Val(temprec0.tax0) * Val(AllSetup0.taxdefault0)) + Val(temprec0.tax0))
+                    postot = Val(temprec0.RecTot0) - (Val(temprec0.tax0) * taxper)
                     Gtot = Gtot + postot
                 End If
             End If

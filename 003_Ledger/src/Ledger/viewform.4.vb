@@ -22,9 +22,8 @@ Partial Public Class viewform
         On Error GoTo catcher
 
         ' With a rate of 10 this is 110 / 10 = 11, so a GST-inclusive total divided by it gives
-        ' the GST part (1100 / 11 = 100). A rate of zero cannot become a Decimal, so control jumps
-        ' to catcher before anything is printed.
-        GSTSPLIT = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
+        ' the GST part (1100 / 11 = 100). A zero rate leaves it at 0, and no GST is worked out.
+        If Val(AllSetup0.taxdefault0) <> 0 Then GSTSPLIT = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
 
         Rub = "Business Activity Statement from  "
         A = Trim(Str$(StartDateNum))
@@ -38,6 +37,9 @@ Partial Public Class viewform
         ' W = 10 is the left column and W + 460 the right one. Each row pair moves Z down by 30.
         W = 10
         Z = 70
+        postot = 0
+        negtot = 0
+        Gtot = 0
 
         If basSetup0(endmonth).BasTic0 = "1" Then
             PFontName = "times new roman"
@@ -59,6 +61,8 @@ Partial Public Class viewform
                 Printcode(e, "Pre-set GST Payable", "by ATO option 3.", "G21", W, Z, G21)
                 ' Int rounds down, so a G21 of -250.4 becomes -251 and goes to the claimable side
                 ' as 251.
+                temptot = 0
+                subtot = 0
                 If Int(G21) < 0 Then
                     subtot = Int(Abs(G21))
                 Else
@@ -177,8 +181,10 @@ Partial Public Class viewform
                 Printcode(e, "Total Taxable Expenses", "G10+G11+G18-(G13+G14+G15)", "G19", W, Z, subtot)
                 ' CInt rounds to the nearest whole number and sends halves to the even one. With a
                 ' rate of 10, a G8 of 1105 gives 100.45 and prints as 100.
-                postot = CInt(temptot / GSTSPLIT)
-                negtot = CInt(subtot / GSTSPLIT)
+                If GSTSPLIT <> 0 Then
+                    postot = CInt(temptot / GSTSPLIT)
+                    negtot = CInt(subtot / GSTSPLIT)
+                End If
             End If
             Z = Z + 40
             W = 10
@@ -267,13 +273,14 @@ Partial Public Class viewform
                 Z = Z + 25
                 PFontBold = False
 
+                W = 10
                 Printcode(e, "Pre-set PAYG instalment", "set by ATO.", "T7", W, Z, T7)
                 subtot = Int(T7)
                 PFontSize = 9
                 Z = Z + 15
                 PFontBold = True
 
-                If G21 >= 0 Then
+                If subtot >= 0 Then
                     Txt = "Total transferred to 5A"
                     PrintText(e, Txt, 295, Z + 12, False)
                 Else
@@ -332,7 +339,7 @@ Partial Public Class viewform
                     PFontSize = 9
                     Z = Z + 15
                     PFontBold = True
-                    If G21 >= 0 Then
+                    If subtot >= 0 Then
                         Txt = "Total transferred to 5A"
                         PrintText(e, Txt, 295, Z + 12, False)
                     Else
@@ -362,6 +369,7 @@ Partial Public Class viewform
                 Z = Z + 25
                 PFontBold = False
 
+                W = 10
                 Printcode(e, "Pre-set FBT instalment", "set by ATO.", "F1", W, Z, F1)
                 PFontSize = 9
                 Z = Z + 15

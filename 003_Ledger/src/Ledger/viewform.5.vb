@@ -61,7 +61,7 @@ tryagain:
                 Beep()
                 Beep()
                 Beep()
-                MsgBox("ALL MONTHS OF SELECTED WAGES WILL SHOW ! ", MsgBoxStyle.Question + MsgBoxStyle.MsgBoxSetForeground + MsgBoxStyle.Critical, "BAS WAGES")
+                MsgBox("ALL MONTHS OF SELECTED WAGES WILL SHOW ! ", MsgBoxStyle.MsgBoxSetForeground + MsgBoxStyle.Critical, "BAS WAGES")
             Else
                 ' Month numbers are characters 5-6 of the date number, so 20240315 gives 3. Cancel
                 ' returns an empty string, Val gives 0, and all months are listed.
@@ -146,8 +146,8 @@ tryagain:
     Sub addBAScodes()
         Dim x As Decimal
         ' With a tax rate of 10, x = 110 / 10 = 11, so a GST-tagged total of 50 adds 550 to G7 or
-        ' G18. A zero rate gives an infinite value that cannot be stored in a Decimal.
-        x = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
+        ' G18. A zero rate leaves x at 0.
+        If Val(AllSetup0.taxdefault0) <> 0 Then x = (100 + Val(AllSetup0.taxdefault0)) / Val(AllSetup0.taxdefault0)
         ' Categories up to 100 carry the G10-G15, W and 1D/1F labels. Those above 100 carry the
         ' G1-G4, 1C/1E, 7D and T1 labels.
         If Val(temprec0.cat0) < 101 Then
@@ -172,14 +172,14 @@ tryagain:
                             tot = Val(temprec0.tax0) - tot
                         Else : tot = 0
                         End If
-                        temptot = temprub - (tot * CDec(Val(AllSetup0.taxdefault0)) + tot)
-                        If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G13 = G13 + (temprub - (tot * CDec(Val(AllSetup0.taxdefault0)) + tot))
+                        temptot = temprub - tot * x
+                        If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G13 = G13 + (temprub - tot * x)
                     Else
                         ' This is the part of the total not covered by the recorded tax. With rate
                         ' 10, total 110 and tax 5: 110 - 55 = 55 is added, while tax 10 leaves 0.
                         ' Differences whose whole part is 0 (under 1 either way) are dropped.
-                        temptot = Val(temprec0.RecTot0) - (Val(temprec0.tax0) * Val(AllSetup0.taxdefault0) + Val(temprec0.tax0))
-                        If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G13 = G13 + CDec(Val(temprec0.RecTot0) - (Val(temprec0.tax0) * Val(AllSetup0.taxdefault0) + Val(temprec0.tax0)))
+                        temptot = Val(temprec0.RecTot0) - Val(temprec0.tax0) * x
+                        If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G13 = G13 + CDec(Val(temprec0.RecTot0) - Val(temprec0.tax0) * x)
                     End If
                 End If
                 If HasGcodeF("G14") = 1 Then
@@ -191,11 +191,11 @@ tryagain:
                             tot = CDec(Val(temprec0.tax0)) - tot
                         Else : tot = 0
                         End If
-                        temptot = temprub - (tot * CDec(Val(AllSetup0.taxdefault0)) + tot)
-                        If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G14 = G14 + (temprub - (tot * CDec(Val(AllSetup0.taxdefault0)) + tot))
+                        temptot = temprub - tot * x
+                        If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G14 = G14 + (temprub - tot * x)
                     Else
-                        temptot = Val(temprec0.RecTot0) - (Val(temprec0.tax0) * Val(AllSetup0.taxdefault0) + Val(temprec0.tax0))
-                        If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G14 = G14 + CDec(Val(temprec0.RecTot0) - (Val(temprec0.tax0) * Val(AllSetup0.taxdefault0) + Val(temprec0.tax0)))
+                        temptot = Val(temprec0.RecTot0) - Val(temprec0.tax0) * x
+                        If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G14 = G14 + CDec(Val(temprec0.RecTot0) - Val(temprec0.tax0) * x)
                     End If
                 End If
 
@@ -269,12 +269,12 @@ tryagain:
 
 
                 If HasGcodeF("G3") = 1 Then
-                    temptot = Val(temprec0.RecTot0) - (Val(temprec0.tax0) * Val(AllSetup0.taxdefault0) + Val(temprec0.tax0))
-                    If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G3 = G3 + CDec(Val(temprec0.RecTot0) - (Val(temprec0.tax0) * Val(AllSetup0.taxdefault0) + Val(temprec0.tax0)))
+                    temptot = Val(temprec0.RecTot0) - Val(temprec0.tax0) * x
+                    If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G3 = G3 + CDec(Val(temprec0.RecTot0) - Val(temprec0.tax0) * x)
                 End If
                 If HasGcodeF("G4") = 1 Then
-                    temptot = Val(temprec0.RecTot0) - (Val(temprec0.tax0) * Val(AllSetup0.taxdefault0) + Val(temprec0.tax0))
-                    If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G4 = G4 + CDec(Val(temprec0.RecTot0) - (Val(temprec0.tax0) * Val(AllSetup0.taxdefault0) + Val(temprec0.tax0)))
+                    temptot = Val(temprec0.RecTot0) - Val(temprec0.tax0) * x
+                    If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G4 = G4 + CDec(Val(temprec0.RecTot0) - Val(temprec0.tax0) * x)
                 End If
 
             End If

@@ -128,8 +128,8 @@ Partial Public Class listForm
 
         ' The focused row can differ from the selection, so exactly one row must be both selected
         ' and focused.
-        listallindex = Listall.FocusedItem.Index
-        If Not Listall.Items(listallindex).Selected Or Listall.SelectedIndices.Count > 1 Then
+        If Listall.FocusedItem Is Nothing Then listallindex = -1 Else listallindex = Listall.FocusedItem.Index
+        If listallindex < 0 OrElse (Not Listall.Items(listallindex).Selected Or Listall.SelectedIndices.Count > 1) Then
             MsgBox("Record is not selected with Focus or More than one was selected.  Please Re-Select!", MsgBoxStyle.Exclamation, Nothing)
             Exit Sub
         End If
@@ -147,7 +147,7 @@ Partial Public Class listForm
         End If
 
         ' H = 2 is Cancel.
-        H = MsgBox("Do you wish to delete " & Trim(rec0(recnum).nam0) & vbCr & " " & vbCr & "TIP: To delete a lot of records use the move button and move to 1980", vbCritical + vbOKCancel + vbQuestion, " DELETE TRANSACTION ")
+        H = MsgBox("Do you wish to delete " & Trim(rec0(recnum).nam0) & vbCr & " " & vbCr & "TIP: To delete a lot of records use the move button and move to 1980", vbCritical + vbOKCancel, " DELETE TRANSACTION ")
         If H = 2 Then Exit Sub
         FILErecnum = Val(rec0(recnum).recnum0)
         filedate0 = temp0(listallnum).mon0 & "-" & temp0(listallnum).year0

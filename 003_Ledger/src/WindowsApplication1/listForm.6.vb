@@ -138,7 +138,7 @@ Partial Public Class listForm
 		Listall.Columns(sort).Text = Mid(Listall.Columns(sort).Text, 2, Len(Listall.Columns(sort).Text) - 1)
 		sort = 6
 		Listall.Columns(sort).Text = "*" & Listall.Columns(sort).Text
-		listallindex = Listall.FocusedItem.Index
+		If Listall.FocusedItem Is Nothing Then listallindex = 0 Else listallindex = Listall.FocusedItem.Index
 		listallnum = listallindex + 1
 		recnum = Val(temp0(listallnum).araynum0)
 		resetlistall()
@@ -220,10 +220,11 @@ begin:
 			Export.SilentMode = False
 			Export.ShowPropertiesDialog = True
 
-			' From here errors are skipped, not sent to errexit, so a Kill on an empty folder
-			' doesn't stop the export.
+			' During the clean-up, errors are skipped, not sent to errexit, so a Kill on an empty
+			' folder doesn't stop the export.
 			On Error Resume Next
 			If MsgBox("It is recommended to clear all old export files before doing a new Export" & vbCr & vbCr & "Press Yes to Clear Files", 52, "Export") = MsgBoxResult.Yes Then Kill(NetPath & "documents\computer" & computer & "\*.*")
+			On Error GoTo errexit
 			Export.DOCProperties.Save.FileName = NetPath & "documents\computer" & computer & "\page.DOC"
 			Export.DOCProperties.Save.ViewCreatedFile = False
 			Export.DOCProperties.Save.OpenFolder = True
@@ -286,6 +287,7 @@ begin:
 		Me.Cursor = Cursors.Default
 		Exit Sub
 errexit:
+		Me.Cursor = Cursors.Default
 		MsgBox(" Error in document " & Str(Err.Number) & Err.Description)
 	End Sub
 

@@ -45,12 +45,12 @@ Module rwmod
         Exit Sub
 RW_err1:
         ' Errors 70 and 75 are treated as the file being locked by another user. The handler waits
-        ' one second and Resume retries the failed statement. Only on the sixth failure is the
-        ' user asked. Any other error falls through to the failure path below.
+        ' one second and Resume retries the failed statement. From the sixth failure on, the
+        ' user is asked. Any other error falls through to the failure path below.
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -60,7 +60,7 @@ RW_err1:
         ' On failure endi is set to 0, which is how the caller can tell that nothing was read or
         ' written.
         endi = 0
-        MsgBox(openname & " Record could not be saved " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal)
+        MsgBox(openname & " Record could not be saved " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal)
 
     End Sub
     Sub loadNoPath(ByVal openname As String, ByRef endi As Integer, ByRef rcnum As Integer, ByVal typ As Integer, ByVal ln As Integer)
@@ -81,7 +81,7 @@ RW_err2:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -146,7 +146,7 @@ RW_err3:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -215,7 +215,7 @@ RW_err4:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -268,7 +268,7 @@ RW_err5:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -315,6 +315,8 @@ RW_err5:
             ' keeps its count.
             If araycnt >= 99999 Then
                 MsgBox(openname & " Too many Transactions Have Been Loaded 99999", MsgBoxStyle.Critical)
+                objStreamReader = Nothing
+                objFileStream.Close()
                 Exit Sub
             End If
             araycnt = araycnt + 1
@@ -361,7 +363,7 @@ RW_err6:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -496,7 +498,7 @@ RW_err7:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -576,7 +578,7 @@ RW_err8:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -660,7 +662,7 @@ RW_err9:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -762,7 +764,7 @@ RW_err10:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -833,7 +835,7 @@ RW_err11:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -887,7 +889,7 @@ RW_err12:
         If Err.Number = 70 Or Err.Number = 75 Then
             Thread.Sleep(1000)
             t = t + 1
-            If t = 6 Then
+            If t >= 6 Then
                 If MsgBox(openname & " is " & Err.Description & " - " & Str(Err.Number), MsgBoxStyle.OkCancel Or MsgBoxStyle.YesNo Or MsgBoxStyle.SystemModal, "File locked") = MsgBoxResult.Retry Then Resume
             Else
                 Resume
@@ -930,7 +932,7 @@ RW_err13:
         ' the program.
         Reset()
         If MsgBox(NetPath & vbCr & "Files were not found or Network not found. " & vbCr & "Press YES to fix or change" & vbCr & "Press NO to exit", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal, "Invalid Path or Network Path") <> MsgBoxResult.Yes Then End
-        MsgBox("Network path has been set but not saved to the Bizz Wizz Folder " & vbCr & CurDir() & vbCr & "PLEASE Check Company Setups.", MsgBoxStyle.Critical Or MsgBoxStyle.Question Or MsgBoxStyle.SystemModal)
+        MsgBox("Network path has been set but not saved to the Bizz Wizz Folder " & vbCr & CurDir() & vbCr & "PLEASE Check Company Setups.", MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal)
 
         NetPath = CurDir() & "\" 'in bizz wizz folder
     End Sub
