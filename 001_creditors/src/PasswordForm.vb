@@ -85,10 +85,6 @@ Public Class PasswordForm
 
         PasswordBox.Select()
 
-        'date value = (month + year) * 3/2
-        Dim pin1 As Integer = 0
-        pin1 = (Now.Month + Now.Year) * 3 / 2
-
         'get password
         Dim pinx As String = ""
 
