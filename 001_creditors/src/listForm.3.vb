@@ -33,7 +33,7 @@ Partial Public Class listForm
         ' title are not routed to L1.
         On Error GoTo L1
 
-        Dim i, z, r, xx, K, m, n As Integer
+        Dim i, z As Integer
         Dim Rubb As String
 
         i = 5

@@ -1,10 +1,7 @@
 Partial Public Class listForm
     Inherits System.Windows.Forms.Form
     Private Sub PrintcutformData(ByVal e As Object) '---------making cut-off slip for page ---------
-        Dim D, i, M, Y, acc, x As Integer
-        D = Val(inputform.daybox.Text)
-        M = Val(inputform.MonthBox.Text)
-        Y = Val(inputform.YearBox.Text)
+        Dim Y, x As Integer
         ' Letterhead and boxes print when the setup flag is 1 or exportboxs is 1.
         If Val(CompSetup0.printLheadcred0) = 1 Or exportboxs = 1 Then
             PrintLetterhead(e)
@@ -21,8 +18,6 @@ Partial Public Class listForm
         PrintText(e, "Remittance Advice", Val(HEAD0(1).width0) + 40, Val(HEAD0(1).height0) + 5, True)
         On Error GoTo L1
         x = 5 '  cut out part of bottom form
-        ' Y is reused as a vertical position from here, so the year read from YearBox is
-        ' overwritten.
         Y = 225 'top
         PFontSize = 12
         PFontName = Trim(CompSetup0.PrintFont0)
