@@ -21,7 +21,7 @@ Public Class CreditorsTests
         Prog.Forms.custForm.custlist.Items(row).Selected = True
     End Sub
 
-    ' ---- 1 start, licence, PIN gate ----
+    ' ---- start, licence, PIN gate ----
 
     <Fact> Sub Start_opens_the_menu_on_the_company_and_counts_the_trial()
         Run(Sub()
@@ -79,7 +79,7 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
-    ' ---- 2 automatic deductions ----
+    ' ---- automatic deductions ----
 
     <Fact> Sub A_due_automatic_deduction_goes_to_the_ledger_and_rolls_a_month()
         Run(Sub()
@@ -98,7 +98,7 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
-    ' ---- 3, 4 ageing panel and its print ----
+    ' ---- ageing panel and its print ----
 
     <Fact> Sub Ageing_puts_bills_in_their_bands_and_takes_the_limit_once()
         Run(Sub()
@@ -126,7 +126,7 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
-    ' ---- 5, 6, 28 bill lists ----
+    ' ---- bill lists ----
 
     <Fact> Sub All_unpaid_bills_are_listed_with_their_total()
         Run(Sub()
@@ -210,7 +210,7 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
-    ' ---- 7 setup ----
+    ' ---- setup ----
 
     <Fact> Sub Setup_is_saved_on_leaving_the_panel()
         Run(Sub()
@@ -227,7 +227,7 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
-    ' ---- 8 ATO contractors ----
+    ' ---- ATO contractors ----
 
     <Fact> Sub The_contractor_report_writes_704_character_records()
         Run(Sub()
@@ -252,7 +252,7 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
-    ' ---- 9, 26 ABA ----
+    ' ---- ABA ----
 
     <Fact> Sub An_ABA_file_prints()
         Run(Sub()
@@ -269,7 +269,7 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
-    ' ---- 10 launching ----
+    ' ---- launching ----
 
     <Fact> Sub A_program_of_the_suite_is_started_from_the_working_folder()
         Run(Sub()
@@ -295,7 +295,7 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
-    ' ---- 11 exit ----
+    ' ---- exit ----
 
     <Fact> Sub Exit_saves_the_shared_settings_and_ends()
         Run(Sub()
@@ -308,7 +308,7 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
-    ' ---- 13-17, 20 suppliers ----
+    ' ---- suppliers ----
 
     <Fact> Sub Suppliers_are_listed_from_slot_2()
         Run(Sub()
@@ -414,7 +414,7 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
-    ' ---- 18 mail ----
+    ' ---- mail ----
 
     <Fact> Sub A_supplier_is_mailed_through_the_SMTP_host()
         Run(Sub()
@@ -438,7 +438,7 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
-    ' ---- 19 documents ----
+    ' ---- documents ----
 
     <Fact> Sub Documents_are_added_listed_and_removed_per_owner()
         Run(Sub()
@@ -464,7 +464,7 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
-    ' ---- 21 dialling ----
+    ' ---- dialling ----
 
     <Fact> Sub Dialling_sends_the_modem_commands_to_the_port_file()
         Run(Sub()
@@ -476,7 +476,7 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
-    ' ---- 23-25, 27 bills: enter, change, pay, remittance ----
+    ' ---- bills: enter, change, pay, remittance ----
 
     Private Shared Sub AssertLabelsDraw(ByVal parent As Control)
         For Each c As Control In parent.Controls
