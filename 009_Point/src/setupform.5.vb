@@ -8,12 +8,12 @@ Partial Public Class setupform
         If J = 0 Then J = 2
         ' Any error ends the page with a message that shows J and resets pageNum to 0.
         On Error GoTo PROC_ERR
-        Dim SDDXX As String
+        Dim dayAndCompany As String
         Dim X, LeftpadN As Integer
 
         ' Mid takes up to 10 characters of the day file name, starting at the ninth.
-        SDDXX = Mid(dayFileNameDate, 9, 10) & " Co." & Trim(Utilfile0.CompanyNum0)
-        listForm.PrintTopBox(e, "Till " & computer & " Days Takings " & SDDXX, 0) ' print top of the page header
+        dayAndCompany = Mid(dayFileNameDate, 9, 10) & " Co." & Trim(Utilfile0.CompanyNum0)
+        listForm.PrintTopBox(e, "Till " & computer & " Days Takings " & dayAndCompany, 0) ' print top of the page header
 
         PFontSize = 10
         PFontBold = True

@@ -15,8 +15,8 @@ Partial Public Class setupform
         ' Any error jumps to L0, which shows J with the error and resets pageNum.
         On Error GoTo L0
 
-        Dim M As Integer, N As Integer, DT As String
-        DT = Mid(dayFileNameDate, 9, 10) & " Co." & Trim(Utilfile0.CompanyNum0)
+        Dim M As Integer, N As Integer, dayAndCompany As String
+        dayAndCompany = Mid(dayFileNameDate, 9, 10) & " Co." & Trim(Utilfile0.CompanyNum0)
 
         Dim X As Integer
         Dim Template As Integer = Val(posCompSetup0.DocketWD0)
@@ -42,7 +42,7 @@ Partial Public Class setupform
         M = 5 : N = 10
         Dim Text123 As Integer = 88
 
-        Dim S As String = "Till " & computer & " Days Takings " & DT
+        Dim S As String = "Till " & computer & " Days Takings " & dayAndCompany
         PrintText(e, S, 0, N, True)
         PFontSize = 8
         N = N + 20 : S = Trim(HEAD0(1).textdata0)

@@ -38,8 +38,8 @@ Partial Public Class setupform
         End If
         ' Takes up to 10 characters starting at position 9. A shorter dayFileNameDate yields a
         ' shorter or empty string, not an error.
-        Dim o As String = Mid(dayFileNameDate, 9, 10) & " Co." & Trim(Utilfile0.CompanyNum0)
-        e.WriteLine("Till " & computer & " Drawer Cash " & o)
+        Dim dayAndCompany As String = Mid(dayFileNameDate, 9, 10) & " Co." & Trim(Utilfile0.CompanyNum0)
+        e.WriteLine("Till " & computer & " Drawer Cash " & dayAndCompany)
         ' The style set for the title is reset here, so the heading and date print in normal text.
         If posCompSetup0.IDocketBrand0 = "0" Or posCompSetup0.IDocketBrand0 = "2" Then
             e.Write(Chr(27) & "!" & Chr(0))
