@@ -211,9 +211,9 @@ Restart:
         PFontItalic = False
         PFontSize = 16
         PFontBold = True
-        Dim _tw As Integer = TextWidth(e, captions)
+        Dim captionWidth As Integer = TextWidth(e, captions)
         ' The caption is centred on w + 390 by taking off half its width.
-        PrintText(e, captions, w + 390 - _tw / 2, 18, True)
+        PrintText(e, captions, w + 390 - captionWidth / 2, 18, True)
         PFontSize = 8
         PFontBold = False
         cn = Trim(HEAD0(1).textdata0)
