@@ -254,21 +254,21 @@ Partial Public Class listForm
 
         End If
 
-        Dim Totsw As Integer
+        Dim hideTotals As Integer
 
-        Totsw = 0
-        ' Asks the user while the message is being built. Answering No sets Totsw, so every amount
+        hideTotals = 0
+        ' Asks the user while the message is being built. Answering No sets hideTotals, so every amount
         ' cell below keeps Rub as the single space set next.
         If P > 0 And printToT <> 6 Then
-            If MsgBox("Do you wish to Show " & INO & " TOTALS?" & vbCr & vbCr & "", vbQuestion + vbYesNo, "Print Delivery") = vbNo Then Totsw = 1
+            If MsgBox("Do you wish to Show " & INO & " TOTALS?" & vbCr & vbCr & "", vbQuestion + vbYesNo, "Print Delivery") = vbNo Then hideTotals = 1
         End If
         Rub = " "
-        If Totsw = 0 Then Rub = Format((Val(IvTopRec0.invTotal0) - Val(IvTopRec0.invtaxtot0)), "currency")
+        If hideTotals = 0 Then Rub = Format((Val(IvTopRec0.invTotal0) - Val(IvTopRec0.invtaxtot0)), "currency")
         HTML.TableAddInlineRow({HTML.HTMLSpecialFontString("NOTES:", "Arial", 2,
             HTMLFontStyle.Strong), "Ex-" & taxL & " Total =",
                                HTML.HTMLSpecialFontString(Rub, "", 2,
                     HTMLFontStyle.Strong)})
-        If Totsw = 0 Then Rub = Format(Val(IvTopRec0.invtaxtot0), "currency")
+        If hideTotals = 0 Then Rub = Format(Val(IvTopRec0.invtaxtot0), "currency")
         ' Sentence case for the note: the first character is upper case and the next 60 lower
         ' case. The padding keeps Mid from coming up short when the note is empty, and Trim
         ' removes it.
@@ -276,7 +276,7 @@ Partial Public Class listForm
         HTML.TableAddInlineRow({Trim(B), taxL & " Total =",
                                 HTML.HTMLSpecialFontString(Rub, "", 2,
                     HTMLFontStyle.Strong)})
-        If Totsw = 0 Then Rub = Format(Val(IvTopRec0.invTotal0), "currency")
+        If hideTotals = 0 Then Rub = Format(Val(IvTopRec0.invTotal0), "currency")
         B = UCase(Mid(posCompSetup0.invnote20 & " ", 1, 1)) & LCase(Mid(posCompSetup0.invnote20 & Space(60), 2, 60))
         HTML.TableAddInlineRow({Trim(B), "Total With " & taxL & " =",
                                 HTML.HTMLSpecialFontString(Rub, "", 2,
@@ -286,22 +286,22 @@ Partial Public Class listForm
         ' holds.
         If Val(IvTopRec0.PartPaid0) <> 0 Or IvTopRec0.Stat0 = "P" Then
             If IvTopRec0.Stat0 = "P" Then
-                If Totsw = 0 Then Rub = Format(Val(IvTopRec0.invTotal0), "currency")
+                If hideTotals = 0 Then Rub = Format(Val(IvTopRec0.invTotal0), "currency")
                 HTML.TableAddInlineRow({HTML.HTMLSpecialFontString(C, "", 2,
                     HTMLFontStyle.Strong), "Paid Amount =",
                                         HTML.HTMLSpecialFontString(Rub, "", 2,
                     HTMLFontStyle.Strong)})
-                If Totsw = 0 Then Rub = Format(0, "currency")
+                If hideTotals = 0 Then Rub = Format(0, "currency")
                 HTML.TableAddInlineRow({A, "Unpaid Amount =",
                                         HTML.HTMLSpecialFontString(Rub, "", 2,
                     HTMLFontStyle.Strong)})
             Else
-                If Totsw = 0 Then Rub = Format(Val(IvTopRec0.PartPaid0), "currency")
+                If hideTotals = 0 Then Rub = Format(Val(IvTopRec0.PartPaid0), "currency")
                 HTML.TableAddInlineRow({
                     HTML.HTMLSpecialFontString(C, "", 2, HTMLFontStyle.Strong),
                     "Paid Amount =", HTML.HTMLSpecialFontString(Rub, "", 2,
                     HTMLFontStyle.Strong)})
-                If Totsw = 0 Then Rub = Format(Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0), "currency")
+                If hideTotals = 0 Then Rub = Format(Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0), "currency")
                 HTML.TableAddInlineRow({A, "Unpaid Amount =",
                                         HTML.HTMLSpecialFontString(Rub, "", 2,
                     HTMLFontStyle.Strong)})
@@ -309,7 +309,7 @@ Partial Public Class listForm
         Else
             HTML.TableAddInlineRow({HTML.HTMLSpecialFontString(C, "", 2,
                     HTMLFontStyle.Strong), " ", " "})
-            If Totsw = 0 Then Rub = Format(Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0), "currency")
+            If hideTotals = 0 Then Rub = Format(Val(IvTopRec0.invTotal0) - Val(IvTopRec0.PartPaid0), "currency")
             HTML.TableAddInlineRow({A, INO & " Total =",
                                         HTML.HTMLSpecialFontString(Rub, "", 2,
                     HTMLFontStyle.Strong)})
