@@ -20,9 +20,9 @@ Partial Public Class setupform
 
         Dim X As Integer
         Dim Template As Integer = Val(posCompSetup0.DocketWD0)
-        ' A blank or unreadable width reads as 0 and gets the narrow layout. Below 40 gives
-        ' Template 40 and X 20, so the right edge is 230. 40 or more gives Template 0 and X 0, so
-        ' the right edge is 250.
+        ' A blank or unreadable width reads as 0 and is taken as the default 40. From 30 to 39
+        ' gives Template 40 and X 20, so the right edge is 230. 40 or more gives Template 0 and X
+        ' 0, so the right edge is 250.
         If Template < 30 Then Template = 40
         If Template < 40 Then
             Template = 40
@@ -40,7 +40,6 @@ Partial Public Class setupform
         PFontBold = True
         PFontItalic = False
         M = 5 : N = 10
-        Dim Text123 As Integer = 88
 
         Dim S As String = "Till " & computer & " Days Takings " & dayAndCompany
         PrintText(e, S, 0, N, True)
