@@ -176,8 +176,8 @@ Public Class catsuppform
         End If
         ' Space clears the typed search. Its key code 32 then falls out at the range check.
         If e.KeyData = Keys.Space Then keysfind = ""
-        If e.KeyValue >= 96 And e.KeyValue <= 105 Then kc = e.KeyValue - 48 Else kc = e.KeyValue
-        If kc < 48 Or (kc > 57 And kc < 65) Or kc > 90 Then Exit Sub
+        If e.KeyValue >= Keys.NumPad0 And e.KeyValue <= Keys.NumPad9 Then kc = e.KeyValue - Keys.NumPad0 + Keys.D0 Else kc = e.KeyValue
+        If kc < Keys.D0 Or (kc > Keys.D9 And kc < Keys.A) Or kc > Keys.Z Then Exit Sub
 
         keysfind = UCase(keysfind & Chr(kc))
         found = False
