@@ -40,29 +40,29 @@ Public Class helpstpform
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Clipboard.Clear()
-        If Trim(userbox.Text.ToString & " ") <> "" Then Clipboard.SetText(Trim(userbox.Text.ToString & " "))
+        If Trim(userbox.Text) <> "" Then Clipboard.SetText(Trim(userbox.Text))
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Clipboard.Clear()
-        If Trim(Passbox.Text.ToString & " ") <> "" Then Clipboard.SetText(Trim(Passbox.Text.ToString & " "))
+        If Trim(Passbox.Text) <> "" Then Clipboard.SetText(Trim(Passbox.Text))
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Clipboard.Clear()
-        If Trim(clientbox.Text.ToString & " ") <> "" Then Clipboard.SetText(Trim(clientbox.Text.ToString & " "))
+        If Trim(clientbox.Text) <> "" Then Clipboard.SetText(Trim(clientbox.Text))
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Clipboard.Clear()
-        If Trim(abnbox.Text.ToString & " ") <> "" Then Clipboard.SetText(Trim(abnbox.Text.ToString & " "))
+        If Trim(abnbox.Text) <> "" Then Clipboard.SetText(Trim(abnbox.Text))
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         Clipboard.Clear()
         ' Folder and file name are joined with no separator, so Filebox must end in a backslash,
         ' e.g. "C:\STP\" and "pay.json" give "C:\STP\pay.json".
-        If Trim(Filebox.Text & " ") & Trim(filnamBox.Text & " ") <> "" Then Clipboard.SetText(Trim(Filebox.Text & " ") & Trim(filnamBox.Text & " "))
+        If Trim(Filebox.Text) & Trim(filnamBox.Text) <> "" Then Clipboard.SetText(Trim(Filebox.Text) & Trim(filnamBox.Text))
     End Sub
 
     Private Sub portalBut_Click(sender As Object, e As EventArgs) Handles portalBut.Click
