@@ -404,7 +404,7 @@ filelock:
             MsgBox("Creditors Record File is FULL 5000 only! Data NOT SAVED")
             Exit Sub
         End If
-        Using booger As StreamWriter = New StreamWriter(fs)
+        Using writer As StreamWriter = New StreamWriter(fs)
             ' The reader has already buffered ahead, so the position is set explicitly. For
             ' example, slot 3 with ln 256 starts at byte 512.
             fs.Seek(ln * (rcnum - 1), SeekOrigin.Begin)
@@ -419,9 +419,9 @@ filelock:
             ' n). The widths add up to 256 characters, which must equal ln so that each record
             ' starts where the seek arithmetic expects it.
             SAVEcredit0.crec0 = Mid(creddata0.recnum0 + Space(5), 1, 5) & Mid(creddata0.cat0 + Space(3), 1, 3) & Mid(creddata0.mon0 + Space(2), 1, 2) & Mid(creddata0.year0 + Space(4), 1, 4) & Mid(creddata0.day0 + Space(2), 1, 2) & Mid(creddata0.nam0 + Space(30), 1, 30) & Mid(creddata0.dis0 + Space(30), 1, 30) & Mid(creddata0.inv0 + Space(12), 1, 12) & Mid(creddata0.chk0 + Space(10), 1, 10) & Mid(creddata0.BANK0 + Space(2), 1, 2) & Mid(creddata0.SupPay0 + Space(1), 1, 1) & Mid(creddata0.RecTot0 + Space(12), 1, 12) & Mid(creddata0.RecPer0 + Space(12), 1, 12) & Mid(creddata0.order0 + Space(12), 1, 12) & Mid(creddata0.remit0 + Space(8), 1, 8) & Mid(creddata0.deposit0 + Space(8), 1, 8) & Mid(creddata0.tax0 + Space(10), 1, 10) & Mid(creddata0.crdate0 + Space(6), 1, 6) & Mid(creddata0.locktag0 + Space(1), 1, 1) & Mid(creddata0.repeat0 + Space(3), 1, 3) & Mid(creddata0.supplier0 + Space(5), 1, 5) & Mid(creddata0.supplink0 + Space(5), 1, 5) & Mid(creddata0.AutoDDuct0 + Space(1), 1, 1) & Mid(creddata0.Age0 + Space(10), 1, 10) & Mid(creddata0.ArayRecNum0 + Space(6), 1, 6) & Mid(creddata0.spare0 + Space(56), 1, 56)
-            booger.Write(SAVEcredit0.crec0)
+            writer.Write(SAVEcredit0.crec0)
             ' Closing the writer flushes the text and closes fs with it.
-            booger.Close()
+            writer.Close()
         End Using
 
         sr = Nothing
@@ -615,7 +615,7 @@ filelock:
         endi = rcnum
 
 
-        Using booger As StreamWriter = New StreamWriter(fs)
+        Using writer As StreamWriter = New StreamWriter(fs)
             fs.Seek(ln * (rcnum - 1), SeekOrigin.Begin)
 
             ledrec0.recnum0 = Trim(Str(rcnum)) + " "
@@ -623,8 +623,8 @@ filelock:
             ' The field widths add up to 320 characters, which must equal ln for the seek above to
             ' land on record boundaries.
             savestruct0.lrec0 = Mid(ledrec0.recnum0 + Space(5), 1, 5) & Mid(ledrec0.cat0 + Space(3), 1, 3) & Mid(ledrec0.mon0 + Space(2), 1, 2) & Mid(ledrec0.year0 + Space(4), 1, 4) & Mid(ledrec0.day0 + Space(2), 1, 2) & Mid(ledrec0.nam0 + Space(30), 1, 30) & Mid(ledrec0.dis0 + Space(30), 1, 30) & Mid(ledrec0.inv0 + Space(12), 1, 12) & Mid(ledrec0.chk0 + Space(10), 1, 10) & Mid(ledrec0.BANK0 + Space(2), 1, 2) & Mid(ledrec0.bkrec0 + Space(1), 1, 1) & Mid(ledrec0.RecTot0 + Space(12), 1, 12) & Mid(ledrec0.RecPer0 + Space(12), 1, 12) & Mid(ledrec0.order0 + Space(12), 1, 12) & Mid(ledrec0.remit0 + Space(8), 1, 8) & Mid(ledrec0.deposit0 + Space(8), 1, 8) & Mid(ledrec0.tax0 + Space(10), 1, 10) & Mid(ledrec0.crdate0 + Space(6), 1, 6) & Mid(ledrec0.bankname0 + Space(25), 1, 25) & Mid(ledrec0.branchdep0 + Space(28), 1, 28) & Mid(ledrec0.accountdep0 + Space(28), 1, 28) & Mid(ledrec0.locktag0 + Space(1), 1, 1) & Mid(ledrec0.araynum0 + Space(5), 1, 5) & Mid(ledrec0.reconDate0 + Space(10), 1, 10) & Mid(ledrec0.AcctSuppNum0 + Space(5), 1, 5) & Mid(ledrec0.ivDaydate0 + Space(2), 1, 2) & Mid(ledrec0.bulkdep0 + Space(12), 1, 12) & Mid(ledrec0.pay1tag0 + Space(1), 1, 1) & Mid(ledrec0.colltotrecnum0 + Space(5), 1, 5) & Mid(ledrec0.spare10 + Space(29), 1, 29)
-            booger.Write(savestruct0.lrec0)
-            booger.Close()
+            writer.Write(savestruct0.lrec0)
+            writer.Close()
         End Using
 
         sr = Nothing
