@@ -29,43 +29,43 @@ Partial Public Class listForm
         ' The file is opened in append mode, so this record is added after whatever the file
         ' already holds. The same FileABN-FileID is used as RelatedDocumentID to tie this child
         ' record to it.
-        Dim wordcount As New IO.StreamWriter(outFile, True)
+        Dim payeeFile As New IO.StreamWriter(outFile, True)
 
 
         ' DocumentID example: record 12, first name Ann, count 3 gives "0012Ann-003".
-        wordcount.Write("<Record_Delimiter DocumentID=" & qoute & Format(employrecnum, "0000") & Trim(xmlclean1(employrec0.first0)) & "-" & Format(employcnt, "000") & qoute & " DocumentType=" & qoute & "CHILD" & qoute & " DocumentName=" & qoute & "PAYEVNTEMP" & qoute & " RelatedDocumentID=" & qoute & FileABN & "-" & FileID & qoute & "/>" & vbNewLine)
+        payeeFile.Write("<Record_Delimiter DocumentID=" & qoute & Format(employrecnum, "0000") & Trim(xmlclean1(employrec0.first0)) & "-" & Format(employcnt, "000") & qoute & " DocumentType=" & qoute & "CHILD" & qoute & " DocumentName=" & qoute & "PAYEVNTEMP" & qoute & " RelatedDocumentID=" & qoute & FileABN & "-" & FileID & qoute & "/>" & vbNewLine)
 
-        wordcount.Write("<tns:PAYEVNTEMP xsi:schemaLocation=" & qoute & "http://www.sbr.gov.au/ato/payevntemp ato.payevntemp.0004.2020.01.00.xsd" & qoute & " xmlns:tns=" & qoute & "http://www.sbr.gov.au/ato/payevntemp" & qoute & " xmlns:xsi=" & qoute & "http://www.w3.org/2001/XMLSchema-instance" & qoute & "> " & vbNewLine)
+        payeeFile.Write("<tns:PAYEVNTEMP xsi:schemaLocation=" & qoute & "http://www.sbr.gov.au/ato/payevntemp ato.payevntemp.0004.2020.01.00.xsd" & qoute & " xmlns:tns=" & qoute & "http://www.sbr.gov.au/ato/payevntemp" & qoute & " xmlns:xsi=" & qoute & "http://www.w3.org/2001/XMLSchema-instance" & qoute & "> " & vbNewLine)
 
-        wordcount.Write("<tns:Payee>" & vbNewLine)
-        wordcount.Write("<tns:Identifiers>" & vbNewLine)
+        payeeFile.Write("<tns:Payee>" & vbNewLine)
+        payeeFile.Write("<tns:Identifiers>" & vbNewLine)
         Rub = cleannumber(employrec0.taxfileno0)
         ' The tax file number is written only when the cleaned value has 9 or more characters;
         ' otherwise the element is left out. The ABN below needs 11 or more.
         If Len(Trim(Rub)) > 8 Then
-            wordcount.Write("<tns:TaxFileNumberId>" & Rub & "</tns:TaxFileNumberId>" & vbNewLine)
+            payeeFile.Write("<tns:TaxFileNumberId>" & Rub & "</tns:TaxFileNumberId>" & vbNewLine)
         End If
         Rub = cleannumber(employrec0.contratorABN0)
         If Len(Trim(Rub)) > 10 Then
-            wordcount.Write("<tns:AustralianBusinessNumberId>" & Rub & "</tns:AustralianBusinessNumberId>" & vbNewLine)
+            payeeFile.Write("<tns:AustralianBusinessNumberId>" & Rub & "</tns:AustralianBusinessNumberId>" & vbNewLine)
         End If
         ' Payroll number example: branch "1" and record 12 give FileABN-01-0012.
-        wordcount.Write("<tns:EmploymentPayrollNumberId>" & FileABN & "-" & Format(Val(AllSetup0.abnWageBranch0), "00") & "-" & Format(employrecnum, "0000") & "</tns:EmploymentPayrollNumberId>" & vbNewLine)
-        wordcount.Write("</tns:Identifiers>" & vbNewLine)
-        wordcount.Write("<tns:PersonNameDetails>" & vbNewLine)
-        wordcount.Write("<tns:FamilyNameT>" & Trim(xmlclean1(employrec0.name0)) & "</tns:FamilyNameT>" & vbNewLine)
-        wordcount.Write("<tns:GivenNameT>" & Trim(xmlclean1(employrec0.first0)) & "</tns:GivenNameT>" & vbNewLine)
+        payeeFile.Write("<tns:EmploymentPayrollNumberId>" & FileABN & "-" & Format(Val(AllSetup0.abnWageBranch0), "00") & "-" & Format(employrecnum, "0000") & "</tns:EmploymentPayrollNumberId>" & vbNewLine)
+        payeeFile.Write("</tns:Identifiers>" & vbNewLine)
+        payeeFile.Write("<tns:PersonNameDetails>" & vbNewLine)
+        payeeFile.Write("<tns:FamilyNameT>" & Trim(xmlclean1(employrec0.name0)) & "</tns:FamilyNameT>" & vbNewLine)
+        payeeFile.Write("<tns:GivenNameT>" & Trim(xmlclean1(employrec0.first0)) & "</tns:GivenNameT>" & vbNewLine)
         If Len(Trim(xmlclean1(employrec0.middle0))) > 0 Then
-            wordcount.Write("<tns:OtherGivenNameT>" & Trim(xmlclean1(employrec0.middle0)) & "</tns:OtherGivenNameT>" & vbNewLine)
+            payeeFile.Write("<tns:OtherGivenNameT>" & Trim(xmlclean1(employrec0.middle0)) & "</tns:OtherGivenNameT>" & vbNewLine)
         End If
-        wordcount.Write("</tns:PersonNameDetails>" & vbNewLine)
-        wordcount.Write("<tns:PersonDemographicDetailsBirth>" & vbNewLine)
-        wordcount.Write("<tns:Dm>" & Format(CDate(employrec0.datebirth0), "dd") & "</tns:Dm>" & vbNewLine)
-        wordcount.Write("<tns:M>" & Format(CDate(employrec0.datebirth0), "MM") & "</tns:M>" & vbNewLine)
-        wordcount.Write("<tns:Y>" & Format(CDate(employrec0.datebirth0), "yyyy") & "</tns:Y>" & vbNewLine)
-        wordcount.Write("</tns:PersonDemographicDetailsBirth>" & vbNewLine)
+        payeeFile.Write("</tns:PersonNameDetails>" & vbNewLine)
+        payeeFile.Write("<tns:PersonDemographicDetailsBirth>" & vbNewLine)
+        payeeFile.Write("<tns:Dm>" & Format(CDate(employrec0.datebirth0), "dd") & "</tns:Dm>" & vbNewLine)
+        payeeFile.Write("<tns:M>" & Format(CDate(employrec0.datebirth0), "MM") & "</tns:M>" & vbNewLine)
+        payeeFile.Write("<tns:Y>" & Format(CDate(employrec0.datebirth0), "yyyy") & "</tns:Y>" & vbNewLine)
+        payeeFile.Write("</tns:PersonDemographicDetailsBirth>" & vbNewLine)
 
-        wordcount.Write("<tns:AddressDetails>" & vbNewLine)
+        payeeFile.Write("<tns:AddressDetails>" & vbNewLine)
         Rub = Trim(xmlclean1(employrec0.add0))
         ' An address over 38 characters is split at the last space within the first 38. sp0 is a
         ' zero-based index, so Mid(Rub, 1, sp0) takes the text before that space and sp0 + 2
@@ -75,20 +75,20 @@ Partial Public Class listForm
         ' which goes to errorend.
         If Len(Rub) > 38 Then
             Dim sp0 As Integer = Mid(Rub, 1, 38).LastIndexOf(" ")
-            wordcount.Write("<tns:Line1T>" & Trim(Mid(Rub, 1, sp0)) & "</tns:Line1T>" & vbNewLine)
-            wordcount.Write("<tns:Line2T>" & Trim(Mid(Rub & Space(38), sp0 + 2, 38)) & "</tns:Line2T>" & vbNewLine)
+            payeeFile.Write("<tns:Line1T>" & Trim(Mid(Rub, 1, sp0)) & "</tns:Line1T>" & vbNewLine)
+            payeeFile.Write("<tns:Line2T>" & Trim(Mid(Rub & Space(38), sp0 + 2, 38)) & "</tns:Line2T>" & vbNewLine)
         Else
-            wordcount.Write("<tns:Line1T>" & Rub & "</tns:Line1T>" & vbNewLine)
+            payeeFile.Write("<tns:Line1T>" & Rub & "</tns:Line1T>" & vbNewLine)
         End If
-        wordcount.Write("<tns:LocalityNameT>" & Trim(dotclean(employrec0.city0)) & "</tns:LocalityNameT>" & vbNewLine)
-        wordcount.Write("<tns:StateOrTerritoryC>" & UCase(Trim(dotclean(employrec0.State0))) & "</tns:StateOrTerritoryC>" & vbNewLine)
+        payeeFile.Write("<tns:LocalityNameT>" & Trim(dotclean(employrec0.city0)) & "</tns:LocalityNameT>" & vbNewLine)
+        payeeFile.Write("<tns:StateOrTerritoryC>" & UCase(Trim(dotclean(employrec0.State0))) & "</tns:StateOrTerritoryC>" & vbNewLine)
         ' Val then "0000" pads short postcodes, so "800" becomes "0800". Text with no leading
         ' digits becomes "0000".
-        wordcount.Write("<tns:PostcodeT>" & Format(Val(employrec0.post0), "0000") & "</tns:PostcodeT>" & vbNewLine)
-        wordcount.Write("<tns:CountryC>au</tns:CountryC>" & vbNewLine)
-        wordcount.Write("</tns:AddressDetails>" & vbNewLine)
-        wordcount.Write("<tns:ElectronicContact>" & vbNewLine)
-        wordcount.Write("<tns:ElectronicMailAddressT>" & Trim(ascClean(employrec0.email0 & " ")) & "</tns:ElectronicMailAddressT>" & vbNewLine)
+        payeeFile.Write("<tns:PostcodeT>" & Format(Val(employrec0.post0), "0000") & "</tns:PostcodeT>" & vbNewLine)
+        payeeFile.Write("<tns:CountryC>au</tns:CountryC>" & vbNewLine)
+        payeeFile.Write("</tns:AddressDetails>" & vbNewLine)
+        payeeFile.Write("<tns:ElectronicContact>" & vbNewLine)
+        payeeFile.Write("<tns:ElectronicMailAddressT>" & Trim(ascClean(employrec0.email0 & " ")) & "</tns:ElectronicMailAddressT>" & vbNewLine)
         Rub = cleannumber(employrec0.ph0)
         ' The mobile is used only when the phone has no numeric value. Leading zeros are kept, so
         ' "0412345678" is written as it is.
@@ -97,18 +97,18 @@ Partial Public Class listForm
         End If
         ' If neither number gives a value above zero, no telephone element is written.
         If Val(Rub) > 0 Then
-            wordcount.Write("<tns:TelephoneMinimalN>" & Trim(Rub) & "</tns:TelephoneMinimalN>" & vbNewLine)
+            payeeFile.Write("<tns:TelephoneMinimalN>" & Trim(Rub) & "</tns:TelephoneMinimalN>" & vbNewLine)
         End If
-        wordcount.Write("</tns:ElectronicContact>" & vbNewLine)
-        wordcount.Write("<tns:EmployerConditions>" & vbNewLine)
+        payeeFile.Write("</tns:ElectronicContact>" & vbNewLine)
+        payeeFile.Write("<tns:EmployerConditions>" & vbNewLine)
         ' DateEmploy0 is read by position as dd/mm/yyyy: characters 1-2, 4-5 and 7-10. For
         ' example, "05/03/2019" becomes "2019-03-05".
-        wordcount.Write("<tns:EmploymentStartD>" & Format(Val(Mid(employrec0.DateEmploy0, 7, 4)), "0000") & "-" & Format(Val(Mid(employrec0.DateEmploy0, 4, 2)), "00") & "-" & Format(Val(Mid(employrec0.DateEmploy0, 1, 2)), "00") & "</tns:EmploymentStartD>" & vbNewLine)
+        payeeFile.Write("<tns:EmploymentStartD>" & Format(Val(Mid(employrec0.DateEmploy0, 7, 4)), "0000") & "-" & Format(Val(Mid(employrec0.DateEmploy0, 4, 2)), "00") & "-" & Format(Val(Mid(employrec0.DateEmploy0, 1, 2)), "00") & "</tns:EmploymentStartD>" & vbNewLine)
 
         ' A salary type or pay term of zero marks the employee as ceased. The same test adds the
         ' cessation type and forces the final indicator to true.
         If Val(employrec0.salarytype0) = 0 Or Val(employrec0.payterm0) = 0 Then
-            wordcount.Write("<tns:EmploymentEndD>" & Format(Val(Mid(employrec0.datelastpay0, 7, 4)), "0000") & "-" & Format(Val(Mid(employrec0.datelastpay0, 4, 2)), "00") & "-" & Format(Val(Mid(employrec0.datelastpay0, 1, 2)), "00") & "</tns:EmploymentEndD>" & vbNewLine)
+            payeeFile.Write("<tns:EmploymentEndD>" & Format(Val(Mid(employrec0.datelastpay0, 7, 4)), "0000") & "-" & Format(Val(Mid(employrec0.datelastpay0, 4, 2)), "00") & "-" & Format(Val(Mid(employrec0.datelastpay0, 1, 2)), "00") & "</tns:EmploymentEndD>" & vbNewLine)
         End If
         ' This check runs after part of the record has been written. The bad-data path deletes the
         ' whole file.
@@ -125,7 +125,7 @@ Partial Public Class listForm
         If Val(employrec0.salarytype0) = 6 Then Rub = "V"
         If Val(employrec0.salarytype0) = 7 Then Rub = "D"
         If Val(employrec0.salarytype0) = 0 Then Rub = "F"
-        wordcount.Write("<tns:PaymentBasisC>" & Rub & "</tns:PaymentBasisC>" & vbNewLine)
+        payeeFile.Write("<tns:PaymentBasisC>" & Rub & "</tns:PaymentBasisC>" & vbNewLine)
         If Val(employrec0.salarytype0) = 0 Or Val(employrec0.payterm0) = 0 Then
             ' A sakedtype0 outside 1 to 7 leaves the payment basis letter from above as the
             ' cessation code.
@@ -136,40 +136,40 @@ Partial Public Class listForm
             If Val(employrec0.sakedtype0) = 5 Then Rub = "F"
             If Val(employrec0.sakedtype0) = 6 Then Rub = "C"
             If Val(employrec0.sakedtype0) = 7 Then Rub = "T"
-            wordcount.Write("<tns:CessationTypeC>" & Rub & "</tns:CessationTypeC>" & vbNewLine)
+            payeeFile.Write("<tns:CessationTypeC>" & Rub & "</tns:CessationTypeC>" & vbNewLine)
         End If
-        wordcount.Write("<tns:TaxTreatmentC>" & employrec0.TAXcode0 & "</tns:TaxTreatmentC>" & vbNewLine)
+        payeeFile.Write("<tns:TaxTreatmentC>" & employrec0.TAXcode0 & "</tns:TaxTreatmentC>" & vbNewLine)
         If taxoffset > 0 Then
             ' Fix drops the cents, so 123.75 is written as "123.00". The tax withheld and the
             ' fringe benefit amount below are treated the same way.
-            wordcount.Write("<tns:TaxOffsetClaimTotalA>" & Format(Fix(taxoffset), "0.00") & "</tns:TaxOffsetClaimTotalA>" & vbNewLine)
+            payeeFile.Write("<tns:TaxOffsetClaimTotalA>" & Format(Fix(taxoffset), "0.00") & "</tns:TaxOffsetClaimTotalA>" & vbNewLine)
         End If
-        wordcount.Write("</tns:EmployerConditions>" & vbNewLine)
-        wordcount.Write("<tns:PayrollPeriod>" & vbNewLine)
+        payeeFile.Write("</tns:EmployerConditions>" & vbNewLine)
+        payeeFile.Write("<tns:PayrollPeriod>" & vbNewLine)
         ' On an update, start and end are both the run date. This overwrites the shared
         ' paydateEnd.
         If stpUPDATE = "true" Then
             paydateEnd = Format(CDate(rundate), "yyyy-MM-dd")
-            wordcount.Write("<tns:StartD>" & paydateEnd & "</tns:StartD>" & vbNewLine)
+            payeeFile.Write("<tns:StartD>" & paydateEnd & "</tns:StartD>" & vbNewLine)
         Else
-            wordcount.Write("<tns:StartD>" & paydatestart & "</tns:StartD>" & vbNewLine)
+            payeeFile.Write("<tns:StartD>" & paydatestart & "</tns:StartD>" & vbNewLine)
         End If
-        wordcount.Write("<tns:EndD>" & paydateEnd & "</tns:EndD>" & vbNewLine)
+        payeeFile.Write("<tns:EndD>" & paydateEnd & "</tns:EndD>" & vbNewLine)
 
         If alldone = 1 Or Val(employrec0.salarytype0) = 0 Or Val(employrec0.payterm0) = 0 Then
-            wordcount.Write("<tns:RemunerationPayrollEventFinalI>true</tns:RemunerationPayrollEventFinalI>" & vbNewLine)
+            payeeFile.Write("<tns:RemunerationPayrollEventFinalI>true</tns:RemunerationPayrollEventFinalI>" & vbNewLine)
         Else
-            wordcount.Write("<tns:RemunerationPayrollEventFinalI>false</tns:RemunerationPayrollEventFinalI>" & vbNewLine)
+            payeeFile.Write("<tns:RemunerationPayrollEventFinalI>false</tns:RemunerationPayrollEventFinalI>" & vbNewLine)
         End If
-        wordcount.Write("<tns:RemunerationCollection>" & vbNewLine)
-        wordcount.Write("<tns:Remuneration>" & vbNewLine)
-        wordcount.Write("<tns:IncomeStreamTypeC>" & employrec0.incomeStream0 & "</tns:IncomeStreamTypeC>" & vbNewLine)
+        payeeFile.Write("<tns:RemunerationCollection>" & vbNewLine)
+        payeeFile.Write("<tns:Remuneration>" & vbNewLine)
+        payeeFile.Write("<tns:IncomeStreamTypeC>" & employrec0.incomeStream0 & "</tns:IncomeStreamTypeC>" & vbNewLine)
 
         If employrec0.country0 <> "au" And Len(Trim(employrec0.country0)) = 2 Then
-            wordcount.Write("<tns:AddressDetailsCountryC>" & employrec0.country0 & "</tns:AddressDetailsCountryC>" & vbNewLine)
+            payeeFile.Write("<tns:AddressDetailsCountryC>" & employrec0.country0 & "</tns:AddressDetailsCountryC>" & vbNewLine)
         End If
-        wordcount.Write("<tns:IncomeTaxPayAsYouGoWithholdingTaxWithheldA>" & Format(Fix(Gtaxtot), "0.00") & "</tns:IncomeTaxPayAsYouGoWithholdingTaxWithheldA>" & vbNewLine)
-        wordcount.Write("<tns:GrossA>" & Format(GGross, "0.00") & "</tns:GrossA>" & vbNewLine)
+        payeeFile.Write("<tns:IncomeTaxPayAsYouGoWithholdingTaxWithheldA>" & Format(Fix(Gtaxtot), "0.00") & "</tns:IncomeTaxPayAsYouGoWithholdingTaxWithheldA>" & vbNewLine)
+        payeeFile.Write("<tns:GrossA>" & Format(GGross, "0.00") & "</tns:GrossA>" & vbNewLine)
 
         ' paid leave
         ReSubTotal = 0
@@ -179,17 +179,17 @@ Partial Public Class listForm
                 ' ReSubTotal opens a collection on its first matching slot and closes it only if
                 ' it was opened. It must be back to zero before the next group starts.
                 If ReSubTotal = 0 Then
-                    wordcount.Write("<tns:PaidLeaveCollection>" & vbNewLine)
+                    payeeFile.Write("<tns:PaidLeaveCollection>" & vbNewLine)
                     ReSubTotal = 1
                 End If
-                wordcount.Write("<tns:PaidLeave>" & vbNewLine)
-                wordcount.Write("<tns:TypeC>" & STP20(I).code0 & "</tns:TypeC>" & vbNewLine)
-                wordcount.Write("<tns:PaymentA>" & Trim(STP20(I).amount0) & "</tns:PaymentA>" & vbNewLine)
-                wordcount.Write("</tns:PaidLeave>" & vbNewLine)
+                payeeFile.Write("<tns:PaidLeave>" & vbNewLine)
+                payeeFile.Write("<tns:TypeC>" & STP20(I).code0 & "</tns:TypeC>" & vbNewLine)
+                payeeFile.Write("<tns:PaymentA>" & Trim(STP20(I).amount0) & "</tns:PaymentA>" & vbNewLine)
+                payeeFile.Write("</tns:PaidLeave>" & vbNewLine)
             End If
         Next
         If ReSubTotal > 0 Then
-            wordcount.Write("</tns:PaidLeaveCollection>" & vbNewLine)
+            payeeFile.Write("</tns:PaidLeaveCollection>" & vbNewLine)
             ReSubTotal = 0
         End If
 
@@ -197,10 +197,10 @@ Partial Public Class listForm
         For I = 1 To 20
             If Val(STP20(I).tuple0) = 2 And Val(STP20(I).amount0) > 0 Then
                 If ReSubTotal = 0 Then
-                    wordcount.Write("<tns:AllowanceCollection>" & vbNewLine)
+                    payeeFile.Write("<tns:AllowanceCollection>" & vbNewLine)
                     ReSubTotal = 1
                 End If
-                wordcount.Write("<tns:Allowance>" & vbNewLine)
+                payeeFile.Write("<tns:Allowance>" & vbNewLine)
                 ' The allowance type is the code plus a suffix. K or Q gives "KN", and any other
                 ' code gives that code plus "D", such as "OD".
                 If STP20(I).code0 = "K" Or STP20(I).code0 = "Q" Then
@@ -208,16 +208,16 @@ Partial Public Class listForm
                 Else
                     C = "D"
                 End If
-                wordcount.Write("<tns:TypeC>" & STP20(I).code0 & C & "</tns:TypeC>" & vbNewLine)
+                payeeFile.Write("<tns:TypeC>" & STP20(I).code0 & C & "</tns:TypeC>" & vbNewLine)
                 If STP20(I).code0 = "O" Then
-                    wordcount.Write("<tns:OtherAllowanceTypeDe>" & Trim(xmlclean1(Trim(STP20(I).Descript0))) & "</tns:OtherAllowanceTypeDe>" & vbNewLine)
+                    payeeFile.Write("<tns:OtherAllowanceTypeDe>" & Trim(xmlclean1(Trim(STP20(I).Descript0))) & "</tns:OtherAllowanceTypeDe>" & vbNewLine)
                 End If
-                wordcount.Write("<tns:EmploymentAllowancesA>" & Trim(STP20(I).amount0) & "</tns:EmploymentAllowancesA>" & vbNewLine)
-                wordcount.Write("</tns:Allowance>" & vbNewLine)
+                payeeFile.Write("<tns:EmploymentAllowancesA>" & Trim(STP20(I).amount0) & "</tns:EmploymentAllowancesA>" & vbNewLine)
+                payeeFile.Write("</tns:Allowance>" & vbNewLine)
             End If
         Next
         If ReSubTotal > 0 Then
-            wordcount.Write("</tns:AllowanceCollection>" & vbNewLine)
+            payeeFile.Write("</tns:AllowanceCollection>" & vbNewLine)
             ReSubTotal = 0
         End If
 
@@ -225,20 +225,20 @@ Partial Public Class listForm
         'Overtime
         If Val(STP20(22).amount0) > 0 Then
 
-            wordcount.Write("<tns:OvertimePaymentA>" & Trim(STP20(22).amount0) & "</tns:OvertimePaymentA>" & vbNewLine)
+            payeeFile.Write("<tns:OvertimePaymentA>" & Trim(STP20(22).amount0) & "</tns:OvertimePaymentA>" & vbNewLine)
         End If
 
         ' gross bonuses
         If gbonuses > 0 Then
-            wordcount.Write("<tns:GrossBonusesAndCommissionsA>" & Format(gbonuses, "0.00") & "</tns:GrossBonusesAndCommissionsA>" & vbNewLine)
+            payeeFile.Write("<tns:GrossBonusesAndCommissionsA>" & Format(gbonuses, "0.00") & "</tns:GrossBonusesAndCommissionsA>" & vbNewLine)
         End If
         ' director
         If gdirector > 0 Then
-            wordcount.Write("<tns:GrossDirectorsFeesA>" & Format(gdirector, "0.00") & "</tns:GrossDirectorsFeesA>" & vbNewLine)
+            payeeFile.Write("<tns:GrossDirectorsFeesA>" & Format(gdirector, "0.00") & "</tns:GrossDirectorsFeesA>" & vbNewLine)
         End If
         ' cdp
         If cdep > 0 Then
-            wordcount.Write("<tns:IndividualNonBusinessCommunityDevelopmentEmploymentProjectA>" & Format(cdep, "0.00") & "</tns:IndividualNonBusinessCommunityDevelopmentEmploymentProjectA>" & vbNewLine)
+            payeeFile.Write("<tns:IndividualNonBusinessCommunityDevelopmentEmploymentProjectA>" & Format(cdep, "0.00") & "</tns:IndividualNonBusinessCommunityDevelopmentEmploymentProjectA>" & vbNewLine)
         End If
         j = 0
         l = 0
@@ -253,23 +253,23 @@ Partial Public Class listForm
             End If
         Next
         If j > 0 Or l > 0 Then
-            wordcount.Write("<tns:SalarySacrificeCollection>" & vbNewLine)
+            payeeFile.Write("<tns:SalarySacrificeCollection>" & vbNewLine)
             ReSubTotal = 1
         End If
         If j > 0 Then
-            wordcount.Write("<tns:SalarySacrifice>" & vbNewLine)
-            wordcount.Write("<tns:TypeC>S</tns:TypeC>" & vbNewLine)
-            wordcount.Write("<tns:PaymentA>" & Format(j, "0.00") & "</tns:PaymentA>" & vbNewLine)
-            wordcount.Write("</tns:SalarySacrifice>" & vbNewLine)
+            payeeFile.Write("<tns:SalarySacrifice>" & vbNewLine)
+            payeeFile.Write("<tns:TypeC>S</tns:TypeC>" & vbNewLine)
+            payeeFile.Write("<tns:PaymentA>" & Format(j, "0.00") & "</tns:PaymentA>" & vbNewLine)
+            payeeFile.Write("</tns:SalarySacrifice>" & vbNewLine)
         End If
         If l > 0 Then
-            wordcount.Write("<tns:SalarySacrifice>" & vbNewLine)
-            wordcount.Write("<tns:TypeC>O</tns:TypeC>" & vbNewLine)
-            wordcount.Write("<tns:PaymentA>" & Format(l, "0.00") & "</tns:PaymentA>" & vbNewLine)
-            wordcount.Write("</tns:SalarySacrifice>" & vbNewLine)
+            payeeFile.Write("<tns:SalarySacrifice>" & vbNewLine)
+            payeeFile.Write("<tns:TypeC>O</tns:TypeC>" & vbNewLine)
+            payeeFile.Write("<tns:PaymentA>" & Format(l, "0.00") & "</tns:PaymentA>" & vbNewLine)
+            payeeFile.Write("</tns:SalarySacrifice>" & vbNewLine)
         End If
         If ReSubTotal > 0 Then
-            wordcount.Write("</tns:SalarySacrificeCollection>" & vbNewLine)
+            payeeFile.Write("</tns:SalarySacrificeCollection>" & vbNewLine)
             ReSubTotal = 0
         End If
 
@@ -277,22 +277,22 @@ Partial Public Class listForm
         For I = 1 To 20
             If Val(STP20(I).tuple0) = 4 And Val(STP20(I).amount0) > 0 Then
                 If ReSubTotal = 0 Then
-                    wordcount.Write("<tns:LumpSumCollection>" & vbNewLine)
+                    payeeFile.Write("<tns:LumpSumCollection>" & vbNewLine)
                     ReSubTotal = 1
                 End If
-                wordcount.Write("<tns:LumpSum>" & vbNewLine)
-                wordcount.Write("<tns:TypeC>" & STP20(I).code0 & "</tns:TypeC>" & vbNewLine)
+                payeeFile.Write("<tns:LumpSum>" & vbNewLine)
+                payeeFile.Write("<tns:TypeC>" & STP20(I).code0 & "</tns:TypeC>" & vbNewLine)
                 Rub = Mid(STP20(I).Descript0, 3, 5)
                 Rub = cleannumber(Rub)
                 If STP20(I).code0 = "E" And Val(Rub) > 1900 Then
-                    wordcount.Write("<tns:FinancialY>" & Rub & "</tns:FinancialY>" & vbNewLine)
+                    payeeFile.Write("<tns:FinancialY>" & Rub & "</tns:FinancialY>" & vbNewLine)
                 End If
-                wordcount.Write("<tns:PaymentsA>" & Trim(STP20(I).amount0) & "</tns:PaymentsA>" & vbNewLine)
-                wordcount.Write("</tns:LumpSum>" & vbNewLine)
+                payeeFile.Write("<tns:PaymentsA>" & Trim(STP20(I).amount0) & "</tns:PaymentsA>" & vbNewLine)
+                payeeFile.Write("</tns:LumpSum>" & vbNewLine)
             End If
         Next
         If ReSubTotal > 0 Then
-            wordcount.Write("</tns:LumpSumCollection>" & vbNewLine)
+            payeeFile.Write("</tns:LumpSumCollection>" & vbNewLine)
             ReSubTotal = 0
         End If
 
@@ -300,59 +300,59 @@ Partial Public Class listForm
         For I = 1 To 20
             If Val(STP20(I).tuple0) = 5 And Val(STP20(I).amount0) > 0 Then
                 If ReSubTotal = 0 Then
-                    wordcount.Write("<tns:EmploymentTerminationPaymentCollection>" & vbNewLine)
+                    payeeFile.Write("<tns:EmploymentTerminationPaymentCollection>" & vbNewLine)
                     ReSubTotal = 1
                 End If
-                wordcount.Write("<tns:EmploymentTerminationPayment>" & vbNewLine)
-                wordcount.Write("<tns:IncomeTaxPayAsYouGoWithholdingTypeC>" & STP20(I).code0 & "</tns:IncomeTaxPayAsYouGoWithholdingTypeC>" & vbNewLine)
-                wordcount.Write("<tns:IncomeD>" & Format(Val(Mid(employrec0.datelastpay0, 7, 4)), "0000") & "-" & Format(Val(Mid(employrec0.datelastpay0, 4, 2)), "00") & "-" & Format(Val(Mid(employrec0.datelastpay0, 1, 2)), "00") & "</tns:IncomeD>" & vbNewLine)
+                payeeFile.Write("<tns:EmploymentTerminationPayment>" & vbNewLine)
+                payeeFile.Write("<tns:IncomeTaxPayAsYouGoWithholdingTypeC>" & STP20(I).code0 & "</tns:IncomeTaxPayAsYouGoWithholdingTypeC>" & vbNewLine)
+                payeeFile.Write("<tns:IncomeD>" & Format(Val(Mid(employrec0.datelastpay0, 7, 4)), "0000") & "-" & Format(Val(Mid(employrec0.datelastpay0, 4, 2)), "00") & "-" & Format(Val(Mid(employrec0.datelastpay0, 1, 2)), "00") & "</tns:IncomeD>" & vbNewLine)
                 If Val(STP20(I).bulktax0) = 0 Then
-                    wordcount.Write("<tns:IncomeTaxFreeA>" & Trim(STP20(I).amount0) & "</tns:IncomeTaxFreeA>" & vbNewLine)
+                    payeeFile.Write("<tns:IncomeTaxFreeA>" & Trim(STP20(I).amount0) & "</tns:IncomeTaxFreeA>" & vbNewLine)
                 End If
                 If Val(STP20(I).bulktax0) > 0 Then
-                    wordcount.Write("<tns:IncomeTaxableA>" & Trim(STP20(I).amount0) & "</tns:IncomeTaxableA>" & vbNewLine)
+                    payeeFile.Write("<tns:IncomeTaxableA>" & Trim(STP20(I).amount0) & "</tns:IncomeTaxableA>" & vbNewLine)
                 End If
                 If Val(STP20(I).bulktax0) > 0 Then
-                    wordcount.Write("<tns:IncomePayAsYouGoWithholdingA>" & Trim(STP20(I).bulktax0) & "</tns:IncomePayAsYouGoWithholdingA>" & vbNewLine)
+                    payeeFile.Write("<tns:IncomePayAsYouGoWithholdingA>" & Trim(STP20(I).bulktax0) & "</tns:IncomePayAsYouGoWithholdingA>" & vbNewLine)
                 End If
-                wordcount.Write("</tns:EmploymentTerminationPayment>" & vbNewLine)
+                payeeFile.Write("</tns:EmploymentTerminationPayment>" & vbNewLine)
             End If
         Next
         If ReSubTotal > 0 Then
-            wordcount.Write("</tns:EmploymentTerminationPaymentCollection>" & vbNewLine)
+            payeeFile.Write("</tns:EmploymentTerminationPaymentCollection>" & vbNewLine)
             ReSubTotal = 0
         End If
-        wordcount.Write("</tns:Remuneration>" & vbNewLine)
-        wordcount.Write("</tns:RemunerationCollection>" & vbNewLine)
+        payeeFile.Write("</tns:Remuneration>" & vbNewLine)
+        payeeFile.Write("</tns:RemunerationCollection>" & vbNewLine)
 
         ' deduction
         For I = 1 To 20
             ' Deductions are written even when the amount is zero or blank. Code O is skipped.
             If Val(STP20(I).tuple0) = 6 And STP20(I).code0 <> "O" Then
                 If ReSubTotal = 0 Then
-                    wordcount.Write("<tns:DeductionCollection>" & vbNewLine)
+                    payeeFile.Write("<tns:DeductionCollection>" & vbNewLine)
                     ReSubTotal = 1
                 End If
-                wordcount.Write("<tns:Deduction>" & vbNewLine)
-                wordcount.Write("<tns:RemunerationTypeC>" & STP20(I).code0 & "</tns:RemunerationTypeC>" & vbNewLine)
-                wordcount.Write("<tns:RemunerationA>" & Trim(STP20(I).amount0) & "</tns:RemunerationA>" & vbNewLine)
-                wordcount.Write("</tns:Deduction>" & vbNewLine)
+                payeeFile.Write("<tns:Deduction>" & vbNewLine)
+                payeeFile.Write("<tns:RemunerationTypeC>" & STP20(I).code0 & "</tns:RemunerationTypeC>" & vbNewLine)
+                payeeFile.Write("<tns:RemunerationA>" & Trim(STP20(I).amount0) & "</tns:RemunerationA>" & vbNewLine)
+                payeeFile.Write("</tns:Deduction>" & vbNewLine)
             End If
         Next
         If ReSubTotal > 0 Then
-            wordcount.Write("</tns:DeductionCollection>" & vbNewLine)
+            payeeFile.Write("</tns:DeductionCollection>" & vbNewLine)
             ReSubTotal = 0
         End If
 
         'supere
         If ReSubTotal = 0 Then
-            wordcount.Write("<tns:SuperannuationContributionCollection>" & vbNewLine)
+            payeeFile.Write("<tns:SuperannuationContributionCollection>" & vbNewLine)
             ReSubTotal = 1
         End If
-        wordcount.Write("<tns:SuperannuationContribution>" & vbNewLine)
-        wordcount.Write("<tns:EntitlementTypeC>L</tns:EntitlementTypeC>" & vbNewLine)
-        wordcount.Write("<tns:EmployerContributionsYearToDateA>" & Format(Gsupercon, "0.00") & "</tns:EmployerContributionsYearToDateA>" & vbNewLine)
-        wordcount.Write("</tns:SuperannuationContribution>" & vbNewLine)
+        payeeFile.Write("<tns:SuperannuationContribution>" & vbNewLine)
+        payeeFile.Write("<tns:EntitlementTypeC>L</tns:EntitlementTypeC>" & vbNewLine)
+        payeeFile.Write("<tns:EmployerContributionsYearToDateA>" & Format(Gsupercon, "0.00") & "</tns:EmployerContributionsYearToDateA>" & vbNewLine)
+        payeeFile.Write("</tns:SuperannuationContribution>" & vbNewLine)
         superSum = 0
         For I = 1 To 20
             ' The R entry repeats the S salary sacrifice total. ReSubTotal = 2 marks that at least
@@ -363,42 +363,42 @@ Partial Public Class listForm
             End If
         Next
         If ReSubTotal = 2 Then
-            wordcount.Write("<tns:SuperannuationContribution>" & vbNewLine)
-            wordcount.Write("<tns:EntitlementTypeC>R</tns:EntitlementTypeC>" & vbNewLine)
-            wordcount.Write("<tns:EmployerContributionsYearToDateA>" & Format(superSum, "0.00") & "</tns:EmployerContributionsYearToDateA>" & vbNewLine)
-            wordcount.Write("</tns:SuperannuationContribution>" & vbNewLine)
+            payeeFile.Write("<tns:SuperannuationContribution>" & vbNewLine)
+            payeeFile.Write("<tns:EntitlementTypeC>R</tns:EntitlementTypeC>" & vbNewLine)
+            payeeFile.Write("<tns:EmployerContributionsYearToDateA>" & Format(superSum, "0.00") & "</tns:EmployerContributionsYearToDateA>" & vbNewLine)
+            payeeFile.Write("</tns:SuperannuationContribution>" & vbNewLine)
         End If
         If ReSubTotal > 0 Then
-            wordcount.Write("</tns:SuperannuationContributionCollection>" & vbNewLine)
+            payeeFile.Write("</tns:SuperannuationContributionCollection>" & vbNewLine)
             ReSubTotal = 0
         End If
         If fbtreportabletot > 0 Then
             If ReSubTotal = 0 Then
-                wordcount.Write("<tns:IncomeFringeBenefitsReportableCollection>" & vbNewLine)
+                payeeFile.Write("<tns:IncomeFringeBenefitsReportableCollection>" & vbNewLine)
                 ReSubTotal = 1
             End If
-            wordcount.Write("<tns:IncomeFringeBenefitsReportable>" & vbNewLine)
+            payeeFile.Write("<tns:IncomeFringeBenefitsReportable>" & vbNewLine)
             ' X is written when FBTexTax0 is above zero; otherwise T is written.
             If Val(employrec0.FBTexTax0) > 0 And fbtreportabletot > 0 Then
-                wordcount.Write("<tns:FringeBenefitsReportableExemptionC>X</tns:FringeBenefitsReportableExemptionC>" & vbNewLine)
+                payeeFile.Write("<tns:FringeBenefitsReportableExemptionC>X</tns:FringeBenefitsReportableExemptionC>" & vbNewLine)
             Else
-                wordcount.Write("<tns:FringeBenefitsReportableExemptionC>T</tns:FringeBenefitsReportableExemptionC>" & vbNewLine)
+                payeeFile.Write("<tns:FringeBenefitsReportableExemptionC>T</tns:FringeBenefitsReportableExemptionC>" & vbNewLine)
             End If
-            wordcount.Write("<tns:A>" & Format(Fix(fbtreportabletot), "0.00") & "</tns:A>" & vbNewLine)
-            wordcount.Write("</tns:IncomeFringeBenefitsReportable>" & vbNewLine)
+            payeeFile.Write("<tns:A>" & Format(Fix(fbtreportabletot), "0.00") & "</tns:A>" & vbNewLine)
+            payeeFile.Write("</tns:IncomeFringeBenefitsReportable>" & vbNewLine)
         End If
         If ReSubTotal > 0 Then
-            wordcount.Write("</tns:IncomeFringeBenefitsReportableCollection>" & vbNewLine)
+            payeeFile.Write("</tns:IncomeFringeBenefitsReportableCollection>" & vbNewLine)
             ReSubTotal = 0
         End If
-        wordcount.Write("</tns:PayrollPeriod>" & vbNewLine)
-        wordcount.Write("</tns:Payee>" & vbNewLine)
-        wordcount.Write("</tns:PAYEVNTEMP>" & vbNewLine)
+        payeeFile.Write("</tns:PayrollPeriod>" & vbNewLine)
+        payeeFile.Write("</tns:Payee>" & vbNewLine)
+        payeeFile.Write("</tns:PAYEVNTEMP>" & vbNewLine)
 
 
         ' The writer is closed here only on the normal path. Both error paths close it themselves
         ' before deleting the file.
-        wordcount.Close()
+        payeeFile.Close()
         Exit Sub
 ' Kill deletes the whole output file, not just this record, so the header and every employee
 ' already appended are lost along with this one. The program then ends, and no partial file is
@@ -408,7 +408,7 @@ BADemployComplete:
         ' the process at once.
         On Error Resume Next
         MsgBox("WAGES WILL CLOSE Bad Data in employee number " & employrec0.employnum0 & "-" & Trim(employrec0.name0) & " " & Trim(employrec0.first0) & " in the " & A, vbCritical + vbOKOnly + vbMsgBoxSetForeground)
-        If wordcount IsNot Nothing Then wordcount.Close()
+        If payeeFile IsNot Nothing Then payeeFile.Close()
         Kill(outFile)
         Application.Exit()
         End
@@ -416,7 +416,7 @@ errorend:
         Dim errText As String = Str(Err.Number) & " - " & Err.Description
         On Error Resume Next
         MsgBox("Error in Header Record Wages program will end!. " & errText)
-        If wordcount IsNot Nothing Then wordcount.Close()
+        If payeeFile IsNot Nothing Then payeeFile.Close()
         Kill(outFile)
         Application.Exit()
         End
