@@ -216,8 +216,8 @@ err0:
                 Else
                     subtot = 0
                 End If
-                ' Removes the tax-inclusive amount that the business tax implies (tax ×
-                ' taxper). For example, 55 − (5 × 11) = 0.
+                ' Removes the tax-inclusive amount that the business tax implies (tax × taxper).
+                ' For example, 55 − (5 × 11) = 0.
                 temptot = temprub - (subtot * taxper)
                 ' Fix truncates toward zero, so a remainder under one whole unit either way counts
                 ' as rounding and is neither printed nor totalled.
@@ -226,8 +226,8 @@ err0:
                     Gtot = Gtot + postot
                 End If
             Else
-                ' Code amount is the part of the total that carries no tax. For example, 220 − (10
-                ' × 11) = 110 at a rate of 10.
+                ' Code amount is the part of the total that carries no tax. For example,
+                ' 220 − (10 × 11) = 110 at a rate of 10.
                 temptot = Val(temprec0.RecTot0) - (Val(temprec0.tax0) * taxper)
                 If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then
                     postot = Val(temprec0.RecTot0) - (Val(temprec0.tax0) * taxper)
