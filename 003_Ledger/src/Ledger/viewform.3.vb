@@ -222,7 +222,7 @@ err0:
                 ' Fix truncates toward zero, so a remainder under one whole unit either way counts
                 ' as rounding and is neither printed nor totalled.
                 If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then
-                    postot = temprub - (subtot * taxper)
+                    postot = temptot
                     Gtot = Gtot + postot
                 End If
             Else
@@ -230,7 +230,7 @@ err0:
                 ' 220 − (10 × 11) = 110 at a rate of 10.
                 temptot = Val(temprec0.RecTot0) - (Val(temprec0.tax0) * taxper)
                 If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then
-                    postot = Val(temprec0.RecTot0) - (Val(temprec0.tax0) * taxper)
+                    postot = temptot
                     Gtot = Gtot + postot
                 End If
             End If

@@ -173,13 +173,13 @@ tryagain:
                         Else : tot = 0
                         End If
                         temptot = temprub - tot * x
-                        If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G13 = G13 + (temprub - tot * x)
+                        If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G13 = G13 + temptot
                     Else
                         ' This is the part of the total not covered by the recorded tax. With rate
                         ' 10, total 110 and tax 5: 110 - 55 = 55 is added, while tax 10 leaves 0.
                         ' Differences whose whole part is 0 (under 1 either way) are dropped.
                         temptot = Val(temprec0.RecTot0) - Val(temprec0.tax0) * x
-                        If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G13 = G13 + CDec(Val(temprec0.RecTot0) - Val(temprec0.tax0) * x)
+                        If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G13 = G13 + temptot
                     End If
                 End If
                 If HasGcodeF("G14") = 1 Then
@@ -192,10 +192,10 @@ tryagain:
                         Else : tot = 0
                         End If
                         temptot = temprub - tot * x
-                        If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G14 = G14 + (temprub - tot * x)
+                        If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G14 = G14 + temptot
                     Else
                         temptot = Val(temprec0.RecTot0) - Val(temprec0.tax0) * x
-                        If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G14 = G14 + CDec(Val(temprec0.RecTot0) - Val(temprec0.tax0) * x)
+                        If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G14 = G14 + temptot
                     End If
                 End If
 
@@ -270,11 +270,11 @@ tryagain:
 
                 If HasGcodeF("G3") = 1 Then
                     temptot = Val(temprec0.RecTot0) - Val(temprec0.tax0) * x
-                    If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G3 = G3 + CDec(Val(temprec0.RecTot0) - Val(temprec0.tax0) * x)
+                    If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G3 = G3 + temptot
                 End If
                 If HasGcodeF("G4") = 1 Then
                     temptot = Val(temprec0.RecTot0) - Val(temprec0.tax0) * x
-                    If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G4 = G4 + CDec(Val(temprec0.RecTot0) - Val(temprec0.tax0) * x)
+                    If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then G4 = G4 + temptot
                 End If
 
             End If
