@@ -166,8 +166,8 @@ Partial Public Class abkform
         datefram.Left = 274
         YearFram.Top = 112
         YearFram.Left = 274
-        YearFram.BackColor = System.Drawing.Color.FromArgb(CType((222), Integer), CType((183), Integer), CType((92), Integer))
-        datefram.BackColor = System.Drawing.Color.FromArgb(CType((241), Integer), CType((221), Integer), CType((158), Integer))
+        YearFram.BackColor = System.Drawing.Color.FromArgb(222, 183, 92)
+        datefram.BackColor = System.Drawing.Color.FromArgb(241, 221, 158)
         datefram.BackgroundImage = aMainpanel.BackgroundImage
     End Sub
     Private Sub bankbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bankbut.Click
@@ -200,7 +200,7 @@ Partial Public Class abkform
         banklist.Left = 30
         banklist.Visible = True
         banklist.BringToFront()
-        YearFram.BackColor = System.Drawing.Color.FromArgb(CType((166), Integer), CType((218), Integer), CType((103), Integer))
+        YearFram.BackColor = System.Drawing.Color.FromArgb(166, 218, 103)
         datefram.BackColor = RGB(215, 238, 187)
         datefram.BackgroundImage = aBankpanel.BackgroundImage
         banklist.Focus()
@@ -249,7 +249,7 @@ Partial Public Class abkform
         datefram.Left = 274
         YearFram.Top = 112
         YearFram.Left = 274
-        YearFram.BackColor = System.Drawing.Color.FromArgb(CType((197), Integer), CType((171), Integer), CType((112), Integer))
+        YearFram.BackColor = System.Drawing.Color.FromArgb(197, 171, 112)
         datefram.BackColor = RGB(230, 219, 193)
         datefram.BackgroundImage = aReportPanel.BackgroundImage
 
