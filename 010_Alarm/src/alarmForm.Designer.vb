@@ -48,7 +48,7 @@ Partial Class alarmForm
         Me.top2Label = New System.Windows.Forms.Label()
         Me.res5But = New System.Windows.Forms.Button()
         Me.res10But = New System.Windows.Forms.Button()
-        Me.res15But = New System.Windows.Forms.Button()
+        Me.res30But = New System.Windows.Forms.Button()
         Me.stopBut = New System.Windows.Forms.Button()
         Me.resetPanel = New System.Windows.Forms.Panel()
         Me.timeLabel = New System.Windows.Forms.Label()
@@ -354,16 +354,16 @@ Partial Class alarmForm
         Me.res10But.Text = "Add 10"
         Me.res10But.UseVisualStyleBackColor = True
         '
-        'res15But
+        'res30But
         '
-        Me.res15But.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.res15But.Location = New System.Drawing.Point(154, 66)
-        Me.res15But.Name = "res15But"
-        Me.res15But.Size = New System.Drawing.Size(64, 30)
-        Me.res15But.TabIndex = 132
-        Me.res15But.TabStop = False
-        Me.res15But.Text = "Add 30"
-        Me.res15But.UseVisualStyleBackColor = True
+        Me.res30But.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.res30But.Location = New System.Drawing.Point(154, 66)
+        Me.res30But.Name = "res30But"
+        Me.res30But.Size = New System.Drawing.Size(64, 30)
+        Me.res30But.TabIndex = 132
+        Me.res30But.TabStop = False
+        Me.res30But.Text = "Add 30"
+        Me.res30But.UseVisualStyleBackColor = True
         '
         'stopBut
         '
@@ -383,7 +383,7 @@ Partial Class alarmForm
         Me.resetPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.resetPanel.Controls.Add(Me.timeLabel)
         Me.resetPanel.Controls.Add(Me.doneBut)
-        Me.resetPanel.Controls.Add(Me.res15But)
+        Me.resetPanel.Controls.Add(Me.res30But)
         Me.resetPanel.Controls.Add(Me.res10But)
         Me.resetPanel.Controls.Add(Me.res5But)
         Me.resetPanel.Location = New System.Drawing.Point(39, 85)
@@ -497,7 +497,7 @@ Partial Class alarmForm
     Friend WithEvents top2Label As System.Windows.Forms.Label
     Friend WithEvents res5But As System.Windows.Forms.Button
     Friend WithEvents res10But As System.Windows.Forms.Button
-    Friend WithEvents res15But As System.Windows.Forms.Button
+    Friend WithEvents res30But As System.Windows.Forms.Button
     Friend WithEvents stopBut As System.Windows.Forms.Button
     Friend WithEvents resetPanel As System.Windows.Forms.Panel
     Friend WithEvents timeLabel As System.Windows.Forms.Label
