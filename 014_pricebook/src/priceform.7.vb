@@ -195,9 +195,9 @@ Partial Public Class priceform
             If Trim(fil1) <> "" Then
                 Kill(filebox.Text)
                 Rename(fil2, filebox.Text)
-                Dim unf As String = filebox.Text
-                If Err.Number <> 0 Then unf = fil2 : Err.Clear()
-                If MsgBox("ALL NOT-FOUND PARTS ARE RESAVED TO THE FILE - " & unf & vbCr & "Do you wish to open file to view?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then loadprogram("notepad.exe ", 1, unf)
+                Dim unfoundFile As String = filebox.Text
+                If Err.Number <> 0 Then unfoundFile = fil2 : Err.Clear()
+                If MsgBox("ALL NOT-FOUND PARTS ARE RESAVED TO THE FILE - " & unfoundFile & vbCr & "Do you wish to open file to view?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then loadprogram("notepad.exe ", 1, unfoundFile)
             Else
                 ' Yes deletes both the import file and the unfound file.
                 If MsgBox(" IMPORT ALL DONE " & vbCr & "Press Yes To delete the import file" & vbCr & "Press NO to keep.", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then Kill(filebox.Text) : Kill(fil2)
