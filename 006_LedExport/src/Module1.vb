@@ -195,7 +195,7 @@ Module Module1
         ' The new entry is appended after the last record. A 3200-byte file holds 10 records, so
         ' the entry becomes record 11.
         ' Only five characters are stored, so record numbers above 99999 don't fit.
-        appendone(ledrec0.mon0 & "-" & ledrec0.year0 & ".LG3", ledENDI, ledln)
+        loadone(ledrec0.mon0 & "-" & ledrec0.year0 & ".LG3", ledENDI, 0, 3, ledln)
         lednum = ledENDI
 
         Application.Exit()
@@ -203,8 +203,8 @@ Module Module1
     End Sub
 
     ''' <summary>
-    ''' typ 1 reads ledrec0 at rcnum, typ 2 writes it there, and any other value only sets endi to
-    ''' the record count.
+    ''' typ 1 reads ledrec0 at rcnum, typ 2 writes it there, typ 3 writes it as the next record
+    ''' (endi then holds its number), and any other value only sets endi to the record count.
     ''' </summary>
     Public Sub loadone(ByVal openname As String, ByRef endi As Integer, ByVal rcnum As Integer, ByVal typ As Integer, ByVal ln As Integer)
         On Error GoTo ErrorHandler
@@ -215,6 +215,12 @@ Module Module1
         endi = Format(LOF(1) / ln, "0")
         If typ = 1 Then FileGet(1, ledrec0, rcnum)
         If typ = 2 Then FilePut(1, ledrec0, rcnum)
+        ' Counting and writing in the same open keeps another entry from taking the number.
+        If typ = 3 Then
+            endi = endi + 1
+            ledrec0.recnum0 = endi.ToString()
+            FilePut(1, ledrec0, endi)
+        End If
         FileClose(1)
 
         Return
@@ -230,28 +236,6 @@ ErrorHandler:
         End If
         FileClose(1)
         ' On any other error the count is reported as 0.
-        endi = 0
-        MsgBox(openname & " Record could not be loaded " & Str(Err.Number) & " - " & Err.Description)
-    End Sub
-
-    Private Sub appendone(ByVal openname As String, ByRef endi As Integer, ByVal ln As Integer)
-        On Error GoTo ErrorHandler
-        FileOpen(1, NetPath & openname, OpenMode.Random, OpenAccess.Default, OpenShare.LockReadWrite, ln)
-        endi = Val(Format(LOF(1) / ln, "0")) + 1
-        ledrec0.recnum0 = endi.ToString()
-        FilePut(1, ledrec0, endi)
-        FileClose(1)
-
-        Return
-ErrorHandler:
-        If Err.Number = 70 Then
-            Dim i As Integer
-
-            For i = 1 To 1000000
-            Next
-            Resume
-        End If
-        FileClose(1)
         endi = 0
         MsgBox(openname & " Record could not be loaded " & Str(Err.Number) & " - " & Err.Description)
     End Sub
