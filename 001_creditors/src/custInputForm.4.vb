@@ -314,9 +314,6 @@ Partial Public Class custInputForm
 
     Private Sub findBut_Click(sender As Object, e As EventArgs) Handles findBut.Click
         Rub = Uri.EscapeDataString(Trim(namebox.Text)) + "+" + Uri.EscapeDataString(Trim(Addressbox1.Text)) + "+" + Uri.EscapeDataString(Trim(citybox1.Text)) + "+" + Uri.EscapeDataString(Trim(Pcodebox1.Text))
-        ' Each field is escaped above, so "&", "#" and spaces reach the URL as "%26", "%23" and "%20".
-        Rub = Replace(Rub, " ", "+")
-        Rub = Replace(Rub, "&", "+")
         loadprogramNoDir("https://www.google.com/search?q=" + Rub)
     End Sub
 

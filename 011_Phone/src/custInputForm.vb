@@ -6,10 +6,6 @@ Partial Public Class custInputForm
     Private Sub findBut_Click(sender As Object, e As EventArgs) Handles findBut.Click
         ' Empty fields still add a "+", giving only extra spaces in the search.
         Rub = Uri.EscapeDataString(Trim(namebox.Text)) + "+" + Uri.EscapeDataString(Trim(Addressbox1.Text)) + "+" + Uri.EscapeDataString(Trim(citybox1.Text)) + "+" + Uri.EscapeDataString(Trim(Pcodebox1.Text))
-        Rub = Replace(Rub, " ", "+")
-        ' An "&" would start a new URL parameter and cut the query short; each field is escaped
-        ' above, so it reaches the URL as "%26" and spaces as "%20".
-        Rub = Replace(Rub, "&", "+")
         loadprogramNoDir("https://www.google.com/search?q=" + Rub)
     End Sub
     Private Sub LabelDeact_Click(sender As Object, e As EventArgs)
