@@ -198,10 +198,7 @@ Partial Public Class employForm
             Exit Sub
         End If
         employlist.Focus()
-        If employlist.FocusedItem Is Nothing Then
-            Beep()
-            Exit Sub
-        End If
+        If employlist.FocusedItem Is Nothing Then Beep() : Exit Sub
         employlistindex = employlist.FocusedItem.Index
 
         ' The focused item must also be selected, so the index taken above matches what the user

@@ -348,8 +348,7 @@ Start:
             Beep()
             Exit Sub
         Else
-            listallindex = 0
-            If Listall.FocusedItem IsNot Nothing Then listallindex = Listall.FocusedItem.Index
+            If Listall.FocusedItem Is Nothing Then listallindex = 0 Else listallindex = Listall.FocusedItem.Index
             listallnum = listallindex + 1
             recnum = Val(temp0(listallnum).araynum0)
             resetlistall()

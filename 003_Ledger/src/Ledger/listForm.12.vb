@@ -79,8 +79,7 @@ Partial Public Class listForm
         Else
             ' The focused record's araynum0 is kept in recnum before resetlistall re-sorts the
             ' list.
-            listallindex = 0
-            If Listall.FocusedItem IsNot Nothing Then listallindex = Listall.FocusedItem.Index
+            If Listall.FocusedItem Is Nothing Then listallindex = 0 Else listallindex = Listall.FocusedItem.Index
             listallnum = listallindex + 1
             recnum = Val(temp0(listallnum).araynum0)
             resetlistall()

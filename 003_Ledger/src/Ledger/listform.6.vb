@@ -127,8 +127,7 @@ Partial Public Class listForm
 			End If
 		End If
 		Listall.Columns(sort).Text = "*" & Listall.Columns(sort).Text 'column title to bold
-		listallindex = 0
-		If Listall.FocusedItem IsNot Nothing Then listallindex = Listall.FocusedItem.Index
+		If Listall.FocusedItem Is Nothing Then listallindex = 0 Else listallindex = Listall.FocusedItem.Index
 		' listallnum is the 1-based temp0 index of the focused row.
 		listallnum = (listallindex + 1)
 		recnum = (Val(temp0(listallnum).araynum0))

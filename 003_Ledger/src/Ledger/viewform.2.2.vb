@@ -38,13 +38,13 @@ Partial Public Class viewform
                 ' Results whose whole part is zero are not added, which leaves postot at 0 so no
                 ' line is printed.
                 If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then
-                    postot = temprub - (subtot * temptax)
+                    postot = temptot
                     Gtot = Gtot + postot
                 End If
             Else
                 temptot = Val(temprec0.RecTot0) - (Val(temprec0.tax0) * temptax)
                 If Fix(temptot) >= 1 Or Fix(temptot) <= -1 Then
-                    postot = Val(temprec0.RecTot0) - (Val(temprec0.tax0) * temptax)
+                    postot = temptot
                     Gtot = Gtot + postot
                 End If
             End If
