@@ -250,11 +250,12 @@ Partial Public Class priceform
 
             Rub = BCaseF(Rub, 0, 0)
 
-            ' From here on a missing related file does not stop the remaining renames, and any
-            ' other error is passed over silently too.
+            ' From here on a missing related file does not stop the remaining renames. Only a
+            ' main file that cannot be renamed stops it, before the other files or the name change.
             On Error Resume Next
 
             Rename(NetPath & FILENAME & ".Pbr", NetPath & Rub & ".Pbr")
+            If Err.Number <> 0 Then fileListBx1.SelectionMode = SelectionMode.MultiExtended : MsgBox(FILENAME & ".Pbr could not be renamed " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.Critical, " RENAME FILE ") : newexitbut_Click(sender, e) : Exit Sub
 
             Rename(NetPath & FILENAME & taxyear & ".Pbs", NetPath & Rub & taxyear & ".Pbs")
             Rename(NetPath & FILENAME & Trim(Str(Val(taxyear) - 1)) & ".Pbs", NetPath & Rub & Trim(Str(Val(taxyear) - 1)) & ".Pbs")

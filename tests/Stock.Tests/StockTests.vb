@@ -244,6 +244,19 @@ Public Class StockTests
     End Sub
 
     <Fact>
+    Public Sub ARenameThatCannotMoveTheStockFileSaysSoAndKeepsTheName()
+        Directory.CreateDirectory(C & "TOOLS.Pbr")
+        Dim f = Started()
+        f.setupBut.PerformClick()
+        f.chFileNameBut.PerformClick()
+        f.NewfileBox.Text = "TOOLS"
+        f.renameBut.PerformClick()
+        Assert.Contains(Messages, Function(m) m.Contains("HARDWARE.Pbr could not be renamed"))
+        Assert.Equal("HARDWARE", FILENAME)
+        Assert.True(File.Exists(C & "HARDWARE" & ty & ".Pbs"))
+    End Sub
+
+    <Fact>
     Public Sub DeleteRemovesTheFilesOnlyWhenConfirmed()
         Dim f = Started()
         f.setupBut.PerformClick()
