@@ -3,9 +3,9 @@ Partial Public Class inputform
     Inherits System.Windows.Forms.Form
 
     Private Sub okbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles okbut.Click
-        ' Any runtime error below is skipped and the next statement still runs, so a failed step
-        ' does not stop the save or the form changes that follow it.
-        On Error Resume Next
+        ' Any runtime error below stops the save and is reported, so the lists and the navigation
+        ' are not updated as if the record was saved.
+        On Error GoTo L0
 
         If Val(amtbox.Text) = 0 Then
             MsgBox(" You can not continue without an Amount ")
@@ -238,7 +238,9 @@ Partial Public Class inputform
                 End If
             End If
         End If
-
+        Exit Sub
+L0:     namebox.Visible = True : Cursor = Cursors.Default
+        MsgBox("The transaction could not be completed " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.Critical)
     End Sub
 
     Private Sub okfundretbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles okfundretbut.Click
