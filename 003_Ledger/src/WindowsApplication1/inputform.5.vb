@@ -7,7 +7,8 @@ Partial Public Class inputform
 
     Private Sub okbut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles okbut.Click
 
-        On Error Resume Next
+        ' Any runtime error below stops the save and is reported.
+        On Error GoTo L0
 
         If Val(amtbox.Text) = 0 Then MsgBox(" You can not continue without an Amount ") : amtbox.Focus() : Exit Sub
 
@@ -112,7 +113,8 @@ Partial Public Class inputform
             temp0(listallnum) = rec0(recnum)
             If listreturn = 1 Then listreturn = 0 : listForm.Show() : Me.Hide()
         End If
-
+        Exit Sub
+L0:     MsgBox("The transaction could not be completed " & Str(Err.Number) & " - " & Err.Description, MsgBoxStyle.Critical)
     End Sub
 
 
