@@ -301,7 +301,7 @@ ASLFRS:
         If doctype = 8 Then printEmploylist(e)
         If doctype = 9 Then printPayrunTotals(e)
         If doctype = 10 Then printAccualholidays(e)
-        If doctype = 12 Then printStatement(e)
+        If doctype = 12 Or doctype = 32 Then printStatement(e)
         If doctype = 22 Then printGroupTotals(e)
         ' Printing continues while pageNum is non-zero. The page routine for the current doctype
         ' must set it to 0 on the last page.

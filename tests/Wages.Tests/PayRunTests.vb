@@ -83,6 +83,30 @@ Public Class PayRunTests
     End Sub
 
     <Fact>
+    Public Sub TheStatementOnItsOwnOffsetsPrintsOnePageFromThePrintDialog()
+        Dim f = CommitOnePay(Employee())
+        f.Show()
+        Dim t = Answer("OK", "No")
+        f.endYearBut.PerformClick()
+        f.statmentBut.PerformClick()
+        Dim u = wages.My.MyProject.Forms.utilform
+        Dim pick As New System.Windows.Forms.Timer With {.Interval = 300}
+        AddHandler pick.Tick, Sub() If u.Visible Then u.Printbut.PerformClick()
+        ' A page routine that never ends the document is cut at 5 pages instead of printing on.
+        Dim n As Integer = 0
+        AddHandler f.PrintDocument1.PrintPage, Sub(s, a)
+                                                   n += 1 : If n >= 5 Then a.HasMorePages = False
+                                               End Sub
+        Dim pc As New System.Drawing.Printing.PreviewPrintController()
+        f.PrintDocument1.PrintController = pc
+        doctype = 32 : pick.Start()
+        f.printtype()
+        pick.Stop() : t.Stop()
+        Assert.Equal(1, pc.GetPreviewPageInfo().Length)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub TheStatementExportsAndTheStatementAndGroupTotalsOnFormEmail()
         Dim f = CommitOnePay(Employee())
         f.Show()
