@@ -279,7 +279,7 @@ ASLFRS:
                 If doctype = 8 Then printEmploylist(pg_gps)
                 If doctype = 9 Then printPayrunTotals(pg_gps)
                 If doctype = 10 Then printAccualholidays(pg_gps)
-                If doctype = 12 Then printStatement(pg_gps)
+                If doctype = 12 Or doctype = 32 Then printStatement(pg_gps)
                 If pageNum > 0 Then gdl.EndPage() : gdl.BeginPage()
 
             Loop

@@ -83,15 +83,15 @@ Public Class PayRunTests
     End Sub
 
     <Fact>
-    Public Sub TheStatementOnItsOwnOffsetsPrintsOnePageFromThePrintDialog()
+    Public Sub TheStatementOnItsOwnOffsetsPrintsOnePageAndExportsFromThePrintDialog()
         Dim f = CommitOnePay(Employee())
         f.Show()
         Dim t = Answer("OK", "No")
         f.endYearBut.PerformClick()
         f.statmentBut.PerformClick()
-        Dim u = wages.My.MyProject.Forms.utilform
+        Dim u = wages.My.MyProject.Forms.utilform, choice As Button = u.Printbut
         Dim pick As New System.Windows.Forms.Timer With {.Interval = 300}
-        AddHandler pick.Tick, Sub() If u.Visible Then u.Printbut.PerformClick()
+        AddHandler pick.Tick, Sub() If u.Visible Then CType(If(u.formatPanel.Visible, u.DocBut, choice), Button).PerformClick()
         ' A page routine that never ends the document is cut at 5 pages instead of printing on.
         Dim n As Integer = 0
         AddHandler f.PrintDocument1.PrintPage, Sub(s, a)
@@ -101,8 +101,18 @@ Public Class PayRunTests
         f.PrintDocument1.PrintController = pc
         doctype = 32 : pick.Start()
         f.printtype()
-        pick.Stop() : t.Stop()
+        pick.Stop()
         Assert.Equal(1, pc.GetPreviewPageInfo().Length)
+        ' An export loop without its page routine never ends: the guard stops it.
+        Dim hung As Boolean = False
+        Dim guard As New Threading.Timer(Sub()
+                                             hung = True : pageNum = 0
+                                         End Sub, Nothing, 5000, Threading.Timeout.Infinite)
+        choice = u.Exportbut : pick.Start()
+        f.printtype()
+        pick.Stop() : guard.Dispose() : t.Stop()
+        Assert.False(hung)
+        Assert.True(File.Exists(NetPath & "documents/computer1/page.DOC"))
         f.Close()
     End Sub
 
