@@ -351,7 +351,7 @@ err_PrintTopBox:  ' Error handling routine
             If doctype = 10 Then
                 printAccualholidays(printdoc)
             End If
-            If doctype = 12 Then
+            If doctype = 12 Or doctype = 32 Then
                 printStatement(printdoc)
             End If
             If pageNum > 0 Then

@@ -83,10 +83,10 @@ Public Class PayRunTests
     End Sub
 
     <Fact>
-    Public Sub TheStatementOnItsOwnOffsetsPrintsOnePageAndExportsFromThePrintDialog()
+    Public Sub TheStatementOnItsOwnOffsetsPrintsOnePageExportsAndEmailsFromThePrintDialog()
         Dim f = CommitOnePay(Employee())
         f.Show()
-        Dim t = Answer("OK", "No")
+        Dim t = Answer("OK", "No", "Cancel")   ' the mail form is cancelled
         f.endYearBut.PerformClick()
         f.statmentBut.PerformClick()
         Dim u = wages.My.MyProject.Forms.utilform, choice As Button = u.Printbut
@@ -110,9 +110,19 @@ Public Class PayRunTests
                                          End Sub, Nothing, 5000, Threading.Timeout.Infinite)
         choice = u.Exportbut : pick.Start()
         f.printtype()
-        pick.Stop() : guard.Dispose() : t.Stop()
+        pick.Stop() : guard.Dispose()
         Assert.False(hung)
         Assert.True(File.Exists(NetPath & "documents/computer1/page.DOC"))
+        ' Preview, then E-mail from the preview.
+        guard = New Threading.Timer(Sub()
+                                        hung = True : pageNum = 0
+                                    End Sub, Nothing, 5000, Threading.Timeout.Infinite)
+        Dim v = wages.My.MyProject.Forms.viewform
+        AddHandler pick.Tick, Sub() If v.Visible Then v.emailbut.PerformClick()
+        choice = u.ViewBut : pick.Start()
+        f.printtype()
+        pick.Stop() : guard.Dispose() : t.Stop()
+        Assert.False(hung)
         f.Close()
     End Sub
 
