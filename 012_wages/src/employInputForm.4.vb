@@ -17,9 +17,9 @@ Partial Public Class employInputForm
         End If
 
         If Len(Trim(contatorABNBox.Text)) > 0 Then
-            ' This reads TAXindex0 as stored in employrec0, which is only updated from
-            ' TaxCodeCombo further down. An index below 18 blocks saving while an ABN is present.
-            If Len(Trim(contatorABNBox.Text)) > 0 And Val(employrec0.TAXindex0) < 18 Then
+            ' This reads the tax type chosen in TaxCodeCombo, which is stored in TAXindex0 further
+            ' down. An index below 18 blocks saving while an ABN is present.
+            If Len(Trim(contatorABNBox.Text)) > 0 And TaxCodeCombo.SelectedIndex < 18 Then
                 MsgBox("ABN was Entered, But [Employee Tax Type] has not been set to Voluntary Agreement.",
                 MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxSetForeground, "NOTE")
                 Exit Sub

@@ -67,6 +67,24 @@ Public Class EmployeeTests
     End Sub
 
     <Fact>
+    Public Sub AnABNWithTheVoluntaryAgreementTaxTypeChosenSaves()
+        SaveEmployee(1, Employee())
+        employrecnum = 1 : employNEW = 0 : employlistnum = 1
+        loadone("employdata7.bw1", 0, 1, 10, employln)
+        Dim f As New employInputForm()
+        f.Show()
+        f.TaxfileBox.Text = "" : f.contatorABNBox.Text = "53004085616"
+        f.TaxCodeCombo.SelectedIndex = 18   ' as the mouse wheel picks it: no SelectionChangeCommitted
+        Dim t = Answer("OK", "No")
+        f.okbut.PerformClick()
+        t.Stop()
+        loadone("employdata7.bw1", 0, 1, 10, employln)
+        Assert.Equal("18", Trim(employrec0.TAXindex0))
+        Assert.Equal("53004085616", Trim(employrec0.contratorABN0))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub AfterThePreviewTheReportPrintsToThePrinterAgain()
         SaveEmployee(1, Employee())
         get_Leave_accural_tot()
