@@ -401,11 +401,11 @@ Err_Handler:
         End If
         xs = xs + Len(str1)
         y2 = InStr(xs, mainstr, str2)
-        ' InStr gives 0 when the closing tag is missing, which is below xs. In that case xs goes
-        ' back to 1, not 0.
+        ' InStr gives 0 when the closing tag is missing, which is below xs. In that case xs is
+        ' also set to 0, so the While loops stop.
         If y2 < xs Then
             gettextf = ""
-            xs = 1
+            xs = 0
             Exit Function
         End If
         y = Mid(mainstr, xs, y2 - xs)

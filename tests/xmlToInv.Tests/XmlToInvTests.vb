@@ -278,6 +278,25 @@ Public Class XmlToInvTests
         Assert.Empty(Messages)
     End Sub
 
+    <Theory>
+    <InlineData("</additionalPartyIdentificationValue>", "")>
+    <InlineData("</order>", "<additionalOrderInstruction><longText>Ring first</additionalOrderInstruction></order>")>
+    Public Sub AnOrderWithAPartyOrTextTagLeftOpenStillPrints(ByVal tag As String, ByVal written As String)
+        File.WriteAllText(C & "XML-In/PO_4.xml", Order("A15", "4001", 2).Replace(tag, written))
+        Dim f = Started()
+        SelectOrder(f, "PO_4.xml")
+        ' A page that never ends is stopped: a font of size 0 makes its next line fail.
+        Dim hung As Boolean = False
+        Dim guard As New Threading.Timer(Sub()
+                                             hung = True : Global.Printing.PFontSize = 0
+                                         End Sub, Nothing, 15000, Threading.Timeout.Infinite)
+        f.PrintBut.PerformClick()
+        guard.Dispose()
+        Assert.False(hung)
+        Assert.Equal(1, Pages.Count)
+        Assert.Empty(Messages)
+    End Sub
+
     <Fact>
     Public Sub TermsBoxGoesOnANewPageWhenTheLastShownLineIsLowAndHiddenLinesFollow()
         Put("invSetup1.fil", New ivCompSetup With {.printBox0 = "1", .InvLayout0 = "0", .useXML20 = "1", .condPrn0 = "1", .condition0 = "Terms"}, compsetupln)
