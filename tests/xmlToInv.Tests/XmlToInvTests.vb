@@ -275,6 +275,9 @@ Public Class XmlToInvTests
         f.PrintBut.PerformClick()
         Assert.Equal(2, Pages.Count)
         Assert.True(Inked(Pages(1), 900, 1060))
+        ' The order number's barcode (right half, row 900) is kept for the second page.
+        Dim pg As New Bitmap(Pages(1))
+        Assert.True(Inked(pg.Clone(New Rectangle(pg.Width \ 2, 0, pg.Width \ 2, pg.Height), pg.PixelFormat), 900, 960))
         Assert.Empty(Messages)
     End Sub
 
