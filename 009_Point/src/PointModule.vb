@@ -2074,8 +2074,11 @@ Namespace Point
             Do While watch.Elapsed.Milliseconds < 500
                 Application.DoEvents()
                 ' If keyrept is cleared during the first half second, the routine ends here after
-                ' sending the key only once.
-                If keyrept = 0 Then Exit Sub
+                ' sending the key only once, with the timer running again.
+                If keyrept = 0 Then
+                    If timer1 IsNot Nothing Then timer1.Enabled = True
+                    Exit Sub
+                End If
             Loop
             watch.Reset()
             Application.DoEvents()

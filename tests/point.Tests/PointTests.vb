@@ -780,6 +780,26 @@ Public Class PointTests
     End Sub
 
     <Fact>
+    Public Sub AQuickClickOnAListArrowStartsTheListTimerAgain()
+        Started()
+        Dim c As custForm = Global.My.MyProject.Forms.custForm
+        c.Show()
+        Application.DoEvents()
+        Dim ticks As Integer
+        Dim counted As EventHandler = Sub() ticks += 1
+        AddHandler c.Timer1.Tick, counted
+        ' Down pressed and let go at once: the list moves once and its timer runs again.
+        MouseClick(c.DnBut)
+        Dim until As Date = Now.AddSeconds(2)
+        Do While ticks = 0 And Now < until
+            Application.DoEvents()
+        Loop
+        RemoveHandler c.Timer1.Tick, counted
+        c.Hide()
+        Assert.NotEqual(0, ticks)
+    End Sub
+
+    <Fact>
     Public Sub SubFindKeepsTheFirstOfTheCurrentResults()
         Started()
         AddCust(3, "Smithers", "3 Low Rd", "30", "0")
