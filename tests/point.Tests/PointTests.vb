@@ -800,6 +800,18 @@ Public Class PointTests
     End Sub
 
     <Fact>
+    Public Sub ABlankListBookFallsBackToTheTillBookThenA()
+        Started()
+        For Each pos As String In {"B", ""}
+            ivCompSetup0.ivprelist0 = "" : posCompSetup0.ivprefix0 = pos
+            Using l As New listForm
+                l.Show()
+                Assert.Equal(If(pos = "", "A", pos), ivCompSetup0.ivprelist0)
+            End Using
+        Next
+    End Sub
+
+    <Fact>
     Public Sub SubFindKeepsTheFirstOfTheCurrentResults()
         Started()
         AddCust(3, "Smithers", "3 Low Rd", "30", "0")
