@@ -189,9 +189,9 @@ Partial Public Class custForm
                 ' Assigning here changes the shared setup values, not a local copy. An empty list
                 ' prefix, or one starting with Chr(0), takes ivprefix0. If that is also empty,
                 ' both are set to "A".
-                If Trim(ivCompSetup0.ivprelist0) = "" Or Asc(ivCompSetup0.ivprelist0) = 0 Then ivCompSetup0.ivprelist0 = ivCompSetup0.ivprefix0
+                If Trim(ivCompSetup0.ivprelist0) = "" OrElse Asc(ivCompSetup0.ivprelist0) = 0 Then ivCompSetup0.ivprelist0 = ivCompSetup0.ivprefix0
 
-                If Trim(ivCompSetup0.ivprelist0) = "" Or Asc(ivCompSetup0.ivprelist0) = 0 Then
+                If Trim(ivCompSetup0.ivprelist0) = "" OrElse Asc(ivCompSetup0.ivprelist0) = 0 Then
                     ivCompSetup0.ivprelist0 = "A"
                     ivCompSetup0.ivprefix0 = "A"
                 End If

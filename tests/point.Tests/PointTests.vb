@@ -809,6 +809,15 @@ Public Class PointTests
                 Assert.Equal(If(pos = "", "A", pos), ivCompSetup0.ivprelist0)
             End Using
         Next
+        ' Selecting a customer for the sale does the same.
+        ivCompSetup0.ivprelist0 = "" : CUSTfindList = 0
+        Dim c As custForm = Global.My.MyProject.Forms.custForm
+        c.Show()
+        c.refreshBut.PerformClick()
+        Application.DoEvents()
+        c.custlist.SelectedIndices.Clear() : c.custlist.Items(1).Focused = True : c.custlist.Items(1).Selected = True
+        c.Selectbut.PerformClick()
+        Assert.Equal("A", ivCompSetup0.ivprelist0)
     End Sub
 
     <Fact>
