@@ -64,8 +64,9 @@ Module Printing
       Else
         ' Outside a print page, the text is measured on a screen surface from a new Control, so
         ' the width can differ from the target device.
-        Dim frm As New Control
-        PrintArgs.Graphics.DrawString(rub, drawFont, drawBrush, x + alinex - frm.CreateGraphics.MeasureString(rub, drawFont).Width, y + aliney)
+        Using frm As New Control, measure As Graphics = frm.CreateGraphics
+          PrintArgs.Graphics.DrawString(rub, drawFont, drawBrush, x + alinex - measure.MeasureString(rub, drawFont).Width, y + aliney)
+        End Using
       End If
     End If
   End Sub
