@@ -126,8 +126,9 @@ Module Printing
     If TypeOf PrintArgs Is Drawing.Printing.PrintPageEventArgs Then
       Return PrintArgs.Graphics.MeasureString(rub, drawFont).Width
     Else
-      Dim frm As New Control
-      Return frm.CreateGraphics.MeasureString(rub, drawFont).Width
+      Using frm As New Control, measure As Graphics = frm.CreateGraphics
+        Return measure.MeasureString(rub, drawFont).Width
+      End Using
     End If
 
   End Function
