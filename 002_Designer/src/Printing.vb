@@ -139,8 +139,9 @@ Module Printing
     If TypeOf PrintArgs Is Drawing.Printing.PrintPageEventArgs Then
       Return PrintArgs.Graphics.MeasureString(rub, drawFont).Height
     Else
-      Dim frm As New Control
-      Return frm.CreateGraphics.MeasureString(rub, drawFont).Height
+      Using frm As New Control, measure As Graphics = frm.CreateGraphics
+        Return measure.MeasureString(rub, drawFont).Height
+      End Using
     End If
 
   End Function
