@@ -11,7 +11,8 @@ Partial Public Class credform
             Beep()
             Exit Sub
         End If
-        ' The Focus call and the count check come first, so FocusedItem refers to an existing row.
+        ' A list with rows can still have no focused row; that beeps like an empty list.
+        If agelist.FocusedItem Is Nothing Then Beep() : Exit Sub
         agelistindex = agelist.FocusedItem.Index
         ' The focused row must also be the only selected row. Otherwise a different supplier from
         ' the highlighted one could be opened.

@@ -126,6 +126,18 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
+    <Fact> Sub Pay_on_a_list_with_rows_but_no_focused_row_beeps()
+        Run(Sub()
+                Supplier(2, "Alpha") : Bill(1, 2, 100, -45)
+                Start()
+                Dim c = Prog.Forms.credform
+                Fire(c, "ageBut_Click")
+                c.agelist.Items(0).Focused = False
+                Fire(c, "paylistBut_Click")
+                Assert.False(Prog.Forms.listForm.Visible)
+            End Sub)
+    End Sub
+
     ' ---- bill lists ----
 
     <Fact> Sub All_unpaid_bills_are_listed_with_their_total()
