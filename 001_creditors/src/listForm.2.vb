@@ -127,6 +127,7 @@ Partial Public Class listForm
         End If
         sublisttot = 0 :  sublisttax = 0 :  sublistper = 0
         multiOnly = 0
+        If Listall.FocusedItem Is Nothing Then Beep() : Exit Sub
         listallindex = Listall.FocusedItem.Index
         If Listall.SelectedIndices.Count > 0 And Listall.Items(listallindex).Selected = False Then
             MsgBox("The Select Transaction is not Highlighted please reselect!")

@@ -135,6 +135,12 @@ Public Class CreditorsTests
                 c.agelist.Items(0).Focused = False
                 Fire(c, "paylistBut_Click")
                 Assert.False(Prog.Forms.listForm.Visible)
+                custrecnum = 2 : listtype = 1
+                Dim l = Prog.Forms.listForm
+                l.Show()
+                l.Listall.Items(0).Selected = True : l.Listall.Items(0).Focused = False
+                Fire(l, "PayBut_Click")
+                Assert.False(Prog.Forms.inputform.Visible)
             End Sub)
     End Sub
 
