@@ -142,7 +142,7 @@ Partial Public Class inputform
 
     Private Sub invyearbox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles invyearbox.Leave
         If Val(invyearbox.Text) = 0 Then invyearbox.Text = Format(Microsoft.VisualBasic.Now.Year, "#0000")
-        If Val(invyearbox.Text) > 1900 And Val(invyearbox.Text) < 32 Then
+        If Val(invyearbox.Text) < 1900 Then
             invyearbox.Text = Format(Microsoft.VisualBasic.Now.Year, "#0000")
         End If
         invyearbox.Text = Format(Val(invyearbox.Text), "#0000")

@@ -515,6 +515,15 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
+    <Fact> Sub A_two_digit_invoice_year_becomes_this_year()
+        Run(Sub()
+                Start()
+                Prog.Forms.inputform.invyearbox.Text = "25"
+                Fire(Prog.Forms.inputform, "invyearbox_Leave")
+                Assert.Equal(CStr(Today.Year), Prog.Forms.inputform.invyearbox.Text)
+            End Sub)
+    End Sub
+
     <Fact> Sub A_new_bill_is_saved_and_added_to_the_balance()
         Run(Sub()
                 Supplier(2, "Alpha")
