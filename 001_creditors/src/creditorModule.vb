@@ -584,7 +584,7 @@ Module creditorModule
         <VBFixedString(29)> Dim spare10 As String
     End Structure
     Public utln As Integer = 1275
-    Public newABA(20) As Integer
+    Public newABA(40) As Integer
     Public Utilfile0 As Utilfil
     Public LEDrec0 As LedReccord
     ''' <summary>

@@ -9,10 +9,11 @@ Partial Public Class inputform
     ''' balancing line, trailer.
     ''' </summary>
     Private Sub abaMakeFile2()
-        ' MkDir raises an error when the folder already exists, so errors are ignored and the
-        ' routine carries on; this also skips any later statement that fails.
+        ' MkDir raises an error when the folder already exists, so that error alone is ignored.
+        ' Any later failure goes to the caller, and the file is left as it was.
         On Error Resume Next
         MkDir(NetPath & "ABA/")
+        On Error GoTo 0
 
         Dim amt, b, amtrec, fulldebit, fulltotal As Decimal
         Dim dings As Double

@@ -700,6 +700,21 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
+    <Fact> Sub An_ABA_file_of_another_layout_is_left_as_it_was()
+        Run(Sub()
+                Start()
+                bank0(1) = New bank With {.bankname0 = "Bank", .bankcode0 = "CBA", .bankuserNo0 = "123", .bankBSB0 = "062-000", .bankactnum0 = "123456789", .bankreelNo0 = "1"}
+                custbank0 = New cbank With {.BsbAcct0 = "123-45611112222", .CustBankActName0 = "Alpha"}
+                banknum = 1 : recnum = 1 : newABA(1) = 1
+                Prog.Forms.inputform.amtbox.Text = "10"
+                Directory.CreateDirectory(Company("ABA"))
+                File.WriteAllText(Company("ABA/BANK1r1.ABA"), "0".PadRight(120) & vbCrLf)
+                Dim aba As Reflection.MethodInfo = GetType(inputform).GetMethod("abaMakeFile2", BindingFlags.Instance Or BindingFlags.NonPublic)
+                Assert.ThrowsAny(Of Exception)(Sub() aba.Invoke(Prog.Forms.inputform, Nothing))
+                Assert.Equal("0".PadRight(120) & vbCrLf, File.ReadAllText(Company("ABA/BANK1r1.ABA")))
+            End Sub)
+    End Sub
+
     <Fact> Sub A_renamed_category_is_saved_in_catnames()
         Run(Sub()
                 Start()
