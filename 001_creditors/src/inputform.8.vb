@@ -305,6 +305,7 @@ Partial Public Class inputform
     Private Sub abaMakeFile1()
         On Error Resume Next
         MkDir(NetPath & "ABA/")
+        On Error GoTo 0
         Dim paymentTotal As Decimal
         Dim invbox1 As String
         Dim trailtot, trailpayc, trailcred As Decimal

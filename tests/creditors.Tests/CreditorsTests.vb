@@ -709,9 +709,11 @@ Public Class CreditorsTests
                 Prog.Forms.inputform.amtbox.Text = "10"
                 Directory.CreateDirectory(Company("ABA"))
                 File.WriteAllText(Company("ABA/BANK1r1.ABA"), "0".PadRight(120) & vbCrLf)
-                Dim aba As Reflection.MethodInfo = GetType(inputform).GetMethod("abaMakeFile2", BindingFlags.Instance Or BindingFlags.NonPublic)
-                Assert.ThrowsAny(Of Exception)(Sub() aba.Invoke(Prog.Forms.inputform, Nothing))
-                Assert.Equal("0".PadRight(120) & vbCrLf, File.ReadAllText(Company("ABA/BANK1r1.ABA")))
+                For Each maker As String In {"abaMakeFile1", "abaMakeFile2"}
+                    Dim aba As Reflection.MethodInfo = GetType(inputform).GetMethod(maker, BindingFlags.Instance Or BindingFlags.NonPublic)
+                    Assert.ThrowsAny(Of Exception)(Sub() aba.Invoke(Prog.Forms.inputform, Nothing))
+                    Assert.Equal("0".PadRight(120) & vbCrLf, File.ReadAllText(Company("ABA/BANK1r1.ABA")))
+                Next
             End Sub)
     End Sub
 
