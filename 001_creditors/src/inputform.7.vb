@@ -3,9 +3,8 @@ Partial Public Class inputform
 
     Private Sub Paybut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Paybut.Click
 
-        ' Any runtime error is skipped silently and the next statement runs, so a failed load or
-        ' save does not stop the payment from being posted.
-        On Error Resume Next
+        ' Any runtime error stops the payment with a message, so nothing more is posted or saved.
+        On Error GoTo payError
 
         'amount
         If Val(amtbox.Text) = 0 Then
@@ -334,5 +333,8 @@ Partial Public Class inputform
             Me.Hide()
             My.Forms.credform.Activate()
         End If
+        Exit Sub
+payError:
+        MsgBox(" The payment was stopped " & Str(Err.Number) & " - " & Err.Description)
     End Sub
 End Class

@@ -717,6 +717,34 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
+    <Fact> Sub A_payment_whose_ABA_file_cannot_be_built_stops_with_a_message()
+        Run(Sub()
+                Supplier(2, "Alpha") : Bill(1, 2, 80, -2) : Bill(2, 2, 20, -2)
+                bank0(1) = New bank With {.bankname0 = "Bank", .bankcode0 = "CBA", .bankuserNo0 = "123", .bankBSB0 = "062-000", .bankactnum0 = "123456789", .bankreelNo0 = "1"}
+                For n As Integer = 40 To 1 Step -1 : saveone("bank.fil", 40, n, 8, bkln) : Next
+                newABA(1) = 1
+                Directory.CreateDirectory(Company("ABA"))
+                File.WriteAllText(Company("ABA/BANK1r1.ABA"), "0".PadRight(120) & vbCrLf)
+                Start()
+                custrecnum = 2 : listtype = 1
+                Dim l = Prog.Forms.listForm
+                l.Show()
+                l.Listall.Items(0).Selected = True : l.Listall.Items(1).Selected = True : l.Listall.Items(0).Focused = True
+                Answer("inputform", Sub(f)
+                                        Dim i = Prog.Forms.inputform
+                                        i.cqhbox.Text = "DDEPOSIT" : i.bsbNoBox.Text = "123-456" : i.acctBox.Text = "11112222" : i.bsbnameBox.Text = "Alpha"
+                                        i.ABAck.Checked = True
+                                        i.Paybut.PerformClick()
+                                        i.exitinbut.PerformClick()
+                                    End Sub)
+                Answer("OK")
+                Fire(l, "PayBut_Click")
+                Assert.False(File.Exists(Ledger(Today)))
+                loadone("credrec.led", 0, 1, 1, RCln)
+                Assert.Equal(80D, CDec(Val(temprec0.RecTot0)))
+            End Sub)
+    End Sub
+
     <Fact> Sub A_renamed_category_is_saved_in_catnames()
         Run(Sub()
                 Start()
