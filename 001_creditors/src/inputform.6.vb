@@ -3,9 +3,8 @@ Option Explicit On
 Partial Public Class inputform
 	Inherits System.Windows.Forms.Form
     Private Sub Payonebut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles payoneBut.Click
-        ' Any failing step, including a file read or write, is skipped and the rest of the payment
-        ' still runs.
-        On Error Resume Next
+        ' Any failing step stops the payment with a message, so nothing more is posted or saved.
+        On Error GoTo payError
         Dim X As Integer
         Dim auditnote As String
         Dim recn As Integer
@@ -182,7 +181,7 @@ Partial Public Class inputform
             doctype = Val(CompSetup0.RemitType0)
             listForm.printtype()
         End If
-        On Error Resume Next
+        On Error GoTo payError
         LEDrec0.day0 = Trim(Format(Val(daybox.Text), "#00"))
         LEDrec0.mon0 = Trim(Format(Val(MonthBox.Text), "#00"))
         LEDrec0.year0 = Trim(Format(Val(YearBox.Text), "#0000"))
@@ -335,5 +334,8 @@ Partial Public Class inputform
             Me.Hide()
             credform.Activate()
         End If
+        Exit Sub
+payError:
+        MsgBox(" The payment was stopped " & Str(Err.Number) & " - " & Err.Description)
     End Sub
 End Class

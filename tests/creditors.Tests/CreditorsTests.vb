@@ -729,17 +729,21 @@ Public Class CreditorsTests
                 custrecnum = 2 : listtype = 1
                 Dim l = Prog.Forms.listForm
                 l.Show()
-                l.Listall.Items(0).Selected = True : l.Listall.Items(1).Selected = True : l.Listall.Items(0).Focused = True
-                Answer("inputform", Sub(f)
-                                        Dim i = Prog.Forms.inputform
-                                        i.cqhbox.Text = "DDEPOSIT" : i.bsbNoBox.Text = "123-456" : i.acctBox.Text = "11112222" : i.bsbnameBox.Text = "Alpha"
-                                        i.ABAck.Checked = True
-                                        i.Paybut.PerformClick()
-                                        i.exitinbut.PerformClick()
-                                    End Sub)
-                Answer("OK")
-                Fire(l, "PayBut_Click")
-                Assert.False(File.Exists(Ledger(Today)))
+                For Each way As String In {"Paybut", "payoneBut"}
+                    l.Listall.SelectedIndices.Clear()
+                    l.Listall.Items(0).Selected = True : l.Listall.Items(0).Focused = True
+                    If way = "Paybut" Then l.Listall.Items(1).Selected = True
+                    Answer("inputform", Sub(f)
+                                            Dim i = Prog.Forms.inputform
+                                            i.cqhbox.Text = "DDEPOSIT" : i.bsbNoBox.Text = "123-456" : i.acctBox.Text = "11112222" : i.bsbnameBox.Text = "Alpha"
+                                            i.ABAck.Checked = True
+                                            CType(i.Controls.Find(way, True)(0), Button).PerformClick()
+                                            i.exitinbut.PerformClick()
+                                        End Sub)
+                    Answer("OK")
+                    Fire(l, "PayBut_Click")
+                    Assert.False(File.Exists(Ledger(Today)))
+                Next
                 loadone("credrec.led", 0, 1, 1, RCln)
                 Assert.Equal(80D, CDec(Val(temprec0.RecTot0)))
             End Sub)
