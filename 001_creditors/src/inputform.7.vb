@@ -290,7 +290,7 @@ Partial Public Class inputform
         loadfiletext(NetPath & dateyear0 & "C.aud", audtt, 1, 1)
 
         ' The unpaid remainder becomes a new one-off record, with no repeat and no auto deduct. H
-        ' comes back 0 when that save fails.
+        ' comes back 0 when that save fails, and the record count and array are then left as they are.
         If partpay = 1 Then
             temprec0 = CHECK0
             temprec0.locktag0 = "0"
@@ -301,11 +301,11 @@ Partial Public Class inputform
 
             If H = 0 Then
                 MsgBox(" An Error was made saving part payment")
+            Else
+                recENDI = H
+                rec0(recnum) = temprec0
+                AgeRecord(recnum)
             End If
-
-            recENDI = H
-            rec0(recnum) = temprec0
-            AgeRecord(recnum)
         End If
 
         abaPanel.Visible = False
