@@ -295,8 +295,8 @@ Partial Public Class inputform
         auditnote = dateyear0 & "-" & datemonth0 & "-" & dateday0 & " - " & Trim(User0(UH + 1).username0) & " - pay bills as one " & Trim(custrec0.first0) & " " & Trim(custrec0.name0) & vbCrLf
         loadfiletext(NetPath & dateyear0 & "C.aud", auditnote, 1, 1)
         ' The remainder is saved as a new record with repeat and AutoDDuct cleared, so it does not
-        ' recur. H comes back 0 when the save fails. Afterwards rec0(recnum) holds the remainder,
-        ' not the paid part.
+        ' recur. H comes back 0 when the save fails, and nothing more is changed. Once saved,
+        ' rec0(recnum) holds the remainder, not the paid part.
         If partpay = 1 Then
             temprec0 = CHECK0
             temprec0.locktag0 = "0"
@@ -304,10 +304,13 @@ Partial Public Class inputform
             temprec0.AutoDDuct0 = "0"
             H = recENDI
             SaveNewRec("credrec.led", H, recnum, RCln)
-            If H = 0 Then MsgBox(" An Error was made saving part payment")
-            recENDI = H
-            rec0(recnum) = temprec0
-            AgeRecord(recnum)
+            If H = 0 Then
+                MsgBox(" An Error was made saving part payment")
+            Else
+                recENDI = H
+                rec0(recnum) = temprec0
+                AgeRecord(recnum)
+            End If
         End If
 
         abaPanel.Visible = False
