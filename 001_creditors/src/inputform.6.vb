@@ -3,9 +3,8 @@ Option Explicit On
 Partial Public Class inputform
 	Inherits System.Windows.Forms.Form
     Private Sub Payonebut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles payoneBut.Click
-        ' Any failing step, including a file read or write, is skipped and the rest of the payment
-        ' still runs.
-        On Error Resume Next
+        ' Any failing step stops the payment with a message, so nothing more is posted or saved.
+        On Error GoTo payError
         Dim X As Integer
         Dim auditnote As String
         Dim recn As Integer
@@ -182,7 +181,7 @@ Partial Public Class inputform
             doctype = Val(CompSetup0.RemitType0)
             listForm.printtype()
         End If
-        On Error Resume Next
+        On Error GoTo payError
         LEDrec0.day0 = Trim(Format(Val(daybox.Text), "#00"))
         LEDrec0.mon0 = Trim(Format(Val(MonthBox.Text), "#00"))
         LEDrec0.year0 = Trim(Format(Val(YearBox.Text), "#0000"))
@@ -296,8 +295,8 @@ Partial Public Class inputform
         auditnote = dateyear0 & "-" & datemonth0 & "-" & dateday0 & " - " & Trim(User0(UH + 1).username0) & " - pay bills as one " & Trim(custrec0.first0) & " " & Trim(custrec0.name0) & vbCrLf
         loadfiletext(NetPath & dateyear0 & "C.aud", auditnote, 1, 1)
         ' The remainder is saved as a new record with repeat and AutoDDuct cleared, so it does not
-        ' recur. H comes back 0 when the save fails. Afterwards rec0(recnum) holds the remainder,
-        ' not the paid part.
+        ' recur. H comes back 0 when the save fails, and nothing more is changed. Once saved,
+        ' rec0(recnum) holds the remainder, not the paid part.
         If partpay = 1 Then
             temprec0 = CHECK0
             temprec0.locktag0 = "0"
@@ -305,10 +304,13 @@ Partial Public Class inputform
             temprec0.AutoDDuct0 = "0"
             H = recENDI
             SaveNewRec("credrec.led", H, recnum, RCln)
-            If H = 0 Then MsgBox(" An Error was made saving part payment")
-            recENDI = H
-            rec0(recnum) = temprec0
-            AgeRecord(recnum)
+            If H = 0 Then
+                MsgBox(" An Error was made saving part payment")
+            Else
+                recENDI = H
+                rec0(recnum) = temprec0
+                AgeRecord(recnum)
+            End If
         End If
 
         abaPanel.Visible = False
@@ -335,5 +337,8 @@ Partial Public Class inputform
             Me.Hide()
             credform.Activate()
         End If
+        Exit Sub
+payError:
+        MsgBox(" The payment was stopped " & Str(Err.Number) & " - " & Err.Description)
     End Sub
 End Class

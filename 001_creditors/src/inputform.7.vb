@@ -3,9 +3,8 @@ Partial Public Class inputform
 
     Private Sub Paybut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Paybut.Click
 
-        ' Any runtime error is skipped silently and the next statement runs, so a failed load or
-        ' save does not stop the payment from being posted.
-        On Error Resume Next
+        ' Any runtime error stops the payment with a message, so nothing more is posted or saved.
+        On Error GoTo payError
 
         'amount
         If Val(amtbox.Text) = 0 Then
@@ -291,7 +290,7 @@ Partial Public Class inputform
         loadfiletext(NetPath & dateyear0 & "C.aud", audtt, 1, 1)
 
         ' The unpaid remainder becomes a new one-off record, with no repeat and no auto deduct. H
-        ' comes back 0 when that save fails.
+        ' comes back 0 when that save fails, and the record count and array are then left as they are.
         If partpay = 1 Then
             temprec0 = CHECK0
             temprec0.locktag0 = "0"
@@ -302,11 +301,11 @@ Partial Public Class inputform
 
             If H = 0 Then
                 MsgBox(" An Error was made saving part payment")
+            Else
+                recENDI = H
+                rec0(recnum) = temprec0
+                AgeRecord(recnum)
             End If
-
-            recENDI = H
-            rec0(recnum) = temprec0
-            AgeRecord(recnum)
         End If
 
         abaPanel.Visible = False
@@ -334,5 +333,8 @@ Partial Public Class inputform
             Me.Hide()
             My.Forms.credform.Activate()
         End If
+        Exit Sub
+payError:
+        MsgBox(" The payment was stopped " & Str(Err.Number) & " - " & Err.Description)
     End Sub
 End Class

@@ -64,8 +64,9 @@ Module Printing
       Else
         ' Outside a print page, the text is measured on a screen surface from a new Control, so
         ' the width can differ from the target device.
-        Dim frm As New Control
-        PrintArgs.Graphics.DrawString(rub, drawFont, drawBrush, x + alinex - frm.CreateGraphics.MeasureString(rub, drawFont).Width, y + aliney)
+        Using frm As New Control, measure As Graphics = frm.CreateGraphics
+          PrintArgs.Graphics.DrawString(rub, drawFont, drawBrush, x + alinex - measure.MeasureString(rub, drawFont).Width, y + aliney)
+        End Using
       End If
     End If
   End Sub
@@ -125,8 +126,9 @@ Module Printing
     If TypeOf PrintArgs Is Drawing.Printing.PrintPageEventArgs Then
       Return PrintArgs.Graphics.MeasureString(rub, drawFont).Width
     Else
-      Dim frm As New Control
-      Return frm.CreateGraphics.MeasureString(rub, drawFont).Width
+      Using frm As New Control, measure As Graphics = frm.CreateGraphics
+        Return measure.MeasureString(rub, drawFont).Width
+      End Using
     End If
 
   End Function
@@ -137,8 +139,9 @@ Module Printing
     If TypeOf PrintArgs Is Drawing.Printing.PrintPageEventArgs Then
       Return PrintArgs.Graphics.MeasureString(rub, drawFont).Height
     Else
-      Dim frm As New Control
-      Return frm.CreateGraphics.MeasureString(rub, drawFont).Height
+      Using frm As New Control, measure As Graphics = frm.CreateGraphics
+        Return measure.MeasureString(rub, drawFont).Height
+      End Using
     End If
 
   End Function

@@ -83,6 +83,50 @@ Public Class PayRunTests
     End Sub
 
     <Fact>
+    Public Sub TheStatementOnItsOwnOffsetsPrintsOnePageExportsAndEmailsFromThePrintDialog()
+        Dim f = CommitOnePay(Employee())
+        f.Show()
+        Dim t = Answer("OK", "No", "Cancel")   ' the mail form is cancelled
+        f.endYearBut.PerformClick()
+        f.statmentBut.PerformClick()
+        Dim u = wages.My.MyProject.Forms.utilform, choice As Button = u.Printbut
+        Dim pick As New System.Windows.Forms.Timer With {.Interval = 300}
+        AddHandler pick.Tick, Sub() If u.Visible Then CType(If(u.formatPanel.Visible, u.DocBut, choice), Button).PerformClick()
+        ' A page routine that never ends the document is cut at 5 pages instead of printing on.
+        Dim n As Integer = 0
+        AddHandler f.PrintDocument1.PrintPage, Sub(s, a)
+                                                   n += 1 : If n >= 5 Then a.HasMorePages = False
+                                               End Sub
+        Dim pc As New System.Drawing.Printing.PreviewPrintController()
+        f.PrintDocument1.PrintController = pc
+        doctype = 32 : pick.Start()
+        f.printtype()
+        pick.Stop()
+        Assert.Equal(1, pc.GetPreviewPageInfo().Length)
+        ' An export loop without its page routine never ends: the guard stops it.
+        Dim hung As Boolean = False
+        Dim guard As New Threading.Timer(Sub()
+                                             hung = True : pageNum = 0
+                                         End Sub, Nothing, 5000, Threading.Timeout.Infinite)
+        choice = u.Exportbut : pick.Start()
+        f.printtype()
+        pick.Stop() : guard.Dispose()
+        Assert.False(hung)
+        Assert.True(File.Exists(NetPath & "documents/computer1/page.DOC"))
+        ' Preview, then E-mail from the preview.
+        guard = New Threading.Timer(Sub()
+                                        hung = True : pageNum = 0
+                                    End Sub, Nothing, 5000, Threading.Timeout.Infinite)
+        Dim v = wages.My.MyProject.Forms.viewform
+        AddHandler pick.Tick, Sub() If v.Visible Then v.emailbut.PerformClick()
+        choice = u.ViewBut : pick.Start()
+        f.printtype()
+        pick.Stop() : guard.Dispose() : t.Stop()
+        Assert.False(hung)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub TheStatementExportsAndTheStatementAndGroupTotalsOnFormEmail()
         Dim f = CommitOnePay(Employee())
         f.Show()

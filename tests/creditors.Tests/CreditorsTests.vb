@@ -126,6 +126,24 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
+    <Fact> Sub Pay_on_a_list_with_rows_but_no_focused_row_beeps()
+        Run(Sub()
+                Supplier(2, "Alpha") : Bill(1, 2, 100, -45)
+                Start()
+                Dim c = Prog.Forms.credform
+                Fire(c, "ageBut_Click")
+                c.agelist.Items(0).Focused = False
+                Fire(c, "paylistBut_Click")
+                Assert.False(Prog.Forms.listForm.Visible)
+                custrecnum = 2 : listtype = 1
+                Dim l = Prog.Forms.listForm
+                l.Show()
+                l.Listall.Items(0).Selected = True : l.Listall.Items(0).Focused = False
+                Fire(l, "PayBut_Click")
+                Assert.False(Prog.Forms.inputform.Visible)
+            End Sub)
+    End Sub
+
     ' ---- bill lists ----
 
     <Fact> Sub All_unpaid_bills_are_listed_with_their_total()
@@ -497,6 +515,15 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
+    <Fact> Sub A_two_digit_invoice_year_becomes_this_year()
+        Run(Sub()
+                Start()
+                Prog.Forms.inputform.invyearbox.Text = "25"
+                Fire(Prog.Forms.inputform, "invyearbox_Leave")
+                Assert.Equal(CStr(Today.Year), Prog.Forms.inputform.invyearbox.Text)
+            End Sub)
+    End Sub
+
     <Fact> Sub A_new_bill_is_saved_and_added_to_the_balance()
         Run(Sub()
                 Supplier(2, "Alpha")
@@ -670,6 +697,55 @@ Public Class CreditorsTests
                 Assert.Equal(5, lines.Length)
                 Assert.All(lines, Sub(l) Assert.Equal(120, l.Length))
                 Assert.Equal("000003", lines(4).Substring(74, 6))
+            End Sub)
+    End Sub
+
+    <Fact> Sub An_ABA_file_of_another_layout_is_left_as_it_was()
+        Run(Sub()
+                Start()
+                bank0(1) = New bank With {.bankname0 = "Bank", .bankcode0 = "CBA", .bankuserNo0 = "123", .bankBSB0 = "062-000", .bankactnum0 = "123456789", .bankreelNo0 = "1"}
+                custbank0 = New cbank With {.BsbAcct0 = "123-45611112222", .CustBankActName0 = "Alpha"}
+                banknum = 1 : recnum = 1 : newABA(1) = 1
+                Prog.Forms.inputform.amtbox.Text = "10"
+                Directory.CreateDirectory(Company("ABA"))
+                File.WriteAllText(Company("ABA/BANK1r1.ABA"), "0".PadRight(120) & vbCrLf)
+                For Each maker As String In {"abaMakeFile1", "abaMakeFile2"}
+                    Dim aba As Reflection.MethodInfo = GetType(inputform).GetMethod(maker, BindingFlags.Instance Or BindingFlags.NonPublic)
+                    Assert.ThrowsAny(Of Exception)(Sub() aba.Invoke(Prog.Forms.inputform, Nothing))
+                    Assert.Equal("0".PadRight(120) & vbCrLf, File.ReadAllText(Company("ABA/BANK1r1.ABA")))
+                Next
+            End Sub)
+    End Sub
+
+    <Fact> Sub A_payment_whose_ABA_file_cannot_be_built_stops_with_a_message()
+        Run(Sub()
+                Supplier(2, "Alpha") : Bill(1, 2, 80, -2) : Bill(2, 2, 20, -2)
+                bank0(1) = New bank With {.bankname0 = "Bank", .bankcode0 = "CBA", .bankuserNo0 = "123", .bankBSB0 = "062-000", .bankactnum0 = "123456789", .bankreelNo0 = "1"}
+                For n As Integer = 40 To 1 Step -1 : saveone("bank.fil", 40, n, 8, bkln) : Next
+                newABA(1) = 1
+                Directory.CreateDirectory(Company("ABA"))
+                File.WriteAllText(Company("ABA/BANK1r1.ABA"), "0".PadRight(120) & vbCrLf)
+                Start()
+                custrecnum = 2 : listtype = 1
+                Dim l = Prog.Forms.listForm
+                l.Show()
+                For Each way As String In {"Paybut", "payoneBut"}
+                    l.Listall.SelectedIndices.Clear()
+                    l.Listall.Items(0).Selected = True : l.Listall.Items(0).Focused = True
+                    If way = "Paybut" Then l.Listall.Items(1).Selected = True
+                    Answer("inputform", Sub(f)
+                                            Dim i = Prog.Forms.inputform
+                                            i.cqhbox.Text = "DDEPOSIT" : i.bsbNoBox.Text = "123-456" : i.acctBox.Text = "11112222" : i.bsbnameBox.Text = "Alpha"
+                                            i.ABAck.Checked = True
+                                            CType(i.Controls.Find(way, True)(0), Button).PerformClick()
+                                            i.exitinbut.PerformClick()
+                                        End Sub)
+                    Answer("OK")
+                    Fire(l, "PayBut_Click")
+                    Assert.False(File.Exists(Ledger(Today)))
+                Next
+                loadone("credrec.led", 0, 1, 1, RCln)
+                Assert.Equal(80D, CDec(Val(temprec0.RecTot0)))
             End Sub)
     End Sub
 

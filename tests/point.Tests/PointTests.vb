@@ -780,6 +780,47 @@ Public Class PointTests
     End Sub
 
     <Fact>
+    Public Sub AQuickClickOnAListArrowStartsTheListTimerAgain()
+        Started()
+        Dim c As custForm = Global.My.MyProject.Forms.custForm
+        c.Show()
+        Application.DoEvents()
+        Dim ticks As Integer
+        Dim counted As EventHandler = Sub() ticks += 1
+        AddHandler c.Timer1.Tick, counted
+        ' Down pressed and let go at once: the list moves once and its timer runs again.
+        MouseClick(c.DnBut)
+        Dim until As Date = Now.AddSeconds(2)
+        Do While ticks = 0 And Now < until
+            Application.DoEvents()
+        Loop
+        RemoveHandler c.Timer1.Tick, counted
+        c.Hide()
+        Assert.NotEqual(0, ticks)
+    End Sub
+
+    <Fact>
+    Public Sub ABlankListBookFallsBackToTheTillBookThenA()
+        Started()
+        For Each pos As String In {"B", ""}
+            ivCompSetup0.ivprelist0 = "" : posCompSetup0.ivprefix0 = pos
+            Using l As New listForm
+                l.Show()
+                Assert.Equal(If(pos = "", "A", pos), ivCompSetup0.ivprelist0)
+            End Using
+        Next
+        ' Selecting a customer for the sale does the same.
+        ivCompSetup0.ivprelist0 = "" : CUSTfindList = 0
+        Dim c As custForm = Global.My.MyProject.Forms.custForm
+        c.Show()
+        c.refreshBut.PerformClick()
+        Application.DoEvents()
+        c.custlist.SelectedIndices.Clear() : c.custlist.Items(1).Focused = True : c.custlist.Items(1).Selected = True
+        c.Selectbut.PerformClick()
+        Assert.Equal("A", ivCompSetup0.ivprelist0)
+    End Sub
+
+    <Fact>
     Public Sub SubFindKeepsTheFirstOfTheCurrentResults()
         Started()
         AddCust(3, "Smithers", "3 Low Rd", "30", "0")

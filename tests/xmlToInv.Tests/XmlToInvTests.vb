@@ -275,6 +275,28 @@ Public Class XmlToInvTests
         f.PrintBut.PerformClick()
         Assert.Equal(2, Pages.Count)
         Assert.True(Inked(Pages(1), 900, 1060))
+        ' The order number's barcode (right half, row 900) is kept for the second page.
+        Dim pg As New Bitmap(Pages(1))
+        Assert.True(Inked(pg.Clone(New Rectangle(pg.Width \ 2, 0, pg.Width \ 2, pg.Height), pg.PixelFormat), 900, 960))
+        Assert.Empty(Messages)
+    End Sub
+
+    <Theory>
+    <InlineData("</additionalPartyIdentificationValue>", "")>
+    <InlineData("</order>", "<additionalOrderInstruction><longText>Ring first</additionalOrderInstruction></order>")>
+    Public Sub AnOrderWithAPartyOrTextTagLeftOpenStillPrints(ByVal tag As String, ByVal written As String)
+        File.WriteAllText(C & "XML-In/PO_4.xml", Order("A15", "4001", 2).Replace(tag, written))
+        Dim f = Started()
+        SelectOrder(f, "PO_4.xml")
+        ' A page that never ends is stopped: a font of size 0 makes its next line fail.
+        Dim hung As Boolean = False
+        Dim guard As New Threading.Timer(Sub()
+                                             hung = True : Global.Printing.PFontSize = 0
+                                         End Sub, Nothing, 15000, Threading.Timeout.Infinite)
+        f.PrintBut.PerformClick()
+        guard.Dispose()
+        Assert.False(hung)
+        Assert.Equal(1, Pages.Count)
         Assert.Empty(Messages)
     End Sub
 
