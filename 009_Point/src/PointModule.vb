@@ -2073,12 +2073,9 @@ Namespace Point
             ' enough here because the wait stays under one second.
             Do While watch.Elapsed.Milliseconds < 500
                 Application.DoEvents()
-                ' If keyrept is cleared during the first half second, the routine ends here after
-                ' sending the key only once, with the timer running again.
-                If keyrept = 0 Then
-                    If timer1 IsNot Nothing Then timer1.Enabled = True
-                    Exit Sub
-                End If
+                ' If keyrept is cleared during the first half second, the key is sent only once and
+                ' the timer is turned on again below.
+                If keyrept = 0 Then Exit Do
             Loop
             watch.Reset()
             Application.DoEvents()
