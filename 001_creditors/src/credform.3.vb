@@ -320,9 +320,16 @@ erro1:
             Else
                 CompSetup0.PrintDescription0 = "0"
             End If
-
-            ' The wage and ABA flags are not read here, so the values already in CompSetup0 are
-            ' the ones saved.
+            If PayTotWageCk.Checked = True Then
+                CompSetup0.PayTotWageAsOne0 = "1"
+            Else
+                CompSetup0.PayTotWageAsOne0 = "0"
+            End If
+            If abatypeCk.Checked = True Then
+                CompSetup0.ABAfileType0 = "1"
+            Else
+                CompSetup0.ABAfileType0 = "0"
+            End If
             If StdOpt.Checked = True Then
                 CompSetup0.RemitType0 = "0"
             End If

@@ -326,6 +326,20 @@ Public Class CreditorsTests
             End Sub)
     End Sub
 
+    <Fact> Sub Exit_from_the_setup_panel_keeps_the_ABA_tick()
+        Run(Sub()
+                Dim p As New RunningProgram(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "creditors.exe"), Dir)
+                ' The title starts with the working folder, so a form left by another test is not taken.
+                Assert.NotEqual("", p.WaitWindow(Dir))
+                p.Click(463, 73)
+                p.Click(394, 278)
+                p.Click(888, 23)
+                Assert.True(p.Ended(), "the program did not end")
+                loadone("CrdSetup1.fil", 0, 1, 7, compsetupln)
+                Assert.Equal("1", CompSetup0.ABAfileType0)
+            End Sub)
+    End Sub
+
     ' ---- suppliers ----
 
     <Fact> Sub Suppliers_are_listed_from_slot_2()
