@@ -4,8 +4,10 @@ Partial Public Class Importform
 
     Sub MakeImportrec(rcnum As Integer)
         ' Any statement that raises an error is skipped, so a field whose column cannot be read
-        ' keeps the value it had from the previous record.
+        ' keeps the value it starts each record with: the account fields are cleared before each
+        ' record and the memo and notes are blanked here, so no other record's text is kept.
         On Error Resume Next
+        memo0.TextMemo0 = " " : notes0.TextNotes0 = " "
         With custrec0
             ' Each RecBox holds a 1-based column number, read with Val, so blank or non-numeric
             ' text gives 0. PadRight only lengthens: longer values are stored at full length.

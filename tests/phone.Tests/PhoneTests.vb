@@ -282,6 +282,23 @@ Public Class PhoneTests
     End Sub
 
     <Fact>
+    Public Sub AnImportedRowGetsNoOtherContactsMemoOrNotes()
+        File.WriteAllText("in.txt", "jones,amy,3 sea st" & vbCrLf & "brown" & vbCrLf & Space(100))
+        memo0.TextMemo0 = "Owes us 500" : saveone("ANameMemo.bw1", 0, 2, 11, 256)
+        notes0.TextNotes0 = "Smith's note" : saveone("ANameNote.bw1", 0, 2, 12, 2000)
+        loadone("ANameMemo.bw1", 0, 2, 11, 256) : loadone("ANameNote.bw1", 0, 2, 12, 2000)
+        Dim imp As Importform = Phone.My.MyProject.Forms.Importform
+        imp.nameRecBox.Text = "1" : imp.Add1RecBox.Text = "3" : imp.memoRecBox.Text = "8" : imp.NoteRecBox1.Text = "9"
+        Loadimportdata("in.txt", "Anamedata.bw3", CNT, 3, 44)
+        ' The short row (brown) gets a blank address, not the row before's.
+        loadone("Anamedata.bw3", 0, 6, 10, custln)
+        Assert.Equal("Brown", Trim(custrec0.name0)) : Assert.Equal("", Trim(custrec0.add0))
+        loadone("ANameMemo.bw1", 0, 5, 11, 256) : loadone("ANameNote.bw1", 0, 5, 12, 2000)
+        Assert.DoesNotContain("Owes", memo0.TextMemo0) : Assert.DoesNotContain("Smith", notes0.TextNotes0)
+        Phone.My.MyProject.Forms.Importform = Nothing
+    End Sub
+
+    <Fact>
     Public Sub ImportIntoAnEmptyFileStartsAfterTheHeaderRecord()
         File.WriteAllText("in.txt", "jones" & vbTab & "amy" & vbCrLf & Space(120))
         Dim imp As Importform = Phone.My.MyProject.Forms.Importform
