@@ -309,15 +309,17 @@ Partial Public Class priceform
         Call saveone(TOFILENAME & ".Pbr", 0, Val(partrec0.recordNum0), 1, partln)
 
         ' Sales history is copied for the current tax year and the two before it, each file name
-        ' built by subtracting from taxyear.
+        ' built by subtracting from taxyear. A year whose source sales file is missing or cannot be read
+        ' is skipped, so the target keeps its own history for that year.
         If mergeckBox7.CheckState = CheckState.Checked Then
             '//////adjust sales history
-            Call loadone(FILENAME & taxyear & ".Pbs", 0, Val(parttemp0(J).recordNum0), 8, saleLn)
-            Call saveone(TOFILENAME & taxyear & ".Pbs", 0, Val(partcopy0(recnum).recordNum0), 8, saleLn)
-            Call loadone(FILENAME & Trim(Str(Val(taxyear) - 1)) & ".Pbs", 0, Val(parttemp0(J).recordNum0), 8, saleLn)
-            Call saveone(TOFILENAME & Trim(Str(Val(taxyear) - 1)) & ".Pbs", 0, Val(partcopy0(recnum).recordNum0), 8, saleLn)
-            Call loadone(FILENAME & Trim(Str(Val(taxyear) - 2)) & ".Pbs", 0, Val(parttemp0(J).recordNum0), 8, saleLn)
-            Call saveone(TOFILENAME & Trim(Str(Val(taxyear) - 2)) & ".Pbs", 0, Val(partcopy0(recnum).recordNum0), 8, saleLn)
+            Dim saleENDI As Integer
+            Call loadone(FILENAME & taxyear & ".Pbs", saleENDI, Val(parttemp0(J).recordNum0), 8, saleLn)
+            If saleENDI > 0 Then Call saveone(TOFILENAME & taxyear & ".Pbs", 0, Val(partcopy0(recnum).recordNum0), 8, saleLn)
+            Call loadone(FILENAME & Trim(Str(Val(taxyear) - 1)) & ".Pbs", saleENDI, Val(parttemp0(J).recordNum0), 8, saleLn)
+            If saleENDI > 0 Then Call saveone(TOFILENAME & Trim(Str(Val(taxyear) - 1)) & ".Pbs", 0, Val(partcopy0(recnum).recordNum0), 8, saleLn)
+            Call loadone(FILENAME & Trim(Str(Val(taxyear) - 2)) & ".Pbs", saleENDI, Val(parttemp0(J).recordNum0), 8, saleLn)
+            If saleENDI > 0 Then Call saveone(TOFILENAME & Trim(Str(Val(taxyear) - 2)) & ".Pbs", 0, Val(partcopy0(recnum).recordNum0), 8, saleLn)
         End If
     End Sub
     ''' <summary>
