@@ -260,6 +260,7 @@ Partial Public Class priceform
 
     Private Sub copypart(ByVal recnum As Integer)
         On Error Resume Next
+        Dim saleENDI As Integer
         'add part part from File 0
 
         partcopy0(0).Stock0 = "0"
@@ -289,13 +290,15 @@ Partial Public Class priceform
             saveone(TOFILENAME & ".Pbr", 0, Val(partrec0.recordNum0), 1, partln)
             If presetsales = 6 Then
                 ' Sales are carried over for three tax years: taxyear, taxyear - 1 and taxyear -
-                ' 2. Each load must stay directly before its save.
-                loadone(FILENAME & taxyear & ".Pbs", 0, Val(parttemp0(J).recordNum0), 8, saleLn)
-                saveone(TOFILENAME & taxyear & ".Pbs", 0, Val(partcopy0(recnum).recordNum0), 8, saleLn)
-                loadone(FILENAME & Trim(Str(Val(taxyear) - 1)) & ".Pbs", 0, Val(parttemp0(J).recordNum0), 8, saleLn)
-                saveone(TOFILENAME & Trim(Str(Val(taxyear) - 1)) & ".Pbs", 0, Val(partcopy0(recnum).recordNum0), 8, saleLn)
-                loadone(FILENAME & Trim(Str(Val(taxyear) - 2)) & ".Pbs", 0, Val(parttemp0(J).recordNum0), 8, saleLn)
-                saveone(TOFILENAME & Trim(Str(Val(taxyear) - 2)) & ".Pbs", 0, Val(partcopy0(recnum).recordNum0), 8, saleLn)
+                ' 2. Each load must stay directly before its save, and a save runs only when its
+                ' load found records, so a year whose source sales file is missing or cannot be
+                ' read keeps the target's own history.
+                loadone(FILENAME & taxyear & ".Pbs", saleENDI, Val(parttemp0(J).recordNum0), 8, saleLn)
+                If saleENDI > 0 Then saveone(TOFILENAME & taxyear & ".Pbs", 0, Val(partcopy0(recnum).recordNum0), 8, saleLn)
+                loadone(FILENAME & Trim(Str(Val(taxyear) - 1)) & ".Pbs", saleENDI, Val(parttemp0(J).recordNum0), 8, saleLn)
+                If saleENDI > 0 Then saveone(TOFILENAME & Trim(Str(Val(taxyear) - 1)) & ".Pbs", 0, Val(partcopy0(recnum).recordNum0), 8, saleLn)
+                loadone(FILENAME & Trim(Str(Val(taxyear) - 2)) & ".Pbs", saleENDI, Val(parttemp0(J).recordNum0), 8, saleLn)
+                If saleENDI > 0 Then saveone(TOFILENAME & Trim(Str(Val(taxyear) - 2)) & ".Pbs", 0, Val(partcopy0(recnum).recordNum0), 8, saleLn)
             End If
         Else
             ' A new part takes the next record number after the current last one.
@@ -309,12 +312,12 @@ Partial Public Class priceform
             partrec0.recordNum0 = Format((copyarayENDI), "####0")
             saveone(TOFILENAME & ".Pbr", 0, copyarayENDI, 1, partln)
             If presetsales = 6 Then
-                loadone(FILENAME & taxyear & ".Pbs", 0, loadnum, 8, saleLn)
-                saveone(TOFILENAME & taxyear & ".Pbs", 0, copyarayENDI, 8, saleLn)
-                loadone(FILENAME & Trim(Str(Val(taxyear) - 1)) & ".Pbs", 0, loadnum, 8, saleLn)
-                saveone(TOFILENAME & Trim(Str(Val(taxyear) - 1)) & ".Pbs", 0, copyarayENDI, 8, saleLn)
-                loadone(FILENAME & Trim(Str(Val(taxyear) - 2)) & ".Pbs", 0, loadnum, 8, saleLn)
-                saveone(TOFILENAME & Trim(Str(Val(taxyear) - 2)) & ".Pbs", 0, copyarayENDI, 8, saleLn)
+                loadone(FILENAME & taxyear & ".Pbs", saleENDI, loadnum, 8, saleLn)
+                If saleENDI > 0 Then saveone(TOFILENAME & taxyear & ".Pbs", 0, copyarayENDI, 8, saleLn)
+                loadone(FILENAME & Trim(Str(Val(taxyear) - 1)) & ".Pbs", saleENDI, loadnum, 8, saleLn)
+                If saleENDI > 0 Then saveone(TOFILENAME & Trim(Str(Val(taxyear) - 1)) & ".Pbs", 0, copyarayENDI, 8, saleLn)
+                loadone(FILENAME & Trim(Str(Val(taxyear) - 2)) & ".Pbs", saleENDI, loadnum, 8, saleLn)
+                If saleENDI > 0 Then saveone(TOFILENAME & Trim(Str(Val(taxyear) - 2)) & ".Pbs", 0, copyarayENDI, 8, saleLn)
             Else
                 'clear sales to zero for update
                 For K = 0 To 12

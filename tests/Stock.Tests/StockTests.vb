@@ -513,6 +513,17 @@ Public Class StockTests
     End Sub
 
     <Fact>
+    Public Sub CopyAllKeepsTheTargetsSalesForAYearTheSourceHasNoSalesFileFor()
+        File.Delete(C & "HARDWARE" & (ty - 1) & ".Pbs")
+        Sales("SHED" & (ty - 1), {0, 0, 0}, {7, 70, 7})
+        Dim f = Started()
+        f.ageBut.PerformClick()
+        f.FiletoBox1.SelectedItem = "SHED.Pbr"
+        f.copyAllBut.PerformClick()
+        Assert.Equal("7", Trim(Sold("SHED" & (ty - 1), 2).partcost0))
+    End Sub
+
+    <Fact>
     Public Sub MergeAddsStockAndTakesTheSourcePartsSales()
         Dim f = Started()
         f.ageBut.PerformClick()
