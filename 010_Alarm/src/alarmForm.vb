@@ -128,6 +128,9 @@ Errorhandler:
     ''' reads alarmrec0 and typ 4 writes alarmrec0 back. All use record rcnum.
     ''' </summary>
     Public Sub loadNoPath(ByVal openname As String, ByRef endi As Integer, ByRef rcnum As Integer, ByVal typ As Integer, ByVal ln As Integer)
+        ' Errors 70 and 75 (file locked or access denied) are retried for five seconds, then the
+        ' message below is shown.
+        Dim lockUntil As Date = Now.AddSeconds(5)
         On Error GoTo Errorhandler
         FileOpen(1, openname, OpenMode.Random, OpenAccess.Default, OpenShare.LockReadWrite, ln)
         endi = Val(Format(LOF(1) / ln, "0"))
@@ -137,7 +140,7 @@ Errorhandler:
         FileClose(1)
         Exit Sub
 Errorhandler:
-        If Err.Number = 70 Or Err.Number = 75 Then
+        If (Err.Number = 70 Or Err.Number = 75) And Now < lockUntil Then
             For tri As Integer = 1 To 1000000
             Next tri
             Beep()

@@ -74,4 +74,14 @@ Public Class AlarmTests
         Assert.Equal("00:20", r.Substring(202, 5))
         Assert.Equal("12172026", r.Substring(20, 8))
     End Sub
+
+    <Fact>
+    Public Sub AnAlarmFileThatCannotBeOpenedGivesTheMessageInsteadOfHanging()
+        File.Delete(Path.Combine(dir, "alarmRec.Dy4"))
+        Directory.CreateDirectory(Path.Combine(dir, "alarmRec.Dy4"))
+        Dim run As New RunningProgram(exe, dir, "2")
+        Dim message As String = run.WaitWindow("^Alarm$", 20)
+        run.Proc.Kill()
+        Assert.NotEqual("", message)
+    End Sub
 End Class
