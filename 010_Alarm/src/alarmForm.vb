@@ -85,6 +85,7 @@ Public Class alarmForm
     ''' user list) stores any records.
     ''' </summary>
     Public Sub LOADFile(ByVal openname As String, ByRef endi As Integer, ByVal typ As Integer, ByVal ln As Integer)
+        Dim lockUntil As Date = Now.AddSeconds(5)
         On Error GoTo Errorhandler
         endi = 1
         FileOpen(1, netpath & openname, OpenMode.Random, OpenAccess.ReadWrite, OpenShare.LockReadWrite, ln)
@@ -111,8 +112,8 @@ Public Class alarmForm
         Exit Sub
 Errorhandler:
         ' Error 70 means another process holds the lock. After a busy wait, Resume retries the
-        ' failing statement, with no limit on retries.
-        If Err.Number = 70 Then
+        ' failing statement for five seconds, then the message below is shown.
+        If Err.Number = 70 And Now < lockUntil Then
             For tri As Integer = 1 To 1000000
             Next tri
             Resume
